@@ -1,0 +1,26 @@
+Namespace DatabaseDataSets
+<Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
+Partial Class ProgressForm
+    Inherits System.Windows.Forms.Form
+
+    'Form überschreibt den Löschvorgang, um die Komponentenliste zu bereinigen.
+    <System.Diagnostics.DebuggerNonUserCode()> _
+    Protected Overrides Sub Dispose(ByVal disposing As Boolean)
+        Try
+            If disposing AndAlso Components IsNot Nothing Then
+                Components.Dispose()
+            End If
+        Finally
+            MyBase.Dispose(disposing)
+        End Try
+    End Sub
+
+    'Wird vom Windows Form-Designer benötigt.
+    Friend Components As System.ComponentModel.IContainer
+
+    Friend WithEvents ProgressBarControl As System.Windows.Forms.ProgressBar
+    Friend WithEvents StatusLabelControl As System.Windows.Forms.Label
+    Friend WithEvents OkButtonControl As System.Windows.Forms.Button
+
+End Class
+End Namespace

@@ -1,0 +1,50 @@
+Imports System.Runtime.InteropServices
+
+<ComDefaultInterface(GetType(IBibReiseziele)),
+ ComSourceInterfaces(GetType(IBibReisezieleEvents)),
+ Guid("81A0AA03-7FBB-4DEE-9C1C-FAEF7E81C94B"),
+ ComVisible(True),
+ ClassInterface(ClassInterfaceType.None)> _
+Public Class BibReiseziele
+    Implements IBibReiseziele
+
+    Public Const ClassId As String = "81A0AA03-7FBB-4DEE-9C1C-FAEF7E81C94B"
+    Public Const InterfaceId As String = "A982357D-57AE-4C23-80EB-F5E40F9161FE"
+    Public Const EventsId As String = "4CDECFD4-3F7D-43C6-8116-B7D6D2FAA75E"
+
+    ''' <summary>
+    ''' String keys from Item are matched as given, with no lowering, unlike BibReiselaender.
+    ''' </summary>
+    Friend Destinations As SortedList(Of String, BibReiseziel)
+
+    Public ReadOnly Property Item(key) As BibReiseziel
+        Get
+            Dim filterTw As Type = key.GetType
+
+            If filterTw Is GetType(String) Then Return Destinations(key.ToString)
+
+            ' Integer or Short keys become text via format 491, so they match only keys stored in
+            ' that form. A missing key throws KeyNotFoundException. Other types return Nothing.
+            If filterTw Is GetType(Integer) OrElse filterTw Is GetType(Short) Then
+                Return Destinations(CInt(key).ToString(Global.ResourceStrings.GetResourceString(491)))
+            End If
+
+            Return Nothing
+        End Get
+
+    End Property
+
+    Public ReadOnly Property Count As Integer Implements IBibReiseziele.Count
+        Get
+            Return Destinations.Count
+        End Get
+    End Property
+
+    Public Function GetEnumerator() As System.Collections.IEnumerator Implements IBibReiseziele.GetEnumerator
+        Return Destinations.Values.GetEnumerator
+    End Function
+    Public Function GetEnumerator1() As System.Collections.IEnumerator Implements System.Collections.IEnumerable.GetEnumerator
+        Return Destinations. _
+            GetEnumerator
+    End Function
+End Class

@@ -1,0 +1,10 @@
+namespace Lizenzierung
+{
+	internal enum ConnectionState
+	{
+		Unknown,
+		Connected,
+		Disconnected,
+		Limited = 4
+	}
+}

@@ -1,0 +1,4 @@
+namespace Lizenzierung
+{
+	internal delegate void LicenseEventHandler(object sender, r e);
+}

@@ -1,0 +1,9 @@
+namespace Lizenzierung
+{
+	internal enum LicenseSource
+	{
+		Unknown,
+		Local,
+		Server
+	}
+}

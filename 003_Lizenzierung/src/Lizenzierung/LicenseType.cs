@@ -1,0 +1,13 @@
+namespace Lizenzierung
+{
+	internal enum LicenseType
+	{
+		None,
+		Trial,
+		Demo,
+		Full,
+		Special,
+		Site,
+		Custom
+	}
+}

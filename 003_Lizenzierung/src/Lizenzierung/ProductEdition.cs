@@ -1,0 +1,9 @@
+namespace Lizenzierung
+{
+	internal enum ProductEdition
+	{
+		Standard,
+		Professional,
+		Enterprise
+	}
+}

@@ -1,0 +1,9 @@
+namespace Lizenzierung
+{
+	internal enum UpdateMode
+	{
+		Never,
+		Manual,
+		Automatic
+	}
+}

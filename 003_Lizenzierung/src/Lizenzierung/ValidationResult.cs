@@ -1,0 +1,10 @@
+namespace Lizenzierung
+{
+	internal enum ValidationResult
+	{
+		Unknown,
+		Success,
+		Failure,
+		Retry
+	}
+}

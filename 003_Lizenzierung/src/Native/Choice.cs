@@ -1,0 +1,8 @@
+namespace Native
+{
+	internal enum Choice
+	{
+		Yes = 1,
+		No
+	}
+}

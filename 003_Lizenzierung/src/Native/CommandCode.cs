@@ -1,0 +1,11 @@
+namespace Native
+{
+	internal enum CommandCode
+	{
+		Minimize = 61472,
+		Maximize = 61488,
+		Close = 61536,
+		Restore = 61728,
+		ContextHelp = 61824
+	}
+}

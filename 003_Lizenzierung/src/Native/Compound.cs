@@ -1,0 +1,10 @@
+namespace Native
+{
+	internal struct Compound
+	{
+		internal Margins Outer;
+		internal Margins Border;
+		internal Margins Inner;
+		internal int Flags;
+	}
+}

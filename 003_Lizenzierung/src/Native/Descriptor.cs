@@ -1,0 +1,13 @@
+namespace Native
+{
+	internal struct Descriptor
+	{
+		internal nint Window;
+		internal nint InsertAfter;
+		internal int X;
+		internal int Y;
+		internal int Width;
+		internal int Height;
+		internal uint Flags;
+	}
+}

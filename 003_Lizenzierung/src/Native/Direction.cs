@@ -1,0 +1,10 @@
+namespace Native
+{
+	internal enum Direction
+	{
+		Neutral,
+		Forward,
+		Backward = -1,
+		Unknown = -2
+	}
+}

@@ -1,0 +1,42 @@
+namespace Native
+{
+	internal enum KeyCode2
+	{
+		Code0,
+		Code1,
+		Code2,
+		Code3,
+		Code4,
+		Code5,
+		Code6,
+		Code7,
+		Code8,
+		Code9,
+		Code10,
+		Code11,
+		Code12,
+		Code13,
+		Code14,
+		Code15,
+		Code16,
+		Code17,
+		Code18,
+		Code19,
+		Code20,
+		Code21,
+		Code22,
+		Code23,
+		Code24,
+		Code26 = 26,
+		Code27,
+		Code28,
+		Code29,
+		Code30,
+		Code1Alias = 1,
+		Code15Alias = 15,
+		Code16Alias = 16,
+		Code20AliasA = 20,
+		Code20AliasB = 20,
+		Code20AliasC = 20
+	}
+}

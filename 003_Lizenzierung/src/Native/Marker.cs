@@ -1,0 +1,8 @@
+namespace Native
+{
+	internal enum Marker : byte
+	{
+		Off,
+		On
+	}
+}

@@ -1,0 +1,13 @@
+namespace Native
+{
+	internal struct MenuInfo
+	{
+		internal nint Window;
+		internal int Message;
+		internal nint WParam;
+		internal nint LParam;
+		internal int Time;
+		internal int X;
+		internal int Y;
+	}
+}

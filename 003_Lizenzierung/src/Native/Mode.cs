@@ -1,0 +1,10 @@
+namespace Native
+{
+	internal enum Mode
+	{
+		Normal = 1,
+		Minimized,
+		Maximized,
+		Restored
+	}
+}

@@ -1,0 +1,9 @@
+namespace Native
+{
+	internal enum Phase
+	{
+		Before,
+		During,
+		After
+	}
+}

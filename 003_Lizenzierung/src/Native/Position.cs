@@ -1,0 +1,8 @@
+namespace Native
+{
+	internal struct Position
+	{
+		internal int X;
+		internal int Y;
+	}
+}

@@ -1,0 +1,9 @@
+namespace Native
+{
+	internal enum ReadMode
+	{
+		None,
+		Partial,
+		Full
+	}
+}

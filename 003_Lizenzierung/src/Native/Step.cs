@@ -1,0 +1,11 @@
+namespace Native
+{
+	internal enum Step
+	{
+		Start = 1,
+		Load,
+		Validate,
+		Apply,
+		Finish
+	}
+}

@@ -1,0 +1,9 @@
+namespace Native
+{
+	internal enum Tier
+	{
+		Low = 1,
+		Medium,
+		High
+	}
+}
