@@ -185,9 +185,7 @@ Public Class BibImpfempfehlungen
     End Function
 End Class
 
-<System.Runtime.InteropServices.ClassInterface(System.Runtime.InteropServices.ClassInterfaceType.None),
-Microsoft.VisualBasic.ComClass(BibImpfstoff.ClassId, BibImpfstoff.InterfaceId, BibImpfstoff.EventsId),
-System.Runtime.InteropServices.Guid(BibImpfstoff.ClassId)>
+<Microsoft.VisualBasic.ComClass(BibImpfstoff.ClassId, BibImpfstoff.InterfaceId, BibImpfstoff.EventsId)>
 Public Class BibImpfstoff
 
     Public Const ClassId As String = "b74c28bc-c803-45f7-8735-f7ba977de08b"
