@@ -4,24 +4,6 @@ Partial Friend Class BibDataset
     Partial Public Class BibTable09
         Inherits Global.System.Data.TypedTableBase(Of RecordRow2)
         
-        Friend ColumnData1 As Global.System.Data.DataColumn
-        
-        Friend ColumnData2 As Global.System.Data.DataColumn
-        
-        Friend ColumnData3 As Global.System.Data.DataColumn
-        
-        Friend ColumnData4 As Global.System.Data.DataColumn
-        
-        Friend ColumnData5 As Global.System.Data.DataColumn
-        
-        Friend ColumnData6 As Global.System.Data.DataColumn
-        
-        Friend ColumnData7 As Global.System.Data.DataColumn
-        
-        Friend ColumnData8 As Global.System.Data.DataColumn
-        
-        Friend ColumnData9 As Global.System.Data.DataColumn
-        
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
         Friend Sub InitVars()

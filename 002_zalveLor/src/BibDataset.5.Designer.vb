@@ -460,7 +460,7 @@ Partial Friend Class BibDataset
         Public Sub New()
             Me.TableName = Global.ResourceStrings.GetResourceString(118)
             Me.BeginInit
-            Me.InitColumns
+            Me.InitVars
             Me.EndInit
         End Sub
         

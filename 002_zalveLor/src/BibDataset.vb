@@ -362,10 +362,10 @@ Partial Friend Class BibDataset
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
         Public Property Author() As String
             Get
-                Return CType(Me(Me.TableColumns.RowDeleted),String)
+                Return CType(Me(Me.TableColumns.UniqueCodeColumn),String)
             End Get
             Set
-                Me(Me.TableColumns.RowDeleted) = value
+                Me(Me.TableColumns.UniqueCodeColumn) = value
             End Set
         End Property
         

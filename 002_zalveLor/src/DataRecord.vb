@@ -78,3 +78,21 @@ Friend Class DataRecord
         End Get
     End Property
 End Class
+
+Partial Friend Class DataRecord
+    ''' <summary>
+    ''' The record's text for the EGO form and the name of its regional association, as read by
+    ''' getSSB_Text_EGO and OKV_Name.
+    ''' </summary>
+    Public ReadOnly Property TextEgo As String
+        Get
+            Return Details
+        End Get
+    End Property
+
+    Public ReadOnly Property OkvName As String
+        Get
+            Return Title
+        End Get
+    End Property
+End Class

@@ -1,6 +1,7 @@
 Imports System.IO
 Imports System.IO.Compression
 
+Namespace Global
 ''' <summary>
 ''' Lazily decoded string table. Each entry is read on first use, interned and cached, so later
 ''' calls return the same instance.
@@ -159,3 +160,4 @@ Friend Class ResourceStrings
         a(3) = 0UI
     End Sub
 End Class
+End Namespace

@@ -2,7 +2,6 @@ Imports zalveLor
 Imports System.Runtime.Serialization
 Imports System.Xml
 
-Namespace Global.BibDB
 Partial Friend Class BibDataset
     Inherits Global.System.Data.DataSet
     
@@ -678,4 +677,3 @@ Partial Friend Class BibDataset
     End Class
     
 End Class
-End Namespace

@@ -2,7 +2,6 @@ Option Strict Off
 Option Explicit On
 
 Imports zalveLor
-Namespace Global.BibDB
 Partial Friend Class BibDataset
     Inherits Global.System.Data.DataSet
     
@@ -615,4 +614,3 @@ Partial Friend Class BibDataset
     End Class
     
 End Class
-End Namespace

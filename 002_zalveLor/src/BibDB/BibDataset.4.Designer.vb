@@ -1,5 +1,4 @@
 Imports zalveLor
-Namespace Global.BibDB
 Partial Friend Class BibDataset
     Inherits Global.System.Data.DataSet
     
@@ -677,4 +676,3 @@ Partial Friend Class BibDataset
     End Class
     
 End Class
-End Namespace

@@ -2,26 +2,11 @@ Option Strict Off
 Option Explicit On
 
 Imports zalveLor
-Namespace Global.BibDB
 Partial Friend Class BibDataset
     Inherits Global.System.Data.DataSet
     
     Partial Public Class BibEntryTable2
         Inherits Global.System.Data.TypedTableBase(Of BibEntryRow2)
-        
-        Friend ColumnId As Global.System.Data.DataColumn
-        
-        Friend ColumnCode As Global.System.Data.DataColumn
-        
-        Friend ColumnTitle As Global.System.Data.DataColumn
-        
-        Friend ColumnAuthor As Global.System.Data.DataColumn
-        
-        Friend ColumnPageStart As Global.System.Data.DataColumn
-        
-        Friend ColumnPageEnd As Global.System.Data.DataColumn
-        
-        Friend ColumnVolume As Global.System.Data.DataColumn
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
@@ -593,4 +578,3 @@ Partial Friend Class BibDataset
     End Class
     
 End Class
-End Namespace

@@ -2,7 +2,6 @@ Option Strict Off
 Option Explicit On
 
 Imports zalveLor
-Namespace Global.BibDB
 '''<summary>
 '''Represents a strongly typed in-memory cache of data.
 '''</summary>
@@ -853,4 +852,3 @@ Partial Friend Class BibDataset
     End Function
     
 End Class
-End Namespace

@@ -73,7 +73,7 @@ Namespace Data
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")> _
         Private Sub InitConnection()
             Me.ConnectionInstance = New Global.System.Data.SQLite.SQLiteConnection()
-            Me.ConnectionInstance.ConnectionString = Global.zalveLor.MyProject.Settings.Default.TextConnectionString
+            Me.ConnectionInstance.ConnectionString = Global.zalveLor.My.Settings.Default.TextConnectionString
         End Sub
 
         <Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0"), _

@@ -24,7 +24,7 @@ Namespace My
 		 Global.System.Configuration.DefaultSettingValueAttribute("data source=F:\Impf-Doku\TestDB\ipBib.db")>  _
 		Public ReadOnly Property ConnectionString() As String
 			Get
-				Return CType(Me("ipBibConnectionString"),String)
+				Return CType(Me("ConnectionString"),String)
 			End Get
 		End Property
 		
@@ -34,7 +34,7 @@ Namespace My
 		 Global.System.Configuration.DefaultSettingValueAttribute("data source=F:\Impf-Doku\TestDB\ipTexte.db")>  _
 		Public ReadOnly Property TextConnectionString() As String
 			Get
-				Return CType(Me("ipTexteConnectionString"),String)
+				Return CType(Me("TextConnectionString"),String)
 			End Get
 		End Property
 		
@@ -45,7 +45,7 @@ Namespace My
 			"nal mode=Wal")>  _
 		Public ReadOnly Property EncryptedTextConnectionString() As String
 			Get
-				Return CType(Me("ipTexteConnStrMitKennwort"),String)
+				Return CType(Me("EncryptedTextConnectionString"),String)
 			End Get
 		End Property
 	End Class
@@ -58,7 +58,7 @@ Namespace My
 	Friend Module SettingsHolder
 		
 		<Global.System.ComponentModel.Design.HelpKeywordAttribute("My.Settings")>  _
-		Friend ReadOnly Property SettingsAccessor() As Global.zalveLor.My.MySettings
+		Friend ReadOnly Property Settings() As Global.zalveLor.My.MySettings
 			Get
 				Return Global.zalveLor.My.MySettings.Default
 			End Get
