@@ -104,8 +104,8 @@ Partial Friend Class BibDataset
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
         Protected Overrides Sub OnRowChanged(ByVal e As Global.System.Data.DataRowChangeEventArgs)
             MyBase.OnRowChanged(e)
-            If (Not (Me.LookupRowChangedHandler) Is Nothing) Then
-                Me.LookupRowChangedHandler.Invoke(Me, New RecordRowChangeEvent(CType(e.Row,LookupRow), e.Action))
+            If (Not (Me.RowChangedEvent) Is Nothing) Then
+                Me.RowChangedEvent.Invoke(Me, New RecordRowChangeEvent(CType(e.Row,LookupRow), e.Action))
             End If
         End Sub
         
@@ -113,8 +113,8 @@ Partial Friend Class BibDataset
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
         Protected Overrides Sub OnRowChanging(ByVal e As Global.System.Data.DataRowChangeEventArgs)
             MyBase.OnRowChanging(e)
-            If (Not (Me.LookupRowChangingHandler) Is Nothing) Then
-                Me.LookupRowChangingHandler.Invoke(Me, New RecordRowChangeEvent(CType(e.Row,LookupRow), e.Action))
+            If (Not (Me.RowChangingEvent) Is Nothing) Then
+                Me.RowChangingEvent.Invoke(Me, New RecordRowChangeEvent(CType(e.Row,LookupRow), e.Action))
             End If
         End Sub
         
@@ -122,8 +122,8 @@ Partial Friend Class BibDataset
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
         Protected Overrides Sub OnRowDeleted(ByVal e As Global.System.Data.DataRowChangeEventArgs)
             MyBase.OnRowDeleted(e)
-            If (Not (Me.LookupRowDeletedHandler) Is Nothing) Then
-                Me.LookupRowDeletedHandler.Invoke(Me, New RecordRowChangeEvent(CType(e.Row,LookupRow), e.Action))
+            If (Not (Me.RowDeletedEvent) Is Nothing) Then
+                Me.RowDeletedEvent.Invoke(Me, New RecordRowChangeEvent(CType(e.Row,LookupRow), e.Action))
             End If
         End Sub
         
@@ -131,8 +131,8 @@ Partial Friend Class BibDataset
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
         Protected Overrides Sub OnRowDeleting(ByVal e As Global.System.Data.DataRowChangeEventArgs)
             MyBase.OnRowDeleting(e)
-            If (Not (Me.LookupRowDeletingHandler) Is Nothing) Then
-                Me.LookupRowDeletingHandler.Invoke(Me, New RecordRowChangeEvent(CType(e.Row,LookupRow), e.Action))
+            If (Not (Me.RowDeletingEvent) Is Nothing) Then
+                Me.RowDeletingEvent.Invoke(Me, New RecordRowChangeEvent(CType(e.Row,LookupRow), e.Action))
             End If
         End Sub
         

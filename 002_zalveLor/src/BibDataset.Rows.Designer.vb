@@ -258,6 +258,17 @@ Partial Friend Class BibDataset
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public Property U() As Long
+            Get
+                Return CType(Me(Me.TypedTable.SecondColumn),Long)
+            End Get
+            Set
+                Me(Me.TypedTable.SecondColumn) = value
+            End Set
+        End Property
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
         Public Property First() As Long
             Get
                 Return CType(Me(Me.TypedTable.FirstColumn),Long)
@@ -952,6 +963,36 @@ Partial Friend Class BibDataset
             MyBase.New(rb)
             Me.TypedTable = CType(Me.Table,AnyContentTable)
         End Sub
+        
+    End Class
+    
+    Partial Public Class RecordRow2
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public Property Column1() As Long
+            Get
+                Return CType(Me(Me.TypedTable.ColumnData1),Long)
+            End Get
+            Set
+                Me(Me.TypedTable.ColumnData1) = value
+            End Set
+        End Property
+        
+    End Class
+    
+    Partial Public Class ReferenceRow2
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public Property ImpfId() As Long
+            Get
+                Return CType(Me(Me.TypedTable.SourceId),Long)
+            End Get
+            Set
+                Me(Me.TypedTable.SourceId) = value
+            End Set
+        End Property
         
     End Class
     
