@@ -6,21 +6,22 @@ Partial Friend Class TextDataset
     Partial Public Class EntryRow
 
         ''' <summary>
-        ''' The sequence number of an info text within its group (column Number), as the text
-        ''' collections read it.
+        ''' The sequence number of an info text within its group (column str_id, FileSeriesID to the
+        ''' adapter), as the text collections read it.
         ''' </summary>
         Public ReadOnly Property LfdNr() As Long
             Get
-                Return Me.Number
+                Return Me.Volume
             End Get
         End Property
 
         ''' <summary>
-        ''' The kind of an info text (column Typ), as the text collections read it.
+        ''' The kind of an info text (column Issue, FileTypeID to the adapter), as the text
+        ''' collections read it.
         ''' </summary>
         Public ReadOnly Property ArtId() As Long
             Get
-                Return Me.Page
+                Return Me.Issue
             End Get
         End Property
     End Class

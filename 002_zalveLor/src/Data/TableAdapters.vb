@@ -23,60 +23,60 @@ Namespace Data
             Dim tableMapping As Global.System.Data.Common.DataTableMapping = New Global.System.Data.Common.DataTableMapping()
             tableMapping.SourceTable = "Table"
             tableMapping.DataSetTable = "BibLastInserted"
-            tableMapping.ColumnMappings.Add("ID", "ID")
-            tableMapping.ColumnMappings.Add("Parent", "Parent")
-            tableMapping.ColumnMappings.Add("Typ", "Typ")
-            tableMapping.ColumnMappings.Add("Fields", "Fields")
-            tableMapping.ColumnMappings.Add("Date", "Date")
-            tableMapping.ColumnMappings.Add("value", "value")
-            tableMapping.ColumnMappings.Add("Srt_id", "Srt_id")
+            tableMapping.ColumnMappings.Add("FileID", "ID")
+            tableMapping.ColumnMappings.Add("FileLocationID", "Parent")
+            tableMapping.ColumnMappings.Add("LocationID", "Typ")
+            tableMapping.ColumnMappings.Add("FileSeriesID", "Fields")
+            tableMapping.ColumnMappings.Add("FileTimeDate", "Date")
+            tableMapping.ColumnMappings.Add("Sub", "value")
+            tableMapping.ColumnMappings.Add("State", "Srt_id")
             Me.DataAdapter.TableMappings.Add(tableMapping)
             Me.DataAdapter.DeleteCommand = New Global.System.Data.SQLite.SQLiteCommand()
             Me.DataAdapter.DeleteCommand.Connection = Me.Connection
-            Me.DataAdapter.DeleteCommand.CommandText = "DELETE FROM [BibLastInserted] WHERE (([ID] = ?) AND ([Parent] = ?) AND ([Typ] = ?) AND ((? = 1 AND [Fields] IS NULL) OR ([Fields] = ?)) AND ((? = 1 AND [Date] IS NULL) OR ([Date] = ?)) AND ((? = 1 AND [value] IS NULL) OR ([value] = ?)) AND ((? = 1 AND [Srt_id] IS NULL) OR ([Srt_id] = ?)))"
+            Me.DataAdapter.DeleteCommand.CommandText = "DELETE FROM [BibLastInserted] WHERE (([FileID] = ?) AND ([FileLocationID] = ?) AND ([LocationID] = ?) AND ((? = 1 AND [FileSeriesID] IS NULL) OR ([FileSeriesID] = ?)) AND ((? = 1 AND [FileTimeDate] IS NULL) OR ([FileTimeDate] = ?)) AND ((? = 1 AND [Sub] IS NULL) OR ([Sub] = ?)) AND ((? = 1 AND [State] IS NULL) OR ([State] = ?)))"
             Me.DataAdapter.DeleteCommand.CommandType = Global.System.Data.CommandType.Text
-            Me.DataAdapter.DeleteCommand.Parameters.Add(New Global.System.Data.SQLite.SQLiteParameter(Global.System.Data.DbType.Int64, "ID", Global.System.Data.DataRowVersion.Original))
-            Me.DataAdapter.DeleteCommand.Parameters.Add(New Global.System.Data.SQLite.SQLiteParameter(Global.System.Data.DbType.Int64, "Parent", Global.System.Data.DataRowVersion.Original))
-            Me.DataAdapter.DeleteCommand.Parameters.Add(New Global.System.Data.SQLite.SQLiteParameter(Global.System.Data.DbType.Int64, "Typ", Global.System.Data.DataRowVersion.Original))
-            Me.DataAdapter.DeleteCommand.Parameters.Add(New Global.System.Data.SQLite.SQLiteParameter("IsNull_Fields", Global.System.Data.DbType.Int32, 0, Global.System.Data.ParameterDirection.Input, 0, 0, "Fields", Global.System.Data.DataRowVersion.Original, true, Nothing))
-            Me.DataAdapter.DeleteCommand.Parameters.Add(New Global.System.Data.SQLite.SQLiteParameter(Global.System.Data.DbType.Int64, "Fields", Global.System.Data.DataRowVersion.Original))
-            Me.DataAdapter.DeleteCommand.Parameters.Add(New Global.System.Data.SQLite.SQLiteParameter("IsNull_Date", Global.System.Data.DbType.Int32, 0, Global.System.Data.ParameterDirection.Input, 0, 0, "Date", Global.System.Data.DataRowVersion.Original, true, Nothing))
-            Me.DataAdapter.DeleteCommand.Parameters.Add(New Global.System.Data.SQLite.SQLiteParameter(Global.System.Data.DbType.DateTime, "Date", Global.System.Data.DataRowVersion.Original))
-            Me.DataAdapter.DeleteCommand.Parameters.Add(New Global.System.Data.SQLite.SQLiteParameter("IsNull_value", Global.System.Data.DbType.Int32, 0, Global.System.Data.ParameterDirection.Input, 0, 0, "value", Global.System.Data.DataRowVersion.Original, true, Nothing))
-            Me.DataAdapter.DeleteCommand.Parameters.Add(New Global.System.Data.SQLite.SQLiteParameter(Global.System.Data.DbType.String, "value", Global.System.Data.DataRowVersion.Original))
-            Me.DataAdapter.DeleteCommand.Parameters.Add(New Global.System.Data.SQLite.SQLiteParameter("IsNull_Srt_id", Global.System.Data.DbType.Int32, 0, Global.System.Data.ParameterDirection.Input, 0, 0, "Srt_id", Global.System.Data.DataRowVersion.Original, true, Nothing))
-            Me.DataAdapter.DeleteCommand.Parameters.Add(New Global.System.Data.SQLite.SQLiteParameter(Global.System.Data.DbType.String, "Srt_id", Global.System.Data.DataRowVersion.Original))
+            Me.DataAdapter.DeleteCommand.Parameters.Add(New Global.System.Data.SQLite.SQLiteParameter(Global.System.Data.DbType.Int64, "FileID", Global.System.Data.DataRowVersion.Original))
+            Me.DataAdapter.DeleteCommand.Parameters.Add(New Global.System.Data.SQLite.SQLiteParameter(Global.System.Data.DbType.Int64, "FileLocationID", Global.System.Data.DataRowVersion.Original))
+            Me.DataAdapter.DeleteCommand.Parameters.Add(New Global.System.Data.SQLite.SQLiteParameter(Global.System.Data.DbType.Int64, "LocationID", Global.System.Data.DataRowVersion.Original))
+            Me.DataAdapter.DeleteCommand.Parameters.Add(New Global.System.Data.SQLite.SQLiteParameter(Nothing, Global.System.Data.DbType.Int32, 0, Global.System.Data.ParameterDirection.Input, 0, 0, "FileSeriesID", Global.System.Data.DataRowVersion.Original, true, Nothing))
+            Me.DataAdapter.DeleteCommand.Parameters.Add(New Global.System.Data.SQLite.SQLiteParameter(Global.System.Data.DbType.Int64, "FileSeriesID", Global.System.Data.DataRowVersion.Original))
+            Me.DataAdapter.DeleteCommand.Parameters.Add(New Global.System.Data.SQLite.SQLiteParameter(Nothing, Global.System.Data.DbType.Int32, 0, Global.System.Data.ParameterDirection.Input, 0, 0, "FileTimeDate", Global.System.Data.DataRowVersion.Original, true, Nothing))
+            Me.DataAdapter.DeleteCommand.Parameters.Add(New Global.System.Data.SQLite.SQLiteParameter(Global.System.Data.DbType.DateTime, "FileTimeDate", Global.System.Data.DataRowVersion.Original))
+            Me.DataAdapter.DeleteCommand.Parameters.Add(New Global.System.Data.SQLite.SQLiteParameter(Nothing, Global.System.Data.DbType.Int32, 0, Global.System.Data.ParameterDirection.Input, 0, 0, "Sub", Global.System.Data.DataRowVersion.Original, true, Nothing))
+            Me.DataAdapter.DeleteCommand.Parameters.Add(New Global.System.Data.SQLite.SQLiteParameter(Global.System.Data.DbType.String, "Sub", Global.System.Data.DataRowVersion.Original))
+            Me.DataAdapter.DeleteCommand.Parameters.Add(New Global.System.Data.SQLite.SQLiteParameter(Nothing, Global.System.Data.DbType.Int32, 0, Global.System.Data.ParameterDirection.Input, 0, 0, "State", Global.System.Data.DataRowVersion.Original, true, Nothing))
+            Me.DataAdapter.DeleteCommand.Parameters.Add(New Global.System.Data.SQLite.SQLiteParameter(Global.System.Data.DbType.String, "State", Global.System.Data.DataRowVersion.Original))
             Me.DataAdapter.InsertCommand = New Global.System.Data.SQLite.SQLiteCommand()
             Me.DataAdapter.InsertCommand.Connection = Me.Connection
-            Me.DataAdapter.InsertCommand.CommandText = "INSERT INTO [BibLastInserted] ([Parent], [Typ], [Fields], [Date], [value], [Srt_id]) VALUES (?, ?, ?, ?, ?, ?)"
+            Me.DataAdapter.InsertCommand.CommandText = "INSERT INTO [BibLastInserted] ([FileID], [FileLocationID], [FileSeriesID], [FileTimeDate], [Sub], [State]) VALUES (?, ?, ?, ?, ?, ?)"
             Me.DataAdapter.InsertCommand.CommandType = Global.System.Data.CommandType.Text
-            Me.DataAdapter.InsertCommand.Parameters.Add(New Global.System.Data.SQLite.SQLiteParameter(Global.System.Data.DbType.Int64, "Parent", Global.System.Data.DataRowVersion.Current))
-            Me.DataAdapter.InsertCommand.Parameters.Add(New Global.System.Data.SQLite.SQLiteParameter(Global.System.Data.DbType.Int64, "Typ", Global.System.Data.DataRowVersion.Current))
-            Me.DataAdapter.InsertCommand.Parameters.Add(New Global.System.Data.SQLite.SQLiteParameter(Global.System.Data.DbType.Int64, "Fields", Global.System.Data.DataRowVersion.Current))
-            Me.DataAdapter.InsertCommand.Parameters.Add(New Global.System.Data.SQLite.SQLiteParameter(Global.System.Data.DbType.DateTime, "Date", Global.System.Data.DataRowVersion.Current))
-            Me.DataAdapter.InsertCommand.Parameters.Add(New Global.System.Data.SQLite.SQLiteParameter(Global.System.Data.DbType.String, "value", Global.System.Data.DataRowVersion.Current))
-            Me.DataAdapter.InsertCommand.Parameters.Add(New Global.System.Data.SQLite.SQLiteParameter(Global.System.Data.DbType.String, "Srt_id", Global.System.Data.DataRowVersion.Current))
+            Me.DataAdapter.InsertCommand.Parameters.Add(New Global.System.Data.SQLite.SQLiteParameter(Global.System.Data.DbType.Int64, "FileID", Global.System.Data.DataRowVersion.Current))
+            Me.DataAdapter.InsertCommand.Parameters.Add(New Global.System.Data.SQLite.SQLiteParameter(Global.System.Data.DbType.Int64, "FileLocationID", Global.System.Data.DataRowVersion.Current))
+            Me.DataAdapter.InsertCommand.Parameters.Add(New Global.System.Data.SQLite.SQLiteParameter(Global.System.Data.DbType.Int64, "FileSeriesID", Global.System.Data.DataRowVersion.Current))
+            Me.DataAdapter.InsertCommand.Parameters.Add(New Global.System.Data.SQLite.SQLiteParameter(Global.System.Data.DbType.DateTime, "FileTimeDate", Global.System.Data.DataRowVersion.Current))
+            Me.DataAdapter.InsertCommand.Parameters.Add(New Global.System.Data.SQLite.SQLiteParameter(Global.System.Data.DbType.String, "Sub", Global.System.Data.DataRowVersion.Current))
+            Me.DataAdapter.InsertCommand.Parameters.Add(New Global.System.Data.SQLite.SQLiteParameter(Global.System.Data.DbType.String, "State", Global.System.Data.DataRowVersion.Current))
             Me.DataAdapter.UpdateCommand = New Global.System.Data.SQLite.SQLiteCommand()
             Me.DataAdapter.UpdateCommand.Connection = Me.Connection
-            Me.DataAdapter.UpdateCommand.CommandText = "UPDATE [BibLastInserted] SET [Parent] = ?, [Typ] = ?, [Fields] = ?, [Date] = ?, [value] = ?, [Srt_id] = ? WHERE (([ID] = ?) AND ([Parent] = ?) AND ([Typ] = ?) AND ((? = 1 AND [Fields] IS NULL) OR ([Fields] = ?)) AND ((? = 1 AND [Date] IS NULL) OR ([Date] = ?)) AND ((? = 1 AND [value] IS NULL) OR ([value] = ?)) AND ((? = 1 AND [Srt_id] IS NULL) OR ([Srt_id] = ?)))"
+            Me.DataAdapter.UpdateCommand.CommandText = "UPDATE [BibLastInserted] SET [FileID] = ?, [FileLocationID] = ?, [FileSeriesID] = ?, [FileTimeDate] = ?, [Sub] = ?, [State] = ? WHERE (([FileID] = ?) AND ([FileLocationID] = ?) AND ([LocationID] = ?) AND ((? = 1 AND [FileSeriesID] IS NULL) OR ([FileSeriesID] = ?)) AND ((? = 1 AND [FileTimeDate] IS NULL) OR ([FileTimeDate] = ?)) AND ((? = 1 AND [Sub] IS NULL) OR ([Sub] = ?)) AND ((? = 1 AND [State] IS NULL) OR ([State] = ?)))"
             Me.DataAdapter.UpdateCommand.CommandType = Global.System.Data.CommandType.Text
-            Me.DataAdapter.UpdateCommand.Parameters.Add(New Global.System.Data.SQLite.SQLiteParameter(Global.System.Data.DbType.Int64, "Parent", Global.System.Data.DataRowVersion.Current))
-            Me.DataAdapter.UpdateCommand.Parameters.Add(New Global.System.Data.SQLite.SQLiteParameter(Global.System.Data.DbType.Int64, "Typ", Global.System.Data.DataRowVersion.Current))
-            Me.DataAdapter.UpdateCommand.Parameters.Add(New Global.System.Data.SQLite.SQLiteParameter(Global.System.Data.DbType.Int64, "Fields", Global.System.Data.DataRowVersion.Current))
-            Me.DataAdapter.UpdateCommand.Parameters.Add(New Global.System.Data.SQLite.SQLiteParameter(Global.System.Data.DbType.DateTime, "Date", Global.System.Data.DataRowVersion.Current))
-            Me.DataAdapter.UpdateCommand.Parameters.Add(New Global.System.Data.SQLite.SQLiteParameter(Global.System.Data.DbType.String, "value", Global.System.Data.DataRowVersion.Current))
-            Me.DataAdapter.UpdateCommand.Parameters.Add(New Global.System.Data.SQLite.SQLiteParameter(Global.System.Data.DbType.String, "Srt_id", Global.System.Data.DataRowVersion.Current))
-            Me.DataAdapter.UpdateCommand.Parameters.Add(New Global.System.Data.SQLite.SQLiteParameter(Global.System.Data.DbType.Int64, "ID", Global.System.Data.DataRowVersion.Original))
-            Me.DataAdapter.UpdateCommand.Parameters.Add(New Global.System.Data.SQLite.SQLiteParameter(Global.System.Data.DbType.Int64, "Parent", Global.System.Data.DataRowVersion.Original))
-            Me.DataAdapter.UpdateCommand.Parameters.Add(New Global.System.Data.SQLite.SQLiteParameter(Global.System.Data.DbType.Int64, "Typ", Global.System.Data.DataRowVersion.Original))
-            Me.DataAdapter.UpdateCommand.Parameters.Add(New Global.System.Data.SQLite.SQLiteParameter("IsNull_Fields", Global.System.Data.DbType.Int32, 0, Global.System.Data.ParameterDirection.Input, 0, 0, "Fields", Global.System.Data.DataRowVersion.Original, true, Nothing))
-            Me.DataAdapter.UpdateCommand.Parameters.Add(New Global.System.Data.SQLite.SQLiteParameter(Global.System.Data.DbType.Int64, "Fields", Global.System.Data.DataRowVersion.Original))
-            Me.DataAdapter.UpdateCommand.Parameters.Add(New Global.System.Data.SQLite.SQLiteParameter("IsNull_Date", Global.System.Data.DbType.Int32, 0, Global.System.Data.ParameterDirection.Input, 0, 0, "Date", Global.System.Data.DataRowVersion.Original, true, Nothing))
-            Me.DataAdapter.UpdateCommand.Parameters.Add(New Global.System.Data.SQLite.SQLiteParameter(Global.System.Data.DbType.DateTime, "Date", Global.System.Data.DataRowVersion.Original))
-            Me.DataAdapter.UpdateCommand.Parameters.Add(New Global.System.Data.SQLite.SQLiteParameter("IsNull_value", Global.System.Data.DbType.Int32, 0, Global.System.Data.ParameterDirection.Input, 0, 0, "value", Global.System.Data.DataRowVersion.Original, true, Nothing))
-            Me.DataAdapter.UpdateCommand.Parameters.Add(New Global.System.Data.SQLite.SQLiteParameter(Global.System.Data.DbType.String, "value", Global.System.Data.DataRowVersion.Original))
-            Me.DataAdapter.UpdateCommand.Parameters.Add(New Global.System.Data.SQLite.SQLiteParameter("IsNull_Srt_id", Global.System.Data.DbType.Int32, 0, Global.System.Data.ParameterDirection.Input, 0, 0, "Srt_id", Global.System.Data.DataRowVersion.Original, true, Nothing))
-            Me.DataAdapter.UpdateCommand.Parameters.Add(New Global.System.Data.SQLite.SQLiteParameter(Global.System.Data.DbType.String, "Srt_id", Global.System.Data.DataRowVersion.Original))
+            Me.DataAdapter.UpdateCommand.Parameters.Add(New Global.System.Data.SQLite.SQLiteParameter(Global.System.Data.DbType.Int64, "FileID", Global.System.Data.DataRowVersion.Current))
+            Me.DataAdapter.UpdateCommand.Parameters.Add(New Global.System.Data.SQLite.SQLiteParameter(Global.System.Data.DbType.Int64, "FileLocationID", Global.System.Data.DataRowVersion.Current))
+            Me.DataAdapter.UpdateCommand.Parameters.Add(New Global.System.Data.SQLite.SQLiteParameter(Global.System.Data.DbType.Int64, "FileSeriesID", Global.System.Data.DataRowVersion.Current))
+            Me.DataAdapter.UpdateCommand.Parameters.Add(New Global.System.Data.SQLite.SQLiteParameter(Global.System.Data.DbType.DateTime, "FileTimeDate", Global.System.Data.DataRowVersion.Current))
+            Me.DataAdapter.UpdateCommand.Parameters.Add(New Global.System.Data.SQLite.SQLiteParameter(Global.System.Data.DbType.String, "Sub", Global.System.Data.DataRowVersion.Current))
+            Me.DataAdapter.UpdateCommand.Parameters.Add(New Global.System.Data.SQLite.SQLiteParameter(Global.System.Data.DbType.String, "State", Global.System.Data.DataRowVersion.Current))
+            Me.DataAdapter.UpdateCommand.Parameters.Add(New Global.System.Data.SQLite.SQLiteParameter(Global.System.Data.DbType.Int64, "FileID", Global.System.Data.DataRowVersion.Original))
+            Me.DataAdapter.UpdateCommand.Parameters.Add(New Global.System.Data.SQLite.SQLiteParameter(Global.System.Data.DbType.Int64, "FileLocationID", Global.System.Data.DataRowVersion.Original))
+            Me.DataAdapter.UpdateCommand.Parameters.Add(New Global.System.Data.SQLite.SQLiteParameter(Global.System.Data.DbType.Int64, "LocationID", Global.System.Data.DataRowVersion.Original))
+            Me.DataAdapter.UpdateCommand.Parameters.Add(New Global.System.Data.SQLite.SQLiteParameter(Nothing, Global.System.Data.DbType.Int32, 0, Global.System.Data.ParameterDirection.Input, 0, 0, "FileSeriesID", Global.System.Data.DataRowVersion.Original, true, Nothing))
+            Me.DataAdapter.UpdateCommand.Parameters.Add(New Global.System.Data.SQLite.SQLiteParameter(Global.System.Data.DbType.Int64, "FileSeriesID", Global.System.Data.DataRowVersion.Original))
+            Me.DataAdapter.UpdateCommand.Parameters.Add(New Global.System.Data.SQLite.SQLiteParameter(Nothing, Global.System.Data.DbType.Int32, 0, Global.System.Data.ParameterDirection.Input, 0, 0, "FileTimeDate", Global.System.Data.DataRowVersion.Original, true, Nothing))
+            Me.DataAdapter.UpdateCommand.Parameters.Add(New Global.System.Data.SQLite.SQLiteParameter(Global.System.Data.DbType.DateTime, "FileTimeDate", Global.System.Data.DataRowVersion.Original))
+            Me.DataAdapter.UpdateCommand.Parameters.Add(New Global.System.Data.SQLite.SQLiteParameter(Nothing, Global.System.Data.DbType.Int32, 0, Global.System.Data.ParameterDirection.Input, 0, 0, "Sub", Global.System.Data.DataRowVersion.Original, true, Nothing))
+            Me.DataAdapter.UpdateCommand.Parameters.Add(New Global.System.Data.SQLite.SQLiteParameter(Global.System.Data.DbType.String, "Sub", Global.System.Data.DataRowVersion.Original))
+            Me.DataAdapter.UpdateCommand.Parameters.Add(New Global.System.Data.SQLite.SQLiteParameter(Nothing, Global.System.Data.DbType.Int32, 0, Global.System.Data.ParameterDirection.Input, 0, 0, "State", Global.System.Data.DataRowVersion.Original, true, Nothing))
+            Me.DataAdapter.UpdateCommand.Parameters.Add(New Global.System.Data.SQLite.SQLiteParameter(Global.System.Data.DbType.String, "State", Global.System.Data.DataRowVersion.Original))
         End Sub
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
@@ -85,7 +85,7 @@ Namespace Data
             Me.CommandList = New Global.System.Data.SQLite.SQLiteCommand(1) {}
             Me.CommandList(0) = New Global.System.Data.SQLite.SQLiteCommand()
             Me.CommandList(0).Connection = Me.Connection
-            Me.CommandList(0).CommandText = "SELECT [ID], [Parent], [Typ], [Fields], [Date], [value], [Srt_id] FROM [BibLastInserted]"
+            Me.CommandList(0).CommandText = "SELECT [FileID], [FileLocationID], [LocationID], [FileSeriesID], [FileTimeDate], [Sub], [State] FROM [BibLastInserted]"
             Me.CommandList(0).CommandType = Global.System.Data.CommandType.Text
         End Sub
         
@@ -111,79 +111,79 @@ Namespace Data
             Dim tableMapping As Global.System.Data.Common.DataTableMapping = New Global.System.Data.Common.DataTableMapping()
             tableMapping.SourceTable = "Table"
             tableMapping.DataSetTable = "Strings"
-            tableMapping.ColumnMappings.Add("ID", "ID")
-            tableMapping.ColumnMappings.Add("bib_ID", "bib_ID")
-            tableMapping.ColumnMappings.Add("Fields", "Fields")
-            tableMapping.ColumnMappings.Add("str_id", "str_id")
-            tableMapping.ColumnMappings.Add("Number", "Number")
-            tableMapping.ColumnMappings.Add("Issue", "Issue")
-            tableMapping.ColumnMappings.Add("Typ", "Typ")
-            tableMapping.ColumnMappings.Add("Date", "Date")
-            tableMapping.ColumnMappings.Add("value", "value")
-            tableMapping.ColumnMappings.Add("Remarks", "Remarks")
+            tableMapping.ColumnMappings.Add("FileID", "ID")
+            tableMapping.ColumnMappings.Add("FileLocationID", "bib_ID")
+            tableMapping.ColumnMappings.Add("LocationID", "Fields")
+            tableMapping.ColumnMappings.Add("FileSeriesID", "str_id")
+            tableMapping.ColumnMappings.Add("FileGroupID", "Number")
+            tableMapping.ColumnMappings.Add("FileTypeID", "Issue")
+            tableMapping.ColumnMappings.Add("FileStatusID", "Typ")
+            tableMapping.ColumnMappings.Add("FileTimeDate", "Date")
+            tableMapping.ColumnMappings.Add("Sub", "value")
+            tableMapping.ColumnMappings.Add("State", "Remarks")
             Me.DataAdapter.TableMappings.Add(tableMapping)
             Me.DataAdapter.DeleteCommand = New Global.System.Data.SQLite.SQLiteCommand()
             Me.DataAdapter.DeleteCommand.Connection = Me.Connection
-            Me.DataAdapter.DeleteCommand.CommandText = "DELETE FROM [Strings] WHERE (([ID] = ?) AND ([bib_ID] = ?) AND ([Fields] = ?) AND ((? = 1 AND [str_id] IS NULL) OR ([str_id] = ?)) AND ((? = 1 AND [Number] IS NULL) OR ([Number] = ?)) AND ((? = 1 AND [Issue] IS NULL) OR ([Issue] = ?)) AND ((? = 1 AND [Typ] IS NULL) OR ([Typ] = ?)) AND ((? = 1 AND [Date] IS NULL) OR ([Date] = ?)) AND ([value] = ?) AND ((? = 1 AND [Remarks] IS NULL) OR ([Remarks] = ?)))"
+            Me.DataAdapter.DeleteCommand.CommandText = "DELETE FROM [Strings] WHERE (([FileID] = ?) AND ([FileLocationID] = ?) AND ([LocationID] = ?) AND ((? = 1 AND [FileSeriesID] IS NULL) OR ([FileSeriesID] = ?)) AND ((? = 1 AND [FileGroupID] IS NULL) OR ([FileGroupID] = ?)) AND ((? = 1 AND [FileTypeID] IS NULL) OR ([FileTypeID] = ?)) AND ((? = 1 AND [FileStatusID] IS NULL) OR ([FileStatusID] = ?)) AND ((? = 1 AND [FileTimeDate] IS NULL) OR ([FileTimeDate] = ?)) AND ([Sub] = ?) AND ((? = 1 AND [State] IS NULL) OR ([State] = ?)))"
             Me.DataAdapter.DeleteCommand.CommandType = Global.System.Data.CommandType.Text
-            Me.DataAdapter.DeleteCommand.Parameters.Add(New Global.System.Data.SQLite.SQLiteParameter(Global.System.Data.DbType.Int64, "ID", Global.System.Data.DataRowVersion.Original))
-            Me.DataAdapter.DeleteCommand.Parameters.Add(New Global.System.Data.SQLite.SQLiteParameter(Global.System.Data.DbType.Int64, "bib_ID", Global.System.Data.DataRowVersion.Original))
-            Me.DataAdapter.DeleteCommand.Parameters.Add(New Global.System.Data.SQLite.SQLiteParameter(Global.System.Data.DbType.Int64, "Fields", Global.System.Data.DataRowVersion.Original))
-            Me.DataAdapter.DeleteCommand.Parameters.Add(New Global.System.Data.SQLite.SQLiteParameter("IsNull_str_id", Global.System.Data.DbType.Int32, 0, Global.System.Data.ParameterDirection.Input, 0, 0, "str_id", Global.System.Data.DataRowVersion.Original, true, Nothing))
-            Me.DataAdapter.DeleteCommand.Parameters.Add(New Global.System.Data.SQLite.SQLiteParameter(Global.System.Data.DbType.Int64, "str_id", Global.System.Data.DataRowVersion.Original))
-            Me.DataAdapter.DeleteCommand.Parameters.Add(New Global.System.Data.SQLite.SQLiteParameter("IsNull_Number", Global.System.Data.DbType.Int32, 0, Global.System.Data.ParameterDirection.Input, 0, 0, "Number", Global.System.Data.DataRowVersion.Original, true, Nothing))
-            Me.DataAdapter.DeleteCommand.Parameters.Add(New Global.System.Data.SQLite.SQLiteParameter(Global.System.Data.DbType.Int64, "Number", Global.System.Data.DataRowVersion.Original))
-            Me.DataAdapter.DeleteCommand.Parameters.Add(New Global.System.Data.SQLite.SQLiteParameter("IsNull_Issue", Global.System.Data.DbType.Int32, 0, Global.System.Data.ParameterDirection.Input, 0, 0, "Issue", Global.System.Data.DataRowVersion.Original, true, Nothing))
-            Me.DataAdapter.DeleteCommand.Parameters.Add(New Global.System.Data.SQLite.SQLiteParameter(Global.System.Data.DbType.Int64, "Issue", Global.System.Data.DataRowVersion.Original))
-            Me.DataAdapter.DeleteCommand.Parameters.Add(New Global.System.Data.SQLite.SQLiteParameter("IsNull_Typ", Global.System.Data.DbType.Int32, 0, Global.System.Data.ParameterDirection.Input, 0, 0, "Typ", Global.System.Data.DataRowVersion.Original, true, Nothing))
-            Me.DataAdapter.DeleteCommand.Parameters.Add(New Global.System.Data.SQLite.SQLiteParameter(Global.System.Data.DbType.Int64, "Typ", Global.System.Data.DataRowVersion.Original))
-            Me.DataAdapter.DeleteCommand.Parameters.Add(New Global.System.Data.SQLite.SQLiteParameter("IsNull_Date", Global.System.Data.DbType.Int32, 0, Global.System.Data.ParameterDirection.Input, 0, 0, "Date", Global.System.Data.DataRowVersion.Original, true, Nothing))
-            Me.DataAdapter.DeleteCommand.Parameters.Add(New Global.System.Data.SQLite.SQLiteParameter(Global.System.Data.DbType.DateTime, "Date", Global.System.Data.DataRowVersion.Original))
-            Me.DataAdapter.DeleteCommand.Parameters.Add(New Global.System.Data.SQLite.SQLiteParameter(Global.System.Data.DbType.String, "value", Global.System.Data.DataRowVersion.Original))
-            Me.DataAdapter.DeleteCommand.Parameters.Add(New Global.System.Data.SQLite.SQLiteParameter("IsNull_Remarks", Global.System.Data.DbType.Int32, 0, Global.System.Data.ParameterDirection.Input, 0, 0, "Remarks", Global.System.Data.DataRowVersion.Original, true, Nothing))
-            Me.DataAdapter.DeleteCommand.Parameters.Add(New Global.System.Data.SQLite.SQLiteParameter(Global.System.Data.DbType.String, "Remarks", Global.System.Data.DataRowVersion.Original))
+            Me.DataAdapter.DeleteCommand.Parameters.Add(New Global.System.Data.SQLite.SQLiteParameter(Global.System.Data.DbType.Int64, "FileID", Global.System.Data.DataRowVersion.Original))
+            Me.DataAdapter.DeleteCommand.Parameters.Add(New Global.System.Data.SQLite.SQLiteParameter(Global.System.Data.DbType.Int64, "FileLocationID", Global.System.Data.DataRowVersion.Original))
+            Me.DataAdapter.DeleteCommand.Parameters.Add(New Global.System.Data.SQLite.SQLiteParameter(Global.System.Data.DbType.Int64, "LocationID", Global.System.Data.DataRowVersion.Original))
+            Me.DataAdapter.DeleteCommand.Parameters.Add(New Global.System.Data.SQLite.SQLiteParameter(Nothing, Global.System.Data.DbType.Int32, 0, Global.System.Data.ParameterDirection.Input, 0, 0, "FileSeriesID", Global.System.Data.DataRowVersion.Original, true, Nothing))
+            Me.DataAdapter.DeleteCommand.Parameters.Add(New Global.System.Data.SQLite.SQLiteParameter(Global.System.Data.DbType.Int64, "FileSeriesID", Global.System.Data.DataRowVersion.Original))
+            Me.DataAdapter.DeleteCommand.Parameters.Add(New Global.System.Data.SQLite.SQLiteParameter(Nothing, Global.System.Data.DbType.Int32, 0, Global.System.Data.ParameterDirection.Input, 0, 0, "FileGroupID", Global.System.Data.DataRowVersion.Original, true, Nothing))
+            Me.DataAdapter.DeleteCommand.Parameters.Add(New Global.System.Data.SQLite.SQLiteParameter(Global.System.Data.DbType.Int64, "FileGroupID", Global.System.Data.DataRowVersion.Original))
+            Me.DataAdapter.DeleteCommand.Parameters.Add(New Global.System.Data.SQLite.SQLiteParameter(Nothing, Global.System.Data.DbType.Int32, 0, Global.System.Data.ParameterDirection.Input, 0, 0, "FileTypeID", Global.System.Data.DataRowVersion.Original, true, Nothing))
+            Me.DataAdapter.DeleteCommand.Parameters.Add(New Global.System.Data.SQLite.SQLiteParameter(Global.System.Data.DbType.Int64, "FileTypeID", Global.System.Data.DataRowVersion.Original))
+            Me.DataAdapter.DeleteCommand.Parameters.Add(New Global.System.Data.SQLite.SQLiteParameter(Nothing, Global.System.Data.DbType.Int32, 0, Global.System.Data.ParameterDirection.Input, 0, 0, "FileStatusID", Global.System.Data.DataRowVersion.Original, true, Nothing))
+            Me.DataAdapter.DeleteCommand.Parameters.Add(New Global.System.Data.SQLite.SQLiteParameter(Global.System.Data.DbType.Int64, "FileStatusID", Global.System.Data.DataRowVersion.Original))
+            Me.DataAdapter.DeleteCommand.Parameters.Add(New Global.System.Data.SQLite.SQLiteParameter(Nothing, Global.System.Data.DbType.Int32, 0, Global.System.Data.ParameterDirection.Input, 0, 0, "FileTimeDate", Global.System.Data.DataRowVersion.Original, true, Nothing))
+            Me.DataAdapter.DeleteCommand.Parameters.Add(New Global.System.Data.SQLite.SQLiteParameter(Global.System.Data.DbType.DateTime, "FileTimeDate", Global.System.Data.DataRowVersion.Original))
+            Me.DataAdapter.DeleteCommand.Parameters.Add(New Global.System.Data.SQLite.SQLiteParameter(Global.System.Data.DbType.String, "Sub", Global.System.Data.DataRowVersion.Original))
+            Me.DataAdapter.DeleteCommand.Parameters.Add(New Global.System.Data.SQLite.SQLiteParameter(Nothing, Global.System.Data.DbType.Int32, 0, Global.System.Data.ParameterDirection.Input, 0, 0, "State", Global.System.Data.DataRowVersion.Original, true, Nothing))
+            Me.DataAdapter.DeleteCommand.Parameters.Add(New Global.System.Data.SQLite.SQLiteParameter(Global.System.Data.DbType.String, "State", Global.System.Data.DataRowVersion.Original))
             Me.DataAdapter.InsertCommand = New Global.System.Data.SQLite.SQLiteCommand()
             Me.DataAdapter.InsertCommand.Connection = Me.Connection
-            Me.DataAdapter.InsertCommand.CommandText = "INSERT INTO [Strings] ([bib_ID], [Fields], [str_id], [Number], [Issue], [Typ], [Date], [value], [Remarks]) VALUES (?, ?, ?, ?, ?, ?, ?, ?, ?)"
+            Me.DataAdapter.InsertCommand.CommandText = "INSERT INTO [Strings] ([FileID], [FileLocationID], [FileSeriesID], [FileGroupID], [FileTypeID], [FileStatusID], [FileTimeDate], [Sub], [State]) VALUES (?, ?, ?, ?, ?, ?, ?, ?, ?)"
             Me.DataAdapter.InsertCommand.CommandType = Global.System.Data.CommandType.Text
-            Me.DataAdapter.InsertCommand.Parameters.Add(New Global.System.Data.SQLite.SQLiteParameter(Global.System.Data.DbType.Int64, "bib_ID", Global.System.Data.DataRowVersion.Current))
-            Me.DataAdapter.InsertCommand.Parameters.Add(New Global.System.Data.SQLite.SQLiteParameter(Global.System.Data.DbType.Int64, "Fields", Global.System.Data.DataRowVersion.Current))
-            Me.DataAdapter.InsertCommand.Parameters.Add(New Global.System.Data.SQLite.SQLiteParameter(Global.System.Data.DbType.Int64, "str_id", Global.System.Data.DataRowVersion.Current))
-            Me.DataAdapter.InsertCommand.Parameters.Add(New Global.System.Data.SQLite.SQLiteParameter(Global.System.Data.DbType.Int64, "Number", Global.System.Data.DataRowVersion.Current))
-            Me.DataAdapter.InsertCommand.Parameters.Add(New Global.System.Data.SQLite.SQLiteParameter(Global.System.Data.DbType.Int64, "Issue", Global.System.Data.DataRowVersion.Current))
-            Me.DataAdapter.InsertCommand.Parameters.Add(New Global.System.Data.SQLite.SQLiteParameter(Global.System.Data.DbType.Int64, "Typ", Global.System.Data.DataRowVersion.Current))
-            Me.DataAdapter.InsertCommand.Parameters.Add(New Global.System.Data.SQLite.SQLiteParameter(Global.System.Data.DbType.DateTime, "Date", Global.System.Data.DataRowVersion.Current))
-            Me.DataAdapter.InsertCommand.Parameters.Add(New Global.System.Data.SQLite.SQLiteParameter(Global.System.Data.DbType.String, "value", Global.System.Data.DataRowVersion.Current))
-            Me.DataAdapter.InsertCommand.Parameters.Add(New Global.System.Data.SQLite.SQLiteParameter(Global.System.Data.DbType.String, "Remarks", Global.System.Data.DataRowVersion.Current))
+            Me.DataAdapter.InsertCommand.Parameters.Add(New Global.System.Data.SQLite.SQLiteParameter(Global.System.Data.DbType.Int64, "FileID", Global.System.Data.DataRowVersion.Current))
+            Me.DataAdapter.InsertCommand.Parameters.Add(New Global.System.Data.SQLite.SQLiteParameter(Global.System.Data.DbType.Int64, "FileLocationID", Global.System.Data.DataRowVersion.Current))
+            Me.DataAdapter.InsertCommand.Parameters.Add(New Global.System.Data.SQLite.SQLiteParameter(Global.System.Data.DbType.Int64, "FileSeriesID", Global.System.Data.DataRowVersion.Current))
+            Me.DataAdapter.InsertCommand.Parameters.Add(New Global.System.Data.SQLite.SQLiteParameter(Global.System.Data.DbType.Int64, "FileGroupID", Global.System.Data.DataRowVersion.Current))
+            Me.DataAdapter.InsertCommand.Parameters.Add(New Global.System.Data.SQLite.SQLiteParameter(Global.System.Data.DbType.Int64, "FileTypeID", Global.System.Data.DataRowVersion.Current))
+            Me.DataAdapter.InsertCommand.Parameters.Add(New Global.System.Data.SQLite.SQLiteParameter(Global.System.Data.DbType.Int64, "FileStatusID", Global.System.Data.DataRowVersion.Current))
+            Me.DataAdapter.InsertCommand.Parameters.Add(New Global.System.Data.SQLite.SQLiteParameter(Global.System.Data.DbType.DateTime, "FileTimeDate", Global.System.Data.DataRowVersion.Current))
+            Me.DataAdapter.InsertCommand.Parameters.Add(New Global.System.Data.SQLite.SQLiteParameter(Global.System.Data.DbType.String, "Sub", Global.System.Data.DataRowVersion.Current))
+            Me.DataAdapter.InsertCommand.Parameters.Add(New Global.System.Data.SQLite.SQLiteParameter(Global.System.Data.DbType.String, "State", Global.System.Data.DataRowVersion.Current))
             Me.DataAdapter.UpdateCommand = New Global.System.Data.SQLite.SQLiteCommand()
             Me.DataAdapter.UpdateCommand.Connection = Me.Connection
-            Me.DataAdapter.UpdateCommand.CommandText = "UPDATE [Strings] SET [bib_ID] = ?, [Fields] = ?, [str_id] = ?, [Number] = ?, [Issue] = ?, [Typ] = ?, [Date] = ?, [value] = ?, [Remarks] = ? WHERE (([ID] = ?) AND ([bib_ID] = ?) AND ([Fields] = ?) AND ((? = 1 AND [str_id] IS NULL) OR ([str_id] = ?)) AND ((? = 1 AND [Number] IS NULL) OR ([Number] = ?)) AND ((? = 1 AND [Issue] IS NULL) OR ([Issue] = ?)) AND ((? = 1 AND [Typ] IS NULL) OR ([Typ] = ?)) AND ((? = 1 AND [Date] IS NULL) OR ([Date] = ?)) AND ([value] = ?) AND ((? = 1 AND [Remarks] IS NULL) OR ([Remarks] = ?)))"
+            Me.DataAdapter.UpdateCommand.CommandText = "UPDATE [Strings] SET [FileID] = ?, [FileLocationID] = ?, [FileSeriesID] = ?, [FileGroupID] = ?, [FileTypeID] = ?, [FileStatusID] = ?, [FileTimeDate] = ?, [Sub] = ?, [State] = ? WHERE (([FileID] = ?) AND ([FileLocationID] = ?) AND ([LocationID] = ?) AND ((? = 1 AND [FileSeriesID] IS NULL) OR ([FileSeriesID] = ?)) AND ((? = 1 AND [FileGroupID] IS NULL) OR ([FileGroupID] = ?)) AND ((? = 1 AND [FileTypeID] IS NULL) OR ([FileTypeID] = ?)) AND ((? = 1 AND [FileStatusID] IS NULL) OR ([FileStatusID] = ?)) AND ((? = 1 AND [FileTimeDate] IS NULL) OR ([FileTimeDate] = ?)) AND ([Sub] = ?) AND ((? = 1 AND [State] IS NULL) OR ([State] = ?)))"
             Me.DataAdapter.UpdateCommand.CommandType = Global.System.Data.CommandType.Text
-            Me.DataAdapter.UpdateCommand.Parameters.Add(New Global.System.Data.SQLite.SQLiteParameter(Global.System.Data.DbType.Int64, "bib_ID", Global.System.Data.DataRowVersion.Current))
-            Me.DataAdapter.UpdateCommand.Parameters.Add(New Global.System.Data.SQLite.SQLiteParameter(Global.System.Data.DbType.Int64, "Fields", Global.System.Data.DataRowVersion.Current))
-            Me.DataAdapter.UpdateCommand.Parameters.Add(New Global.System.Data.SQLite.SQLiteParameter(Global.System.Data.DbType.Int64, "str_id", Global.System.Data.DataRowVersion.Current))
-            Me.DataAdapter.UpdateCommand.Parameters.Add(New Global.System.Data.SQLite.SQLiteParameter(Global.System.Data.DbType.Int64, "Number", Global.System.Data.DataRowVersion.Current))
-            Me.DataAdapter.UpdateCommand.Parameters.Add(New Global.System.Data.SQLite.SQLiteParameter(Global.System.Data.DbType.Int64, "Issue", Global.System.Data.DataRowVersion.Current))
-            Me.DataAdapter.UpdateCommand.Parameters.Add(New Global.System.Data.SQLite.SQLiteParameter(Global.System.Data.DbType.Int64, "Typ", Global.System.Data.DataRowVersion.Current))
-            Me.DataAdapter.UpdateCommand.Parameters.Add(New Global.System.Data.SQLite.SQLiteParameter(Global.System.Data.DbType.DateTime, "Date", Global.System.Data.DataRowVersion.Current))
-            Me.DataAdapter.UpdateCommand.Parameters.Add(New Global.System.Data.SQLite.SQLiteParameter(Global.System.Data.DbType.String, "value", Global.System.Data.DataRowVersion.Current))
-            Me.DataAdapter.UpdateCommand.Parameters.Add(New Global.System.Data.SQLite.SQLiteParameter(Global.System.Data.DbType.String, "Remarks", Global.System.Data.DataRowVersion.Current))
-            Me.DataAdapter.UpdateCommand.Parameters.Add(New Global.System.Data.SQLite.SQLiteParameter(Global.System.Data.DbType.Int64, "ID", Global.System.Data.DataRowVersion.Original))
-            Me.DataAdapter.UpdateCommand.Parameters.Add(New Global.System.Data.SQLite.SQLiteParameter(Global.System.Data.DbType.Int64, "bib_ID", Global.System.Data.DataRowVersion.Original))
-            Me.DataAdapter.UpdateCommand.Parameters.Add(New Global.System.Data.SQLite.SQLiteParameter(Global.System.Data.DbType.Int64, "Fields", Global.System.Data.DataRowVersion.Original))
-            Me.DataAdapter.UpdateCommand.Parameters.Add(New Global.System.Data.SQLite.SQLiteParameter("IsNull_str_id", Global.System.Data.DbType.Int32, 0, Global.System.Data.ParameterDirection.Input, 0, 0, "str_id", Global.System.Data.DataRowVersion.Original, true, Nothing))
-            Me.DataAdapter.UpdateCommand.Parameters.Add(New Global.System.Data.SQLite.SQLiteParameter(Global.System.Data.DbType.Int64, "str_id", Global.System.Data.DataRowVersion.Original))
-            Me.DataAdapter.UpdateCommand.Parameters.Add(New Global.System.Data.SQLite.SQLiteParameter("IsNull_Number", Global.System.Data.DbType.Int32, 0, Global.System.Data.ParameterDirection.Input, 0, 0, "Number", Global.System.Data.DataRowVersion.Original, true, Nothing))
-            Me.DataAdapter.UpdateCommand.Parameters.Add(New Global.System.Data.SQLite.SQLiteParameter(Global.System.Data.DbType.Int64, "Number", Global.System.Data.DataRowVersion.Original))
-            Me.DataAdapter.UpdateCommand.Parameters.Add(New Global.System.Data.SQLite.SQLiteParameter("IsNull_Issue", Global.System.Data.DbType.Int32, 0, Global.System.Data.ParameterDirection.Input, 0, 0, "Issue", Global.System.Data.DataRowVersion.Original, true, Nothing))
-            Me.DataAdapter.UpdateCommand.Parameters.Add(New Global.System.Data.SQLite.SQLiteParameter(Global.System.Data.DbType.Int64, "Issue", Global.System.Data.DataRowVersion.Original))
-            Me.DataAdapter.UpdateCommand.Parameters.Add(New Global.System.Data.SQLite.SQLiteParameter("IsNull_Typ", Global.System.Data.DbType.Int32, 0, Global.System.Data.ParameterDirection.Input, 0, 0, "Typ", Global.System.Data.DataRowVersion.Original, true, Nothing))
-            Me.DataAdapter.UpdateCommand.Parameters.Add(New Global.System.Data.SQLite.SQLiteParameter(Global.System.Data.DbType.Int64, "Typ", Global.System.Data.DataRowVersion.Original))
-            Me.DataAdapter.UpdateCommand.Parameters.Add(New Global.System.Data.SQLite.SQLiteParameter("IsNull_Date", Global.System.Data.DbType.Int32, 0, Global.System.Data.ParameterDirection.Input, 0, 0, "Date", Global.System.Data.DataRowVersion.Original, true, Nothing))
-            Me.DataAdapter.UpdateCommand.Parameters.Add(New Global.System.Data.SQLite.SQLiteParameter(Global.System.Data.DbType.DateTime, "Date", Global.System.Data.DataRowVersion.Original))
-            Me.DataAdapter.UpdateCommand.Parameters.Add(New Global.System.Data.SQLite.SQLiteParameter(Global.System.Data.DbType.String, "value", Global.System.Data.DataRowVersion.Original))
-            Me.DataAdapter.UpdateCommand.Parameters.Add(New Global.System.Data.SQLite.SQLiteParameter("IsNull_Remarks", Global.System.Data.DbType.Int32, 0, Global.System.Data.ParameterDirection.Input, 0, 0, "Remarks", Global.System.Data.DataRowVersion.Original, true, Nothing))
-            Me.DataAdapter.UpdateCommand.Parameters.Add(New Global.System.Data.SQLite.SQLiteParameter(Global.System.Data.DbType.String, "Remarks", Global.System.Data.DataRowVersion.Original))
+            Me.DataAdapter.UpdateCommand.Parameters.Add(New Global.System.Data.SQLite.SQLiteParameter(Global.System.Data.DbType.Int64, "FileID", Global.System.Data.DataRowVersion.Current))
+            Me.DataAdapter.UpdateCommand.Parameters.Add(New Global.System.Data.SQLite.SQLiteParameter(Global.System.Data.DbType.Int64, "FileLocationID", Global.System.Data.DataRowVersion.Current))
+            Me.DataAdapter.UpdateCommand.Parameters.Add(New Global.System.Data.SQLite.SQLiteParameter(Global.System.Data.DbType.Int64, "FileSeriesID", Global.System.Data.DataRowVersion.Current))
+            Me.DataAdapter.UpdateCommand.Parameters.Add(New Global.System.Data.SQLite.SQLiteParameter(Global.System.Data.DbType.Int64, "FileGroupID", Global.System.Data.DataRowVersion.Current))
+            Me.DataAdapter.UpdateCommand.Parameters.Add(New Global.System.Data.SQLite.SQLiteParameter(Global.System.Data.DbType.Int64, "FileTypeID", Global.System.Data.DataRowVersion.Current))
+            Me.DataAdapter.UpdateCommand.Parameters.Add(New Global.System.Data.SQLite.SQLiteParameter(Global.System.Data.DbType.Int64, "FileStatusID", Global.System.Data.DataRowVersion.Current))
+            Me.DataAdapter.UpdateCommand.Parameters.Add(New Global.System.Data.SQLite.SQLiteParameter(Global.System.Data.DbType.DateTime, "FileTimeDate", Global.System.Data.DataRowVersion.Current))
+            Me.DataAdapter.UpdateCommand.Parameters.Add(New Global.System.Data.SQLite.SQLiteParameter(Global.System.Data.DbType.String, "Sub", Global.System.Data.DataRowVersion.Current))
+            Me.DataAdapter.UpdateCommand.Parameters.Add(New Global.System.Data.SQLite.SQLiteParameter(Global.System.Data.DbType.String, "State", Global.System.Data.DataRowVersion.Current))
+            Me.DataAdapter.UpdateCommand.Parameters.Add(New Global.System.Data.SQLite.SQLiteParameter(Global.System.Data.DbType.Int64, "FileID", Global.System.Data.DataRowVersion.Original))
+            Me.DataAdapter.UpdateCommand.Parameters.Add(New Global.System.Data.SQLite.SQLiteParameter(Global.System.Data.DbType.Int64, "FileLocationID", Global.System.Data.DataRowVersion.Original))
+            Me.DataAdapter.UpdateCommand.Parameters.Add(New Global.System.Data.SQLite.SQLiteParameter(Global.System.Data.DbType.Int64, "LocationID", Global.System.Data.DataRowVersion.Original))
+            Me.DataAdapter.UpdateCommand.Parameters.Add(New Global.System.Data.SQLite.SQLiteParameter(Nothing, Global.System.Data.DbType.Int32, 0, Global.System.Data.ParameterDirection.Input, 0, 0, "FileSeriesID", Global.System.Data.DataRowVersion.Original, true, Nothing))
+            Me.DataAdapter.UpdateCommand.Parameters.Add(New Global.System.Data.SQLite.SQLiteParameter(Global.System.Data.DbType.Int64, "FileSeriesID", Global.System.Data.DataRowVersion.Original))
+            Me.DataAdapter.UpdateCommand.Parameters.Add(New Global.System.Data.SQLite.SQLiteParameter(Nothing, Global.System.Data.DbType.Int32, 0, Global.System.Data.ParameterDirection.Input, 0, 0, "FileGroupID", Global.System.Data.DataRowVersion.Original, true, Nothing))
+            Me.DataAdapter.UpdateCommand.Parameters.Add(New Global.System.Data.SQLite.SQLiteParameter(Global.System.Data.DbType.Int64, "FileGroupID", Global.System.Data.DataRowVersion.Original))
+            Me.DataAdapter.UpdateCommand.Parameters.Add(New Global.System.Data.SQLite.SQLiteParameter(Nothing, Global.System.Data.DbType.Int32, 0, Global.System.Data.ParameterDirection.Input, 0, 0, "FileTypeID", Global.System.Data.DataRowVersion.Original, true, Nothing))
+            Me.DataAdapter.UpdateCommand.Parameters.Add(New Global.System.Data.SQLite.SQLiteParameter(Global.System.Data.DbType.Int64, "FileTypeID", Global.System.Data.DataRowVersion.Original))
+            Me.DataAdapter.UpdateCommand.Parameters.Add(New Global.System.Data.SQLite.SQLiteParameter(Nothing, Global.System.Data.DbType.Int32, 0, Global.System.Data.ParameterDirection.Input, 0, 0, "FileStatusID", Global.System.Data.DataRowVersion.Original, true, Nothing))
+            Me.DataAdapter.UpdateCommand.Parameters.Add(New Global.System.Data.SQLite.SQLiteParameter(Global.System.Data.DbType.Int64, "FileStatusID", Global.System.Data.DataRowVersion.Original))
+            Me.DataAdapter.UpdateCommand.Parameters.Add(New Global.System.Data.SQLite.SQLiteParameter(Nothing, Global.System.Data.DbType.Int32, 0, Global.System.Data.ParameterDirection.Input, 0, 0, "FileTimeDate", Global.System.Data.DataRowVersion.Original, true, Nothing))
+            Me.DataAdapter.UpdateCommand.Parameters.Add(New Global.System.Data.SQLite.SQLiteParameter(Global.System.Data.DbType.DateTime, "FileTimeDate", Global.System.Data.DataRowVersion.Original))
+            Me.DataAdapter.UpdateCommand.Parameters.Add(New Global.System.Data.SQLite.SQLiteParameter(Global.System.Data.DbType.String, "Sub", Global.System.Data.DataRowVersion.Original))
+            Me.DataAdapter.UpdateCommand.Parameters.Add(New Global.System.Data.SQLite.SQLiteParameter(Nothing, Global.System.Data.DbType.Int32, 0, Global.System.Data.ParameterDirection.Input, 0, 0, "State", Global.System.Data.DataRowVersion.Original, true, Nothing))
+            Me.DataAdapter.UpdateCommand.Parameters.Add(New Global.System.Data.SQLite.SQLiteParameter(Global.System.Data.DbType.String, "State", Global.System.Data.DataRowVersion.Original))
         End Sub
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
@@ -192,13 +192,13 @@ Namespace Data
             Me.CommandList = New Global.System.Data.SQLite.SQLiteCommand(2) {}
             Me.CommandList(0) = New Global.System.Data.SQLite.SQLiteCommand()
             Me.CommandList(0).Connection = Me.Connection
-            Me.CommandList(0).CommandText = "SELECT [ID], [bib_ID], [Fields], [str_id], [Number], [Issue], [Typ], [Date], [value], [Remarks] FROM [Strings]"
+            Me.CommandList(0).CommandText = "SELECT [FileID], [FileLocationID], [LocationID], [FileSeriesID], [FileGroupID], [FileTypeID], [FileStatusID], [FileTimeDate], [Sub], [State] FROM [Strings]"
             Me.CommandList(0).CommandType = Global.System.Data.CommandType.Text
             Me.CommandList(1) = New Global.System.Data.SQLite.SQLiteCommand()
             Me.CommandList(1).Connection = Me.Connection
-            Me.CommandList(1).CommandText = "SELECT [ID], [bib_ID], [Fields], [str_id], [Number], [Issue], [Typ], [Date], [value], [Remarks] FROM [Strings] WHERE ([bib_ID] = ?) ORDER BY [Number], [Typ]"
+            Me.CommandList(1).CommandText = "SELECT [FileID], [FileLocationID], [LocationID], [FileSeriesID], [FileGroupID], [FileTypeID], [FileStatusID], [FileTimeDate], [Sub], [State] FROM [Strings] WHERE ([FileGroupID] = ?) ORDER BY [FileSeriesID], [FileTypeID]"
             Me.CommandList(1).CommandType = Global.System.Data.CommandType.Text
-            Me.CommandList(1).Parameters.Add(New Global.System.Data.SQLite.SQLiteParameter(Global.System.Data.DbType.Int64, "bib_ID", Global.System.Data.DataRowVersion.Current))
+            Me.CommandList(1).Parameters.Add(New Global.System.Data.SQLite.SQLiteParameter(Global.System.Data.DbType.Int64, "FileGroupID", Global.System.Data.DataRowVersion.Current))
         End Sub
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
@@ -253,37 +253,37 @@ Namespace Data
             Dim tableMapping As Global.System.Data.Common.DataTableMapping = New Global.System.Data.Common.DataTableMapping()
             tableMapping.SourceTable = "Table"
             tableMapping.DataSetTable = "Bib"
-            tableMapping.ColumnMappings.Add("ID", "ID")
-            tableMapping.ColumnMappings.Add("Parent", "Parent")
-            tableMapping.ColumnMappings.Add("Typ", "Typ")
-            tableMapping.ColumnMappings.Add("Date", "Date")
+            tableMapping.ColumnMappings.Add("EntryID", "ID")
+            tableMapping.ColumnMappings.Add("FileID", "Parent")
+            tableMapping.ColumnMappings.Add("Factor", "Typ")
+            tableMapping.ColumnMappings.Add("ProcessTimestamp", "Date")
             Me.AdapterInstance.TableMappings.Add(tableMapping)
             Me.AdapterInstance.DeleteCommand = New Global.System.Data.SQLite.SQLiteCommand()
             Me.AdapterInstance.DeleteCommand.Connection = Me.Connection
-            Me.AdapterInstance.DeleteCommand.CommandText = "DELETE FROM [Bib] WHERE (([ID] = ?) AND ([Parent] = ?) AND ([Typ] = ?) AND ([Date] = ?))"
+            Me.AdapterInstance.DeleteCommand.CommandText = "DELETE FROM [Bib] WHERE (([EntryID] = ?) AND ([FileID] = ?) AND ([Factor] = ?) AND ([ProcessTimestamp] = ?))"
             Me.AdapterInstance.DeleteCommand.CommandType = Global.System.Data.CommandType.Text
-            Me.AdapterInstance.DeleteCommand.Parameters.Add(New Global.System.Data.SQLite.SQLiteParameter(Global.System.Data.DbType.Int64, "ID", Global.System.Data.DataRowVersion.Original))
-            Me.AdapterInstance.DeleteCommand.Parameters.Add(New Global.System.Data.SQLite.SQLiteParameter(Global.System.Data.DbType.Int64, "Parent", Global.System.Data.DataRowVersion.Original))
-            Me.AdapterInstance.DeleteCommand.Parameters.Add(New Global.System.Data.SQLite.SQLiteParameter(Global.System.Data.DbType.Double, "Typ", Global.System.Data.DataRowVersion.Original))
-            Me.AdapterInstance.DeleteCommand.Parameters.Add(New Global.System.Data.SQLite.SQLiteParameter(Global.System.Data.DbType.DateTime, "Date", Global.System.Data.DataRowVersion.Original))
+            Me.AdapterInstance.DeleteCommand.Parameters.Add(New Global.System.Data.SQLite.SQLiteParameter(Global.System.Data.DbType.Int64, "EntryID", Global.System.Data.DataRowVersion.Original))
+            Me.AdapterInstance.DeleteCommand.Parameters.Add(New Global.System.Data.SQLite.SQLiteParameter(Global.System.Data.DbType.Int64, "FileID", Global.System.Data.DataRowVersion.Original))
+            Me.AdapterInstance.DeleteCommand.Parameters.Add(New Global.System.Data.SQLite.SQLiteParameter(Global.System.Data.DbType.Double, "Factor", Global.System.Data.DataRowVersion.Original))
+            Me.AdapterInstance.DeleteCommand.Parameters.Add(New Global.System.Data.SQLite.SQLiteParameter(Global.System.Data.DbType.DateTime, "ProcessTimestamp", Global.System.Data.DataRowVersion.Original))
             Me.AdapterInstance.InsertCommand = New Global.System.Data.SQLite.SQLiteCommand()
             Me.AdapterInstance.InsertCommand.Connection = Me.Connection
-            Me.AdapterInstance.InsertCommand.CommandText = "INSERT INTO [Bib] ([Parent], [Typ], [Date]) VALUES (?, ?, ?)"
+            Me.AdapterInstance.InsertCommand.CommandText = "INSERT INTO [Bib] ([EntryID], [Factor], [ProcessTimestamp]) VALUES (?, ?, ?)"
             Me.AdapterInstance.InsertCommand.CommandType = Global.System.Data.CommandType.Text
-            Me.AdapterInstance.InsertCommand.Parameters.Add(New Global.System.Data.SQLite.SQLiteParameter(Global.System.Data.DbType.Int64, "Parent", Global.System.Data.DataRowVersion.Current))
-            Me.AdapterInstance.InsertCommand.Parameters.Add(New Global.System.Data.SQLite.SQLiteParameter(Global.System.Data.DbType.Double, "Typ", Global.System.Data.DataRowVersion.Current))
-            Me.AdapterInstance.InsertCommand.Parameters.Add(New Global.System.Data.SQLite.SQLiteParameter(Global.System.Data.DbType.DateTime, "Date", Global.System.Data.DataRowVersion.Current))
+            Me.AdapterInstance.InsertCommand.Parameters.Add(New Global.System.Data.SQLite.SQLiteParameter(Global.System.Data.DbType.Int64, "EntryID", Global.System.Data.DataRowVersion.Current))
+            Me.AdapterInstance.InsertCommand.Parameters.Add(New Global.System.Data.SQLite.SQLiteParameter(Global.System.Data.DbType.Double, "Factor", Global.System.Data.DataRowVersion.Current))
+            Me.AdapterInstance.InsertCommand.Parameters.Add(New Global.System.Data.SQLite.SQLiteParameter(Global.System.Data.DbType.DateTime, "ProcessTimestamp", Global.System.Data.DataRowVersion.Current))
             Me.AdapterInstance.UpdateCommand = New Global.System.Data.SQLite.SQLiteCommand()
             Me.AdapterInstance.UpdateCommand.Connection = Me.Connection
-            Me.AdapterInstance.UpdateCommand.CommandText = "UPDATE [Bib] SET [Parent] = ?, [Typ] = ?, [Date] = ? WHERE (([ID] = ?) AND ([Parent] = ?) AND ([Typ] = ?) AND ([Date] = ?))"
+            Me.AdapterInstance.UpdateCommand.CommandText = "UPDATE [Bib] SET [EntryID] = ?, [Factor] = ?, [ProcessTimestamp] = ? WHERE (([EntryID] = ?) AND ([FileID] = ?) AND ([Factor] = ?) AND ([ProcessTimestamp] = ?))"
             Me.AdapterInstance.UpdateCommand.CommandType = Global.System.Data.CommandType.Text
-            Me.AdapterInstance.UpdateCommand.Parameters.Add(New Global.System.Data.SQLite.SQLiteParameter(Global.System.Data.DbType.Int64, "Parent", Global.System.Data.DataRowVersion.Current))
-            Me.AdapterInstance.UpdateCommand.Parameters.Add(New Global.System.Data.SQLite.SQLiteParameter(Global.System.Data.DbType.Double, "Typ", Global.System.Data.DataRowVersion.Current))
-            Me.AdapterInstance.UpdateCommand.Parameters.Add(New Global.System.Data.SQLite.SQLiteParameter(Global.System.Data.DbType.DateTime, "Date", Global.System.Data.DataRowVersion.Current))
-            Me.AdapterInstance.UpdateCommand.Parameters.Add(New Global.System.Data.SQLite.SQLiteParameter(Global.System.Data.DbType.Int64, "ID", Global.System.Data.DataRowVersion.Original))
-            Me.AdapterInstance.UpdateCommand.Parameters.Add(New Global.System.Data.SQLite.SQLiteParameter(Global.System.Data.DbType.Int64, "Parent", Global.System.Data.DataRowVersion.Original))
-            Me.AdapterInstance.UpdateCommand.Parameters.Add(New Global.System.Data.SQLite.SQLiteParameter(Global.System.Data.DbType.Double, "Typ", Global.System.Data.DataRowVersion.Original))
-            Me.AdapterInstance.UpdateCommand.Parameters.Add(New Global.System.Data.SQLite.SQLiteParameter(Global.System.Data.DbType.DateTime, "Date", Global.System.Data.DataRowVersion.Original))
+            Me.AdapterInstance.UpdateCommand.Parameters.Add(New Global.System.Data.SQLite.SQLiteParameter(Global.System.Data.DbType.Int64, "EntryID", Global.System.Data.DataRowVersion.Current))
+            Me.AdapterInstance.UpdateCommand.Parameters.Add(New Global.System.Data.SQLite.SQLiteParameter(Global.System.Data.DbType.Double, "Factor", Global.System.Data.DataRowVersion.Current))
+            Me.AdapterInstance.UpdateCommand.Parameters.Add(New Global.System.Data.SQLite.SQLiteParameter(Global.System.Data.DbType.DateTime, "ProcessTimestamp", Global.System.Data.DataRowVersion.Current))
+            Me.AdapterInstance.UpdateCommand.Parameters.Add(New Global.System.Data.SQLite.SQLiteParameter(Global.System.Data.DbType.Int64, "EntryID", Global.System.Data.DataRowVersion.Original))
+            Me.AdapterInstance.UpdateCommand.Parameters.Add(New Global.System.Data.SQLite.SQLiteParameter(Global.System.Data.DbType.Int64, "FileID", Global.System.Data.DataRowVersion.Original))
+            Me.AdapterInstance.UpdateCommand.Parameters.Add(New Global.System.Data.SQLite.SQLiteParameter(Global.System.Data.DbType.Double, "Factor", Global.System.Data.DataRowVersion.Original))
+            Me.AdapterInstance.UpdateCommand.Parameters.Add(New Global.System.Data.SQLite.SQLiteParameter(Global.System.Data.DbType.DateTime, "ProcessTimestamp", Global.System.Data.DataRowVersion.Original))
         End Sub
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
@@ -292,7 +292,7 @@ Namespace Data
             Me.CommandArray = New Global.System.Data.SQLite.SQLiteCommand(1) {}
             Me.CommandArray(0) = New Global.System.Data.SQLite.SQLiteCommand()
             Me.CommandArray(0).Connection = Me.Connection
-            Me.CommandArray(0).CommandText = "SELECT [ID], [Parent], [Typ], [Date] FROM [Bib]"
+            Me.CommandArray(0).CommandText = "SELECT [EntryID], [FileID], [Factor], [ProcessTimestamp] FROM [Bib]"
             Me.CommandArray(0).CommandType = Global.System.Data.CommandType.Text
         End Sub
         

@@ -1,0 +1,128 @@
+Imports System.Data
+Imports System.Data.SQLite
+Imports ZL = zalveLor
+
+' Part 002: the typed tables of BibDataset, the text adapters and the health-insurance cache,
+' through the library's own code. Table and column names from the hidden string table are empty,
+' so the tables are used on their own (DataColumnCollection then names the columns itself).
+Public Class BibDatasetTests
+    Implements IDisposable
+
+    Private ReadOnly _db As String = Path.Combine(Path.GetTempPath(), "zl" & Guid.NewGuid().ToString("N") & ".db")
+
+    Private Function Open(ByVal ParamArray sql() As String) As String
+        Dim cs As String = "Data Source=" & _db
+        Using cn As New SQLiteConnection(cs)
+            cn.Open()
+            For Each s As String In sql
+                Using cmd As New SQLiteCommand(s, cn)
+                    cmd.ExecuteNonQuery()
+                End Using
+            Next
+        End Using
+        Return cs
+    End Function
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        SQLiteConnection.ClearAllPools()
+        If File.Exists(_db) Then File.Delete(_db)
+    End Sub
+
+    <Fact>
+    Public Sub TypedTable_AddFindRemove_AndItsConstraints()
+        Dim t As New ZL.BibDataset.BibTable08()
+        Dim a As ZL.BibDataset.ReferenceRow = t.AddRow(7, "seven")
+        Dim b As ZL.BibDataset.ReferenceRow = t.AddRow(8, "eight")
+        ' The id counts down from -1, the typed row comes back by it.
+        Assert.Equal(-1L, a.Id)
+        Assert.Same(b, t.FindById(-2))
+        Assert.Equal("seven", t.FindById(-1).Text)
+        ' Key is unique and not null, Text holds 50 characters at most.
+        Assert.Throws(Of ConstraintException)(Sub() t.AddRow(7, "again"))
+        Dim n As ZL.BibDataset.ReferenceRow = t.CreateReferenceRow()
+        Assert.Throws(Of NoNullAllowedException)(Sub() t.AddRow(n))
+        Assert.Throws(Of ArgumentException)(Sub() t.AddRow(9, New String("x"c, 51)))
+        t.RemoveRow(a)
+        Assert.Null(t.FindById(-1))
+        Assert.Equal(1, t.Rows.Count)
+    End Sub
+
+    <Fact>
+    Public Sub TypedTables_RaiseTheirRowEvents()
+        ' BibTable02 raises through the events its callers subscribe to; BibTable21 through its handler fields.
+        Dim lookup As New ZL.BibDataset.BibTable02()
+        Dim seen As New List(Of String)
+        AddHandler lookup.RowChanged, Sub(s, e) seen.Add("02 " & e.Action.ToString() & " " & e.Row.Fifth)
+        lookup.AddRecord(1, 2, 3, "group")
+        Dim entries As New ZL.BibDataset.BibTable21()
+        AddHandler entries.RowChanged, Sub(s, e) seen.Add("21 " & e.Action.ToString() & " " & e.Row.Key)
+        AddHandler entries.RowDeleting, Sub(s, e) seen.Add("21 deleting")
+        Dim r As ZL.BibDataset.BibTable21Row = entries.NewEntryRow()
+        r.Key = "k1"
+        entries.AddEntryRow(r)
+        r.Delete()
+        Assert.Equal(New String() {"02 Add group", "21 Add k1", "21 deleting"}, seen.ToArray())
+    End Sub
+
+    <Fact>
+    Public Sub BibRow2_Author_HasItsOwnColumn()
+        Dim t As New ZL.BibDataset.BibColumnIndex2()
+        Dim r As ZL.BibDataset.BibRow2 = t.CreateBibRow()
+        r.Author = "Koch"
+        r.UniqueKey = "key"
+        Assert.Equal("Koch", r(t.UniqueCodeColumn))
+        Assert.Equal("Koch", r.Author)
+        Assert.Equal("key", r.UniqueKey)
+    End Sub
+
+    <Fact>
+    Public Sub Settings_AreReadUnderTheirOwnNames()
+        Assert.Contains("ipTexte.db", ZL.My.Settings.Default.TextConnectionString)
+        Assert.Contains("ipBib.db", ZL.My.MySettings.Default.ConnectionString)
+    End Sub
+
+    <Fact>
+    Public Sub RecordAdapter_ReadsOneGroupInOrder_AndLeavesItsConnectionClosed()
+        Dim cs As String = Open("CREATE TABLE Strings (FileID INTEGER, FileLocationID INTEGER, LocationID INTEGER PRIMARY KEY, FileSeriesID INTEGER, FileGroupID INTEGER, FileTypeID INTEGER, FileStatusID INTEGER, FileTimeDate DATETIME, Sub TEXT NOT NULL, State TEXT)")
+        Using ad As New ZL.Data.RecordTableAdapter(cs)
+            ad.InsertRecord(1, 10, 2, 5, 1, Nothing, Nothing, "second", Nothing)
+            ad.InsertRecord(2, 11, 1, 5, 3, Nothing, Nothing, "first", "s")
+            ad.InsertRecord(3, 12, 1, 6, 1, Nothing, Nothing, "other group", Nothing)
+            Assert.Throws(Of ArgumentNullException)(Function() ad.InsertRecord(4, 13, 1, 5, 1, Nothing, Nothing, Nothing, Nothing))
+            Dim t As ZL.TextDataset.EntryTable = ad.GetDataByGruppe(5)
+            Assert.Equal(New String() {"first", "second"}, t.Select(Function(r) r.Label).ToArray())
+            Assert.Equal(New Long() {1, 2}, t.Select(Function(r) r.LfdNr).ToArray())
+            Assert.Equal(3L, t(0).ArtId)
+            Assert.Equal(ConnectionState.Closed, ad.Connection.State)
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub ItemAdapter_DeletesOnlyOnMatchingOriginals_IncludingNulls_AndKeepsACallersOpenConnection()
+        Dim cs As String = Open("CREATE TABLE BibLastInserted (FileID INTEGER, FileLocationID INTEGER, LocationID INTEGER PRIMARY KEY, FileSeriesID INTEGER, FileTimeDate DATETIME, Sub TEXT, State TEXT)")
+        Using ad As New ZL.Data.ItemTableAdapter()
+            ad.ConnectionInstance = New SQLiteConnection(cs)
+            Assert.Equal(1, ad.InsertItem(4, 40, Nothing, Nothing, "a", Nothing))
+            ' LocationID 1 was given by the database; a changed original (State) deletes nothing.
+            Assert.Equal(0, ad.DeleteItem(4, 40, 1, Nothing, Nothing, "a", "changed"))
+            ad.Connection.Open()
+            Assert.Equal(1, ad.DeleteItem(4, 40, 1, Nothing, Nothing, "a", Nothing))
+            Assert.Equal(ConnectionState.Open, ad.Connection.State)
+            ad.Connection.Close()
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub RecordCache_LoadsByIkOrByNumber_AndListsAllByName()
+        Dim cs As String = Open("CREATE TABLE Kassen (IK INTEGER PRIMARY KEY, Nr INTEGER, Kennung INTEGER, Name TEXT)",
+                                "INSERT INTO Kassen VALUES (101, 1, 7, 'Zeta'), (202, 2, 8, 'Alpha')")
+        Dim k As New ZL.RecordCache(cs)
+        Assert.Equal("Alpha", k.Layer_LE(202))
+        Assert.Equal(8L, k.GetSecondValue(202))
+        Assert.Equal(2L, k.Layer_MK(202))
+        Assert.Equal("Zeta", k.GetTextValue(1))
+        Assert.Equal(101, k.Layer_NR(1))
+        Assert.Equal("", k.Layer_LE(303))
+        Assert.Equal(New Integer() {202, 101}, k.GetEntries().Keys.ToArray())
+    End Sub
+End Class
