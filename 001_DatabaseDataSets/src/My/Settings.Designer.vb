@@ -15,33 +15,39 @@ Namespace My
         
         Friend Shared _syncRoot As New Object
         
+        Public Shared ReadOnly Property [Default]() As Settings
+            Get
+                Return _defaultInstance
+            End Get
+        End Property
+        
         <Global.System.Configuration.ApplicationScopedSettingAttribute(),  _
          Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
-         Global.System.Configuration.DefaultSettingValueAttribute("Provider=Microsoft.Jet.OLEDB.4.0;Data Source=|DataDirectory|\elnedorDBusr.mdb"),  _
+         Global.System.Configuration.DefaultSettingValueAttribute("Data Source=|DataDirectory|/elnedorDBusr.db"),  _
          Global.System.Configuration.SpecialSettingAttribute(Global.System.Configuration.SpecialSetting.ConnectionString)>  _
         Public ReadOnly Property UsrDatabaseConnectionString() As String
             Get
-                Return CType(Me("elnedorDBusrConnectionString"),String)
+                Return CType(Me("UsrDatabaseConnectionString"),String)
             End Get
         End Property
         
         <Global.System.Configuration.ApplicationScopedSettingAttribute(),  _
          Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
-         Global.System.Configuration.DefaultSettingValueAttribute("Provider=Microsoft.Jet.OLEDB.4.0;Data Source=|DataDirectory|\ElnedorDBBIB.MDB"),  _
+         Global.System.Configuration.DefaultSettingValueAttribute("Data Source=|DataDirectory|/ElnedorDBBIB.db"),  _
          Global.System.Configuration.SpecialSettingAttribute(Global.System.Configuration.SpecialSetting.ConnectionString)>  _
         Public ReadOnly Property BibDatabaseConnectionString() As String
             Get
-                Return CType(Me("ElnedorDBBIBConnectionString"),String)
+                Return CType(Me("BibDatabaseConnectionString"),String)
             End Get
         End Property
         
         <Global.System.Configuration.ApplicationScopedSettingAttribute(),  _
          Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
-         Global.System.Configuration.DefaultSettingValueAttribute("Provider=Microsoft.Jet.OLEDB.4.0;Data Source=|DataDirectory|\ipldata2.mdb"),  _
+         Global.System.Configuration.DefaultSettingValueAttribute("Data Source=|DataDirectory|/ipldata2.db"),  _
          Global.System.Configuration.SpecialSettingAttribute(Global.System.Configuration.SpecialSetting.ConnectionString)>  _
         Public ReadOnly Property IpldataDatabaseConnectionString() As String
             Get
-                Return CType(Me("ipldata2ConnectionString"),String)
+                Return CType(Me("IpldataDatabaseConnectionString"),String)
             End Get
         End Property
     End Class

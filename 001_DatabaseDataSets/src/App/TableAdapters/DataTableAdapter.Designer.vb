@@ -7,13 +7,13 @@ Namespace App.TableAdapters
 Partial Friend Class DataTableAdapter
     Inherits Global.System.ComponentModel.Component
     
-    Private WithEvents AdapterObject As Global.System.Data.OleDb.OleDbDataAdapter
+    Private WithEvents AdapterObject As Global.System.Data.SQLite.SQLiteDataAdapter
     
-    Friend ConnectionObject As Global.System.Data.OleDb.OleDbConnection
+    Friend ConnectionObject As Global.System.Data.SQLite.SQLiteConnection
     
-    Friend TransactionObject As Global.System.Data.OleDb.OleDbTransaction
+    Friend TransactionObject As Global.System.Data.SQLite.SQLiteTransaction
     
-    Friend CommandsArray() As Global.System.Data.OleDb.OleDbCommand
+    Friend CommandsArray() As Global.System.Data.SQLite.SQLiteCommand
     
     Friend ClearBeforeFillFlag As Boolean
     
@@ -26,7 +26,7 @@ Partial Friend Class DataTableAdapter
     
     <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
      Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
-    Friend ReadOnly Property Connection() As Global.System.Data.OleDb.OleDbConnection
+    Friend ReadOnly Property Connection() As Global.System.Data.SQLite.SQLiteConnection
         Get
             If (Me.ConnectionObject Is Nothing) Then
                 Me.InitConnection
@@ -37,7 +37,7 @@ Partial Friend Class DataTableAdapter
     
     <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
      Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
-    Friend ReadOnly Property Transaction() As Global.System.Data.OleDb.OleDbTransaction
+    Friend ReadOnly Property Transaction() As Global.System.Data.SQLite.SQLiteTransaction
         Get
             Return Me.TransactionObject
         End Get
@@ -45,7 +45,7 @@ Partial Friend Class DataTableAdapter
     
     <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
      Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
-    Protected ReadOnly Property CommandCollection() As Global.System.Data.OleDb.OleDbCommand()
+    Protected ReadOnly Property CommandCollection() As Global.System.Data.SQLite.SQLiteCommand()
         Get
             If (Me.CommandsArray Is Nothing) Then
                 Me.InitCommandCollection

@@ -9,13 +9,13 @@ Namespace Data.Management
     Partial Friend Class DataTableAdapter
         Inherits Global.System.ComponentModel.Component
         
-        Private WithEvents AdapterField As Global.System.Data.OleDb.OleDbDataAdapter
+        Private WithEvents AdapterField As Global.System.Data.SQLite.SQLiteDataAdapter
         
-        Friend ConnectionField As Global.System.Data.OleDb.OleDbConnection
+        Friend ConnectionField As Global.System.Data.SQLite.SQLiteConnection
         
-        Friend TransactionField As Global.System.Data.OleDb.OleDbTransaction
+        Friend TransactionField As Global.System.Data.SQLite.SQLiteTransaction
         
-        Friend CommandsField() As Global.System.Data.OleDb.OleDbCommand
+        Friend CommandsField() As Global.System.Data.SQLite.SQLiteCommand
         
         Friend ClearBeforeFillField As Boolean
         
@@ -28,7 +28,7 @@ Namespace Data.Management
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
-        Friend ReadOnly Property Connection() As Global.System.Data.OleDb.OleDbConnection
+        Friend ReadOnly Property Connection() As Global.System.Data.SQLite.SQLiteConnection
             Get
                 If (Me.ConnectionField Is Nothing) Then
                     Me.InitConnection
@@ -39,7 +39,7 @@ Namespace Data.Management
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
-        Friend ReadOnly Property Transaction() As Global.System.Data.OleDb.OleDbTransaction
+        Friend ReadOnly Property Transaction() As Global.System.Data.SQLite.SQLiteTransaction
             Get
                 Return Me.TransactionField
             End Get
@@ -47,7 +47,7 @@ Namespace Data.Management
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
-        Protected ReadOnly Property CommandCollection() As Global.System.Data.OleDb.OleDbCommand()
+        Protected ReadOnly Property CommandCollection() As Global.System.Data.SQLite.SQLiteCommand()
             Get
                 If (Me.CommandsField Is Nothing) Then
                     Me.InitCommandCollection
