@@ -460,7 +460,7 @@ Partial Friend Class BibDataset
         Public Sub New()
             Me.TableName = Global.ResourceStrings.GetResourceString(118)
             Me.BeginInit
-            Me.InitVars
+            Me.InitColumns
             Me.EndInit
         End Sub
         

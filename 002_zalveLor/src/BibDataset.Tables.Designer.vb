@@ -432,7 +432,7 @@ Partial Friend Class BibDataset
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
-        Private Sub InitClass()
+        Private Sub InitColumns()
             Me.IdColumn = New Global.System.Data.DataColumn(Global.ResourceStrings.GetResourceString(5), GetType(Long), Nothing, Global.System.Data.MappingType.Element)
             MyBase.Columns.Add(Me.IdColumn)
             Me.FirstNumberColumn2 = New Global.System.Data.DataColumn(Global.ResourceStrings.GetResourceString(119), GetType(Long), Nothing, Global.System.Data.MappingType.Element)
