@@ -306,6 +306,18 @@ Partial Friend Class BibDataset
             Return GetType(DetailRow)
         End Function
         
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public Sub AddDetailRow(ByVal row As DetailRow)
+            Me.Rows.Add(row)
+        End Sub
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public Function NewDetailRow() As DetailRow
+            Return CType(Me.NewRow,DetailRow)
+        End Function
+        
     End Class
     
     '''<summary>
