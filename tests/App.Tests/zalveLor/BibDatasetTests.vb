@@ -94,6 +94,10 @@ Public Class BibDatasetTests
             Assert.Equal(New Long() {1, 2}, t.Select(Function(r) r.LfdNr).ToArray())
             Assert.Equal(3L, t(0).ArtId)
             Assert.Equal(ConnectionState.Closed, ad.Connection.State)
+            ' Saving the table writes the changed row back through the update command.
+            t(0).Label = "first, changed"
+            Assert.Equal(1, ad.UpdateTable(t))
+            Assert.Equal("first, changed", ad.GetDataByGruppe(5)(0).Label)
         End Using
     End Sub
 
