@@ -7,8 +7,6 @@
 Imports System.ServiceModel
 Imports T.ImpfmodulUpdateService
 
-Namespace UpdateService
-
     <ServiceBehavior(InstanceContextMode:=InstanceContextMode.Single)>
     Public Class UpdateInfoService
         Implements UpdateInfoSoap
@@ -61,4 +59,3 @@ Namespace UpdateService
 
     End Class
 
-End Namespace
