@@ -59,6 +59,28 @@ Public Class BibAbrechnung
         SonderGNrStore = String.Empty
         GeschlechtStore = "Z"          '++V1.4.13
     End Sub
+    Friend Sub New(ByVal row As BibDataset.EntryRow3)
+        RowIdStore = row.Id
+        IkStore = row.Long1
+        KvStore = row.Long2
+        PrioritaetStore = row.Long3
+        GruppeStore = row.Long4
+        GoStore = row.Long5
+        HerkunftStore = row.Long6
+        ImpfIdStore = row.Long7
+        ImpfstoffIdStore = row.Long8
+        AlterAbStore = row.Long9
+        AlterBisStore = row.Long10
+        OhneZusatzStore = row.Bool1
+        BeiIndikGiStore = row.Bool2
+        BeiIndikAiStore = row.Bool3
+        NichtVorgesehenStore = row.Bool4
+        ImpfungenStore = row.Text1
+        AlleStore = row.Text2
+        AuffrischungStore = row.Text3
+        SonderGNrStore = row.Text4
+        GeschlechtStore = row.Text5
+    End Sub
     '
     Public Property RowID() As Long                 '++V1.16.1
         Get

@@ -12,6 +12,12 @@ Public Class BibAltergruppe
     Friend Sub New()
 
     End Sub
+    Friend Sub New(ByVal row As BibDataset.LookupRow)
+        GruppenNummer = CInt(row.U)
+        VonCodiertValue = CInt(row.TargetId)
+        BisCodiertValue = CInt(row.Fourth)
+        BezeichnungText = row.Fifth
+    End Sub
 
     ''' <summary>
     ''' Read-only to COM clients; only code in this assembly fills these fields.

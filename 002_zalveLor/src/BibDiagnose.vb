@@ -134,6 +134,28 @@ Public Class BibDiagnosen
     Friend Diagnosen As SortedList(Of String, BibDiagnose)
     Friend FallbackDiagnose As BibDiagnose
     '
+    Friend Sub New(ByVal cn As String)
+        Diagnosen = New SortedList(Of String, BibDiagnose)
+        FallbackDiagnose = New BibDiagnose
+        Dim liste As New System.Text.StringBuilder
+        Using dbD As New Queries.TableQuery(cn)
+            For Each row As DataRow In dbD.Fill(New BibDataset.BibTable19).Rows
+                Dim myDiagnose As New BibDiagnose
+                myDiagnose.RowNumber = Queries.TableQuery.IntOf(row(0))
+                myDiagnose.ValidityDays = Queries.TableQuery.IntOf(row(1))
+                myDiagnose.Icd10Code = Queries.TableQuery.TextOf(row(2)).ToUpper
+                myDiagnose.DiagnoseText = Queries.TableQuery.TextOf(row(3))
+                myDiagnose.GefaehrdungenText = Queries.TableQuery.TextOf(row(4))
+                myDiagnose.ImpfungenText = Queries.TableQuery.TextOf(row(5))
+                myDiagnose.GefaehrdungIds = ScheduleHelper.ParseIntList(myDiagnose.GefaehrdungenText)
+                Diagnosen.Add(myDiagnose.ICD10, myDiagnose)
+                If liste.Length > 0 Then liste.Append(Bibglobal.Separator)
+                liste.Append(myDiagnose.ICD10)
+            Next
+        End Using
+        VollstaendigeListe = liste.ToString
+    End Sub
+    '
     Public Function IndexOf(ByVal myICD As String) As Integer
         ' Keys are upper-case ICD codes; a Nothing argument throws.
         Return Diagnosen.IndexOfKey(myICD.ToUpper)

@@ -121,6 +121,23 @@ Public Class BibFirmen
     ''   
     Friend Firmen As SortedList(Of String, BibFirma)
     '
+    Friend Sub New(ByVal cn As String)
+        Firmen = New SortedList(Of String, BibFirma)
+        Using dbF As New Queries.TableQuery(cn)
+            For Each row As DataRow In dbF.Fill(New BibDataset.BibTable16).Rows
+                Dim myFirma As New BibFirma
+                myFirma.FirmaNummer = Queries.TableQuery.IntOf(row(0))
+                myFirma.SortRank = Queries.TableQuery.IntOf(row(1))
+                myFirma.SortGroup = Queries.TableQuery.IntOf(row(2))
+                myFirma.KurzNameText = Queries.TableQuery.TextOf(row(7))
+                myFirma.NameText = Queries.TableQuery.TextOf(row(8))
+                myFirma.AdresseText = Queries.TableQuery.TextOf(row(9))
+                myFirma.LandText = Queries.TableQuery.TextOf(row(10))
+                Firmen.Add(myFirma.Name.ToLower, myFirma)
+            Next
+        End Using
+    End Sub
+    '
     Public Function IndexOf(ByVal Name As String) As Integer
         ' Keys are lower case, so the name match ignores case. A Nothing name throws.
         Return Firmen.IndexOfKey(Name.ToLower)

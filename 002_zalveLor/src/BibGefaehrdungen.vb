@@ -24,6 +24,27 @@ Public Class BibGefaehrdungen
     ''' </summary>
     Friend Entries As SortedList(Of String, BibGefaehrdung)
 
+    Friend Sub New(ByVal cn As String)
+        Entries = New SortedList(Of String, BibGefaehrdung)
+        Using dbG As New Queries.TableQuery(cn)
+            For Each row As DataRow In dbG.Fill(New BibDataset.BibTable21).Rows
+                Dim mg As New BibGefaehrdung
+                mg.RecordId = Queries.TableQuery.IntOf(row(0))
+                mg.GuidValue = Queries.TableQuery.TextOf(row(2))
+                mg.MhValue = Queries.TableQuery.TextOf(row(3))
+                mg.TitelValue = Queries.TableQuery.TextOf(row(4))
+                mg.Icd10Value = Queries.TableQuery.TextOf(row(5))
+                mg.Icd10VValue = Queries.TableQuery.TextOf(row(6))
+                mg.NichtimpfenValue = Queries.TableQuery.TextOf(row(7))
+                mg.EmpfohlenValue = Queries.TableQuery.TextOf(row(8))
+                mg.WarnhinweiseValue = Queries.TableQuery.TextOf(row(9))
+                mg.ValidityDays = Queries.TableQuery.IntOf(row(11))
+                mg.QuestionDays = Queries.TableQuery.IntOf(row(12))
+                Entries.Add(mg.Id.ToString(Global.ResourceStrings.GetResourceString(469)), mg)
+            Next
+        End Using
+    End Sub
+
 
     Public Function IndexOf(ByVal myID As String) As Integer
 

@@ -18,6 +18,11 @@ Public Class BibImpfAbstand
         ReDim IntervalDays(0)
         IntervalDays(0) = 0
     End Sub
+    Friend Sub New(ByVal row As BibDataset.ReferenceRow)
+        _schemaId = CInt(row.Id)
+        BaseCount = CInt(row.Key)
+        IntervalDays = ScheduleHelper.ParseIntList(row.Text)
+    End Sub
     Public ReadOnly Property SchemaID As Integer
         Get
             Return _schemaId

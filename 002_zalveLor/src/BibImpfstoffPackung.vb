@@ -25,6 +25,17 @@ Public Class BibImpfstoffPackung
 
     Private Sub New()
     End Sub
+    Friend Sub New(ByVal row As BibDataset.BibRow)
+        PznValue = CInt(row.RecordNumber)
+        ImpfstoffIdValue = CInt(row.ReferenceNumber)
+        PackungMengeValue = CInt(row.Volume)
+        TextValue = row.Caption
+        FirmaIdValue = CInt(row.Issue)
+        PreisValue = CInt(row.Amount)
+        NichtverfuegbarFlag = row.Flagged
+        SortierungValue = CInt(row.Pages)
+        Sortierung2Value = CInt(row.Copies)
+    End Sub
     ''' <summary>
     ''' PZN laut Stichtag der Datenbank, Primärschlüssel ohne PackungsMenge
     ''' </summary>

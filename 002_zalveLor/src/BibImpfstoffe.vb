@@ -99,7 +99,7 @@ Public Class BibImpfempfehlungen
                 keyType = key.GetType
 
                 If keyType = GetType(String) Then
-                    Return _entries.Item(CType(key, String).ToLower)
+                    Return _entries.Item(CType(key, String))
                 ElseIf keyType = GetType(Integer) Then
                     ' An Integer key is a zero-based position in that sorted key order, not the
                     ' counter number. Position 1 with twelve entries is "K10". An out-of-range
@@ -238,6 +238,24 @@ Public Class BibImpfstoff
     ''' </summary>
     Private Sub New()
 
+    End Sub
+    Friend Sub New(ByVal row As DataRow)
+        _impfstoffId = Queries.TableQuery.IntOf(row(0))
+        _minAge = Queries.TableQuery.IntOf(row(1))
+        _guid = Queries.TableQuery.TextOf(row(2))
+        _impfId = Queries.TableQuery.IntOf(row(3))
+        _brandName = Queries.TableQuery.TextOf(row(4))
+        _atcCode = Queries.TableQuery.TextOf(row(5))
+        _unusedString = Queries.TableQuery.TextOf(row(6))
+        _injectionType = CInt(Val(Queries.TableQuery.TextOf(row(7))))
+        _maxAge = Queries.TableQuery.IntOf(row(8))
+        _isLive = Queries.TableQuery.FlagOf(row(9))
+        _isBoosterOnly = Queries.TableQuery.FlagOf(row(10))
+        _isAvailable = Queries.TableQuery.FlagOf(row(11))
+        _isOnMarket = Queries.TableQuery.FlagOf(row(12))
+        _stdMinAge = _minAge
+        _stdMaxAge = _maxAge
+        _stdNoAge = _isBoosterOnly
     End Sub
 
     Public ReadOnly Property Id() As Integer

@@ -66,6 +66,25 @@ Public Class BibImpfung
     Private Sub New()
 
     End Sub
+    Friend Sub New(ByVal row As DataRow)
+        IdValue = Queries.TableQuery.IntOf(row(0))
+        SortOrderValue = Queries.TableQuery.IntOf(row(1))
+        GuidValue = Queries.TableQuery.TextOf(row(2))
+        ImpfstoffUnbenanntIdValue = Queries.TableQuery.IntOf(row(3))
+        NameValue = Queries.TableQuery.TextOf(row(4))
+        KuerzelValue = Queries.TableQuery.TextOf(row(5))
+        VorerkrankungDiagsValue = Queries.TableQuery.TextOf(row(6))
+        EnthaltenValue = Queries.TableQuery.TextOf(row(7))
+        IdsValue = Queries.TableQuery.TextOf(row(8))
+        EinzelImpfungenValues = ScheduleHelper.ParseIntList(IdsValue)
+        MindestalterValue = Queries.TableQuery.IntOf(row(9))
+        HoechstalterValue = Queries.TableQuery.IntOf(row(10))
+        GruppeValue = Queries.TableQuery.IntOf(row(11))
+        RegelSchwangerValue = Queries.TableQuery.IntOf(row(12))
+        IstImpfstoffLieferbarValue = Queries.TableQuery.IntOf(row(13))
+        Icd10Value = Queries.TableQuery.TextOf(row(14))
+        DiagosetextValue = Queries.TableQuery.TextOf(row(15))
+    End Sub
     ''' <summary>
     ''' ReadOnly: ImpfId
     ''' </summary>

@@ -26,6 +26,29 @@ Public Class BibImpfungen
     ''' Liste der Kombiimpfungen
     ''' </summary>
     Friend KombiImpfungenById As Dictionary(Of Integer, String)
+
+    ''' <summary>
+    ''' Loads every immunisation. Ids below 200 are single ones and set LastIID; from 200 upward
+    ''' they are combinations, whose Ids list KombiImpfungen gives.
+    ''' </summary>
+    Friend Sub New(ByVal cn As String)
+        ImpfungenByKuerzel = New SortedList(Of String, BibImpfung)
+        ImpfungenWithDiagnosis = New SortedList(Of String, BibImpfung)
+        KombiImpfungenById = New Dictionary(Of Integer, String)
+        Using dbI As New Queries.TableQuery(cn)
+            For Each row As DataRow In dbI.Fill(New BibDataset.BibColumnIndex).Rows
+                Dim impfung As New BibImpfung(row)
+                Dim key As String = impfung.Id.ToString(Global.ResourceStrings.GetResourceString(469))
+                ImpfungenByKuerzel.Add(key, impfung)
+                If impfung.VorerkrankungDiags.Length > 0 Then ImpfungenWithDiagnosis.Add(key, impfung)
+                If impfung.Id < 200 Then
+                    If impfung.Id > LastIidValue Then LastIidValue = impfung.Id
+                Else
+                    KombiImpfungenById.Add(impfung.Id, impfung.Ids)
+                End If
+            Next
+        End Using
+    End Sub
     ''' <summary>
     ''' Index der Impfung mit übergebener Id Kuerzel oder 1..n
     ''' </summary>
@@ -71,7 +94,7 @@ Public Class BibImpfungen
     ''' int ImpfID
     ''' </summary>
     ''' <returns>BibImpfung</returns>
-    Public ReadOnly Property Item(ByVal key As Object) As BibImpfung
+    Default Public ReadOnly Property Item(ByVal key As Object) As BibImpfung
         Get
             ' Any failure is swallowed and ends in Nothing. This covers a Nothing key, a missing
             ' key and Long values beyond the Integer range.

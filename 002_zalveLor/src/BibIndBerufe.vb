@@ -18,6 +18,22 @@ Public Class BibIndBerufe
     ''' </summary>
     Friend BerufeByKey As SortedList(Of String, BibIndBeruf)
 
+    Friend Sub New(ByVal cn As String)
+        BerufeByKey = New SortedList(Of String, BibIndBeruf)
+        Using dbB As New Queries.TableQuery(cn)
+            For Each row As DataRow In dbB.Fill(New BibDataset.BibEntryTable2).Rows
+                Dim zeileB As New BibIndBeruf
+                zeileB.IdValue = Queries.TableQuery.IntOf(row(0))
+                zeileB.GuidValue = Queries.TableQuery.TextOf(row(1))
+                zeileB.ExpositionValue = Queries.TableQuery.TextOf(row(2))
+                zeileB.ImpfungenValue = Queries.TableQuery.TextOf(row(3))
+                zeileB.KategorieValue = Queries.TableQuery.IntOf(row(4))
+                zeileB.GruppeValue = Queries.TableQuery.IntOf(row(5))
+                BerufeByKey.Add(zeileB.Id.ToString(Global.ResourceStrings.GetResourceString(469)), zeileB)
+            Next
+        End Using
+    End Sub
+
     ''' <summary>
     ''' Anzahl der Einträge 
     ''' </summary>

@@ -17,6 +17,24 @@ Imports System.Collections.Generic
 
     Friend _notfaelle As SortedList(Of String, BibIndNotfall)
 
+    Friend Sub New(ByVal cn As String)
+        _notfaelle = New SortedList(Of String, BibIndNotfall)
+        Using dbN As New Queries.TableQuery(cn)
+            For Each row As DataRow In dbN.Fill(New BibDataset.BibTable).Rows
+                Dim nf As New BibIndNotfall
+                nf._legacyId = Queries.TableQuery.IntOf(row(0))
+                nf._notfallNumber = Queries.TableQuery.IntOf(row(1))
+                nf._guid = Queries.TableQuery.TextOf(row(2))
+                nf._immunprophylaxeFlag = Queries.TableQuery.FlagOf(row(3))
+                nf._bezeichnungText = Queries.TableQuery.TextOf(row(4))
+                nf._impfungenText = Queries.TableQuery.TextOf(row(5))
+                nf._impfIdList = ScheduleHelper.ParseIntList(nf._impfungenText)
+                nf._zusatzinfoText = Queries.TableQuery.TextOf(row(6))
+                _notfaelle.Add(nf.rowId.ToString(tIndex), nf)
+            Next
+        End Using
+    End Sub
+
     Public Function IndexOf(ByVal myID As String) As Integer
         IndexOf = _notfaelle.IndexOfKey(myID.ToLower)
     End Function

@@ -14,6 +14,23 @@ Public Class BibIndikationRegeln
 	Public Const EventsId As String = "D2894108-7AD0-4BFA-A96E-75B047D0F6ED"
 	
 	Friend _regeln As SortedList(Of String, BibIndikationRegel)
+
+  Friend Sub New(ByVal cn As String)
+    _regeln = New SortedList(Of String, BibIndikationRegel)
+    Using dba As New Queries.IndRegelnQuery(cn)
+      For Each row As DataRow In dba.AlleRegeln().Rows
+        Dim ir As New BibIndikationRegel
+        ir._regelRowKey = Queries.TableQuery.IntOf(row(0))
+        ir._impfungId = Queries.TableQuery.IntOf(row(1))
+        ir._indikationId = Queries.TableQuery.IntOf(row(2))
+        ir._lfdNumber = Queries.TableQuery.IntOf(row(3))
+        ir._regelId = Queries.TableQuery.IntOf(row(4))
+        ir._title = Queries.TableQuery.TextOf(row(5))
+        ir._textInfo = Queries.TableQuery.TextOf(row(6))
+        _regeln.Add(ir.Id.ToString(tIndex), ir)
+      Next
+    End Using
+  End Sub
 	
 
   ''' <summary>

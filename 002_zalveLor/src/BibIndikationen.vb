@@ -17,6 +17,19 @@ Public Class BibIndikationen
 	Public Const EventsId As String = "2978DB88-EA89-4D9F-A968-E0AB187CE5D2"
 	
   Friend _indikationsByKey As SortedList(Of String, BibIndikation)
+
+  Friend Sub New(ByVal cn As String)
+    _indikationsByKey = New SortedList(Of String, BibIndikation)
+    Using dbI As New Queries.TableQuery(cn)
+      For Each row As DataRow In dbI.Fill(New BibDataset.BibTable13).Rows
+        Dim ind As New BibIndikation
+        ind.IdValue = Queries.TableQuery.IntOf(row(0))
+        ind.KennungValue = Queries.TableQuery.TextOf(row(2))
+        ind.TitelValue = Queries.TableQuery.TextOf(row(3))
+        _indikationsByKey.Add(ind.Id.ToString(tIndex), ind)
+      Next
+    End Using
+  End Sub
 	
   Public ReadOnly Property Count() As Integer Implements IBibIndikationen.Count
     Get

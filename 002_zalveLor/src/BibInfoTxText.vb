@@ -29,6 +29,23 @@ Public Class BibInfoTxText
 	Public Sub New()
 		MyBase.New()
 	End Sub
+
+  ''' <summary>
+  ''' An entry of the text database, as BibInfoTxTexte loads them.
+  ''' </summary>
+  Friend Sub New(ByVal u As TextDataset.EntryRow)
+    MyBase.New()
+    _vorlagenNumber = Queries.TableQuery.IntOf(u(0))
+    _bibNumber = Queries.TableQuery.IntOf(u(1))
+    _formatFlags = Queries.TableQuery.IntOf(u(2))
+    _sequenceNumber = Queries.TableQuery.IntOf(u(3))
+    _gruppeNumber = Queries.TableQuery.IntOf(u(4))
+    _textArt = Queries.TableQuery.IntOf(u(5))
+    _version = Queries.TableQuery.IntOf(u(6))
+    If Not IsDBNull(u(7)) Then _datum = CDate(u(7))
+    _titel = Queries.TableQuery.TextOf(u(8))
+    _isUserVorlage = False
+  End Sub
 	
   ''' <summary>
   ''' Builds a user template: nG becomes Gruppe, nT Titel, nV VorlagenId, nF FormatFlags. BibId,

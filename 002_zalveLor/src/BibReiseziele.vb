@@ -17,6 +17,28 @@ Public Class BibReiseziele
     ''' </summary>
     Friend Destinations As SortedList(Of String, BibReiseziel)
 
+
+    ''' <summary>
+    ''' Each destination gets the name of its country from the countries of the same database.
+    ''' </summary>
+    Friend Sub New(ByVal cn As String)
+        Destinations = New SortedList(Of String, BibReiseziel)
+        Dim laender As New BibReiselaender(cn, "")
+        Using dbR As New Queries.TableQuery(cn)
+            For Each row As DataRow In dbR.Fill(New BibDataset.BibTable15).Rows
+                Dim ziel As New BibReiseziel
+                ziel.RecordId = Queries.TableQuery.IntOf(row(0))
+                ziel.CountryId = Queries.TableQuery.IntOf(row(1))
+                ziel.RegionCode = Queries.TableQuery.IntOf(row(2))
+                ziel.CityName = Queries.TableQuery.TextOf(row(4))
+                For Each land As BibReiseland In laender.Countries.Values
+                    If land.LandId = ziel.CountryId Then ziel.SetLandname(land.Name)
+                Next
+                Destinations.Add(ziel.Id.ToString(Global.ResourceStrings.GetResourceString(491)), ziel)
+            Next
+        End Using
+    End Sub
+
     Public ReadOnly Property Item(key) As BibReiseziel
         Get
             Dim filterTw As Type = key.GetType

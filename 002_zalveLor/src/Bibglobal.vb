@@ -102,6 +102,7 @@ Public Class Bibglobal
         Beruf = 5
         Reise = 6
         Privat = 7
+        empfohlen = 3
     End Enum
 
 End Class

@@ -83,7 +83,7 @@ Public Class KBImpfTermine
   ''' A string key is lowercased before lookup, and an Integer or Short is a position in date order.
   ''' Any other key type, unknown key or position out of range gives Nothing.
   ''' </summary>
-  Public ReadOnly Property Item(ByVal key As Object) As KBImpfTermin
+  Default Public ReadOnly Property Item(ByVal key As Object) As KBImpfTermin
     Get
       Try
         Dim t = key.GetType

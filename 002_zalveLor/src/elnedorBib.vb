@@ -570,7 +570,7 @@ Partial Public Class elnedorBib
     End Property
     Public ReadOnly Property IK_Name(ByVal IK_Nr As Integer) As String 'Kassenname
         Get
-            Return KassenData(IK_Nr)
+            Return KassenData.Layer_LE(IK_Nr)
         End Get
     End Property
     Public ReadOnly Property intern_Name(ByVal Nr As Integer) As String 'Kassenname
@@ -580,12 +580,12 @@ Partial Public Class elnedorBib
     End Property
     Public ReadOnly Property intern_IK(ByVal Nr As Integer) As Integer 'Kassennummer
         Get
-            Return KassenData(Nr)
+            Return KassenData.Layer_NR(Nr)
         End Get
     End Property
     Public ReadOnly Property IK_Kennung(ByVal IK_Nr As Integer) As Integer 'TypKennung
         Get
-            Return KassenData(IK_Nr)
+            Return KassenData.GetSecondValue(IK_Nr)
         End Get
     End Property
     Public Function ImpfungenText(ByVal ImpfungenString As String) As String 'in Rechnungen verbuchte Impfungen als Text

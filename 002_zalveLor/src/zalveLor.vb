@@ -24,6 +24,36 @@ Public Class BibReiselaender
 
 
     ''' <summary>
+    ''' The countries whose LandId is in the list newLaenderIds; an empty list loads all of them.
+    ''' </summary>
+    Friend Sub New(ByVal cn As String, ByVal newLaenderIds As String)
+        Countries = New SortedList(Of String, BibReiseland)
+        Dim ids As Integer() = ScheduleHelper.ParseIntList(newLaenderIds)
+        Using laenderdb As New Queries.CountryQuery(cn)
+            For Each row As DataRow In laenderdb.GetCountries().Rows
+                Dim land As New BibReiseland(Queries.TableQuery.IntOf(row(1)), Queries.TableQuery.TextOf(row(4)), Queries.TableQuery.IntOf(row(6)))
+                If ids.Length > 0 AndAlso Array.IndexOf(ids, land.LandId) < 0 Then Continue For
+                land.GuidText = Queries.TableQuery.TextOf(row(2))
+                land.Iso3Code = Queries.TableQuery.TextOf(row(3))
+                land.EnglishName = Queries.TableQuery.TextOf(row(5))
+                land.StandardRecommendations = ScheduleHelper.ParseIntList(Queries.TableQuery.TextOf(row(8)))
+                land.OutdoorRecommendations = ScheduleHelper.ParseIntList(Queries.TableQuery.TextOf(row(9)))
+                land.LongTermRecommendations = ScheduleHelper.ParseIntList(Queries.TableQuery.TextOf(row(10)))
+                land.InfectionList = ScheduleHelper.ParseIntList(Queries.TableQuery.TextOf(row(11)))
+                land.MalariaResistance = Queries.TableQuery.IntOf(row(12))
+                land.MalariaPathogen = Queries.TableQuery.TextOf(row(13))
+                land.YellowFeverRisk = Queries.TableQuery.FlagOf(row(14))
+                land.YellowFeverRequired = Queries.TableQuery.IntOf(row(15))
+                land.YellowFeverTransit = Queries.TableQuery.IntOf(row(16))
+                land.YellowFeverValidity = Queries.TableQuery.IntOf(row(17))
+                land.YellowFeverText = Queries.TableQuery.TextOf(row(19))
+                Countries.Add(land.Name.ToLower, land)
+            Next
+        End Using
+    End Sub
+
+
+    ''' <summary>
     ''' Returns -1 when no key matches, as SortedList.IndexOfKey does.
     ''' </summary>
     Public Function IndexOf(Name As String) As Integer

@@ -1,0 +1,40 @@
+Imports System.Net
+
+''' <summary>
+''' Online check and display of the documents that showFachinfo and showPDFinfo name.
+''' </summary>
+Friend Class ConnectionHelper
+
+    ''' <summary>
+    ''' With an address, True when it answers; with "", True when a network is up.
+    ''' </summary>
+    Friend Shared Function CheckConnection(ByVal url As String) As Boolean
+        Try
+            If String.IsNullOrEmpty(url) Then Return NetworkInformation.NetworkInterface.GetIsNetworkAvailable()
+            Dim rq As WebRequest = WebRequest.Create(url)
+            rq.Timeout = 5000
+            Using rs As WebResponse = rq.GetResponse()
+                Return True
+            End Using
+        Catch ex As Exception
+            Return False
+        End Try
+    End Function
+
+    ''' <summary>
+    ''' Opens a local file with the program the system assigns to it.
+    ''' </summary>
+    Friend Shared Sub ShowDocument(ByVal localPath As String)
+        Process.Start(localPath)
+    End Sub
+
+    ''' <summary>
+    ''' Fetches remoteUrl into localPath, replacing an older copy, and opens it.
+    ''' </summary>
+    Friend Shared Sub ShowDocument(ByVal remoteUrl As String, ByVal localPath As String)
+        Using wc As New WebClient
+            wc.DownloadFile(remoteUrl, localPath)
+        End Using
+        ShowDocument(localPath)
+    End Sub
+End Class
