@@ -10,7 +10,7 @@ namespace Lizenzierung {
 		internal System.Windows.Forms.Button AcceptButton;
 		internal StyledLabel TextLabel;
 		internal TextInput FirstInput;
-		internal LicenseKeyBox KeyField;
+		internal MaskedEdit KeyField;
 		internal StyledLabel NoteLabel;
 		internal StyledLabel HintLabel;
 		internal LicenseInfo2 LicenseData;

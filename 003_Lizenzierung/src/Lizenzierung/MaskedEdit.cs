@@ -8,7 +8,7 @@ namespace Lizenzierung {
     using System.Security.Permissions;
 
     [Serializable()]
-    internal class MaskedEdit : Control {
+    internal partial class MaskedEdit : Control {
         private Bitmap _back;
         private IntPtr _backBrush;
         private StringBuilder _output;
@@ -1294,10 +1294,10 @@ namespace Lizenzierung {
             private bool CopySelection() {
                 string selectedText = this.SelectedText;
                 if (selectedText.Length == 0) {
-                    ArgumentGuard.T(DataFormats.Text, null);
+                    ArgumentGuard.SetData(DataFormats.Text, null);
                     return true;
                 }
-                ArgumentGuard.T(DataFormats.Text, selectedText);
+                ArgumentGuard.SetData(DataFormats.Text, selectedText);
                 return true;
             }
             private bool PasteClipboard() {

@@ -16,7 +16,7 @@ namespace Lizenzierung
 
         internal TextInput Editor;
 
-        internal LicenseKeyBox FocusedInput;
+        internal MaskedEdit FocusedInput;
 
         internal StyledLabel NameBox;
 
