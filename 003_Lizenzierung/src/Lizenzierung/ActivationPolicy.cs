@@ -13,7 +13,7 @@ namespace Lizenzierung
 	/// </summary>
 	///
 	[Serializable]
-	internal class ActivationPolicy: XmlPersistable
+	internal partial class ActivationPolicy: XmlPersistable
 	{
 		#region Konstruktion
 
@@ -41,16 +41,16 @@ namespace Lizenzierung
 		/// Der Name des Lizenzaspektes.
 		/// </summary>
 		///
-		public override string Collection
+		public override string DisplayName
 		{
-			get { return ((ResourceFormatter.T("Dokumentationsschlüssel"))); }
+			get { return ((ResourceFormatter.Format("Dokumentationsschlüssel"))); }
 		}
 
 		/// <summary>
 		/// Die ID dieses Lizenzaspektes.
 		/// </summary>
 		///
-		public override string HasItems
+		public override string Description
 		{
 			get { return (("Documentation")); }
 		}
@@ -72,7 +72,7 @@ namespace Lizenzierung
 			set
 			{
 				ValidateContext();
-				ArgumentGuard.U(value, 5, ("MinimumSupportedMonthsRemaining"));
+				ArgumentGuard.CheckMinimum(value, 5, ("MinimumSupportedMonthsRemaining"));
 
 				if (IntervalSeconds != value)
 				{
@@ -241,14 +241,14 @@ namespace Lizenzierung
 						if (attributeValue == null)
 							return (false);
 
-						EntryList.T(
+						EntryList.Add(
 							SystemHelper.HtmlDecode(attributeValue));
 
 						reader.Read();
 						break;
 
 					case ("Aspekt"):
-						if (! V(reader))
+						if (! ReadChild(reader))
 							return (false);
 						break;
 					default:

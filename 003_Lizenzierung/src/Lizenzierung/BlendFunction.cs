@@ -50,11 +50,11 @@ namespace Lizenzierung
 			_editorState = new MessageList();
 			_autoIncrementReleaseVersion = true;
 			_licenses = new LicenseCollection(this);
-			_licenses.Changed += new ChangeHandler(ChildChanged);
+			_licenses.Changed += new RangeChangedHandler(ChildChanged);
 			_metaValues = new MessageList();
-			_metaValues.Changed += new ChangeHandler(MetaValuesChanged);
+			_metaValues.Changed += new RangeChangedHandler(MetaValuesChanged);
 			_resources = new ResourceCollection();
-			_resources.Changed += new ChangeHandler(ResourcesChanged);
+			_resources.Changed += new RangeChangedHandler(ResourcesChanged);
         }
         /// <summary>
         /// Retrieves the license information from a file.
@@ -397,7 +397,7 @@ namespace Lizenzierung
         /// <summary>
         /// Sets the object to read-only.
         /// </summary>
-        public void MarkReadOnly()
+        public void MakeReadOnly()
         {
             _isReadOnly = true;
         }

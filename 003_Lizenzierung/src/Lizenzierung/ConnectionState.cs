@@ -5,6 +5,12 @@ namespace Lizenzierung
 		Unknown,
 		Connected,
 		Disconnected,
-		Limited = 4
+		Limited = 4,
+		None = Unknown,
+		Completed = 3,
+		Installing = 5,
+		Ready = 6,
+		Stopped = 7,
+		cxf = 8
 	}
 }

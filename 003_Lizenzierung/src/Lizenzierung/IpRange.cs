@@ -142,7 +142,7 @@ namespace Lizenzierung {
 		//--
 		//-- Lock
 		//--
-		void RangeItemBase.Lock() {
+		void RangeItemBase.MakeReadOnly() {
 			//--
 			_isReadOnly = true;
 		}

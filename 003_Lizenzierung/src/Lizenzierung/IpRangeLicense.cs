@@ -13,7 +13,7 @@ namespace Lizenzierung {
 		//--
 		public IpRangeLicense() {
 			Ranges = new IpRangeCollection();
-			Ranges.Changed += new ChangeHandler(OnRangesChanged);
+			Ranges.Changed += new RangeChangedHandler(OnRangesChanged);
 		}
 		//--
 		//-- IP address ranges
@@ -25,13 +25,13 @@ namespace Lizenzierung {
 		//--
 		//-- Formatted resource text
 		//--
-		public override string Collection {
+		public override string DisplayName {
 			get { return ResourceFormatter.Format(global::Strings.Get(1657)); }
 		}
 		//--
 		//-- Resource text
 		//--
-		public override string HasItems {
+		public override string Description {
 			get { return global::Strings.Get(1658); }
 		}
 		//--
@@ -100,7 +100,7 @@ namespace Lizenzierung {
 		//--
 		//-- Read from XML
 		//--
-		protected override bool ReadXml(System.Xml.XmlReader reader) {
+		protected override bool ReadXmlContent(System.Xml.XmlReader reader) {
 			//--
 			Ranges.Clear();
 			//--
@@ -141,7 +141,7 @@ namespace Lizenzierung {
 					}
 					else if (name == global::Strings.Get(598)) {
 						//--
-						if (ReadCommonElement(reader)) {
+						if (ReadChild(reader)) {
 							//--
 							continue;
 						}
@@ -166,7 +166,7 @@ namespace Lizenzierung {
 		//--
 		//-- Write to XML
 		//--
-		protected override bool WriteXml(System.Xml.XmlWriter writer, SigningKey signing) {
+		protected override bool WriteXmlContent(System.Xml.XmlWriter writer, SigningKey signing) {
 			//--
 			foreach (IpRange range in Ranges) {
 				//--

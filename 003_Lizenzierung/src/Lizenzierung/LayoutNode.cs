@@ -18,7 +18,7 @@ namespace Lizenzierung
 		public LayoutNode()
 		{
 			Bounds = Rectangle.Empty;
-            ChildrenValue.Changed += new ChangeHandler(this.OnChildrenChanged);
+            ChildrenValue.Changed += new RangeChangedHandler(this.OnChildrenChanged);
 		}
 
 		public LayoutNode(string text) : this()

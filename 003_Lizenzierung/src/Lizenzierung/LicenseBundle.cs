@@ -13,7 +13,7 @@ namespace Lizenzierung
 	/// </summary>
 	///
 	[Serializable]
-	internal class LicenseBundle: XmlPersistable, W
+	internal partial class LicenseBundle: XmlPersistable, W
 	{
 		#region Konstruktion
 
@@ -31,16 +31,16 @@ namespace Lizenzierung
 		public LicenseBundle()
 		{
 			EntryCollection = new CodeList();
-			((RangeCollectionBase) EntryCollection).Z += new ChangeHandler(this.OnEntriesChanged);
+			((RangeCollectionBase) EntryCollection).Changed += new RangeChangedHandler(this.OnEntriesChanged);
 		}
 		internal static readonly List<string> StatusTexts;
 		internal readonly CodeList EntryCollection;
 		internal int CountValue;
 		internal string StatusText;
 
-		private void OnEntriesChanged(object sender, ChangeArgs e)
+		private void OnEntriesChanged(object sender, LicenseChangedEventArgs e)
 		{
-			this.T(sender, ("Entries"), e);
+			ForwardChange(sender, ("Entries"), e);
 		}
 
 		#endregion
@@ -51,16 +51,16 @@ namespace Lizenzierung
 		/// Der Name des Lizenzaspektes.
 		/// </summary>
 		///
-		public override string Collection
+		public override string DisplayName
 		{
-			get { return ((ResourceFormatter.T("Lizenzpaket"))); }
+			get { return ((ResourceFormatter.Format("Lizenzpaket"))); }
 		}
 
 		/// <summary>
 		/// Die ID dieses Lizenzaspektes.
 		/// </summary>
 		///
-		public override string HasItems
+		public override string Description
 		{
 			get { return (("Bundle")); }
 		}
@@ -78,7 +78,7 @@ namespace Lizenzierung
 		/// Die möglichen Statustexte.
 		/// </summary>
 		///
-		public override IList<string> Alignment
+		public override IList<string> Categories
 		{
 			get { return (StatusTexts); }
 		}
@@ -126,10 +126,10 @@ namespace Lizenzierung
 		/// Aktualisiert die Einträge.
 		/// </summary>
 		///
-		protected internal override void Refresh()
+		protected internal override void MakeReadOnly()
 		{
-			EntryCollection.W();
-			base.Refresh();
+			EntryCollection.MakeReadOnly();
+			base.MakeReadOnly();
 		}
 
 		/// <summary>
@@ -211,13 +211,13 @@ namespace Lizenzierung
 						if (attributeValue == null)
 							return (false);
 
-						EntryCollection.T(SystemHelper.HtmlDecode(attributeValue));
+						EntryCollection.Add(SystemHelper.HtmlDecode(attributeValue));
 
 						reader.Read();
 						break;
 
 					case ("Aspekt"):
-						if (! V(reader))
+						if (! ReadChild(reader))
 							return (false);
 						break;
 

@@ -18,6 +18,14 @@ namespace Lizenzierung
 		{
 		}
 
+		/// <summary>The licences of a licence file.</summary>
+		public LicenseCollection(BlendFunction owner)
+		{
+			Owner = owner;
+		}
+
+		internal readonly BlendFunction Owner;
+
 		#region ~Q ................................................. Property : This[Index]
 		[System.Runtime.CompilerServices.IndexerName("Item")]
 		public FieldDescriptor this[int index]
@@ -41,7 +49,7 @@ namespace Lizenzierung
 			{
 				foreach (FieldDescriptor descriptor in this)
 				{
-					if (descriptor.cpz == index)
+					if (descriptor.Name == index)
 					{
 						return descriptor;
 					}

@@ -3,7 +3,7 @@ using System.Windows.Forms;
 
 namespace Lizenzierung
 {
-	internal class LicenseEventArgs : EventArgs
+	internal class LicenseEventArgs : EventArgs, r
 	{
 		internal LicenseInfo2 LicenseValue;
 		internal EvaluationContext ContextValue;

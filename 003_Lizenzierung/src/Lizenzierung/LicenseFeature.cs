@@ -45,16 +45,16 @@ namespace Lizenzierung
 		/// Der Name des Lizenzaspektes.
 		/// </summary>
 		///
-		public override string Collection
+		public override string DisplayName
 		{
-			get { return ((ResourceFormatter.T("Gültigkeitsdauer"))); }
+			get { return ((ResourceFormatter.Format("Gültigkeitsdauer"))); }
 		}
 
 		/// <summary>
 		/// Die ID dieses Lizenzaspektes.
 		/// </summary>
 		///
-		public override string HasItems
+		public override string Description
 		{
 			get { return (("Time")); }
 		}
@@ -96,7 +96,7 @@ namespace Lizenzierung
 				ValidateContext();
 				if (KeyValue != value)
 				{
-					global::ArgumentGuard.T(value, true);
+					global::ArgumentGuard.CheckText(value, true);
 
 					KeyValue = value;
 					base.RaiseNamedChanged(("Key"));
@@ -117,7 +117,7 @@ namespace Lizenzierung
 				ValidateContext();
 				if (TokenValue != value)
 				{
-					global::ArgumentGuard.T(value, true);
+					global::ArgumentGuard.CheckText(value, true);
 
 					TokenValue = value;
 					base.RaiseNamedChanged(("Token"));
@@ -138,7 +138,7 @@ namespace Lizenzierung
 				ValidateContext();
 				if (CommentValue != value)
 				{
-					global::ArgumentGuard.T(value, true);
+					global::ArgumentGuard.CheckText(value, true);
 
 					CommentValue = value;
 					base.RaiseNamedChanged(("Language"));
@@ -194,7 +194,7 @@ namespace Lizenzierung
 		/// </summary>
 		/// <exception cref="ArgumentException"/>
 		///
-		public string EndDate
+		public override string EndDate
 		{
 			get { return (LabelValue); }
 			set
@@ -202,7 +202,7 @@ namespace Lizenzierung
 				ValidateContext();
 				if (LabelValue != value)
 				{
-					global::ArgumentGuard.T(value, true);
+					global::ArgumentGuard.CheckText(value, true);
 
 					LabelValue = value;
 					base.RaiseNamedChanged(("EndDate"));
@@ -237,7 +237,7 @@ namespace Lizenzierung
 			set
 			{
 				ValidateContext();
-				ArgumentGuard.U(value, 0, ("DaysBeforeDeadlineWarning"));
+				ArgumentGuard.CheckMinimum(value, 0, ("DaysBeforeDeadlineWarning"));
 				if (QuantityValue != value)
 				{
 					QuantityValue = value;

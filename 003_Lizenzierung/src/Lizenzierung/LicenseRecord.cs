@@ -37,10 +37,10 @@ namespace Lizenzierung
 			ExpiryDateValue    = DateTime.MinValue;
 			IsEnabledValue     = true;
 			FeaturesStore      = new LicenseCollection();
-			FeaturesStore.Changed += new ChangeHandler(this.OnFeaturesChanged);
+			FeaturesStore.Changed += new RangeChangedHandler(this.OnFeaturesChanged);
 			SubscriptionsStore = new StringList();
-			SubscriptionsStore.Changed += new ChangeHandler(this.OnSubscriptionsChanged);
-			CodesStore.Changed += new ChangeHandler(this.OnCodesChanged);
+			SubscriptionsStore.Changed += new RangeChangedHandler(this.OnSubscriptionsChanged);
+			CodesStore.Changed += new RangeChangedHandler(this.OnCodesChanged);
 		}
 
 		#endregion
@@ -52,7 +52,7 @@ namespace Lizenzierung
 		/// </summary>
 		/// <param name="sender">Event sender</param>
 		/// <param name="e">Event arguments</param>
-		private void OnSubscriptionsChanged(object sender, ChangeArgs e)
+		private void OnSubscriptionsChanged(object sender, LicenseChangedEventArgs e)
 		{
 			this.ForwardChange(sender, "operatingSystems", e);
 		}
@@ -62,7 +62,7 @@ namespace Lizenzierung
 		/// </summary>
 		/// <param name="sender">Event sender</param>
 		/// <param name="e">Event arguments</param>
-		private void OnFeaturesChanged(object sender, ChangeArgs e)
+		private void OnFeaturesChanged(object sender, LicenseChangedEventArgs e)
 		{
 			this.ForwardChange(sender, "requestedValues", e);
 		}
@@ -82,13 +82,13 @@ namespace Lizenzierung
 			}
 			set {
 				// Make sure that we allow modification
-				this.EnsureWritable();
+				ValidateContext();
 				// Check for a modification
 				if (IsLicensedValue != value) {
 					// Copy the value
 					IsLicensedValue = value;
 					// Send a notification
-					this.OnPropertyChanged("isLicensed");
+					RaiseNamedChanged("isLicensed");
 				}
 			}
 		}
@@ -103,7 +103,7 @@ namespace Lizenzierung
 			}
 			set {
 				// Make sure that we allow modification
-				this.EnsureWritable();
+				ValidateContext();
 				// Check for a negative value
 				ArgumentGuard.CheckMinimum (value, 0, "allowedLicenses");
 				// Check for a modification
@@ -111,7 +111,7 @@ namespace Lizenzierung
 					// Copy the value
 					QuantityValue = value;
 					// Send a notification
-					this.OnPropertyChanged("allowedLicenses");
+					RaiseNamedChanged("allowedLicenses");
 				}
 			}
 		}
@@ -136,14 +136,14 @@ namespace Lizenzierung
 			}
 			set {
 				// Make sure that we allow modification
-				this.EnsureWritable();
+				ValidateContext();
 				// Check for a modification
 				if (KeyValue != value) {
 					// Copy the value
 					global::ArgumentGuard.CheckText (value, true);
 					KeyValue = value;
 					// Send a notification
-					this.OnPropertyChanged ("agreeButtonMessage");
+					RaiseNamedChanged("agreeButtonMessage");
 				}
 			}
 		}
@@ -158,14 +158,14 @@ namespace Lizenzierung
 			}
 			set {
 				// Make sure that we allow modification
-				this.EnsureWritable();
+				ValidateContext();
 				// Check for a modification
 				if (OwnerValue != value) {
 					// Copy the value
 					global::ArgumentGuard.CheckText(value, true);
 					OwnerValue = value;
 					// Send a notification
-					this.OnPropertyChanged("disagreeButtonMessage");
+					RaiseNamedChanged("disagreeButtonMessage");
 				}
 			}
 		}
@@ -180,14 +180,14 @@ namespace Lizenzierung
 			}
 			set {
 				// Make sure that we allow modification
-				this.EnsureWritable();
+				ValidateContext();
 				// Check for a modification
 				if (NameValue != value) {
 					// Copy the value
 					global::ArgumentGuard.CheckText(value, true);
 					NameValue = value;
 					// Send a notification
-					this.OnPropertyChanged("eulaMessage");
+					RaiseNamedChanged("eulaMessage");
 				}
 			}
 		}
@@ -197,7 +197,7 @@ namespace Lizenzierung
 		/// </summary>
 		/// <param name="sender">Event sender</param>
 		/// <param name="e">Event arguments</param>
-		private void OnCodesChanged(object sender, ChangeArgs e)
+		private void OnCodesChanged(object sender, LicenseChangedEventArgs e)
 		{
 			this.ForwardChange(sender, "fields", e);
 		}
@@ -222,13 +222,13 @@ namespace Lizenzierung
 			}
 			set {
 				// Make sure that we allow modification
-				this.EnsureWritable();
+				ValidateContext();
 				// Check for a modification
 				if (IsActivatedValue != value) {
 					// Copy the value
 					IsActivatedValue = value;
 					// Send a notification
-					this.OnPropertyChanged ("hidden");
+					RaiseNamedChanged("hidden");
 				}
 			}
 		}
@@ -243,13 +243,13 @@ namespace Lizenzierung
 			}
 			set {
 				// Make sure that we allow modification
-				this.EnsureWritable();
+				ValidateContext();
 				// Check for a modification
 				if (SeatsValue != value) {
 					// Copy the value
 					SeatsValue = value;
 					// Send a notification
-					this.OnPropertyChanged ("maxActivations");
+					RaiseNamedChanged("maxActivations");
 				}
 			}
 		}
@@ -264,14 +264,14 @@ namespace Lizenzierung
 			}
 			set {
 				// Make sure that we allow modification
-				this.EnsureWritable();
+				ValidateContext();
 				// Check for a modification
 				if (NoteValue != value) {
 					// Copy the value
 					global::ArgumentGuard.CheckText(value, true);
 					NoteValue = value;
 					// Send a notification
-					this.OnPropertyChanged("productVersion");
+					RaiseNamedChanged("productVersion");
 				}
 			}
 		}
@@ -296,13 +296,13 @@ namespace Lizenzierung
 			}
 			set {
 				// Make sure that we allow modification
-				this.EnsureWritable();
+				ValidateContext();
 				// Check for a modification
 				if (SourceValue != value) {
 					// Copy the value
 					SourceValue = value;
 					// Send a notification
-					this.OnPropertyChanged ("provider");
+					RaiseNamedChanged("provider");
 				}
 			}
 		}
@@ -318,13 +318,13 @@ namespace Lizenzierung
 			}
 			set {
 				// Make sure that we allow modification
-				this.EnsureWritable();
+				ValidateContext();
 				// Check for a modification
 				if (IsExpiredValue != value) {
 					// Copy the value
 					IsExpiredValue = value;
 					// Send a notification
-					this.OnPropertyChanged ("simulated");
+					RaiseNamedChanged("simulated");
 				}
 			}
 		}
@@ -339,13 +339,13 @@ namespace Lizenzierung
 			}
 			set {
 				// Make sure that we allow modification
-				this.EnsureWritable();
+				ValidateContext();
 				// Check for a modification
 				if (ExpiryDateValue != value) {
 					// Copy the value
 					ExpiryDateValue = value;
 					// Send a notification
-					this.OnPropertyChanged ("timestamp");
+					RaiseNamedChanged("timestamp");
 				}
 			}
 		}
@@ -361,13 +361,13 @@ namespace Lizenzierung
 			}
 			set {
 				// Make sure that we allow modification
-				this.EnsureWritable();
+				ValidateContext();
 				// Check for a modification
 				if (IsPerpetualValue != value) {
 					// Copy the value
 					IsPerpetualValue = value;
 					// Send a notification
-					this.OnPropertyChanged ("trial");
+					RaiseNamedChanged("trial");
 				}
 			}
 		}
@@ -375,7 +375,7 @@ namespace Lizenzierung
 		/// <summary>
 		/// Gets the title of this license.
 		/// </summary>
-		public override string Title
+		public override string DisplayName
 		{
 			get {
 				return ResourceFormatter.Format("License", new object[0]);
@@ -402,13 +402,13 @@ namespace Lizenzierung
 			}
 			set {
 				// Make sure that we allow modification
-				this.EnsureWritable();
+				ValidateContext();
 				// Check for a modification
 				if (IsEnabledValue != value) {
 					// Copy the value
 					IsEnabledValue = value;
 					// Send a notification
-					this.OnPropertyChanged ("preloaded");
+					RaiseNamedChanged("preloaded");
 				}
 			}
 		}
@@ -420,9 +420,9 @@ namespace Lizenzierung
 		/// <summary>
 		/// Flags this object and its collections as read-only.
 		/// </summary>
-		protected internal override void ResetState()
+		protected internal override void MakeReadOnly()
 		{
-			base.ResetState();
+			base.MakeReadOnly();
 
 			// Flag collections
 			FeaturesStore.MakeReadOnly();
@@ -433,7 +433,7 @@ namespace Lizenzierung
 		/// Evaluates the access granted by this license.
 		/// </summary>
 		/// <param name="context">Associated context</param>
-		public override ValidationOutcome EvaluateAccess(EvaluationContext context)
+		public override ValidationOutcome Execute(EvaluationContext context)
 		{
 			// Check if the license is not expired and enabled
 			if (!IsExpiredValue && IsEnabledValue) {
@@ -441,7 +441,7 @@ namespace Lizenzierung
 			}
 
 			// Continue with the default behavior
-			return base.EvaluateAccess (context);
+			return base.Execute(context);
 		}
 
 		/// <summary>
@@ -451,7 +451,7 @@ namespace Lizenzierung
 		/// <remarks>
 		/// Derived messages should call the base class first.
 		/// </remarks>
-		protected override bool ReadFromXml(XmlReader reader)
+		protected override bool ReadXmlContent(XmlReader reader)
 		{
 			//
 			// Get any attributes
@@ -492,7 +492,7 @@ namespace Lizenzierung
 			NoteValue  = SystemHelper.HtmlDecode (reader.GetAttribute ("productVersion"));
 
 			// Call the base class to get the value
-			if (!base.ReadFromXml (reader)) {
+			if (!base.ReadXmlContent(reader)) {
 				return false;
 			}
 
@@ -617,7 +617,7 @@ namespace Lizenzierung
 
 			// Mark the license as expired
 			IsExpiredValue = true;
-			this.OnPropertyChanged ("simulated");
+			RaiseNamedChanged("simulated");
 
 			// Complete
 			return true;

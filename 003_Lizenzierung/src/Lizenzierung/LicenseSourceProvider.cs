@@ -19,17 +19,17 @@ namespace Lizenzierung
 					XmlPersistable
     {
 		#region -U .................................. Property : Collection (string)
-		public override string Collection
+		public override string DisplayName
 		{
 			get
 			{
-				return ResourceFormatter.T("Definiert ein Validierungssystem für die Struktur");
+				return ResourceFormatter.Format("Definiert ein Validierungssystem für die Struktur");
 			}
 		}
 		#endregion
 
 		#region -U ............................... Property : HasItems (string)
-		public override string HasItems
+		public override string Description
 		{
 			get
 			{
@@ -49,7 +49,7 @@ namespace Lizenzierung
 		#endregion
 
 		#region -T ................................................... Property : Alignment
-		public override IList<string> Alignment
+		public override IList<string> Categories
 		{
 			get
 			{
@@ -92,14 +92,14 @@ namespace Lizenzierung
 		#endregion
 
 		#region -U ..................................... Method : (protected) WriteElement
-		protected override bool U(XmlWriter writer, SigningKey signing)
+		protected override bool WriteXmlContent(XmlWriter writer, SigningKey signing)
 		{
 			return true;
 		}
 		#endregion
 
 		#region -T ...................................... Method : (protected) ReadElement
-		protected override bool U(XmlReader reader)
+		protected override bool ReadXmlContent(XmlReader reader)
 		{
 			return ReadChildren(reader);
 		}

@@ -21,7 +21,7 @@ namespace Lizenzierung
             offlineHours = 24;
             lastConnected = DateTime.MinValue;
             features = new CodeList();
-            ((RangeCollectionBase)features).Z += new ChangeHandler(OnFeaturesChanged);
+            ((RangeCollectionBase)features).Changed += new RangeChangedHandler(OnFeaturesChanged);
         }
  
         static LicensedProduct()
@@ -42,11 +42,11 @@ namespace Lizenzierung
             }
             set
             {
-                l();
+                ValidateContext();
                 if (this.fileState != value)
                 {
                     fileState = value;
-                    base.U(global::T.U(1677));
+                    base.RaiseNamedChanged(global::T.U(1677));
                 }
             }
         }
@@ -60,11 +60,11 @@ namespace Lizenzierung
             }
             set
             {
-                l();
+                ValidateContext();
                 if (lastConnected != value)
                 {
                     lastConnected = value;
-                    base.U(global::T.U(1678));
+                    base.RaiseNamedChanged(global::T.U(1678));
                 }
             }
         }
@@ -77,27 +77,27 @@ namespace Lizenzierung
             }
             set
             {
-                l();
+                ValidateContext();
                 if (offlineHours != value)
                 {
                     offlineHours = value;
-                    base.U(global::T.U(1679));
+                    base.RaiseNamedChanged(global::T.U(1679));
                 }
             }
         }
  
-        public override string U
+        public override string DisplayName
         {
             get
             {
-                return ResourceFormatter.T(global::T.U(1680), new object[0]);
+                return ResourceFormatter.Format(global::T.U(1680), new object[0]);
             }
         }
  
         /// <summary>
         /// Lists the associated custom substates.
         /// </summary>
-        public override IList<string> StringTable
+        public override IList<string> Categories
         {
             get
             {
@@ -105,7 +105,7 @@ namespace Lizenzierung
             }
         }
 
-        public override string Edition
+        public override string Tag
         {
             get
             {
@@ -124,11 +124,11 @@ namespace Lizenzierung
             }
             set
             {
-                l();
+                ValidateContext();
                 if (disconnected != value)
                 {
                     disconnected = value;
-                    base.U(global::T.U(1681));
+                    base.RaiseNamedChanged(global::T.U(1681));
                 }
             }
         }
@@ -149,11 +149,11 @@ namespace Lizenzierung
             }
             set
             {
-                l();
+                ValidateContext();
                 if (freeExecutions != value)
                 {
                     freeExecutions = value;
-                    base.U(global::T.U(1509));
+                    base.RaiseNamedChanged(global::T.U(1509));
                 }
             }
         }
@@ -175,19 +175,19 @@ namespace Lizenzierung
             }
             set
             {
-                l();
+                ValidateContext();
                 if (activationUrl != value)
                 {
                     activationUrl = value;
-                    base.U(global::T.U(1683));
+                    base.RaiseNamedChanged(global::T.U(1683));
                 }
             }
         }
  
-        protected internal override void Reset()
+        protected internal override void MakeReadOnly()
         {
-            base.Reset();
-            features.W();
+            base.MakeReadOnly();
+            features.MakeReadOnly();
         }
  
         public ConnectionState Evaluate(EvaluationContext context, bool force)
@@ -218,7 +218,7 @@ namespace Lizenzierung
             return ConnectionState.Limited;
         }
  
-        private ConnectionState RunEvaluation(EvaluationContext context)
+        private ConnectionState RunEvaluation(EvaluationContext context, bool force, object[] args)
         {
             ConnectionState state = Evaluate(context, true);
             if (state == ConnectionState.Disconnected)
@@ -232,9 +232,9 @@ namespace Lizenzierung
             return state;
         }
  
-        protected override bool DisplayName(System.Xml.XmlReader reader)
+        protected override bool ReadXmlContent(System.Xml.XmlReader reader)
         {
-            if (!base.DisplayName(reader))
+            if (!base.ReadXmlContent(reader))
             {
                 return false;
             }
@@ -298,12 +298,12 @@ namespace Lizenzierung
                         {
                             return false;
                         }
-                        features.T(SystemHelper.HtmlDecode(value));
+                        features.Add(SystemHelper.HtmlDecode(value));
                         reader.Read();
                     }
                     else if (name == global::T.U(598))
                     {
-                        if (!V(reader))
+                        if (!ReadChild(reader))
                         {
                             return false;
                         }
@@ -322,9 +322,9 @@ namespace Lizenzierung
             return true;
         }
  
-        protected override bool WriteXml(System.Xml.XmlWriter writer, SigningKey signing)
+        protected override bool WriteXmlContent(System.Xml.XmlWriter writer, SigningKey signing)
         {
-            base.WriteXml(writer, signing);
+            base.WriteXmlContent(writer, signing);
             if (fileState != 0)
             {
                 writer.WriteAttributeString(global::T.U(1670), fileState.ToString());
@@ -358,14 +358,14 @@ namespace Lizenzierung
             return true;
         }
  
-        private void OnFeaturesChanged(object sender, ChangeArgs args)
+        private void OnFeaturesChanged(object sender, LicenseChangedEventArgs args)
         {
-            this.T(sender, global::T.U(1424), args);
+            ForwardChange(sender, global::T.U(1424), args);
         }
  
         private void OnActivity(object sender, System.EventArgs args)
         {
-            base.T(global::T.U(1668), DateTime.Now.Ticks);
+            base.SetValue(global::T.U(1668), DateTime.Now.Ticks);
         }
 
         internal class Marker

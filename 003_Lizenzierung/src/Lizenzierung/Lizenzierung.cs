@@ -209,6 +209,12 @@ namespace Lizenzierung
 			remove { Changed -= value; }
 		}
 
+		event RangeChangedHandler RangeItemBase.Changed
+		{
+			add { Changed2 += value; }
+			remove { Changed2 -= value; }
+		}
+
 		/// <summary>
 		/// Notifies listeners that the collection has changed.
 		/// </summary>
@@ -232,6 +238,10 @@ namespace Lizenzierung
 		{
 			get { return _items; }
 		}
+
+		internal abstract bool WriteXml(XmlWriter writer, SigningKey signing);
+
+		internal abstract bool ReadXml(XmlReader reader);
 
 		/// <summary>
 		/// Returns an item from the collection.
@@ -1029,12 +1039,12 @@ namespace Lizenzierung
 			}
 		}
 
-		public override string Collection
+		public override string DisplayName
 		{
 			get { return ResourceFormatter.Format("Text", new object[0]); }
 		}
 
-		public override string HasItems
+		public override string Description
 		{
 			get { return "TextItem"; }
 		}
@@ -1054,7 +1064,7 @@ namespace Lizenzierung
 			}
 		}
 
-		protected override bool WriteXml(XmlWriter writer, SigningKey signing)
+		protected override bool WriteXmlContent(XmlWriter writer, SigningKey signing)
 		{
 			if (AlignmentKind != ContentNegotiation.Untrusted)
 			{
@@ -1071,7 +1081,7 @@ namespace Lizenzierung
 			return true;
 		}
 
-		protected override bool ReadXml(XmlReader reader)
+		protected override bool ReadXmlContent(XmlReader reader)
 		{
 			Content = null;
 
@@ -1110,7 +1120,7 @@ namespace Lizenzierung
 
 						case "Items":
 						{
-							if (ReadChildElement(reader))
+							if (ReadChild(reader))
 							{
 								continue;
 							}
@@ -1413,7 +1423,7 @@ namespace Lizenzierung
 		{
 		}
 
-		public override string Collection
+		public override string DisplayName
 		{
 			get { return ResourceFormatter.Format("Command", new object[0]); }
 		}
@@ -1435,7 +1445,7 @@ namespace Lizenzierung
 			}
 		}
 
-		public override string HasItems
+		public override string Description
 		{
 			get { return "CommandItem"; }
 		}
@@ -1477,7 +1487,7 @@ namespace Lizenzierung
 			return context.Report("{0}", this, new object[] { Label2 ?? ResourceFormatter.Format("Unnamed command", new object[0]) });
 		}
 
-		protected override bool WriteXml(XmlWriter writer, SigningKey signing)
+		protected override bool WriteXmlContent(XmlWriter writer, SigningKey signing)
 		{
 			if (Label2 != null)
 			{
@@ -1492,7 +1502,7 @@ namespace Lizenzierung
 			return true;
 		}
 
-		protected override bool ReadXml(XmlReader reader)
+		protected override bool ReadXmlContent(XmlReader reader)
 		{
 			Label2 = reader.GetAttribute("Label");
 			Locked = reader.GetAttribute("Locked") == "true";

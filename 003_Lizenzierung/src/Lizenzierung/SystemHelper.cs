@@ -62,7 +62,7 @@ namespace Lizenzierung
       catch(System.IO.FileNotFoundException)
       {
       }
-      catch(System.BadImageFormatException)
+      catch(System.Exception)
       {
       }
 
@@ -264,7 +264,7 @@ namespace Lizenzierung
     #region trennt Benutzer und Domäne von einem angegebenen Wert
     public static void SplitDomainUser(string detail, out string loginname, out string domaene)
     {
-      ArgumentGuard.T(detail, global::T.U(1994));
+      ArgumentGuard.NotNull(detail, global::T.U(1994));
       loginname = null;
       domaene = null;
 
@@ -290,7 +290,7 @@ namespace Lizenzierung
     #region ändert die aktuellen Regional- und als auch Landeseinstellungen
     public static CultureInfo ApplyUiCulture(CultureInfo culture)
     {
-      ArgumentGuard.T(culture, global::T.U(1995));
+      ArgumentGuard.NotNull(culture, global::T.U(1995));
       if (Thread.CurrentThread.CurrentUICulture == culture)
         return culture;
 
@@ -673,14 +673,14 @@ namespace Lizenzierung
     /// <returns>der geöffnete Registry-Schlüssel</returns>
     public static RegistryKey OpenRegistryKey(string keyDetail, bool writable)
     {
-      ArgumentGuard.T(keyDetail, global::T.U(1999));
+      ArgumentGuard.NotNull(keyDetail, global::T.U(1999));
 
       int index = keyDetail.StartsWith(global::T.U(1953)) ? 9 : 0;
 
       if ((index == 0 && keyDetail.Length < 5) ||
       (index == 9 && keyDetail.Length < 14))
       {
-        throw new ArgumentException(ResourceFormatter.T(global::T.U(2000), keyDetail), global::T.U(714));
+        throw new ArgumentException(ResourceFormatter.Format(global::T.U(2000), keyDetail), global::T.U(714));
       }
 
       RegistryKey rk = null;
@@ -704,7 +704,7 @@ namespace Lizenzierung
       }
 
       if (rk == null)
-        throw new ArgumentException(ResourceFormatter.T(global::T.U(2000), keyDetail), global::T.U(714));
+        throw new ArgumentException(ResourceFormatter.Format(global::T.U(2000), keyDetail), global::T.U(714));
 
       string detail = keyDetail.Substring(index + 5);
       RegistryKey nrk = rk.OpenSubKey(detail, writable);
@@ -855,7 +855,7 @@ namespace Lizenzierung
       {
         if (timeSpanInSeconds == 1)
           unit = unit.Substring(0, unit.Length - 1);
-        return string.Format(global::T.U(2024), timeSpanInSeconds, ResourceFormatter.T(unit));
+        return string.Format(global::T.U(2024), timeSpanInSeconds, ResourceFormatter.Format(unit));
       }
       return timeSpanInSeconds.ToString();
     }
@@ -878,7 +878,7 @@ namespace Lizenzierung
     /// <returns>der Zeitpunkt</returns>
     public static DateTime ParseTimestamp(string dateString)
     {
-      ArgumentGuard.T(dateString, global::T.U(131));
+      ArgumentGuard.NotNull(dateString, global::T.U(131));
       if (dateString.Length != 19)
         throw new ArgumentException(global::T.U(2026), global::T.U(131));
       DateTime res = new DateTime(ParseInt(dateString, 0, 4), ParseInt(dateString, 5, 2), ParseInt(dateString, 8, 2), ParseInt(dateString, 11, 2), ParseInt(dateString, 14, 2), ParseInt(dateString, 17, 2));
@@ -1030,7 +1030,7 @@ namespace Lizenzierung
               builder.Append(tmp.CodeBase);
           }
           else
-            builder.Append(ResourceFormatter.T(global::T.U(1115)));
+            builder.Append(ResourceFormatter.Format(global::T.U(1115)));
         }
         catch (Exception ex)
         {
@@ -1063,7 +1063,7 @@ namespace Lizenzierung
         }
         if (exception.Message != null)
         {
-          string msg = ValidationRecord.T(exception, culture).ToLower();
+          string msg = ValidationRecord.FormatException(exception, culture).ToLower();
           if (msg.IndexOf(global::T.U(1945)) > -1 || msg.IndexOf(global::T.U(2053)) > -1 || msg.IndexOf(global::T.U(2054)) > -1)
             return true;
         }

@@ -36,16 +36,16 @@ namespace Lizenzierung
 		/// Der Name des Lizenzaspektes.
 		/// </summary>
 		///
-		public override string Name
+		public override string DisplayName
 		{
-			get { return ((ResourceFormatter.T("Anwendungsumgebung des Aufrufs"))); }
+			get { return ((ResourceFormatter.Format("Anwendungsumgebung des Aufrufs"))); }
 		}
 
 		/// <summary>
 		/// Die ID dieses Lizenzaspektes.
 		/// </summary>
 		///
-		public override string Kind
+		public override string Description
 		{
 			get { return (("Assemblies")); }
 		}
@@ -113,7 +113,7 @@ namespace Lizenzierung
 
 		#region Typvergleich
 
-		private bool MatchesHierarchy(string subject, Type type, EvaluationContext context,
+		protected override bool MatchesHierarchy(string subject, Type type, EvaluationContext context,
 			bool getFullQualifiedAssemblyName)
 		{
 			if (subject.StartsWith(("!")))
@@ -210,7 +210,7 @@ namespace Lizenzierung
 	/// </summary>
 	///
 	[Serializable]
-	internal class ServerConnection: XmlPersistable
+	internal partial class ServerConnection: XmlPersistable
 	{
 		#region Konstruktion
 
@@ -221,7 +221,7 @@ namespace Lizenzierung
 		public ServerConnection()
 		{
 			LinkValue = new t(null);
-			((RangeItemBase) LinkValue).T += new RangeChangedHandler(this.OnLinkChanged);
+			((RangeItemBase) LinkValue).Changed += new RangeChangedHandler(this.OnLinkChanged);
 		}
 		internal string AddressValue;
 		internal t LinkValue;
@@ -240,16 +240,16 @@ namespace Lizenzierung
 		/// Der Name des Lizenzaspektes.
 		/// </summary>
 		///
-		public override string Collection
+		public override string DisplayName
 		{
-			get { return ((ResourceFormatter.T("Einschleusung"))); }
+			get { return ((ResourceFormatter.Format("Einschleusung"))); }
 		}
 
 		/// <summary>
 		/// Die ID dieses Lizenzaspektes.
 		/// </summary>
 		///
-		public override string HasItems
+		public override string Description
 		{
 			get { return (("Injection")); }
 		}
@@ -416,7 +416,7 @@ namespace Lizenzierung
 	/// </summary>
 	///
 	[Serializable]
-	internal class OptionalValidation: XmlPersistable
+	internal partial class OptionalValidation: XmlPersistable
 	{
 		#region Konstruktion
 
@@ -437,16 +437,16 @@ namespace Lizenzierung
 		/// Der Name des Lizenzaspektes.
 		/// </summary>
 		///
-		public override string Collection
+		public override string DisplayName
 		{
-			get { return ((ResourceFormatter.T("Portabilitätsprüfsumme"))); }
+			get { return ((ResourceFormatter.Format("Portabilitätsprüfsumme"))); }
 		}
 
 		/// <summary>
 		/// Die ID dieses Lizenzaspektes.
 		/// </summary>
 		///
-		public override string HasItems
+		public override string Description
 		{
 			get { return (("PortableDeployment")); }
 		}
@@ -526,7 +526,7 @@ namespace Lizenzierung
 	/// </summary>
 	///
 	[Serializable]
-	internal class ExpiryCheck: ValidationBase
+	internal partial class ExpiryCheck: ValidationBase
 	{
 		#region Konstruktion
 
@@ -554,16 +554,16 @@ namespace Lizenzierung
 		/// Der Name des Lizenzaspektes.
 		/// </summary>
 		///
-		public override string Name
+		public override string DisplayName
 		{
-			get { return ((ResourceFormatter.T("Plattform"))); }
+			get { return ((ResourceFormatter.Format("Plattform"))); }
 		}
 
 		/// <summary>
 		/// Die ID dieses Lizenzaspektes.
 		/// </summary>
 		///
-		public override string Kind
+		public override string Description
 		{
 			get { return (("Platform")); }
 		}
@@ -664,7 +664,7 @@ namespace Lizenzierung
 		///
 		public override ConnectionState Validate(EvaluationContext context)
 		{
-			ArgumentGuard.T(context, ("context"));
+			ArgumentGuard.NotNull(context, ("context"));
 
 			T();
 			if (Watcher.T(-1))
@@ -676,7 +676,7 @@ namespace Lizenzierung
 				case (ConnectionState) 2:
 					return (result);
 				case (ConnectionState) 0:
-					return (context.T(("Prüfung der Plattformkompatibilität: Eine spezifische Lizenz für dieses Betriebssystem wurde nicht gefunden."), this));
+					return (context.Report(("Prüfung der Plattformkompatibilität: Eine spezifische Lizenz für dieses Betriebssystem wurde nicht gefunden."), this));
 				}
 			}
 
@@ -724,7 +724,7 @@ namespace Lizenzierung
 	/// </summary>
 	///
 	[Serializable]
-	internal class AccessRules: XmlPersistable
+	internal partial class AccessRules: XmlPersistable
 	{
 		#region Konstruktion
 
@@ -735,21 +735,21 @@ namespace Lizenzierung
 		public AccessRules()
 		{
 			AllowList = new RuleList();
-			AllowList.Z += new ChangeHandler(this.OnAllowListChanged);
+			AllowList.Changed += new RangeChangedHandler(this.OnAllowListChanged);
 			DenyList = new RuleList();
-			DenyList.Z += new ChangeHandler(this.OnDenyListChanged);
+			DenyList.Changed += new RangeChangedHandler(this.OnDenyListChanged);
 		}
 		internal RuleList AllowList;
 		internal RuleList DenyList;
 
-		void OnDenyListChanged(object sender, ChangeArgs e)
+		void OnDenyListChanged(object sender, LicenseChangedEventArgs e)
 		{
-			this.T(sender, ("COM"), e);
+			ForwardChange(sender, ("COM"), e);
 		}
 
-		void OnAllowListChanged(object sender, ChangeArgs e)
+		void OnAllowListChanged(object sender, LicenseChangedEventArgs e)
 		{
-			this.T(sender, ("DllPInvoke"), e);
+			ForwardChange(sender, ("DllPInvoke"), e);
 		}
 
 		#endregion
@@ -760,16 +760,16 @@ namespace Lizenzierung
 		/// Der Name des Lizenzaspektes.
 		/// </summary>
 		///
-		public override string Collection
+		public override string DisplayName
 		{
-			get { return ((ResourceFormatter.T("Module"))); }
+			get { return ((ResourceFormatter.Format("Module"))); }
 		}
 
 		/// <summary>
 		/// Die ID dieses Lizenzaspektes.
 		/// </summary>
 		///
-		public override string HasItems
+		public override string Description
 		{
 			get { return (("Modules")); }
 		}
@@ -809,7 +809,7 @@ namespace Lizenzierung
 			if (T(context))
 				return (base.Evaluate(context));
 
-			return (context.T(("Modul iniitialisierung ist nicht freigegeben worden."), this));
+			return (context.Report(("Modul iniitialisierung ist nicht freigegeben worden."), this));
 		}
 
 		/// <summary>
@@ -858,7 +858,7 @@ namespace Lizenzierung
 						return (false);
 
 					case ("Aspekt"):
-						if (! V(reader))
+						if (! ReadChild(reader))
 							return (false);
 						break;
 
@@ -900,7 +900,7 @@ namespace Lizenzierung
 						if (! module.T(reader))
 							return (false);
 
-						dest.T(module);
+						dest.Add(module);
 					}
 					else
 						reader.Skip();
@@ -951,11 +951,11 @@ namespace Lizenzierung
 		/// Aktualisiert die Listen.
 		/// </summary>
 		///
-		protected internal override void Refresh()
+		protected internal override void MakeReadOnly()
 		{
-			base.Refresh();
-			AllowList.W();
-			DenyList.W();
+			base.MakeReadOnly();
+			AllowList.MakeReadOnly();
+			DenyList.MakeReadOnly();
 		}
 
 		#endregion

@@ -31,7 +31,7 @@ namespace Lizenzierung
 		#region -a ................................................... Method : IsAvailable
 		public bool IsAvailable(Uri uri)
 		{
-			ArgumentGuard.T(
+			ArgumentGuard.NotNull(
 				 uri,
 				 "uri"
 				 );

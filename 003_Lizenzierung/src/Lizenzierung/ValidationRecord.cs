@@ -134,7 +134,7 @@ namespace Lizenzierung
 			{
 				record.MakeReadOnly();
 			}
-			_subRecords.Lock();
+			_subRecords.MakeReadOnly();
 		}
 
 		#endregion

@@ -5,6 +5,7 @@ namespace Lizenzierung
 		Unknown,
 		Success,
 		Failure,
-		Retry
+		Retry,
+		Default = Unknown
 	}
 }

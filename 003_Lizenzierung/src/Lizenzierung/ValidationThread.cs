@@ -96,15 +96,15 @@ namespace Lizenzierung
 						{
 							if (! CancelRequested)
 							{
-								Context.T(("Abortion of the validation."),
+								Context.Report(("Abortion of the validation."),
 									null, exception,
-									AN.Low);
+									RecordSeverity.Low);
 							}
 						}
 						else
-							Context.T(("Error processing the validation."),
+							Context.Report(("Error processing the validation."),
 								null, exception,
-								AN.High);
+								RecordSeverity.High);
 					}
 
 					// Ausnahme für Rückgabewert speichern
@@ -146,8 +146,8 @@ namespace Lizenzierung
 			{
 				if (ReportErrors)
 				{
-					Context.T(("Error processing the validation."),
-						null, exception, AN.High);
+					Context.Report(("Error processing the validation."),
+						null, exception, RecordSeverity.High);
 				}
 			}
 		}

@@ -67,7 +67,7 @@ CollectionStore;}}
 		{get{return Items!=null && Items.Count>0;}}
 		public virtual string Description
 		{get{return null;}}
-		public string DisplayName
+		public abstract string DisplayName
 		{get;}
 		[EditorBrowsable(EditorBrowsableState.Never)]
 		[Browsable(false)]
@@ -89,7 +89,7 @@ CollectionStore;}}
 		internal bool ReadXmlElement(XmlReader reader) 
 		{ArgumentGuard.NotNull(reader,global::T.U(471));reader.MoveToContent();if(reader.Name!=global::T.U(598))return
  false;var typeKey=reader.GetAttribute(global::T.U(513));if(typeKey==null)throw new LicenseException(global::T.U(472),global::T.U(513),global::T.U(598));if(string.Compare(typeKey,GetTypeKey(),false,CultureInfo.InvariantCulture)!=0)throw
- new LicenseException(global::T.U(1342),typeKey,global::T.U(513));KeyValue=reader.GetAttribute(global::T.U(424));if(KeyValue==null)KeyValue=Guid.NewGuid().ToString(global::T.U(408));if(!ReadContent(reader))return
+ new LicenseException(global::T.U(1342),typeKey,global::T.U(513));KeyValue=reader.GetAttribute(global::T.U(424));if(KeyValue==null)KeyValue=Guid.NewGuid().ToString(global::T.U(408));if(!ReadXmlContent(reader))return
  false;return true;}
 		protected bool ReadChildren(XmlReader reader)
 		{if(reader.IsEmptyElement){reader.Read();return
@@ -106,7 +106,7 @@ GetValue(name,null,mode);}
 		protected object GetDefaultValue(string name){return
 GetValue(name,null,ValidationResult.Default);}
 		protected void SetValue(string name,object value){SetValue(name,value,ValidationResult.Default);}
-		void RangeItemBase.NotifyChanged(){NotifyChanged();}
+		void RangeItemBase.MakeReadOnly(){MakeReadOnly();}
 		public override string ToString(){return DisplayName;}
 		int IComparable.CompareTo(object obj)
 		{if(obj==null)return 1;if(!(obj is XmlPersistable))throw new InvalidCastException();return CompareTo(obj as XmlPersistable);}

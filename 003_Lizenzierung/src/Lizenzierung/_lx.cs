@@ -62,7 +62,7 @@ namespace Lizenzierung
                     }
                     catch(FormatException fe)
                     {
-                        throw new ConfigurationErrorsException(ResourceFormatter.T("Ungültiger Wert \"{0}\" (Attribut \"{1}\", Element \"{2}\")", attribute.Value, "timeout", "remoting-license-loader"), fe, section);
+                        throw new ConfigurationErrorsException(ResourceFormatter.Format("Ungültiger Wert \"{0}\" (Attribut \"{1}\", Element \"{2}\")", attribute.Value, "timeout", "remoting-license-loader"), fe, section);
                     }
                     continue;
                 case "keep-connection":
@@ -72,14 +72,14 @@ namespace Lizenzierung
                     }
                     catch(FormatException fe)
                     {
-                        throw new ConfigurationErrorsException(ResourceFormatter.T("Ungültiger Wert \"{0}\" (Attribut \"{1}\", Element \"{2}\")", attribute.Value, "keep-connection", "remoting-license-loader"), fe, section);
+                        throw new ConfigurationErrorsException(ResourceFormatter.Format("Ungültiger Wert \"{0}\" (Attribut \"{1}\", Element \"{2}\")", attribute.Value, "keep-connection", "remoting-license-loader"), fe, section);
                     }
                     continue;
                 case "unc":
                     settings.Address = attribute.Value;
                     continue;
                 }
-                throw new ConfigurationErrorsException(ResourceFormatter.T("Ungültiges Attribut \"{0}\" (Element \"{1}\")", attribute.LocalName, "remoting-license-loader"), section);
+                throw new ConfigurationErrorsException(ResourceFormatter.Format("Ungültiges Attribut \"{0}\" (Element \"{1}\")", attribute.LocalName, "remoting-license-loader"), section);
             }
 
             foreach(XmlNode node in section.ChildNodes)
@@ -113,7 +113,7 @@ namespace Lizenzierung
                             className = proxyAttribute.Value.Trim();
                             continue;
                         }
-                        throw new ConfigurationErrorsException(ResourceFormatter.T("Ungültiges Attribut \"{0}\" (Element \"{1}\")", proxyAttribute.LocalName, "proxy"), section);
+                        throw new ConfigurationErrorsException(ResourceFormatter.Format("Ungültiges Attribut \"{0}\" (Element \"{1}\")", proxyAttribute.LocalName, "proxy"), section);
                     }
                     if(userName == null && impersonate != null)
                     {
@@ -137,28 +137,28 @@ namespace Lizenzierung
                         case "path":
                             if(hostType != null)
                             {
-                                throw new ConfigurationErrorsException(ResourceFormatter.T("Mehrdeutiges Attribut \"{0}\"; Element \"{1}\" beinhaltet bereits ein Attribut \"{2}\"", hostAttribute.LocalName, "type", "hosts"), section);
+                                throw new ConfigurationErrorsException(ResourceFormatter.Format("Mehrdeutiges Attribut \"{0}\"; Element \"{1}\" beinhaltet bereits ein Attribut \"{2}\"", hostAttribute.LocalName, "type", "hosts"), section);
                             }
                             registryPath = hostAttribute.Value;
                             continue;
                         case "type":
                             if(registryPath != null)
                             {
-                                throw new ConfigurationErrorsException(ResourceFormatter.T("Mehrdeutiges Attribut \"{0}\"; Element \"{1}\" beinhaltet bereits ein Attribut \"{2}\"", hostAttribute.LocalName, "path", "hosts"), section);
+                                throw new ConfigurationErrorsException(ResourceFormatter.Format("Mehrdeutiges Attribut \"{0}\"; Element \"{1}\" beinhaltet bereits ein Attribut \"{2}\"", hostAttribute.LocalName, "path", "hosts"), section);
                             }
                             hostType = hostAttribute.Value;
                             continue;
                         }
-                        throw new ConfigurationErrorsException(ResourceFormatter.T("Ungültiges Attribut \"{0}\" (Element \"{1}\")", hostAttribute.LocalName, "hosts"), section);
+                        throw new ConfigurationErrorsException(ResourceFormatter.Format("Ungültiges Attribut \"{0}\" (Element \"{1}\")", hostAttribute.LocalName, "hosts"), section);
                     }
 
                     if(hostName == null && registryPath == null)
                     {
-                        throw new ConfigurationErrorsException(ResourceFormatter.T("Notwendiges Attribut \"{0}\" fehlt (Element \"{1}\")", "name", "hosts"), node);
+                        throw new ConfigurationErrorsException(ResourceFormatter.Format("Notwendiges Attribut \"{0}\" fehlt (Element \"{1}\")", "name", "hosts"), node);
                     }
                     if(hostName != null && registryPath == null && hostType == null)
                     {
-                        throw new ConfigurationErrorsException(ResourceFormatter.T("Notwendiges Attribut \"{0}\" fehlt (Element \"{1}\")", "type", "hosts"), node);
+                        throw new ConfigurationErrorsException(ResourceFormatter.Format("Notwendiges Attribut \"{0}\" fehlt (Element \"{1}\")", "type", "hosts"), node);
                     }
                     
                     try
@@ -236,12 +236,12 @@ namespace Lizenzierung
                     }
                     catch(Exception e)
                     {
-                        throw new ConfigurationErrorsException(ResourceFormatter.T("Fehler beim Auslesen der entsprechenden Werte aus der Registry"), e, section);
+                        throw new ConfigurationErrorsException(ResourceFormatter.Format("Fehler beim Auslesen der entsprechenden Werte aus der Registry"), e, section);
                     }
                 }
                 else
                 {
-                    throw new ConfigurationErrorsException(ResourceFormatter.T("Ungültiges Element \"{0}\"", node.Name), node);
+                    throw new ConfigurationErrorsException(ResourceFormatter.Format("Ungültiges Element \"{0}\"", node.Name), node);
                 }
             }
             return settings;

@@ -135,16 +135,16 @@ namespace Lizenzierung
         {
             PriorityValue = -1;
             Handlers = new StringList();
-            Handlers.Z += new ChangeHandler(OnHostsChanged);
+            Handlers.Changed += new RangeChangedHandler(OnHostsChanged);
         }
 
 		#region -W .......................... Property : Collection (string)
 
-		public override string Collection
+		public override string DisplayName
 		{
 			get
 			{
-				return ResourceFormatter.T("Liste der von diesem Loader zu verarbeitenden Remotehosts");
+				return ResourceFormatter.Format("Liste der von diesem Loader zu verarbeitenden Remotehosts");
 			}
 		}
 		#endregion
@@ -168,7 +168,7 @@ namespace Lizenzierung
 
 		#region -W .................... Property : HasItems (string)
 
-		public override string HasItems
+		public override string Description
 		{
 			get
 			{
@@ -227,14 +227,14 @@ namespace Lizenzierung
         #endregion
 
         #region T ................................. Method : (private) OnHostsChanged
-        private void OnHostsChanged(object sender, ChangeArgs e)
+        private void OnHostsChanged(object sender, LicenseChangedEventArgs e)
         {
-            T(sender, "Hosts", e);
+            ForwardChange(sender, "Hosts", e);
         }
         #endregion
 
         #region -V ............................................... Method : (protected) ReadElement
-        protected override bool U(XmlReader reader)
+        protected override bool ReadXmlContent(XmlReader reader)
         {
             Handlers.Clear();
             string timeout = reader.GetAttribute("timeout");
@@ -258,7 +258,7 @@ namespace Lizenzierung
                         Handlers.ReadItems(reader, "hosts", "host", "name", false);
                         continue;
                     case "license":
-                        if(!V(reader)) return false;
+                        if(!ReadChild(reader)) return false;
                         continue;
                     }
                     reader.Read();
@@ -274,10 +274,10 @@ namespace Lizenzierung
         #endregion
 
         #region -V .............................................. Method : (protected) W
-        protected internal override void W()
+        protected internal override void MakeReadOnly()
         {
-            base.W();
-            Handlers.W();
+            base.MakeReadOnly();
+            Handlers.MakeReadOnly();
         }
         #endregion
 
@@ -353,14 +353,14 @@ namespace Lizenzierung
         public LicenseCodeGenerator()
         {
             AssemblyList = new MessageList();
-            AssemblyList.V += new ChangeHandler(OnAssembliesChanged);
+            AssemblyList.Changed += new RangeChangedHandler(OnAssembliesChanged);
         }
 
         #endregion
 
-        private void OnAssembliesChanged(object sender, ChangeArgs e)
+        private void OnAssembliesChanged(object sender, LicenseChangedEventArgs e)
         {
-            T(sender, "Validations", e);
+            ForwardChange(sender, "Validations", e);
         }
 
         #region -a ................................................. Property : Language
@@ -489,18 +489,18 @@ namespace Lizenzierung
         #endregion
 
 		#region -W .......................... Property : Collection (string)
-		public override string Collection
+		public override string DisplayName
 		{
 			get
 			{
-				return ResourceFormatter.T("Definiert ein Validierungssystem für das Hostcontent-Objekt");
+				return ResourceFormatter.Format("Definiert ein Validierungssystem für das Hostcontent-Objekt");
 			}
 		}
 		#endregion
 
 		#region -W .................... Property : HasItems (string)
 
-		public override string HasItems
+		public override string Description
 		{
 			get
 			{
@@ -592,7 +592,7 @@ namespace Lizenzierung
         #endregion
 
         #region -V ...................................... Method : (protected) ReadElement
-        protected override bool U(XmlReader reader)
+        protected override bool ReadXmlContent(XmlReader reader)
         {
             TypeNameValue = null;
             ValidateCodeValue = null;
@@ -629,7 +629,7 @@ namespace Lizenzierung
                         AssemblyList.T(reader);
                         continue;
                     case "actions":
-                        if(!V(reader)) return false;
+                        if(!ReadChild(reader)) return false;
                         continue;
                     case "client-checksum":
                         reader.Read();
@@ -650,7 +650,7 @@ namespace Lizenzierung
         #endregion
 
         #region -U ..................................... Method : (protected) WriteElement
-        protected override bool U(XmlWriter writer, SigningKey signing)
+        protected override bool WriteXmlContent(XmlWriter writer, SigningKey signing)
         {
             if(LanguageValue != null)
             {
@@ -676,7 +676,7 @@ namespace Lizenzierung
 
             if(AssemblyList.Count > 0)
             {
-                AssemblyList.T(writer, "validation");
+                AssemblyList.Save(writer, "validation");
             }
 
             if(IncludeAssemblyValue == true)

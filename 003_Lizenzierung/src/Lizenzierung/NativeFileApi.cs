@@ -1,0 +1,102 @@
+using System;
+using System.Drawing;
+using System.Runtime.InteropServices;
+using System.Windows.Forms;
+
+namespace Lizenzierung
+{
+	/// <summary>
+	/// The native functions that the licensing code calls. Where the framework has the same function it is
+	/// written in managed code (WM_PRINT through Control.DrawToBitmap, SM_REMOTESESSION through
+	/// SystemInformation, MessageBeep through SystemSounds); the Windows security, file-system and GDI
+	/// functions stay declarations of their Windows libraries (they are not available under Mono on Linux).
+	/// </summary>
+	internal static class NativeFileApi
+	{
+		internal const int SM_REMOTESESSION = 0x1000;
+
+		/// <summary>GetSystemMetrics: the metrics that the code asks for (SM_REMOTESESSION).</summary>
+		internal static int T(int index)
+		{
+			if (index == SM_REMOTESESSION)
+				return SystemInformation.TerminalServerSession ? 1 : 0;
+			return 0;
+		}
+
+		/// <summary>SendMessage WM_PRINT: draws the window into the device context.</summary>
+		internal static IntPtr T(IntPtr handle, uint message, IntPtr hdc, IntPtr flags)
+		{
+			Control control = Control.FromHandle(handle);
+			if (control == null || hdc == IntPtr.Zero || control.Width <= 0 || control.Height <= 0)
+				return IntPtr.Zero;
+			using (Bitmap bitmap = new Bitmap(control.Width, control.Height))
+			{
+				control.DrawToBitmap(bitmap, new Rectangle(0, 0, control.Width, control.Height));
+				using (Graphics graphics = Graphics.FromHdc(hdc))
+					graphics.DrawImageUnscaled(bitmap, 0, 0);
+			}
+			return IntPtr.Zero;
+		}
+
+		/// <summary>MessageBeep.</summary>
+		internal static void U(int type)
+		{
+			System.Media.SystemSounds.Beep.Play();
+		}
+
+		[DllImport("kernel32.dll", EntryPoint = "LoadLibraryExW", CharSet = CharSet.Unicode, SetLastError = true)]
+		internal static extern IntPtr T(string fileName, IntPtr file, uint flags);
+
+		[DllImport("kernel32.dll", EntryPoint = "FreeLibrary", SetLastError = true)]
+		internal static extern int T(IntPtr module);
+
+		[DllImport("advapi32.dll", EntryPoint = "GetNamedSecurityInfoW", CharSet = CharSet.Unicode)]
+		internal static extern int T(string objectName, int objectType, int securityInfo, IntPtr owner, IntPtr group, out IntPtr dacl, IntPtr sacl, out IntPtr securityDescriptor);
+
+		[DllImport("advapi32.dll", EntryPoint = "SetNamedSecurityInfoW", CharSet = CharSet.Unicode)]
+		internal static extern int T(string objectName, int objectType, uint securityInfo, IntPtr owner, IntPtr group, IntPtr dacl, IntPtr sacl);
+
+		[DllImport("advapi32.dll", EntryPoint = "ConvertStringSidToSidW", CharSet = CharSet.Unicode, SetLastError = true)]
+		internal static extern bool T(string stringSid, ref IntPtr sid);
+
+		[DllImport("advapi32.dll", EntryPoint = "DeleteAce", SetLastError = true)]
+		internal static extern bool T(IntPtr acl, int aceIndex);
+
+		[DllImport("advapi32.dll", EntryPoint = "SetEntriesInAclW", CharSet = CharSet.Unicode)]
+		internal static extern int T(int count, ref df entries, IntPtr oldAcl, out IntPtr newAcl);
+
+		[DllImport("ntdll.dll")]
+		internal static extern uint NtFsControlFile(IntPtr fileHandle, IntPtr eventHandle, IntPtr apcRoutine, IntPtr apcContext,
+			byte[] ioStatusBlock, uint controlCode, byte[] inputBuffer, uint inputLength, ulong[] outputBuffer, uint outputLength);
+
+		[DllImport("gdi32.dll", EntryPoint = "SelectObject")]
+		internal static extern IntPtr U(IntPtr hdc, IntPtr gdiObject);
+
+		[DllImport("gdi32.dll", EntryPoint = "SetBkMode")]
+		internal static extern int U(IntPtr hdc, int mode);
+
+		[DllImport("gdi32.dll", EntryPoint = "DeleteObject")]
+		internal static extern bool Z(IntPtr gdiObject);
+
+		/// <summary>EXPLICIT_ACCESS.</summary>
+		[StructLayout(LayoutKind.Sequential, CharSet = CharSet.Unicode)]
+		internal struct df
+		{
+			internal int csj;
+			internal int csk;
+			internal int csl;
+			internal Trustee csm;
+		}
+
+		/// <summary>TRUSTEE.</summary>
+		[StructLayout(LayoutKind.Sequential, CharSet = CharSet.Unicode)]
+		internal struct Trustee
+		{
+			internal IntPtr csn;
+			internal int csp;
+			internal int cso;
+			internal int csq;
+			internal IntPtr csr;
+		}
+	}
+}
