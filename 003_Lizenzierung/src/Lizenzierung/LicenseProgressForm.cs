@@ -42,7 +42,7 @@ namespace Lizenzierung
             statusLabel.Name = "cwo";
             statusLabel.Size = new Size(4, 17);
             statusLabel.TabIndex = 1;
-            statusLabel.T = true;
+            statusLabel.AutoWrap = true;
             statusLabel.BackColor = Color.Transparent;
             //
             // errorPanel
@@ -82,7 +82,7 @@ namespace Lizenzierung
             messageLabel.Name = "cwq";
             messageLabel.Size = new Size(341, 72);
             messageLabel.TabIndex = 2;
-            messageLabel.T = true;
+            messageLabel.AutoWrap = true;
             //
             // hintLabel
             //
@@ -93,7 +93,7 @@ namespace Lizenzierung
             hintLabel.Size = new Size(122, 17);
             hintLabel.TabIndex = 4;
             hintLabel.Text = "Schlüssel anhängen...";
-            hintLabel.T = true;
+            hintLabel.AutoWrap = true;
             hintLabel.Visible = false;
             hintLabel.BackColor = Color.Transparent;
             //
@@ -164,11 +164,11 @@ namespace Lizenzierung
 
 		private sealed class PendingOperation
 		{
-			public PendingOperation(LicenseManager limit, EvaluationContext context, EventHandler completed)
+			public PendingOperation(LicensedProduct limit, EvaluationContext context, EventHandler completed)
 			{
 				result = ConnectionState.cxf;
 				this.completed = completed;
-				operation = limit.T(context, true, new EventHandler(this.OnCompleted));
+				operation = limit.CreateSession(context, true, new EventHandler(this.OnCompleted));
 			}
 
 			public void OnCompleted(object @as, EventArgs by)
