@@ -27,8 +27,8 @@ namespace Lizenzierung
 		}
 
 		/// <summary>
-		/// The time outcome: Valid before the end date, Expired after it; an end date that cannot be
-		/// read is Denied.
+		/// The time outcome: Valid before the end date, Expired after it and when the end date
+		/// cannot be read.
 		/// </summary>
 		public override ValidationOutcome Execute(EvaluationContext context)
 		{
@@ -37,7 +37,7 @@ namespace Lizenzierung
 				return base.Execute(context);
 			DateTime end;
 			if (!DateTime.TryParse(endDate, CultureInfo.InvariantCulture, DateTimeStyles.AdjustToUniversal | DateTimeStyles.AssumeUniversal, out end))
-				return ValidationOutcome.Denied;
+				return ValidationOutcome.Expired;
 			if (DateTime.UtcNow > end)
 				return ValidationOutcome.Expired;
 			ValidationOutcome children = base.Execute(context);
