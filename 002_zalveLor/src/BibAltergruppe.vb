@@ -169,7 +169,7 @@ Public Class BibAltergruppen
         End If
         '
         If myTxt.Length > 0 Then
-            myTxt.Remove(myTxt.Length - 1, 1)
+            myTxt.Remove(myTxt.Length - vbCrLf.Length, vbCrLf.Length)
             Return myTxt.ToString
         Else
             Return String.Empty
