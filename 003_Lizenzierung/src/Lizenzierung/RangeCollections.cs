@@ -215,9 +215,9 @@ namespace Lizenzierung
 		}
 	}
 
-	/// <summary>The IP address ranges of an IpRangeLicense.</summary>
-	[Serializable]
-	internal sealed class IpRangeCollection : RangeCollectionBase
+	// The IP address ranges of an IpRangeLicense: the members that the model calls. Its declaration
+	// (with [Serializable] and its constructor) stands in AARegistrationSettingUser.cs.
+	internal sealed partial class IpRangeCollection : RangeCollectionBase
 	{
 		public IpRange this[int index]
 		{
