@@ -9,19 +9,27 @@ Public Class KnowledgeTests
 
     Private ReadOnly _db As String = Path.Combine(Path.GetTempPath(), "kb" & Guid.NewGuid().ToString("N") & ".db")
 
-    ' The library's log falls back to a message box when it cannot write; answer each with OK.
-    Shared Sub New()
-        Dim closer As New Threading.Thread(
-            Sub()
-                Do
-                    Threading.Thread.Sleep(100)
-                    For Each f As Windows.Forms.Form In Windows.Forms.Application.OpenForms
-                        f.BeginInvoke(New Action(AddressOf f.Close))
-                    Next
-                Loop
-            End Sub) With {.IsBackground = True}
-        closer.Start()
-    End Sub
+    ' The library's log falls back to a message box when it cannot write; while one of these is in
+    ' use, each message box is answered with OK.
+    Private Class MessageBoxCloser
+        Implements IDisposable
+        Private _running As Boolean = True
+        Friend Sub New()
+            Dim closer As New Threading.Thread(
+                Sub()
+                    While _running
+                        Threading.Thread.Sleep(100)
+                        For Each f As Windows.Forms.Form In Windows.Forms.Application.OpenForms
+                            If f.GetType().FullName.StartsWith("System.Windows.Forms.MessageBox") Then f.BeginInvoke(New Action(AddressOf f.Close))
+                        Next
+                    End While
+                End Sub) With {.IsBackground = True}
+            closer.Start()
+        End Sub
+        Public Sub Dispose() Implements IDisposable.Dispose
+            _running = False
+        End Sub
+    End Class
 
     Private Function Open(ByVal ParamArray sql() As String) As String
         Dim cs As String = "Data Source=" & _db
@@ -54,7 +62,9 @@ Public Class KnowledgeTests
         Dim spaet As ZL.KBImpfTermin = termine.Add(Termin(7, #3/5/2021#))
         Dim frueh As ZL.KBImpfTermin = termine.Add(Termin(7, #1/5/2021#))
         ' A second entry of the same day is logged and not stored.
-        termine.Add(Termin(7, #3/5/2021#))
+        Using New MessageBoxCloser()
+            termine.Add(Termin(7, #3/5/2021#))
+        End Using
         Assert.Equal(7, termine.MonoImpfId)
         Assert.Equal(2, termine.Count)
         ' Default Item: an Integer is the position in date order, a String the day key.
@@ -107,7 +117,9 @@ Public Class KnowledgeTests
         Dim folder As String = Path.Combine(Path.GetTempPath(), "kb" & Guid.NewGuid().ToString("N"))
         Directory.CreateDirectory(folder)
         Dim bib As New ZL.elnedorBib()
-        Assert.Equal(0, bib.setPfad(folder))
+        Using New MessageBoxCloser()
+            Assert.Equal(0, bib.setPfad(folder))
+        End Using
         Assert.False(bib.isconnected)
         Assert.Null(bib.Impfungen)
         Directory.Delete(folder, True)
