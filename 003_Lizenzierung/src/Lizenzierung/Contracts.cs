@@ -23,34 +23,25 @@ namespace Lizenzierung
 	/// <summary>A licence aspect with a validity period.</summary>
 	internal interface U
 	{
-		bool IsAvailable(EvaluationContext context);
 	}
 
 	/// <summary>Arguments of a LicenseEventHandler.</summary>
 	internal interface r
 	{
-		LicenseInfo2 License { get; }
-		EvaluationContext Context { get; }
 	}
 
 	/// <summary>A handler for licences that are reached through an URI.</summary>
 	internal interface IBrowserHandler
 	{
-		string TypeName { get; }
-		bool IsTransmitConfiguration { get; }
-		bool IsAvailable(Uri uri);
 	}
 
 	/// <summary>A licence object that can be activated.</summary>
 	internal interface IActivatable
 	{
-		bool Activate(EvaluationContext context);
 	}
 
 	/// <summary>A licence object with a name and a key.</summary>
 	internal interface ILicenseNode
 	{
-		string Name { get; }
-		string Key { get; }
 	}
 }

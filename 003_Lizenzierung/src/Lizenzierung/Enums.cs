@@ -26,7 +26,6 @@ namespace Lizenzierung
 	{
 		NotSet,
 		Low,
-		Medium,
 		High
 	}
 
@@ -38,18 +37,10 @@ namespace Lizenzierung
 
 	internal enum FieldKind
 	{
-		Text,
-		Number,
-		Date,
-		Email,
-		Custom
 	}
 
 	internal enum ExpiryStrategy
 	{
-		None,
-		Default,
-		Extend
 	}
 
 	/// <summary>How LicenseFeature interprets its end date.</summary>
@@ -63,8 +54,7 @@ namespace Lizenzierung
 
 	internal enum ContentNegotiation
 	{
-		Untrusted,
-		Trusted
+		Untrusted
 	}
 
 	[Flags]
@@ -83,8 +73,7 @@ namespace Lizenzierung
 
 	internal enum LocationSaveType
 	{
-		File,
-		Storage
+		File
 	}
 
 	[Flags]
@@ -122,7 +111,6 @@ namespace Lizenzierung
 
 	internal enum NoticeType
 	{
-		None,
 		Assertion
 	}
 }

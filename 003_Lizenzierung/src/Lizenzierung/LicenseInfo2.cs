@@ -29,11 +29,6 @@ namespace Lizenzierung
 			set { Validate(); KeyNameValue = value; }
 		}
 
-		public ItemCollection Items
-		{
-			get { return Aspects; }
-		}
-
 		public bool IsSigned
 		{
 			get { return SignatureValue != null && SignatureValue.Length > 0; }

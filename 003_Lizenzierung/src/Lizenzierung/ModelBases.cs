@@ -149,12 +149,6 @@ namespace Lizenzierung
 			Filter = CreateFilter();
 		}
 
-		/// <summary>The list of subjects.</summary>
-		public FlagList Subjects
-		{
-			get { return Filter; }
-		}
-
 		protected abstract FlagList CreateFilter();
 
 		protected abstract bool MatchesHierarchy(string subject, Type type, EvaluationContext context, bool getFullQualifiedAssemblyName);
@@ -226,7 +220,6 @@ namespace Lizenzierung
 	internal sealed class ExpiryWatcher
 	{
 		internal int Count;
-		internal DateTime LastRun = DateTime.MinValue;
 
 		/// <summary>Whether another run is within the limit (a negative limit: no limit).</summary>
 		public bool T(int maxAmount)
@@ -238,7 +231,6 @@ namespace Lizenzierung
 		public void T(ExpiryCheck check)
 		{
 			Count++;
-			LastRun = DateTime.UtcNow;
 		}
 	}
 

@@ -27,11 +27,6 @@ namespace Lizenzierung
 			return List.Add(value);
 		}
 
-		public void Remove(object value)
-		{
-			List.Remove(value);
-		}
-
 		public int IndexOf(object value)
 		{
 			return List.IndexOf(value);
@@ -153,11 +148,6 @@ namespace Lizenzierung
 	{
 		internal string NameValue;
 
-		public string Name
-		{
-			get { return NameValue; }
-		}
-
 		/// <summary>Reads the rule from a Module element.</summary>
 		public bool T(XmlReader reader)
 		{
@@ -190,10 +180,6 @@ namespace Lizenzierung
 	[Serializable]
 	internal sealed class RuleList : RangeCollectionBase
 	{
-		public AccessRule this[int index]
-		{
-			get { return (AccessRule)List[index]; }
-		}
 	}
 
 	/// <summary>The named resources of a licence file.</summary>
@@ -219,11 +205,6 @@ namespace Lizenzierung
 	// (with [Serializable] and its constructor) stands in AARegistrationSettingUser.cs.
 	internal sealed partial class IpRangeCollection : RangeCollectionBase
 	{
-		public IpRange this[int index]
-		{
-			get { return (IpRange)List[index]; }
-		}
-
 		protected override void OnInsertComplete(int index, object value)
 		{
 			((IpRange)value)._collection = this;

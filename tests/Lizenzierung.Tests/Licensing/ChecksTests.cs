@@ -51,18 +51,18 @@ namespace Lizenzierung.Tests.Licensing
 		public void TypeRestrictionMatchesTheTypeOrItsBaseTypes()
 		{
 			TypeRestriction restriction = new TypeRestriction();
-			restriction.Subjects[0] = typeof(Exception).FullName;
+			restriction.Filter[0] = typeof(Exception).FullName;
 			Assert.Equal(ConnectionState.Completed, restriction.Evaluate(Context(typeof(ArgumentException))));
 			Assert.NotEqual(ConnectionState.Completed, restriction.Evaluate(Context(typeof(string))));
 			Assert.NotEqual(ConnectionState.Completed, restriction.Evaluate(Context(null)));
 
-			restriction.Subjects[0] = "!" + typeof(Exception).FullName;
+			restriction.Filter[0] = "!" + typeof(Exception).FullName;
 			Assert.NotEqual(ConnectionState.Completed, restriction.Evaluate(Context(typeof(ArgumentException))));
 			Assert.Equal(ConnectionState.Completed, restriction.Evaluate(Context(typeof(Exception))));
 
-			restriction.Subjects[0] = typeof(Exception).AssemblyQualifiedName;
+			restriction.Filter[0] = typeof(Exception).AssemblyQualifiedName;
 			Assert.Equal(ConnectionState.Completed, restriction.Evaluate(Context(typeof(ArgumentException))));
-			restriction.Subjects[0] = typeof(Exception).FullName + ", Other";
+			restriction.Filter[0] = typeof(Exception).FullName + ", Other";
 			Assert.NotEqual(ConnectionState.Completed, restriction.Evaluate(Context(typeof(ArgumentException))));
 		}
 
