@@ -128,7 +128,7 @@ namespace Lizenzierung
 
 		private static string StoragePath(string path)
 		{
-			return ComputePathHash(Path.GetDirectoryName(path)) + "/" + ComputeCaseInsensitivePathHash(path);
+			return ComputeCaseInsensitivePathHash(path);
 		}
 
 		private static bool ExistsDirectory(string fileName)
