@@ -48,7 +48,6 @@ namespace Lizenzierung
 		/// <summary>Makes the aspect and its children read-only.</summary>
 		protected internal virtual void MakeReadOnly()
 		{
-			Loaded = true;
 			if (Items != null)
 				Items.MakeReadOnly();
 		}
