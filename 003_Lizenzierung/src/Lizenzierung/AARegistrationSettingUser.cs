@@ -97,7 +97,7 @@ namespace Lizenzierung {
 	//--
 	[System.Serializable]
 	//--
-	internal sealed class IpRangeCollection : RangeCollectionBase {
+	internal sealed partial class IpRangeCollection : RangeCollectionBase {
 		//--
 		//-- Constructor
 		//--

@@ -47,7 +47,7 @@ namespace Lizenzierung
 		 return Picture01;}}
 		static public Image Bitmap02
 		{get{
-		 if(Picture02==null)
+		 if(Picture02==null&&ResourceBitmap02Bytes!=null)
 		 using(MemoryStream stream=new MemoryStream(ResourceBitmap02Bytes))
 		 {Image sourceImage=Image.FromStream(stream);Picture02=new Bitmap(sourceImage,sourceImage.Size);}
 		 return Picture02;}}
@@ -71,7 +71,7 @@ namespace Lizenzierung
 		 return Picture05;}}
 		static public Image Bitmap06
 		{get{
-		 if(Picture06==null)
+		 if(Picture06==null&&ResourceBitmap06Bytes!=null)
 		 using(MemoryStream stream=new MemoryStream(ResourceBitmap06Bytes))
 		 {Image sourceImage=Image.FromStream(stream);Picture06=new Bitmap(sourceImage,sourceImage.Size);}
 		 return Picture06;}}

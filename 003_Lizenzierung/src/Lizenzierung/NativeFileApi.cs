@@ -75,8 +75,14 @@ namespace Lizenzierung
 		[DllImport("gdi32.dll", EntryPoint = "SetBkMode")]
 		internal static extern int U(IntPtr hdc, int mode);
 
-		[DllImport("gdi32.dll", EntryPoint = "DeleteObject")]
-		internal static extern bool Z(IntPtr gdiObject);
+		/// <summary>DeleteObject: IntPtr.Zero is no GDI object, there is nothing to delete (as DeleteObject(NULL)).</summary>
+		internal static bool Z(IntPtr gdiObject)
+		{
+			return gdiObject != IntPtr.Zero && DeleteObject(gdiObject);
+		}
+
+		[DllImport("gdi32.dll")]
+		private static extern bool DeleteObject(IntPtr gdiObject);
 
 		/// <summary>EXPLICIT_ACCESS.</summary>
 		[StructLayout(LayoutKind.Sequential, CharSet = CharSet.Unicode)]

@@ -41,7 +41,7 @@ namespace Lizenzierung
         /// <summary>
         /// occurs on the thread of the check when it has ended
         /// </summary>
-        private void OnCheckCompleted(object sender, EventArgs e)
+        internal void OnCheckCompleted(object sender, EventArgs e)
         {
             Workflow = (ValidationThread)sender;
             if (this.IsHandleCreated)
