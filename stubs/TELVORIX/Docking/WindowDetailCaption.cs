@@ -185,8 +185,15 @@ namespace TELVORIX.Docking
                 format.Trimming = StringTrimming.EllipsisCharacter;
                 format.FormatFlags = StringFormatFlags.NoWrap;
                 if (side)
-                    format.FormatFlags |= StringFormatFlags.DirectionVertical;
-                g.DrawString(Text, Font, brush, textRect, format);
+                {
+                    // A side caption's title runs down the caption
+                    g.TranslateTransform(textRect.Right, textRect.Top);
+                    g.RotateTransform(90);
+                    g.DrawString(Text, Font, brush, new Rectangle(3, 0, textRect.Height - 3, textRect.Width), format);
+                    g.ResetTransform();
+                }
+                else
+                    g.DrawString(Text, Font, brush, textRect, format);
             }
 
             base.OnPaint(e);

@@ -100,9 +100,9 @@ namespace Tree.Controls
             {
                 VisualStyle style = (_groupColoring <= GroupColoring.Office2007BlueDark) ? VisualStyle.Office2007Blue
                                   : (_groupColoring <= GroupColoring.Office2007SilverDark) ? VisualStyle.Office2007Silver : VisualStyle.Office2007Black;
-                back1 = Office2007ColorTable.TitleBorderColorLight(style);
-                back2 = Office2007ColorTable.TitleActiveLight(style);
-                fore = Office2007ColorTable.TitleActiveTextColor(style);
+                back1 = Office2007ColorTable.TitleBorderColorDark(style);
+                back2 = Office2007ColorTable.TitleBorderColorLight(style);
+                fore = Office2007ColorTable.TitleActiveLight(style);
             }
             else if (_groupColoring == GroupColoring.None)
             {
