@@ -13,16 +13,21 @@ Public Class UpdateCheckTests
     Private Shared Function RunCheck(serviceFolder As String, messages As List(Of String)) As Integer
         Dim reporter As New ProgressReporter()
         AddHandler reporter.ProgressChanged, Sub(s, e) If e.Text <> "" Then messages.Add(e.Text)
-        Using form As New Form()
-            Return UpdateHelper.RunStartupCheck(reporter, form)
-        End Using
+        ' As at the start, off the UI thread: the service answers, so no owner form is needed.
+        Return Threading.Tasks.Task.Run(Function() UpdateHelper.RunStartupCheck(reporter, Nothing)).Result
     End Function
 
     <Fact>
     Public Sub StartupCheck_ReportsNewerProgramAndLibraryFromTheService()
         Dim folder As String = TempFolder()
-        Dim host = UpdateService.UpdateInfoService.Start(folder, 8746)
+        ' The service stand-in runs as its own program, as beside the real start.
+        Dim service As Process = Process.Start(New ProcessStartInfo("mono", """" & Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "UpdateService.exe") & """ """ & folder & """ 8746") With {.UseShellExecute = False})
         Try
+            Dim waited As Integer = 0
+            While Not UpdateHelper.IsUrlReachable("http://127.0.0.1:8746/UpdateInfo") AndAlso waited < 20000
+                Threading.Thread.Sleep(250)
+                waited += 250
+            End While
             Dim messages As New List(Of String)
             Assert.Equal(0, RunCheck(folder, messages))
             Assert.Equal("Das Programm ist auf dem neuesten Stand.", messages.Last())
@@ -34,7 +39,7 @@ Public Class UpdateCheckTests
             File.WriteAllText(Path.Combine(folder, "bib.txt"), "2026.1")
             Assert.Equal(-2, RunCheck(folder, messages))
         Finally
-            host.Close()
+            service.Kill()
         End Try
     End Sub
 
