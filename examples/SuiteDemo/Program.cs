@@ -14,9 +14,11 @@ namespace SuiteDemo
     internal static class Program
     {
         [STAThread]
-        private static void Main()
+        private static void Main(string[] args)
         {
             Application.EnableVisualStyles();
+            if (args.Length > 0 && args[0] == "--licence-pages")
+                Environment.Exit(LicencePages.Run(args.Length > 1 ? args[1] : "limit"));
             Application.Run(new DemoForm());
         }
     }
