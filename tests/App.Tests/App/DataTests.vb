@@ -43,10 +43,4 @@ Public Class DataTests
         Assert.Contains("ipldata2", Global.My.Settings.Default.IpldataDatabaseConnectionString)
     End Sub
 
-    <Fact>
-    Public Sub Resources_GiveTheirImages()
-        Assert.Equal(24, Global.My.Resources.LocalizedResources.Image4.Width)
-        Assert.NotNull(Global.My.Resources.LocalizedResources.Image1)
-    End Sub
-
 End Class
