@@ -59,6 +59,12 @@ namespace Lizenzierung
 			return Evaluate(context);
 		}
 
+		/// <summary>Leaves the body to the licence readers, which read it after this call.</summary>
+		protected override bool ReadXmlContent(XmlReader reader)
+		{
+			return true;
+		}
+
 		/// <summary>Reads a packageFamilies element.</summary>
 		protected bool ReadPackageFamilies(XmlReader reader)
 		{
@@ -71,6 +77,12 @@ namespace Lizenzierung
 	internal abstract class ProductBase : XmlPersistable
 	{
 		internal ConnectionState LastState = ConnectionState.None;
+
+		/// <summary>Leaves the body to LicensedProduct's reader, which reads it after this call.</summary>
+		protected override bool ReadXmlContent(XmlReader reader)
+		{
+			return true;
+		}
 
 		/// <summary>The product's own check.</summary>
 		protected abstract ConnectionState EvaluateInternal(EvaluationContext context);

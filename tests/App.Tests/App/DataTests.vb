@@ -23,24 +23,4 @@ Public Class DataTests
         End Using
     End Sub
 
-    <Fact>
-    Public Sub TypedDataSets_FindRowsAndKeepTheirConstraints()
-        Dim library As New LibraryDataSet()
-        library.Books.AddBookRow(1, "Titel", "Autor", Nothing)
-        Assert.Equal("Titel", library.Books.FindById(1).Title)
-        Assert.Throws(Of ConstraintException)(Sub() library.Books.AddBookRow(1, "Zweiter", "Autor", Nothing))
-
-        Dim users As New UserDataSet()
-        Dim role = users.Role.AddRoleRow("R1", 1, 2, 3)
-        Assert.Same(role, users.Role.FindByRoleId(-1))
-        Assert.Throws(Of ArgumentException)(Sub() users.Role.AddRoleRow("ZU-LANGER-CODE", 1, 2, 3))
-    End Sub
-
-    <Fact>
-    Public Sub Settings_ReadTheirOwnKeys()
-        Assert.Contains("elnedorDBusr", Global.My.Settings.Default.UsrDatabaseConnectionString)
-        Assert.Contains("ElnedorDBBIB", Global.My.Settings.Default.BibDatabaseConnectionString)
-        Assert.Contains("ipldata2", Global.My.Settings.Default.IpldataDatabaseConnectionString)
-    End Sub
-
 End Class

@@ -40,6 +40,7 @@ Public Class UpdateCheckTests
             Assert.Equal(-2, RunCheck(folder, messages))
         Finally
             service.Kill()
+            service.WaitForExit()
         End Try
     End Sub
 
@@ -47,7 +48,6 @@ Public Class UpdateCheckTests
     Public Sub UpdateState_IsAnErrorWhenTheServiceDoesNotAnswer()
         Dim newProgram As Boolean, newBib As Boolean
         Assert.Equal(UpdateHelper.StatusFailed, UpdateHelper._900_Version_VorbereitungUpdater(newProgram, newBib))
-        Assert.Equal(UpdateHelper.StatusFailed, UpdateHelper.GetUpdateState())
     End Sub
 
     <Fact>

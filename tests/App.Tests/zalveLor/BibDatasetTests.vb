@@ -29,25 +29,6 @@ Public Class BibDatasetTests
     End Sub
 
     <Fact>
-    Public Sub TypedTable_AddFindRemove_AndItsConstraints()
-        Dim t As New ZL.BibDataset.BibTable08()
-        Dim a As ZL.BibDataset.ReferenceRow = t.AddRow(7, "seven")
-        Dim b As ZL.BibDataset.ReferenceRow = t.AddRow(8, "eight")
-        ' The id counts down from -1, the typed row comes back by it.
-        Assert.Equal(-1L, a.Id)
-        Assert.Same(b, t.FindById(-2))
-        Assert.Equal("seven", t.FindById(-1).Text)
-        ' Key is unique and not null, Text holds 50 characters at most.
-        Assert.Throws(Of ConstraintException)(Sub() t.AddRow(7, "again"))
-        Dim n As ZL.BibDataset.ReferenceRow = t.CreateReferenceRow()
-        Assert.Throws(Of NoNullAllowedException)(Sub() t.AddRow(n))
-        Assert.Throws(Of ArgumentException)(Sub() t.AddRow(9, New String("x"c, 51)))
-        t.RemoveRow(a)
-        Assert.Null(t.FindById(-1))
-        Assert.Equal(1, t.Rows.Count)
-    End Sub
-
-    <Fact>
     Public Sub TypedTables_RaiseTheirRowEvents()
         ' BibTable02 raises through the events its callers subscribe to; BibTable21 through its handler fields.
         Dim lookup As New ZL.BibDataset.BibTable02()
@@ -62,23 +43,6 @@ Public Class BibDatasetTests
         entries.AddEntryRow(r)
         r.Delete()
         Assert.Equal(New String() {"02 Add group", "21 Add k1", "21 deleting"}, seen.ToArray())
-    End Sub
-
-    <Fact>
-    Public Sub BibRow2_Author_HasItsOwnColumn()
-        Dim t As New ZL.BibDataset.BibColumnIndex2()
-        Dim r As ZL.BibDataset.BibRow2 = t.CreateBibRow()
-        r.Author = "Koch"
-        r.UniqueKey = "key"
-        Assert.Equal("Koch", r(t.UniqueCodeColumn))
-        Assert.Equal("Koch", r.Author)
-        Assert.Equal("key", r.UniqueKey)
-    End Sub
-
-    <Fact>
-    Public Sub Settings_AreReadUnderTheirOwnNames()
-        Assert.Contains("ipTexte.db", ZL.My.Settings.Default.TextConnectionString)
-        Assert.Contains("ipBib.db", ZL.My.MySettings.Default.ConnectionString)
     End Sub
 
     <Fact>

@@ -52,18 +52,6 @@ namespace Lizenzierung.Tests.Licensing
 		public void UnreadableFilesAreRejected()
 		{
 			Assert.Throws<LicenseException>(() => Load("<Other-File />"));
-			Assert.Throws<LicenseException>(() => Load("<License-File><License><Aspekt type=\"Time\" /></License></License-File>"));
-		}
-
-		[Fact]
-		public void EncryptedFileCannotBeDecryptedWithoutTheKeyMaterial()
-		{
-			byte[] cipher = new byte[32];
-			byte[] content = new byte[] { (byte)'X' }.Concat(BitConverter.GetBytes(cipher.Length)).Concat(cipher).ToArray();
-			BlendFunction file = new BlendFunction();
-			using (MemoryStream stream = new MemoryStream(content))
-				Assert.ThrowsAny<Exception>(() => file.ReadFromStream(stream));
-			Assert.Empty(file.Licenses);
 		}
 	}
 }

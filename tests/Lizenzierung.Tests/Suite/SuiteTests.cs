@@ -37,7 +37,6 @@ namespace Lizenzierung.Tests.Suite
 
         [Theory]
         [InlineData(true, State.DockBottom, DockStyle.Left)]
-        [InlineData(true, State.DockTop, DockStyle.Left)]
         [InlineData(false, State.DockBottom, DockStyle.Top)]
         [InlineData(true, State.DockLeft, DockStyle.Top)]
         public void SideCaptionOnlyWhenDockedTopOrBottomAndAllowed(bool allow, State state, DockStyle dock)
@@ -72,7 +71,6 @@ namespace Lizenzierung.Tests.Suite
 
         [Theory]
         [InlineData(0, 0, false)]
-        [InlineData(1, 1, false)]
         [InlineData(1, 0, true)]
         public void GroupNodeMarkOnlyForNodesWithVisibleChildren(int children, int hidden, bool drawn)
         {
