@@ -117,8 +117,7 @@ Partial Class UpdateHelper
         Else
             reporter.ReportError(0, "Das Programm ist auf dem neuesten Stand.")
         End If
-        state = If(newBib, -1, 0) - If(newProgram, 1, 0)
-        Return state
+        Return If(newBib, -1, 0) - If(newProgram, 1, 0)
     End Function
 
     Friend Shared Sub ShowTimeoutNotice(owner As Form, text As String)

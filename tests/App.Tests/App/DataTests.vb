@@ -1,6 +1,3 @@
-Imports System.Data
-Imports DatabaseDataSets
-
 Public Class DataTests
 
     <Fact>
