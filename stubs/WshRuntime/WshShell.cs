@@ -1,7 +1,6 @@
-// Stand-in for the Windows Script Host interop library (IWshRuntimeLibrary, outside code): the shell object that
-// makes shortcuts, with the members JalbeLia calls. A shortcut is saved as a small text file naming its target.
-using System.IO;
-
+// Stand-in for the Windows Script Host interop library (IWshRuntimeLibrary, outside code): the interfaces of the
+// shell object that makes shortcuts, with the members JalbeLia calls. JalbeLia creates the shell by its class id,
+// so no class of this library is created.
 namespace IWshRuntimeLibrary
 {
     public interface WshShell
@@ -14,31 +13,5 @@ namespace IWshRuntimeLibrary
         string Description { get; set; }
         string TargetPath { get; set; }
         void Save();
-    }
-
-    public class WshShellClass : WshShell
-    {
-        public object CreateShortcut(string PathLink)
-        {
-            return new WshShortcut(PathLink);
-        }
-    }
-
-    public class WshShortcut : IWshShortcut
-    {
-        private readonly string _fullName;
-
-        public WshShortcut(string fullName)
-        {
-            _fullName = fullName;
-        }
-
-        public string Description { get; set; }
-        public string TargetPath { get; set; }
-
-        public void Save()
-        {
-            File.WriteAllLines(_fullName, new[] { "TargetPath=" + TargetPath, "Description=" + Description });
-        }
     }
 }

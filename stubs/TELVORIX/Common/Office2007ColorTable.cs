@@ -31,7 +31,7 @@ namespace TELVORIX.Common
 
         public static Color TabActiveTextColor(VisualStyle style, OfficeStyle officeStyle)
         {
-            return officeStyle == OfficeStyle.Dark ? Color.White : _titleActiveText[Index(style)];
+            return _titleActiveText[Index(style)];
         }
     }
 }

@@ -9,12 +9,10 @@ namespace TELVORIX.Common
         Office2007Black
     }
 
-    // Stand-in for the suite's OfficeStyle: the Office 2007 palette variants.
+    // Stand-in for the suite's OfficeStyle: the Office 2007 palette variant that the program's files name.
     public enum OfficeStyle
     {
-        Light,
-        LightEnhanced,
-        Dark
+        LightEnhanced
     }
 
     // Stand-in for the suite's PropogateName: the docking manager properties that it hands on to its captions.

@@ -11,8 +11,6 @@ namespace TELVORIX.Docking
     {
         private readonly List<WindowDetailCaption> _captions = new List<WindowDetailCaption>();
         private Font _captionFont = SystemInformation.MenuFont;
-        private Color _activeTextColor = SystemColors.ActiveCaptionText;
-        private Color _inactiveTextColor = SystemColors.ControlText;
 
         public DockingManager(VisualStyle style)
         {
@@ -20,7 +18,7 @@ namespace TELVORIX.Docking
             Factory = new DockingFactory();
         }
 
-        public VisualStyle Style { get; set; }
+        public VisualStyle Style { get; private set; }
 
         public DockingFactory Factory { get; private set; }
 
@@ -28,10 +26,10 @@ namespace TELVORIX.Docking
         public bool AllowSideCaptions { get; set; }
 
         /// <summary>The caption drawn is that of the active tab, shown.</summary>
-        public bool IsActiveAndVisibleTab { get; set; }
+        public bool IsActiveAndVisibleTab { get; private set; }
 
         /// <summary>The caption drawn is that of the active tab, auto-hidden.</summary>
-        public bool IsActiveAndHiddenTab { get; set; }
+        public bool IsActiveAndHiddenTab { get; private set; }
 
         public Font CaptionFont
         {
@@ -41,14 +39,12 @@ namespace TELVORIX.Docking
 
         public Color ActiveTextColor
         {
-            get { return _activeTextColor; }
-            set { _activeTextColor = value; Propogate(PropogateName.ActiveTextColor, value); }
+            get { return SystemColors.ActiveCaptionText; }
         }
 
         public Color InactiveTextColor
         {
-            get { return _inactiveTextColor; }
-            set { _inactiveTextColor = value; Propogate(PropogateName.InactiveTextColor, value); }
+            get { return SystemColors.ControlText; }
         }
 
         internal void Register(WindowDetailCaption caption) { _captions.Add(caption); }

@@ -30,11 +30,8 @@ namespace TELVORIX.Docking
 
         public Window(DockingManager manager)
         {
-            DockingManager = manager;
             Dock = DockStyle.Left;
         }
-
-        public DockingManager DockingManager { get; private set; }
 
         /// <summary>Smallest size that the window may be given; its caption adds its own height (or width).</summary>
         public Size MinimalSize { get; set; }

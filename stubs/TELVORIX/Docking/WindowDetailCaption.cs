@@ -1,6 +1,6 @@
 // Stand-in for the TELVORIX control suite's WindowDetailCaption: the caption detail of a docked window. It creates
-// the caption buttons through its subclass (CreateButtons), wires them to the handlers, and paints the whole caption
-// (background, border and title, vertical for a side caption) in OnPaint; the subclasses place the buttons.
+// the caption buttons through its subclass (CreateButtons), wires the close and auto-hide buttons, and paints the whole
+// caption (background, border and title, vertical for a side caption) in OnPaint; the subclasses place the buttons.
 using System;
 using System.Drawing;
 using System.Drawing.Imaging;
@@ -11,8 +11,6 @@ namespace TELVORIX.Docking
 {
     public abstract class WindowDetailCaption : Control
     {
-        protected DockingManager _manager;
-        protected WindowContent _windowContent;
         protected InertButton _buttonClose;
         protected InertButton _buttonAutoHide;
         protected InertButton _buttonMaximize;
@@ -25,10 +23,6 @@ namespace TELVORIX.Docking
         protected bool _floating;
 
         private readonly EventHandler _closeHandler;
-        private readonly EventHandler _restoreHandler;
-        private readonly EventHandler _invertAutoHideHandler;
-        private readonly ContextHandler _contextHandler;
-        private Window _parentWindow;
 
         protected WindowDetailCaption(DockingManager manager, WindowContent wc, Size fixedSize,
                                       EventHandler closeHandler, EventHandler restoreHandler,
@@ -38,12 +32,8 @@ namespace TELVORIX.Docking
                      ControlStyles.UserPaint | ControlStyles.ResizeRedraw, true);
             SetStyle(ControlStyles.Selectable, false);
 
-            _manager = manager;
-            _windowContent = wc;
+            DockingManager = manager;
             _closeHandler = closeHandler;
-            _restoreHandler = restoreHandler;
-            _invertAutoHideHandler = invertAutoHideHandler;
-            _contextHandler = contextHandler;
 
             Font = manager.CaptionFont;
             Dock = DockStyle.Top;
@@ -60,23 +50,10 @@ namespace TELVORIX.Docking
             manager.Register(this);
         }
 
-        public DockingManager DockingManager
-        {
-            get { return _manager; }
-        }
+        public DockingManager DockingManager { get; private set; }
 
         /// <summary>The window whose caption this is.</summary>
-        public Window ParentWindow
-        {
-            get { return _parentWindow; }
-            set
-            {
-                _parentWindow = value;
-                _fullGenerator = (value == null) ? null : value.Parent as IZoneMaximizeWindow;
-                if (_fullGenerator != null)
-                    CreateButtons();
-            }
-        }
+        public Window ParentWindow { get; set; }
 
         /// <summary>A docking manager setting has changed: the base takes the caption font.</summary>
         public virtual void PropogateNameValue(PropogateName name, object value)
@@ -112,20 +89,7 @@ namespace TELVORIX.Docking
 
         protected virtual void CreateMaxButton() { }
 
-        /// <summary>The base adds the maximize button when the window's zone can maximize it.</summary>
-        protected virtual void CreateButtons()
-        {
-            if ((_fullGenerator != null) && (_buttonMaximize == null))
-            {
-                CreateMaxButton();
-                if (_buttonMaximize != null)
-                {
-                    _buttonMaximize.Click += OnButtonMaximize;
-                    Controls.Add(_buttonMaximize);
-                    OnAddMaximizeInterface();
-                }
-            }
-        }
+        protected virtual void CreateButtons() { }
 
         protected override void OnResize(EventArgs e)
         {
@@ -134,39 +98,25 @@ namespace TELVORIX.Docking
                 RecalculateButtons();
         }
 
-        protected override void OnMouseUp(MouseEventArgs e)
-        {
-            base.OnMouseUp(e);
-            if ((e.Button == MouseButtons.Right) && (_contextHandler != null))
-                _contextHandler(PointToScreen(new Point(e.X, e.Y)));
-        }
-
-        protected override void OnDoubleClick(EventArgs e)
-        {
-            base.OnDoubleClick(e);
-            if (_restoreHandler != null)
-                _restoreHandler(this, e);
-        }
-
         protected override void OnPaint(PaintEventArgs e)
         {
             Graphics g = e.Graphics;
-            bool focused = (_parentWindow != null) && _parentWindow.ContainsFocus;
-            bool office2007 = _manager.Style != VisualStyle.Office2003;
+            bool focused = (ParentWindow != null) && ParentWindow.ContainsFocus;
+            bool office2007 = DockingManager.Style != VisualStyle.Office2003;
             Rectangle area = ClientRectangle;
 
             Color back, border, text;
             if (office2007)
             {
-                back = Office2007ColorTable.TitleActiveLight(_manager.Style);
-                border = Office2007ColorTable.TitleBorderColorDark(_manager.Style);
-                text = Office2007ColorTable.TitleActiveTextColor(_manager.Style);
+                back = Office2007ColorTable.TitleActiveLight(DockingManager.Style);
+                border = Office2007ColorTable.TitleBorderColorDark(DockingManager.Style);
+                text = Office2007ColorTable.TitleActiveTextColor(DockingManager.Style);
             }
             else
             {
                 back = focused ? SystemColors.ActiveCaption : SystemColors.InactiveCaption;
                 border = SystemColors.ControlDark;
-                text = focused ? _manager.ActiveTextColor : _manager.InactiveTextColor;
+                text = focused ? DockingManager.ActiveTextColor : DockingManager.InactiveTextColor;
             }
 
             using (Brush brush = new SolidBrush(back))
@@ -220,7 +170,7 @@ namespace TELVORIX.Docking
         protected override void Dispose(bool disposing)
         {
             if (disposing)
-                _manager.Unregister(this);
+                DockingManager.Unregister(this);
             base.Dispose(disposing);
         }
 
@@ -234,15 +184,6 @@ namespace TELVORIX.Docking
         {
             _pinned = !_pinned;
             UpdateAutoHideImage();
-            if (_invertAutoHideHandler != null)
-                _invertAutoHideHandler(this, e);
-        }
-
-        private void OnButtonMaximize(object sender, EventArgs e)
-        {
-            if (_restoreHandler != null)
-                _restoreHandler(this, e);
-            UpdateMaximizeImage();
         }
     }
 }

@@ -32,7 +32,7 @@ namespace Tree.Controls
         }
 
         /// <summary>The Office 2007 style that a group colouring stands for.</summary>
-        protected static VisualStyle VisualStyleFromGroupColouring(GroupColoring coloring)
+        protected internal static VisualStyle VisualStyleFromGroupColouring(GroupColoring coloring)
         {
             switch (coloring)
             {
@@ -51,14 +51,14 @@ namespace Tree.Controls
         }
 
         /// <summary>The two colours of a group node's gradient for the Office (non 2007) colouring: the darker first.</summary>
-        protected static void GetGroupColouringOffice(TreeControl tc, bool selected, bool hot, ref Color backColor1, ref Color backColor2)
+        protected internal static void GetGroupColouringOffice(TreeControl tc, bool selected, bool hot, ref Color backColor1, ref Color backColor2)
         {
             backColor1 = selected ? SystemColors.Highlight : (hot ? SystemColors.ControlDarkDark : SystemColors.ControlDark);
             backColor2 = SystemColors.ControlLightLight;
         }
 
         /// <summary>The text colour of a node.</summary>
-        protected static Color GetForeColor(TreeControl tc, Node n, bool hot, bool selected)
+        protected internal static Color GetForeColor(TreeControl tc, Node n, bool hot, bool selected)
         {
             return selected ? SystemColors.HighlightText : tc.ForeColor;
         }

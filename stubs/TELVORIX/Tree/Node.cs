@@ -24,7 +24,7 @@ namespace Tree.Controls
             Nodes = new NodeCollection();
         }
 
-        public string Text { get; set; }
+        public string Text { get; private set; }
 
         public bool Visible { get; set; }
 

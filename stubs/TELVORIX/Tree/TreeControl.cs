@@ -39,7 +39,7 @@ namespace Tree.Controls
         }
 
         /// <summary>Group nodes are drawn hot while the mouse is over them.</summary>
-        public bool GroupHotTrack { get; set; }
+        public bool GroupHotTrack { get; private set; }
 
         /// <summary>The node under the mouse.</summary>
         public Node TrackingNode
@@ -95,11 +95,10 @@ namespace Tree.Controls
         private void DrawGroup(Graphics g, Node n, Rectangle rect)
         {
             bool hot = GroupHotTrack && (_trackingNode == n);
-            Color back1, back2, fore;
+            Color back1 = Color.Empty, back2 = Color.Empty, fore;
             if (Office2007)
             {
-                VisualStyle style = (_groupColoring <= GroupColoring.Office2007BlueDark) ? VisualStyle.Office2007Blue
-                                  : (_groupColoring <= GroupColoring.Office2007SilverDark) ? VisualStyle.Office2007Silver : VisualStyle.Office2007Black;
+                VisualStyle style = GroupNodeVCbase.VisualStyleFromGroupColouring(_groupColoring);
                 back1 = Office2007ColorTable.TitleBorderColorDark(style);
                 back2 = Office2007ColorTable.TitleBorderColorLight(style);
                 fore = Office2007ColorTable.TitleActiveLight(style);
@@ -111,9 +110,8 @@ namespace Tree.Controls
             }
             else
             {
-                back1 = n.IsSelected ? SystemColors.Highlight : (hot ? SystemColors.ControlDarkDark : SystemColors.ControlDark);
-                back2 = SystemColors.ControlLightLight;
-                fore = n.IsSelected ? SystemColors.HighlightText : ForeColor;
+                GroupNodeVCbase.GetGroupColouringOffice(this, n.IsSelected, hot, ref back1, ref back2);
+                fore = GroupNodeVCbase.GetForeColor(this, n, hot, n.IsSelected);
             }
 
             using (Brush brush = new LinearGradientBrush(rect, back2, back1, LinearGradientMode.Vertical))
