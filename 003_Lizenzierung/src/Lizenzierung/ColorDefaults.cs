@@ -31,7 +31,6 @@ namespace Lizenzierung
         public Color this[string name]
         {
             get { return Scheme[name]; }
-            set { Scheme[name] = value; }
         }
 
         /// <summary>

@@ -32,7 +32,6 @@ namespace Lizenzierung
 	[Flags]
 	internal enum Flag
 	{
-		None = 0
 	}
 
 	internal enum FieldKind

@@ -230,9 +230,6 @@ namespace Lizenzierung
 	[Serializable]
 	internal class LicenseException : Exception
 	{
-		internal readonly NoticeType Notice;
-		internal readonly object Related;
-
 		public LicenseException(string message)
 			: base(message)
 		{
@@ -246,8 +243,6 @@ namespace Lizenzierung
 		public LicenseException(string message, Exception inner, NoticeType notice, object related)
 			: base(message, inner)
 		{
-			Notice = notice;
-			Related = related;
 		}
 
 		protected LicenseException(System.Runtime.Serialization.SerializationInfo info, System.Runtime.Serialization.StreamingContext context)

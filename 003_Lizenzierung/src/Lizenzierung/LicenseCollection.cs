@@ -21,10 +21,7 @@ namespace Lizenzierung
 		/// <summary>The licences of a licence file.</summary>
 		public LicenseCollection(BlendFunction owner)
 		{
-			Owner = owner;
 		}
-
-		internal readonly BlendFunction Owner;
 
 		#region ~Q ................................................. Property : This[Index]
 		[System.Runtime.CompilerServices.IndexerName("Item")]

@@ -3,7 +3,7 @@ using System.Windows.Forms;
 
 namespace Lizenzierung
 {
-	internal class LicenseEventArgs : EventArgs, r
+	internal class LicenseEventArgs : EventArgs
 	{
 		internal LicenseInfo2 LicenseValue;
 		internal EvaluationContext ContextValue;

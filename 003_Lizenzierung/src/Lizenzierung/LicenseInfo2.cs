@@ -16,7 +16,6 @@ namespace Lizenzierung
 
 		internal string KeyNameValue;
 		internal string SignatureValue;
-		internal bool ReadOnlyFlag;
 		internal readonly ItemCollection Aspects = new ItemCollection();
 
 		public LicenseInfo2()
@@ -26,7 +25,6 @@ namespace Lizenzierung
 		public string KeyName
 		{
 			get { return KeyNameValue; }
-			set { Validate(); KeyNameValue = value; }
 		}
 
 		public bool IsSigned
@@ -43,17 +41,9 @@ namespace Lizenzierung
 			get { return false; }
 		}
 
-		/// <summary>Throws when the licence is locked.</summary>
+		/// <summary>The check of XmlPersistable.ValidateContext: nothing locks a licence here, so nothing is refused.</summary>
 		public void Validate()
 		{
-			if (ReadOnlyFlag)
-				throw new LicenseException(StringTable.Get(413), StringTable.Get(846));
-		}
-
-		public void MakeReadOnly()
-		{
-			ReadOnlyFlag = true;
-			Aspects.MakeReadOnly();
 		}
 
 		public bool IsFromKey(string keyName)
@@ -100,7 +90,6 @@ namespace Lizenzierung
 		/// <summary>Reads a licence element; a child that cannot be read fails the whole licence.</summary>
 		public bool Load(XmlReader reader)
 		{
-			Validate();
 			Aspects.Clear();
 			KeyNameValue = reader.GetAttribute("Key-Name");
 			SignatureValue = reader.GetAttribute("Signature");

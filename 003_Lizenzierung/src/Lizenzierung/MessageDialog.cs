@@ -13,13 +13,10 @@ namespace Lizenzierung
         internal readonly StyledLabel TextLabel;
         internal readonly PictureBox IconBox;
         internal readonly FlowLayoutPanel ButtonBar;
-        internal readonly DialogOptions Options;
-        internal Exception ErrorValue;
         internal bool IsEmbeddedValue;
 
         public MessageDialog(string text, string caption, MessageBoxButtons buttons, MessageBoxIcon icon, MessageBoxDefaultButton defaultButton, DialogOptions options)
         {
-            Options = options;
             this.Text = caption ?? "";
             this.FormBorderStyle = FormBorderStyle.FixedDialog;
             this.MinimizeBox = false;
@@ -67,9 +64,7 @@ namespace Lizenzierung
         public static MessageDialog CreateExceptionDialog(IWin32Window owner, string defaultMessage, Exception ex, string messageId, DialogOptions options, MessageBoxButtons buttons)
         {
             string text = ex != null ? ex.Message : (messageId != null ? ResourceFormatter.Format(messageId) : defaultMessage);
-            MessageDialog box = new MessageDialog(text, null, buttons, MessageBoxIcon.Error, MessageBoxDefaultButton.Button1, options);
-            box.ErrorValue = ex;
-            return box;
+            return new MessageDialog(text, null, buttons, MessageBoxIcon.Error, MessageBoxDefaultButton.Button1, options);
         }
 
         public bool IsEmbedded
@@ -83,11 +78,6 @@ namespace Lizenzierung
                 IsEmbeddedValue = value;
                 this.ShowInTaskbar = !value;
             }
-        }
-
-        public Exception Error
-        {
-            get { return ErrorValue; }
         }
 
         internal static DialogResult[] ResultsOf(MessageBoxButtons buttons)

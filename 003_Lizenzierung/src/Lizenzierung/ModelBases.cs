@@ -128,8 +128,6 @@ namespace Lizenzierung
 	[Serializable]
 	internal abstract class ValidationBase : XmlPersistable
 	{
-		internal int StartValue;
-
 		/// <summary>Checks the aspect.</summary>
 		public virtual ConnectionState Validate(EvaluationContext context)
 		{
@@ -146,7 +144,6 @@ namespace Lizenzierung
 		public virtual void Start(EvaluationContext context, int value)
 		{
 			ValidateContext();
-			StartValue = value;
 		}
 	}
 

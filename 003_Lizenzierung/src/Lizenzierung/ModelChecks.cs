@@ -6,7 +6,6 @@ using System.IO;
 using System.Net;
 using System.Reflection;
 using System.Text;
-using System.Xml;
 
 namespace Lizenzierung
 {
@@ -264,15 +263,6 @@ namespace Lizenzierung
 				return File.Exists(address.LocalPath) ? new FileStream(address.LocalPath, FileMode.Open, FileAccess.Read, FileShare.Read) : null;
 			using (WebClient client = new WebClient())
 				return new MemoryStream(client.DownloadData(address));
-		}
-	}
-
-	internal static class ColorDefaultsWriter
-	{
-		/// <summary>Writes the colours of the theme (ColorScheme's Colors element).</summary>
-		internal static bool Save(this ColorDefaults theme, XmlWriter writer, SigningKey hint)
-		{
-			return theme.Scheme.WriteXml(writer, hint);
 		}
 	}
 }

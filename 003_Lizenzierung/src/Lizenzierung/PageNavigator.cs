@@ -21,7 +21,6 @@ namespace Lizenzierung
         internal EvaluationContext ContextValue;
         internal ColorDefaults ThemeValue;
         internal LicenseState Result;
-        internal bool BusyValue;
 
         /// <summary>
         /// occurs when the page opened by the host has navigated (Result holds where to)
@@ -64,11 +63,6 @@ namespace Lizenzierung
             this.KeyDown += new KeyEventHandler(OnKeyDown);
         }
 
-        public PageBase Page
-        {
-            get { return CurrentPage; }
-        }
-
         public EvaluationContext Context
         {
             get
@@ -94,10 +88,6 @@ namespace Lizenzierung
                     ThemeValue = new ColorDefaults(ColorDefaults.DefaultBaseColor);
                 }
                 return ThemeValue;
-            }
-            set
-            {
-                ThemeValue = value;
             }
         }
 
@@ -224,7 +214,6 @@ namespace Lizenzierung
 
         public void SetBusy(bool busy)
         {
-            BusyValue = busy;
             ButtonBar.Enabled = !busy;
             this.UseWaitCursor = busy;
         }

@@ -1,5 +1,3 @@
-using System.Collections;
-
 namespace Lizenzierung
 {
     /// <summary>
@@ -7,14 +5,7 @@ namespace Lizenzierung
     /// </summary>
     internal class PageParameters
     {
-        internal readonly Hashtable Values = new Hashtable();
         internal LicenseState ResultValue;
-
-        public object this[string name]
-        {
-            get { return Values[name]; }
-            set { Values[name] = value; }
-        }
 
         public LicenseState Result
         {

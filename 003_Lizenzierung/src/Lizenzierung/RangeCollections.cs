@@ -233,7 +233,6 @@ namespace Lizenzierung
 	internal sealed class t : RangeItemBase
 	{
 		internal readonly StringList Names = new StringList();
-		internal bool ReadOnlyFlag;
 
 		public t(string application)
 		{
@@ -290,7 +289,6 @@ namespace Lizenzierung
 
 		void RangeItemBase.MakeReadOnly()
 		{
-			ReadOnlyFlag = true;
 			Names.MakeReadOnly();
 		}
 	}
