@@ -77,33 +77,12 @@ Partial Friend Class BibDataset
     Public Class ReferenceRowChangeEvent2
         Inherits Global.System.EventArgs
         
-        Friend _eventRow As RecordRow2
-        
-        Friend _eventAction As Global.System.Data.DataRowAction
-        
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
         Public Sub New(ByVal row As RecordRow2, ByVal action As Global.System.Data.DataRowAction)
             MyBase.New
-            Me._eventRow = row
-            Me._eventAction = action
         End Sub
         
-        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
-         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
-        Public ReadOnly Property Row() As RecordRow2
-            Get
-                Return Me._eventRow
-            End Get
-        End Property
-        
-        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
-         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
-        Public ReadOnly Property Action() As Global.System.Data.DataRowAction
-            Get
-                Return Me._eventAction
-            End Get
-        End Property
     End Class
     
     '''<summary>
@@ -113,33 +92,12 @@ Partial Friend Class BibDataset
     Public Class KeywordRowChangeEvent
         Inherits Global.System.EventArgs
         
-        Friend _eventRow As DocumentRow
-        
-        Friend _eventAction As Global.System.Data.DataRowAction
-        
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
         Public Sub New(ByVal row As DocumentRow, ByVal action As Global.System.Data.DataRowAction)
             MyBase.New
-            Me._eventRow = row
-            Me._eventAction = action
         End Sub
         
-        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
-         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
-        Public ReadOnly Property Row() As DocumentRow
-            Get
-                Return Me._eventRow
-            End Get
-        End Property
-        
-        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
-         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
-        Public ReadOnly Property Action() As Global.System.Data.DataRowAction
-            Get
-                Return Me._eventAction
-            End Get
-        End Property
     End Class
     
     '''<summary>
@@ -149,33 +107,12 @@ Partial Friend Class BibDataset
     Public Class RowChangeEvent
         Inherits Global.System.EventArgs
         
-        Friend _eventRow As BibEntryRow
-        
-        Friend _eventAction As Global.System.Data.DataRowAction
-        
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
         Public Sub New(ByVal row As BibEntryRow, ByVal action As Global.System.Data.DataRowAction)
             MyBase.New
-            Me._eventRow = row
-            Me._eventAction = action
         End Sub
         
-        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
-         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
-        Public ReadOnly Property Row() As BibEntryRow
-            Get
-                Return Me._eventRow
-            End Get
-        End Property
-        
-        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
-         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
-        Public ReadOnly Property Action() As Global.System.Data.DataRowAction
-            Get
-                Return Me._eventAction
-            End Get
-        End Property
     End Class
     
     '''<summary>
@@ -185,33 +122,12 @@ Partial Friend Class BibDataset
     Public Class LinkRowChangeEvent
         Inherits Global.System.EventArgs
         
-        Friend _eventRow As AuthorRow
-        
-        Friend _eventAction As Global.System.Data.DataRowAction
-        
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
         Public Sub New(ByVal row As AuthorRow, ByVal action As Global.System.Data.DataRowAction)
             MyBase.New
-            Me._eventRow = row
-            Me._eventAction = action
         End Sub
         
-        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
-         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
-        Public ReadOnly Property Row() As AuthorRow
-            Get
-                Return Me._eventRow
-            End Get
-        End Property
-        
-        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
-         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
-        Public ReadOnly Property Action() As Global.System.Data.DataRowAction
-            Get
-                Return Me._eventAction
-            End Get
-        End Property
     End Class
     
     '''<summary>
@@ -221,33 +137,12 @@ Partial Friend Class BibDataset
     Public Class EntryRowChangeEvent
         Inherits Global.System.EventArgs
         
-        Friend _eventRow As EntryRow
-        
-        Friend _eventAction As Global.System.Data.DataRowAction
-        
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
         Public Sub New(ByVal row As EntryRow, ByVal action As Global.System.Data.DataRowAction)
             MyBase.New
-            Me._eventRow = row
-            Me._eventAction = action
         End Sub
         
-        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
-         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
-        Public ReadOnly Property Row() As EntryRow
-            Get
-                Return Me._eventRow
-            End Get
-        End Property
-        
-        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
-         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
-        Public ReadOnly Property Action() As Global.System.Data.DataRowAction
-            Get
-                Return Me._eventAction
-            End Get
-        End Property
     End Class
     
     '''<summary>
@@ -257,33 +152,12 @@ Partial Friend Class BibDataset
     Public Class LookupRowChangeEvent
         Inherits Global.System.EventArgs
         
-        Friend _eventRow As LookupDataRow
-        
-        Friend _eventAction As Global.System.Data.DataRowAction
-        
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
         Public Sub New(ByVal row As LookupDataRow, ByVal action As Global.System.Data.DataRowAction)
             MyBase.New
-            Me._eventRow = row
-            Me._eventAction = action
         End Sub
         
-        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
-         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
-        Public ReadOnly Property Row() As LookupDataRow
-            Get
-                Return Me._eventRow
-            End Get
-        End Property
-        
-        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
-         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
-        Public ReadOnly Property Action() As Global.System.Data.DataRowAction
-            Get
-                Return Me._eventAction
-            End Get
-        End Property
     End Class
     
     '''<summary>
@@ -293,33 +167,12 @@ Partial Friend Class BibDataset
     Public Class EntryRowChangeEvent2
         Inherits Global.System.EventArgs
         
-        Friend _eventRow As EntryDataRow
-        
-        Friend _eventAction As Global.System.Data.DataRowAction
-        
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
         Public Sub New(ByVal row As EntryDataRow, ByVal action As Global.System.Data.DataRowAction)
             MyBase.New
-            Me._eventRow = row
-            Me._eventAction = action
         End Sub
         
-        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
-         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
-        Public ReadOnly Property Row() As EntryDataRow
-            Get
-                Return Me._eventRow
-            End Get
-        End Property
-        
-        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
-         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
-        Public ReadOnly Property Action() As Global.System.Data.DataRowAction
-            Get
-                Return Me._eventAction
-            End Get
-        End Property
     End Class
     
     '''<summary>
@@ -329,33 +182,12 @@ Partial Friend Class BibDataset
     Public Class RowChangeEvent2
         Inherits Global.System.EventArgs
         
-        Friend _eventRow As BibDataRow
-        
-        Friend _eventAction As Global.System.Data.DataRowAction
-        
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
         Public Sub New(ByVal row As BibDataRow, ByVal action As Global.System.Data.DataRowAction)
             MyBase.New
-            Me._eventRow = row
-            Me._eventAction = action
         End Sub
         
-        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
-         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
-        Public ReadOnly Property Row() As BibDataRow
-            Get
-                Return Me._eventRow
-            End Get
-        End Property
-        
-        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
-         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
-        Public ReadOnly Property Action() As Global.System.Data.DataRowAction
-            Get
-                Return Me._eventAction
-            End Get
-        End Property
     End Class
     
     '''<summary>
@@ -365,33 +197,12 @@ Partial Friend Class BibDataset
     Public Class BibRow2ChangeEvent
         Inherits Global.System.EventArgs
         
-        Friend _eventRow As BibRow2
-        
-        Friend _eventAction As Global.System.Data.DataRowAction
-        
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
         Public Sub New(ByVal row As BibRow2, ByVal action As Global.System.Data.DataRowAction)
             MyBase.New
-            Me._eventRow = row
-            Me._eventAction = action
         End Sub
         
-        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
-         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
-        Public ReadOnly Property Row() As BibRow2
-            Get
-                Return Me._eventRow
-            End Get
-        End Property
-        
-        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
-         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
-        Public ReadOnly Property Action() As Global.System.Data.DataRowAction
-            Get
-                Return Me._eventAction
-            End Get
-        End Property
     End Class
     
     '''<summary>
@@ -401,33 +212,12 @@ Partial Friend Class BibDataset
     Public Class EntryRowChangeEvent3
         Inherits Global.System.EventArgs
         
-        Friend _eventRow As EntryRow3
-        
-        Friend _eventAction As Global.System.Data.DataRowAction
-        
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
         Public Sub New(ByVal row As EntryRow3, ByVal action As Global.System.Data.DataRowAction)
             MyBase.New
-            Me._eventRow = row
-            Me._eventAction = action
         End Sub
         
-        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
-         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
-        Public ReadOnly Property Row() As EntryRow3
-            Get
-                Return Me._eventRow
-            End Get
-        End Property
-        
-        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
-         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
-        Public ReadOnly Property Action() As Global.System.Data.DataRowAction
-            Get
-                Return Me._eventAction
-            End Get
-        End Property
     End Class
     
     '''<summary>
@@ -437,33 +227,12 @@ Partial Friend Class BibDataset
     Public Class MeasurementRowChangeEvent
         Inherits Global.System.EventArgs
         
-        Friend _eventRow As MeasurementRow
-        
-        Friend _eventAction As Global.System.Data.DataRowAction
-        
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
         Public Sub New(ByVal row As MeasurementRow, ByVal action As Global.System.Data.DataRowAction)
             MyBase.New
-            Me._eventRow = row
-            Me._eventAction = action
         End Sub
         
-        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
-         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
-        Public ReadOnly Property Row() As MeasurementRow
-            Get
-                Return Me._eventRow
-            End Get
-        End Property
-        
-        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
-         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
-        Public ReadOnly Property Action() As Global.System.Data.DataRowAction
-            Get
-                Return Me._eventAction
-            End Get
-        End Property
     End Class
     
     '''<summary>
@@ -473,33 +242,12 @@ Partial Friend Class BibDataset
     Public Class BibRowChangeEvent
         Inherits Global.System.EventArgs
         
-        Friend _eventRow As BibRow
-        
-        Friend _eventAction As Global.System.Data.DataRowAction
-        
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
         Public Sub New(ByVal row As BibRow, ByVal action As Global.System.Data.DataRowAction)
             MyBase.New
-            Me._eventRow = row
-            Me._eventAction = action
         End Sub
         
-        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
-         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
-        Public ReadOnly Property Row() As BibRow
-            Get
-                Return Me._eventRow
-            End Get
-        End Property
-        
-        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
-         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
-        Public ReadOnly Property Action() As Global.System.Data.DataRowAction
-            Get
-                Return Me._eventAction
-            End Get
-        End Property
     End Class
     
     '''<summary>
@@ -509,33 +257,12 @@ Partial Friend Class BibDataset
     Public Class BibRowChangeEvent3
         Inherits Global.System.EventArgs
         
-        Friend _eventRow As BibTableRow
-        
-        Friend _eventAction As Global.System.Data.DataRowAction
-        
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
         Public Sub New(ByVal row As BibTableRow, ByVal action As Global.System.Data.DataRowAction)
             MyBase.New
-            Me._eventRow = row
-            Me._eventAction = action
         End Sub
         
-        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
-         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
-        Public ReadOnly Property Row() As BibTableRow
-            Get
-                Return Me._eventRow
-            End Get
-        End Property
-        
-        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
-         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
-        Public ReadOnly Property Action() As Global.System.Data.DataRowAction
-            Get
-                Return Me._eventAction
-            End Get
-        End Property
     End Class
     
     '''<summary>
@@ -545,33 +272,12 @@ Partial Friend Class BibDataset
     Public Class ReferenceRow2ChangeEvent
         Inherits Global.System.EventArgs
         
-        Friend _eventRow As ReferenceRow2
-        
-        Friend _eventAction As Global.System.Data.DataRowAction
-        
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
         Public Sub New(ByVal row As ReferenceRow2, ByVal action As Global.System.Data.DataRowAction)
             MyBase.New
-            Me._eventRow = row
-            Me._eventAction = action
         End Sub
         
-        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
-         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
-        Public ReadOnly Property Row() As ReferenceRow2
-            Get
-                Return Me._eventRow
-            End Get
-        End Property
-        
-        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
-         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
-        Public ReadOnly Property Action() As Global.System.Data.DataRowAction
-            Get
-                Return Me._eventAction
-            End Get
-        End Property
     End Class
     
     '''<summary>
@@ -581,33 +287,12 @@ Partial Friend Class BibDataset
     Public Class PublicationRowChangeEvent
         Inherits Global.System.EventArgs
         
-        Friend _eventRow As PublicationRow
-        
-        Friend _eventAction As Global.System.Data.DataRowAction
-        
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
         Public Sub New(ByVal row As PublicationRow, ByVal action As Global.System.Data.DataRowAction)
             MyBase.New
-            Me._eventRow = row
-            Me._eventAction = action
         End Sub
         
-        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
-         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
-        Public ReadOnly Property Row() As PublicationRow
-            Get
-                Return Me._eventRow
-            End Get
-        End Property
-        
-        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
-         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
-        Public ReadOnly Property Action() As Global.System.Data.DataRowAction
-            Get
-                Return Me._eventAction
-            End Get
-        End Property
     End Class
     
     '''<summary>
@@ -653,33 +338,12 @@ Partial Friend Class BibDataset
     Public Class RecordRowChangeEvent2
         Inherits Global.System.EventArgs
         
-        Friend _eventRow As RecordRow
-        
-        Friend _eventAction As Global.System.Data.DataRowAction
-        
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
         Public Sub New(ByVal row As RecordRow, ByVal action As Global.System.Data.DataRowAction)
             MyBase.New
-            Me._eventRow = row
-            Me._eventAction = action
         End Sub
         
-        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
-         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
-        Public ReadOnly Property Row() As RecordRow
-            Get
-                Return Me._eventRow
-            End Get
-        End Property
-        
-        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
-         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
-        Public ReadOnly Property Action() As Global.System.Data.DataRowAction
-            Get
-                Return Me._eventAction
-            End Get
-        End Property
     End Class
     
     '''<summary>
@@ -689,33 +353,12 @@ Partial Friend Class BibDataset
     Public Class EntryRow2ChangeEvent
         Inherits Global.System.EventArgs
         
-        Friend _eventRow As EntryRow2
-        
-        Friend _eventAction As Global.System.Data.DataRowAction
-        
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
         Public Sub New(ByVal row As EntryRow2, ByVal action As Global.System.Data.DataRowAction)
             MyBase.New
-            Me._eventRow = row
-            Me._eventAction = action
         End Sub
         
-        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
-         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
-        Public ReadOnly Property Row() As EntryRow2
-            Get
-                Return Me._eventRow
-            End Get
-        End Property
-        
-        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
-         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
-        Public ReadOnly Property Action() As Global.System.Data.DataRowAction
-            Get
-                Return Me._eventAction
-            End Get
-        End Property
     End Class
     
     '''<summary>
@@ -761,33 +404,12 @@ Partial Friend Class BibDataset
     Public Class BibEntryRowChangeEvent
         Inherits Global.System.EventArgs
         
-        Friend _eventRow As BibEntryRow2
-        
-        Friend _eventAction As Global.System.Data.DataRowAction
-        
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
         Public Sub New(ByVal row As BibEntryRow2, ByVal action As Global.System.Data.DataRowAction)
             MyBase.New
-            Me._eventRow = row
-            Me._eventAction = action
         End Sub
         
-        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
-         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
-        Public ReadOnly Property Row() As BibEntryRow2
-            Get
-                Return Me._eventRow
-            End Get
-        End Property
-        
-        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
-         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
-        Public ReadOnly Property Action() As Global.System.Data.DataRowAction
-            Get
-                Return Me._eventAction
-            End Get
-        End Property
     End Class
     
     '''<summary>
@@ -797,33 +419,12 @@ Partial Friend Class BibDataset
     Public Class BibRowChangeEvent2
         Inherits Global.System.EventArgs
         
-        Friend _eventRow As BibRecord
-        
-        Friend _eventAction As Global.System.Data.DataRowAction
-        
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
         Public Sub New(ByVal row As BibRecord, ByVal action As Global.System.Data.DataRowAction)
             MyBase.New
-            Me._eventRow = row
-            Me._eventAction = action
         End Sub
         
-        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
-         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
-        Public ReadOnly Property Row() As BibRecord
-            Get
-                Return Me._eventRow
-            End Get
-        End Property
-        
-        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
-         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
-        Public ReadOnly Property Action() As Global.System.Data.DataRowAction
-            Get
-                Return Me._eventAction
-            End Get
-        End Property
     End Class
     
     '''<summary>
@@ -833,33 +434,12 @@ Partial Friend Class BibDataset
     Public Class ReferenceRowChangeEvent
         Inherits Global.System.EventArgs
         
-        Friend _eventRow As ReferenceRow
-        
-        Friend _eventAction As Global.System.Data.DataRowAction
-        
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
         Public Sub New(ByVal row As ReferenceRow, ByVal action As Global.System.Data.DataRowAction)
             MyBase.New
-            Me._eventRow = row
-            Me._eventAction = action
         End Sub
         
-        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
-         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
-        Public ReadOnly Property Row() As ReferenceRow
-            Get
-                Return Me._eventRow
-            End Get
-        End Property
-        
-        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
-         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
-        Public ReadOnly Property Action() As Global.System.Data.DataRowAction
-            Get
-                Return Me._eventAction
-            End Get
-        End Property
     End Class
     
 End Class

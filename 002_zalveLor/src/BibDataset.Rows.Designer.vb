@@ -269,28 +269,6 @@ Partial Friend Class BibDataset
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
-        Public Property First() As Long
-            Get
-                Return CType(Me(Me.TypedTable.FirstColumn),Long)
-            End Get
-            Set
-                Me(Me.TypedTable.FirstColumn) = value
-            End Set
-        End Property
-        
-        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
-         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
-        Public Property Second() As Long
-            Get
-                Return CType(Me(Me.TypedTable.SecondColumn),Long)
-            End Get
-            Set
-                Me(Me.TypedTable.SecondColumn) = value
-            End Set
-        End Property
-        
-        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
-         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
         Public Property TargetId() As Long
             Get
                 Return CType(Me(Me.TypedTable.TargetIdColumn),Long)
@@ -341,34 +319,12 @@ Partial Friend Class BibDataset
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
-        Public Property Id() As Long
-            Get
-                Return CType(Me(Me.TypedTable.IdColumnField),Long)
-            End Get
-            Set
-                Me(Me.TypedTable.IdColumnField) = value
-            End Set
-        End Property
-        
-        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
-         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
         Public Property Key() As Long
             Get
                 Return CType(Me(Me.TypedTable.KeyColumnField),Long)
             End Get
             Set
                 Me(Me.TypedTable.KeyColumnField) = value
-            End Set
-        End Property
-        
-        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
-         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
-        Public Property Value() As Double
-            Get
-                Return CType(Me(Me.TypedTable.ValueColumnField),Double)
-            End Get
-            Set
-                Me(Me.TypedTable.ValueColumnField) = value
             End Set
         End Property
         
@@ -391,91 +347,11 @@ Partial Friend Class BibDataset
     Partial Public Class BibEntryRow2
         Inherits Global.System.Data.DataRow
         
-        Friend TypedTable As BibEntryTable2
-        
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
         Friend Sub New(ByVal rb As Global.System.Data.DataRowBuilder)
             MyBase.New(rb)
-            Me.TypedTable = CType(Me.Table,BibEntryTable2)
         End Sub
-        
-        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
-         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
-        Public Property Id() As Long
-            Get
-                Return CType(Me(Me.TypedTable.ColumnId),Long)
-            End Get
-            Set
-                Me(Me.TypedTable.ColumnId) = value
-            End Set
-        End Property
-        
-        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
-         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
-        Public Property Code() As String
-            Get
-                Return CType(Me(Me.TypedTable.ColumnCode),String)
-            End Get
-            Set
-                Me(Me.TypedTable.ColumnCode) = value
-            End Set
-        End Property
-        
-        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
-         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
-        Public Property Title() As String
-            Get
-                Return CType(Me(Me.TypedTable.ColumnTitle),String)
-            End Get
-            Set
-                Me(Me.TypedTable.ColumnTitle) = value
-            End Set
-        End Property
-        
-        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
-         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
-        Public Property Author() As String
-            Get
-                Return CType(Me(Me.TypedTable.ColumnAuthor),String)
-            End Get
-            Set
-                Me(Me.TypedTable.ColumnAuthor) = value
-            End Set
-        End Property
-        
-        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
-         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
-        Public Property PageStart() As Long
-            Get
-                Return CType(Me(Me.TypedTable.ColumnPageStart),Long)
-            End Get
-            Set
-                Me(Me.TypedTable.ColumnPageStart) = value
-            End Set
-        End Property
-        
-        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
-         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
-        Public Property PageEnd() As Long
-            Get
-                Return CType(Me(Me.TypedTable.ColumnPageEnd),Long)
-            End Get
-            Set
-                Me(Me.TypedTable.ColumnPageEnd) = value
-            End Set
-        End Property
-        
-        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
-         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
-        Public Property Volume() As Long
-            Get
-                Return CType(Me(Me.TypedTable.ColumnVolume),Long)
-            End Get
-            Set
-                Me(Me.TypedTable.ColumnVolume) = value
-            End Set
-        End Property
         
     End Class
     
@@ -493,28 +369,6 @@ Partial Friend Class BibDataset
             MyBase.New(rb)
             Me.TypedTable = CType(Me.Table,BibTable05)
         End Sub
-        
-        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
-         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
-        Public Property Key() As Long
-            Get
-                Return CType(Me(Me.TypedTable.ColumnKey),Long)
-            End Get
-            Set
-                Me(Me.TypedTable.ColumnKey) = value
-            End Set
-        End Property
-        
-        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
-         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
-        Public Property Number() As Long
-            Get
-                Return CType(Me(Me.TypedTable.ColumnNumber),Long)
-            End Get
-            Set
-                Me(Me.TypedTable.ColumnNumber) = value
-            End Set
-        End Property
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
@@ -629,69 +483,11 @@ Partial Friend Class BibDataset
     Partial Public Class LookupDataRow
         Inherits Global.System.Data.DataRow
         
-        Friend TypedTable As BibTable15
-        
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
         Friend Sub New(ByVal rb As Global.System.Data.DataRowBuilder)
             MyBase.New(rb)
-            Me.TypedTable = CType(Me.Table,BibTable15)
         End Sub
-        
-        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
-         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
-        Public Property Id() As Long
-            Get
-                Return CType(Me(Me.TypedTable.IdColumn),Long)
-            End Get
-            Set
-                Me(Me.TypedTable.IdColumn) = value
-            End Set
-        End Property
-        
-        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
-         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
-        Public Property Name() As Long
-            Get
-                Return CType(Me(Me.TypedTable.NameColumn),Long)
-            End Get
-            Set
-                Me(Me.TypedTable.NameColumn) = value
-            End Set
-        End Property
-        
-        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
-         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
-        Public Property FirstNumber() As Long
-            Get
-                Return CType(Me(Me.TypedTable.FirstNumberColumn),Long)
-            End Get
-            Set
-                Me(Me.TypedTable.FirstNumberColumn) = value
-            End Set
-        End Property
-        
-        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
-         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
-        Public Property SecondNumber() As Long
-            Get
-                Return CType(Me(Me.TypedTable.SecondNumberColumn),Long)
-            End Get
-            Set
-                Me(Me.TypedTable.SecondNumberColumn) = value
-            End Set
-        End Property
-        
-        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
-         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
-        Public Property Text() As String
-            Get
-                Return CType(Me(Me.TypedTable.TextColumn),String)
-            End Get
-            Set
-                Me(Me.TypedTable.TextColumn) = value
-            End Set
-        End Property
         
     End Class
     
@@ -712,144 +508,12 @@ Partial Friend Class BibDataset
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
-        Public Property Id() As Long
-            Get
-                Return CType(Me(Me.TypedTable._idColumn),Long)
-            End Get
-            Set
-                Me(Me.TypedTable._idColumn) = value
-            End Set
-        End Property
-        
-        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
-         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
-        Public Property Number() As Long
-            Get
-                Return CType(Me(Me.TypedTable._numberColumn),Long)
-            End Get
-            Set
-                Me(Me.TypedTable._numberColumn) = value
-            End Set
-        End Property
-        
-        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
-         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
         Public Property Key() As String
             Get
                 Return CType(Me(Me.TypedTable._keyColumn),String)
             End Get
             Set
                 Me(Me.TypedTable._keyColumn) = value
-            End Set
-        End Property
-        
-        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
-         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
-        Public Property Code() As String
-            Get
-                Return CType(Me(Me.TypedTable._codeColumn),String)
-            End Get
-            Set
-                Me(Me.TypedTable._codeColumn) = value
-            End Set
-        End Property
-        
-        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
-         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
-        Public Property Kind() As String
-            Get
-                Return CType(Me(Me.TypedTable._kindColumn),String)
-            End Get
-            Set
-                Me(Me.TypedTable._kindColumn) = value
-            End Set
-        End Property
-        
-        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
-         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
-        Public Property Title() As String
-            Get
-                Return CType(Me(Me.TypedTable._titleColumn),String)
-            End Get
-            Set
-                Me(Me.TypedTable._titleColumn) = value
-            End Set
-        End Property
-        
-        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
-         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
-        Public Property Authors() As String
-            Get
-                Return CType(Me(Me.TypedTable._authorsColumn),String)
-            End Get
-            Set
-                Me(Me.TypedTable._authorsColumn) = value
-            End Set
-        End Property
-        
-        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
-         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
-        Public Property Source() As String
-            Get
-                Return CType(Me(Me.TypedTable._sourceColumn),String)
-            End Get
-            Set
-                Me(Me.TypedTable._sourceColumn) = value
-            End Set
-        End Property
-        
-        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
-         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
-        Public Property Volume() As String
-            Get
-                Return CType(Me(Me.TypedTable._volumeColumn),String)
-            End Get
-            Set
-                Me(Me.TypedTable._volumeColumn) = value
-            End Set
-        End Property
-        
-        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
-         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
-        Public Property Pages() As String
-            Get
-                Return CType(Me(Me.TypedTable._pagesColumn),String)
-            End Get
-            Set
-                Me(Me.TypedTable._pagesColumn) = value
-            End Set
-        End Property
-        
-        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
-         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
-        Public Property Publisher() As String
-            Get
-                Return CType(Me(Me.TypedTable._publisherColumn),String)
-            End Get
-            Set
-                Me(Me.TypedTable._publisherColumn) = value
-            End Set
-        End Property
-        
-        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
-         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
-        Public Property Year() As Long
-            Get
-                Return CType(Me(Me.TypedTable._yearColumn),Long)
-            End Get
-            Set
-                Me(Me.TypedTable._yearColumn) = value
-            End Set
-        End Property
-        
-        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
-         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
-        Public Property Revision() As Long
-            Get
-                Return CType(Me(Me.TypedTable._revisionColumn),Long)
-            End Get
-            Set
-                Me(Me.TypedTable._revisionColumn) = value
             End Set
         End Property
         
@@ -861,91 +525,11 @@ Partial Friend Class BibDataset
     Partial Public Class BibTableRow
         Inherits Global.System.Data.DataRow
         
-        Friend TypedTable As BibTable
-        
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
         Friend Sub New(ByVal rb As Global.System.Data.DataRowBuilder)
             MyBase.New(rb)
-            Me.TypedTable = CType(Me.Table,BibTable)
         End Sub
-        
-        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
-         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
-        Public Property Id() As Long
-            Get
-                Return CType(Me(Me.TypedTable.IdColumn),Long)
-            End Get
-            Set
-                Me(Me.TypedTable.IdColumn) = value
-            End Set
-        End Property
-        
-        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
-         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
-        Public Property Sequence() As Long
-            Get
-                Return CType(Me(Me.TypedTable.SequenceColumn),Long)
-            End Get
-            Set
-                Me(Me.TypedTable.SequenceColumn) = value
-            End Set
-        End Property
-        
-        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
-         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
-        Public Property Title() As String
-            Get
-                Return CType(Me(Me.TypedTable.TitleColumn),String)
-            End Get
-            Set
-                Me(Me.TypedTable.TitleColumn) = value
-            End Set
-        End Property
-        
-        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
-         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
-        Public Property Published() As Boolean
-            Get
-                Return CType(Me(Me.TypedTable.PublishedColumn),Boolean)
-            End Get
-            Set
-                Me(Me.TypedTable.PublishedColumn) = value
-            End Set
-        End Property
-        
-        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
-         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
-        Public Property Code() As String
-            Get
-                Return CType(Me(Me.TypedTable.CodeColumn),String)
-            End Get
-            Set
-                Me(Me.TypedTable.CodeColumn) = value
-            End Set
-        End Property
-        
-        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
-         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
-        Public Property Summary() As String
-            Get
-                Return CType(Me(Me.TypedTable.SummaryColumn),String)
-            End Get
-            Set
-                Me(Me.TypedTable.SummaryColumn) = value
-            End Set
-        End Property
-        
-        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
-         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
-        Public Property Content() As String
-            Get
-                Return CType(Me(Me.TypedTable.ContentColumn),String)
-            End Get
-            Set
-                Me(Me.TypedTable.ContentColumn) = value
-            End Set
-        End Property
         
     End Class
     
@@ -955,13 +539,10 @@ Partial Friend Class BibDataset
     Partial Public Class DetailRow
         Inherits Global.System.Data.DataRow
         
-        Friend TypedTable As AnyContentTable
-        
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
         Friend Sub New(ByVal rb As Global.System.Data.DataRowBuilder)
             MyBase.New(rb)
-            Me.TypedTable = CType(Me.Table,AnyContentTable)
         End Sub
         
     End Class

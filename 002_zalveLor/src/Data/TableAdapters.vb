@@ -211,18 +211,6 @@ Namespace Data
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
-        Public Overridable Function FillByGruppe(ByVal dataTable As TextDataset.EntryTable, ByVal Gruppe As Long) As Integer
-            Me.Adapter.SelectCommand = Me.Commands(1)
-            Me.Adapter.SelectCommand.Parameters(0).Value = CType(Gruppe,Long)
-            If (Me.ClearBeforeFill = true) Then
-                dataTable.Clear
-            End If
-            Dim returnValue As Integer = Me.Adapter.Fill(dataTable)
-            Return returnValue
-        End Function
-        
-        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
-         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
         Public Overridable Function GetDataByGruppe(ByVal Gruppe As Long) As TextDataset.EntryTable
             Me.Adapter.SelectCommand = Me.Commands(1)
             Me.Adapter.SelectCommand.Parameters(0).Value = CType(Gruppe,Long)
