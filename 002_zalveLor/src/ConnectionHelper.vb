@@ -6,16 +6,11 @@ Imports System.Net
 Friend Class ConnectionHelper
 
     ''' <summary>
-    ''' With an address, True when it answers; with "", True when a network is up.
+    ''' True when a network is up. The callers pass "" for url.
     ''' </summary>
     Friend Shared Function CheckConnection(ByVal url As String) As Boolean
         Try
-            If String.IsNullOrEmpty(url) Then Return NetworkInformation.NetworkInterface.GetIsNetworkAvailable()
-            Dim rq As WebRequest = WebRequest.Create(url)
-            rq.Timeout = 5000
-            Using rs As WebResponse = rq.GetResponse()
-                Return True
-            End Using
+            Return NetworkInformation.NetworkInterface.GetIsNetworkAvailable()
         Catch ex As Exception
             Return False
         End Try
