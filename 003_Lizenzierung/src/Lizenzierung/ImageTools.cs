@@ -177,7 +177,7 @@ namespace Lizenzierung
 							Image.UnlockBits(input);
 						if (dest != null && result != null)
 					result.UnlockBits(dest);}
-			return result;
+			return preserveAlpha ? result : Image;
 		}
 
 		/// <summary>
@@ -671,7 +671,7 @@ namespace Lizenzierung
 		/// </summary>
 		private static byte _Alpha_Adjust_Col(int v, int Amount)
 		{
-			int c = ((int)(v * 255/(255-(Amount))));
+			int c = (Amount == 255) ? ((v > 0) ? 255 : 0) : ((int)(v * 255/(255-(Amount))));
 			return (c > 255) ? (byte)255 : (byte)c;
 		}
 
@@ -697,7 +697,7 @@ namespace Lizenzierung
 		/// </summary>
 		private static byte _Alpha_Invert_Col(int v, int Amount)
 		{
-			int c = 255-((255*(255-v)/Amount));
+			int c = (Amount == 0) ? ((v == 255) ? 255 : 0) : (255-((255*(255-v)/Amount)));
 			return (c < 0) ? (byte)0 : (byte)c;
 		}
 		#endregion
