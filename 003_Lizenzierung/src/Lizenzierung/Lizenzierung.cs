@@ -782,15 +782,22 @@ namespace Lizenzierung
 				return true;
 			}
 
+			Color baseColor = this["Base"];
+
+			if (baseColor == Color.Empty)
+			{
+				baseColor = ColorDefaults.DefaultBaseColor;
+			}
+
 			ColorScheme defaults = new ColorScheme();
 
-			defaults.ApplyBaseColor(this["Base"], true);
+			defaults.ApplyBaseColor(baseColor, true);
 
 			writer.WriteStartElement("Colors");
 
-			if (this["Base"] != ColorDefaults.DefaultBaseColor)
+			if (baseColor != ColorDefaults.DefaultBaseColor)
 			{
-				writer.WriteAttributeString("Base", ImageTools.ToDisplayString(this["Base"]));
+				writer.WriteAttributeString("Base", ImageTools.ToDisplayString(baseColor));
 			}
 
 			foreach (DictionaryEntry entry in Items)
@@ -811,13 +818,15 @@ namespace Lizenzierung
 		internal override bool HasItems()
 		{
 			// make sure the base color is not empty.
-			if (this["Base"] == Color.Empty)
+			Color baseColor = this["Base"];
+
+			if (baseColor == Color.Empty)
 			{
-				this["Base"] = ColorDefaults.DefaultBaseColor;
+				baseColor = ColorDefaults.DefaultBaseColor;
 			}
 
 			// check for an overridden default base color.			
-			if (this["Base"] != ColorDefaults.DefaultBaseColor)
+			if (baseColor != ColorDefaults.DefaultBaseColor)
 			{
 				return true;
 			}
@@ -825,7 +834,7 @@ namespace Lizenzierung
 			// check for a different calculated color.
 			ColorScheme defaults = new ColorScheme();
 
-			defaults.ApplyBaseColor(this["Base"], true);
+			defaults.ApplyBaseColor(baseColor, true);
 			
 			foreach (DictionaryEntry entry in Items)
 			{
@@ -1297,8 +1306,11 @@ namespace Lizenzierung
 
 							try
 							{
-								Image image = Image.FromStream(buffer);
-								Items.Add(name, image);
+								using (Image loaded = Image.FromStream(buffer))
+								{
+									Image image = new Bitmap(loaded);
+									Items.Add(name, image);
+								}
 							}
 							finally
 							{
