@@ -1115,7 +1115,11 @@ namespace Lizenzierung {
                         int endPosition;
                         this.Owner._output.Length = 0;
                         this.Owner._output.Append(base.Text);
-                        if (!this.Owner.ReplaceRange(this.Owner._output, text, selectionStart, selectionStart + selectionLength, out endPosition)) {
+                        if (!((selectionLength > 0)
+                                ? this.Owner.ReplaceRange(this.Owner._output, text, selectionStart, (selectionStart + selectionLength) - 1, out endPosition)
+                                : this.InsertMode
+                                    ? this.Owner.ReplaceRange(this.Owner._output, text, selectionStart, -1, out endPosition)
+                                    : this.Owner.InsertAt(this.Owner._output, text, selectionStart, out endPosition))) {
                             return false;
                         }
                         this.SetTextWithUndo(this.Owner._output.ToString(), false);

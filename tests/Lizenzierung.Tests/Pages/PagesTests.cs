@@ -30,6 +30,23 @@ namespace Lizenzierung.Tests.Pages
             Assert.Equal("abX12", edit.Text);
         }
 
+        [Fact]
+        public void PasteReplacesTheSelectionAndInsertsAtTheCaret()
+        {
+            MaskedEdit edit = new MaskedEdit();
+            edit.Mask = "XXXXX-XXXXX";
+            edit.Text = "abcde12345";
+            edit.SelectionStart = 1;
+            edit.SelectionLength = 2;
+            edit.SelectedText = "xy";
+            Assert.Equal("AXYDE-12345", edit.Text);
+            edit.Text = "abc";
+            edit.SelectionStart = 1;
+            edit.SelectionLength = 0;
+            edit.SelectedText = "z";
+            Assert.Equal("AZBC", edit.Text.TrimEnd(' ', '-', '_'));
+        }
+
         [Theory]
         [InlineData("XXXXX-XXXXX", "abc!e12345")]
         [InlineData("XXXXX-XXXXX", "abcde123456")]
