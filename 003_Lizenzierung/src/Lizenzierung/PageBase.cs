@@ -286,7 +286,7 @@ namespace Lizenzierung
 
         protected DialogResult ShowMessage(string messageId)
         {
-            return this.ShowMessage(messageId, null, MessageBoxButtons.OK, MessageBoxIcon.None);
+            return this.ShowMessage(messageId, null, null, MessageBoxButtons.OK, MessageBoxIcon.None, MessageBoxDefaultButton.Button1, DialogOptions.NoError, null);
         }
 
         /// <summary>
