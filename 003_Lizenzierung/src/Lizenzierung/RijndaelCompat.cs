@@ -94,7 +94,7 @@ namespace Lizenzierung
                     parameters [3].ParameterType == typeof(int) &&
                     parameters [4].ParameterType == typeof(int) &&
                     parameters [5].ParameterType == typeof(PaddingMode) &&
-                    parameters [6].ParameterType.Name == "CryptoUnmanagedTransform")
+                    parameters [6].ParameterType.Name == "RijndaelManagedTransformMode")
                 {
                     // if we find a constructor with the right combination of parameters, then we need
                     // to invoke that constructor to generate our encryption/decryption instance
