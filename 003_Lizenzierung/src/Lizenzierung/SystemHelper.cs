@@ -331,9 +331,9 @@ namespace Lizenzierung
             {
               int pos = cult.IndexOf(';');
               culture = new CultureInfo(pos == -1 ? cult : cult.Substring(0, pos));
-              culture = ApplyUiCulture(culture);
+              ApplyUiCulture(culture);
               if (CultureInfo.CurrentUICulture != res)
-                return culture;
+                return CultureInfo.CurrentUICulture;
             }
             catch (ArgumentException)
             {
@@ -558,8 +558,6 @@ namespace Lizenzierung
             while (read > 0)
             {
               memory.Write(buffer, 0, read);
-              if (read < buffer.Length)
-                break;
               read = stream.Read(buffer, 0, buffer.Length);
             }
             return memory.ToArray();
