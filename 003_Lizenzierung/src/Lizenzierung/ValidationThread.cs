@@ -42,6 +42,7 @@ namespace Lizenzierung
 		internal ConnectionState Outcome;
 		internal bool Done = false;
 		internal Exception Fault = null;
+		private int completionSignalled = 0;
 
 		#endregion
 
@@ -116,11 +117,16 @@ namespace Lizenzierung
 			}
 			finally
 			{
-				if (CompletedHandler != null)
-					CompletedHandler(this, EventArgs.Empty);
+				SignalCompleted();
 
 				Context.U(this);
 			}
+		}
+
+		private void SignalCompleted()
+		{
+			if (Interlocked.Exchange(ref completionSignalled, 1) == 0 && CompletedHandler != null)
+				CompletedHandler(this, EventArgs.Empty);
 		}
 
 		/// <summary>
@@ -139,8 +145,7 @@ namespace Lizenzierung
 				// Prüfung beendet
 				Done = true;
 
-				if (CompletedHandler != null)
-					CompletedHandler(this, EventArgs.Empty);
+				SignalCompleted();
 			}
 			catch (Exception exception)
 			{
