@@ -9,8 +9,12 @@ namespace Native
 		internal static extern bool IsAppThemed();
 		[DllImport("uxtheme.dll", CharSet = CharSet.Auto)]
 		internal static extern bool IsThemeActive();
-		[DllImport("uxtheme.dll", CharSet = CharSet.Auto)]
-		internal static extern bool GetCurrentThemeName(char[] pszThemeFileName, int dwMaxNameChars, char[] pszColorBuff, int dwMaxColorChars, char[] pszSizeBuff, int cchMaxSizeChars);
+		[DllImport("uxtheme.dll", CharSet = CharSet.Auto, EntryPoint = "GetCurrentThemeName")]
+		private static extern int GetCurrentThemeNameNative(char[] pszThemeFileName, int dwMaxNameChars, char[] pszColorBuff, int dwMaxColorChars, char[] pszSizeBuff, int cchMaxSizeChars);
+		internal static bool GetCurrentThemeName(char[] pszThemeFileName, int dwMaxNameChars, char[] pszColorBuff, int dwMaxColorChars, char[] pszSizeBuff, int cchMaxSizeChars)
+		{
+			return GetCurrentThemeNameNative(pszThemeFileName, dwMaxNameChars, pszColorBuff, dwMaxColorChars, pszSizeBuff, cchMaxSizeChars) == 0;
+		}
 		[DllImport("uxtheme.dll", CharSet = CharSet.Auto)]
 		internal static extern IntPtr OpenThemeData(IntPtr hwnd, string pszClassList);
 		[DllImport("uxtheme.dll", CharSet = CharSet.Auto)]
