@@ -48,6 +48,7 @@ namespace TELVORIX.Forms.TaskPane.Design
 
         protected override void PreFilterProperties(IDictionary in_properties)
         {
+            base.PreFilterProperties(in_properties);
             String[] propNames = new String[]
             { "AutoScroll", "RightToLeft"};
 
