@@ -45,7 +45,7 @@ Partial Class UpdateHelper
     ''' oder eine neuere Bibliothek gibt.
     ''' </summary>
     ''' <returns>0 = Anfrage erfolgreich; StatusFailed = Dienst hat nicht geantwortet</returns>
-    Friend Shared Function _900_Version_VorbereitungUpdater(ByRef FullschreiTeilNachladung As Boolean, ByRef BibUpdatenNotwendig As Boolean) As Integer
+    Friend Shared Function QueryNewerVersions(ByRef FullschreiTeilNachladung As Boolean, ByRef BibUpdatenNotwendig As Boolean) As Integer
         Dim local As Version = GetType(UpdateHelper).Assembly.GetName().Version
         Dim programName As String = GetType(UpdateHelper).Assembly.GetName().Name
         Dim bibFile As String = BibDatabaseFile()
@@ -102,7 +102,7 @@ Partial Class UpdateHelper
         ' Voreinstellungen wie in GetUpdateState
         Dim newProgram As Boolean = True
         Dim newBib As Boolean = False
-        Dim state As Integer = _900_Version_VorbereitungUpdater(newProgram, newBib)
+        Dim state As Integer = QueryNewerVersions(newProgram, newBib)
         reporter.ReportProgress(100)
         If state <> 0 Then
             reporter.ReportError(state, "Die Update-Prüfung ist fehlgeschlagen.")

@@ -147,7 +147,7 @@ Partial Class UpdateHelper
         Dim res As Integer
 
         Try
-            res = _900_Version_VorbereitungUpdater(FullschreiTeilNachladung, BibUpdatenNotwendig)
+            res = QueryNewerVersions(FullschreiTeilNachladung, BibUpdatenNotwendig)
             If res = 0 Then
                 If BibUpdatenNotwendig Then
                     res = -1

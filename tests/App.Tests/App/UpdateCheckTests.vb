@@ -47,7 +47,7 @@ Public Class UpdateCheckTests
     <Fact>
     Public Sub UpdateState_IsAnErrorWhenTheServiceDoesNotAnswer()
         Dim newProgram As Boolean, newBib As Boolean
-        Assert.Equal(UpdateHelper.StatusFailed, UpdateHelper._900_Version_VorbereitungUpdater(newProgram, newBib))
+        Assert.Equal(UpdateHelper.StatusFailed, UpdateHelper.QueryNewerVersions(newProgram, newBib))
     End Sub
 
     <Fact>
