@@ -130,7 +130,7 @@ Partial Class UpdateHelper
             result = getHash(handle, "", fileinfo.Name, hash, fileinfo.DirectoryName, 1)
         Else
             ' No File ( we need to download ).
-            result = 2
+            result = StatusNotFound
         End If
 
         Return result
