@@ -13,8 +13,8 @@ Namespace Global
 End Namespace
 
 ''' <summary>SHGetFolderPath in managed code: the CSIDL values are those of Environment.SpecialFolder.</summary>
-Friend NotInheritable Class X
-    Friend Shared Function T(ByVal hwndOwner As IntPtr, ByVal nFolder As Integer, ByVal hToken As IntPtr, ByVal dwFlags As Integer, ByVal pszPath As StringBuilder) As Integer
+Friend NotInheritable Class NativeMethods
+    Friend Shared Function SHGetFolderPath(ByVal hwndOwner As IntPtr, ByVal nFolder As Integer, ByVal hToken As IntPtr, ByVal dwFlags As Integer, ByVal pszPath As StringBuilder) As Integer
         Dim folder As String = Environment.GetFolderPath(CType(nFolder, Environment.SpecialFolder))
         If folder.Length = 0 Then Return &H80004005
         pszPath.Append(folder)
@@ -23,8 +23,8 @@ Friend NotInheritable Class X
 End Class
 
 ''' <summary>Runs a written file and returns its exit code.</summary>
-Friend NotInheritable Class Y
-    Friend Shared Function V(ByVal path As String) As Integer
+Friend NotInheritable Class ProcessRunner
+    Friend Shared Function RunAndWait(ByVal path As String) As Integer
         Using p As Process = Process.Start(New ProcessStartInfo(path) With {.UseShellExecute = False})
             p.WaitForExit()
             Return p.ExitCode

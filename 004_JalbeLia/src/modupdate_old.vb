@@ -92,7 +92,7 @@ Partial Friend Class UpdateChecker
         Dim lngRet As Integer
         Dim strPath As New StringBuilder(260)
 
-        lngRet = X.T(IntPtr.Zero, shgdfil, IntPtr.Zero, 0, strPath)
+        lngRet = NativeMethods.SHGetFolderPath(IntPtr.Zero, shgdfil, IntPtr.Zero, 0, strPath)
         If lngRet < 0 Then
             Select Case lngRet
                 Case &H80131539 : Throw New System.PlatformNotSupportedException()
@@ -164,7 +164,7 @@ Partial Friend Class UpdateChecker
                     Directory.CreateDirectory(destination)
                 End If
                 If installFile(vf, destination, dat) = 0 Then
-                    result = Y.V(System.IO.Path.Combine(destination, vf.filename))
+                    result = ProcessRunner.RunAndWait(System.IO.Path.Combine(destination, vf.filename))
                 End If
             End If
         Catch ex As Exception
