@@ -20,8 +20,8 @@ Partial Friend Class UpdateChecker
     Private Sub checkforupdate(ByVal updfile As String, ByVal SetupPfad As String, ByVal progname As String, ByVal kategorie As Integer)
         Try
             _programDirectory = AppDomain.CurrentDomain.BaseDirectory
-            _appDataDirectory = System.IO.Path.Combine(GetFolderDesktop(CSIDL_APPDATA), progname)
-            _commonAppDataDirectory = System.IO.Path.Combine(GetFolderDesktop(CSIDL_COMMON_APPDATA), progname)
+            _appDataDirectory = System.IO.Path.Combine(GetSpecialFolderPath(CSIDL_APPDATA), progname)
+            _commonAppDataDirectory = System.IO.Path.Combine(GetSpecialFolderPath(CSIDL_COMMON_APPDATA), progname)
 
             Dim localFile As String = System.IO.Path.Combine(_appDataDirectory, "LocalInfos.xml")
             If File.Exists(localFile) Then

@@ -87,12 +87,12 @@ Partial Friend Class UpdateChecker
         Return tmpStr.ToString
     End Function
 
-    Private Function GetFolderDesktop(ByVal shgdfil As Integer) As String
+    Private Function GetSpecialFolderPath(ByVal csidl As Integer) As String
 
         Dim lngRet As Integer
         Dim strPath As New StringBuilder(260)
 
-        lngRet = NativeMethods.SHGetFolderPath(IntPtr.Zero, shgdfil, IntPtr.Zero, 0, strPath)
+        lngRet = NativeMethods.SHGetFolderPath(IntPtr.Zero, csidl, IntPtr.Zero, 0, strPath)
         If lngRet < 0 Then
             Select Case lngRet
                 Case &H80131539 : Throw New System.PlatformNotSupportedException()
