@@ -19,8 +19,8 @@ Imports System.IO,System.Xml, System.Xml.Serialization
     Friend _md5Hash As String
     Friend _destinationPath As String
     Friend _sourcePointer As Int32
-    Friend _remove2 As Boolean
-    Friend _execute2 As Boolean
+    Friend _remove As Boolean
+    Friend _execute As Boolean
     Friend _commandLine As String
     Friend _copy As Boolean
     Friend _link As Shortcutlink
@@ -149,19 +149,19 @@ Imports System.IO,System.Xml, System.Xml.Serialization
 
     Public Property remove() As Boolean
         Get
-            Return _remove2
+            Return _remove
         End Get
         Set(ByVal value As Boolean)
-            _remove2 = value
+            _remove = value
         End Set
     End Property
 
     Public Property execute() As Boolean
         Get
-            Return _execute2
+            Return _execute
         End Get
         Set(ByVal value As Boolean)
-            _execute2 = value
+            _execute = value
         End Set
     End Property
 
