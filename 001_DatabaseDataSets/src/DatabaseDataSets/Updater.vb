@@ -130,7 +130,7 @@ Partial Class UpdateHelper
             result = getHash(handle, "", fileinfo.Name, hash, fileinfo.DirectoryName, 1)
         Else
             ' No File ( we need to download ).
-            result = 2
+            result = StatusNotFound
         End If
 
         Return result
@@ -147,7 +147,7 @@ Partial Class UpdateHelper
         Dim res As Integer
 
         Try
-            res = _900_Version_VorbereitungUpdater(FullschreiTeilNachladung, BibUpdatenNotwendig)
+            res = QueryNewerVersions(FullschreiTeilNachladung, BibUpdatenNotwendig)
             If res = 0 Then
                 If BibUpdatenNotwendig Then
                     res = -1
