@@ -2,7 +2,7 @@ using System;
 using System.Runtime.InteropServices;
 namespace Native
 {
-	internal class ExceptionCode
+	internal class User32NativeMethods
 	{
 		#region User32:
 		[DllImport("User32", CharSet=CharSet.Auto)]
