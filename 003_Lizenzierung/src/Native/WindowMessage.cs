@@ -1,6 +1,6 @@
 namespace Native
 {
-	internal enum Keys2
+	internal enum WindowMessage
 	{
 		Null,
 		Create,

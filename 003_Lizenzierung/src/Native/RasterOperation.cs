@@ -1,6 +1,6 @@
 namespace Native
 {
-	internal enum Magic : uint
+	internal enum RasterOperation : uint
 	{
 		SourceCopy = 13369376u,
 		SourcePaint = 15597702u,

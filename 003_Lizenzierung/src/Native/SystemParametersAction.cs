@@ -1,6 +1,6 @@
 namespace Native
 {
-	internal enum MessageId
+	internal enum SystemParametersAction
 	{
 		GetBeep = 1,
 		SetBeep,

@@ -1,6 +1,6 @@
 namespace Native
 {
-	internal enum Opcode
+	internal enum VirtualKey
 	{
 		LButton = 1,
 		Cancel = 3,
