@@ -92,7 +92,7 @@ namespace Native
 		[DllImport("User32.dll", CharSet = CharSet.Auto)]
 		internal static extern bool ShowCaret(IntPtr hWnd);
 		[DllImport("User32.dll")]
-		internal static extern uint GetSysColor(KeyCode2 nIndex);
+		internal static extern uint GetSysColor(SystemColorIndex nIndex);
 		#endregion
 	}
 }

@@ -1,6 +1,6 @@
 namespace Native
 {
-	internal enum KeyCode2
+	internal enum SystemColorIndex
 	{
 		Code0,
 		Code1,

@@ -1,6 +1,6 @@
 namespace Native
 {
-	internal enum ErrorCode
+	internal enum WindowLongIndex
 	{
 		WindowProc = -4,
 		InstanceHandle = -6,

@@ -1,6 +1,6 @@
 namespace Native
 {
-	internal enum Attributes : uint
+	internal enum WindowStyles : uint
 	{
 		Overlapped = 0u,
 		Popup = 2147483648u,
