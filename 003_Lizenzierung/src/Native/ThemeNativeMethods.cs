@@ -26,7 +26,7 @@ namespace Native
 		[DllImport("uxtheme.dll", CharSet = CharSet.Auto)]
 		internal static extern int DrawThemeBackground(IntPtr hTheme, IntPtr hdc, int iPartId, int iStateId, ref Margins prc, IntPtr pRect);
 		[DllImport("uxtheme.dll", CharSet = CharSet.Auto)]
-		internal static extern int GetThemePartSize(IntPtr hTheme, IntPtr hdc, int iPartId, int iStateId, IntPtr pRect, ReadMode eSize, ref Position psz);
+		internal static extern int GetThemePartSize(IntPtr hTheme, IntPtr hdc, int iPartId, int iStateId, IntPtr pRect, ReadMode eSize, ref NativeSize psz);
 		#endregion
 	}
 }

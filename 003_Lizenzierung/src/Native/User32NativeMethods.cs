@@ -42,21 +42,21 @@ namespace Native
 		[DllImport("User32.dll", CharSet = CharSet.Auto)]
 		internal static extern bool WaitMessage();
 		[DllImport("User32.dll", CharSet = CharSet.Auto)]
-		internal static extern bool TranslateMessage(ref MenuInfo m);
+		internal static extern bool TranslateMessage(ref NativeMessage m);
 		[DllImport("User32.dll", CharSet = CharSet.Auto)]
-		internal static extern bool DispatchMessage(ref MenuInfo m);
+		internal static extern bool DispatchMessage(ref NativeMessage m);
 		[DllImport("User32.dll", CharSet = CharSet.Auto)]
 		internal static extern bool PostMessage(IntPtr hwnd, int msg, uint wParam, uint lParam);
 		[DllImport("User32.dll", CharSet = CharSet.Auto)]
 		internal static extern uint SendMessage(IntPtr hwnd, int msg, uint wParam, uint lParam);
 		[DllImport("User32.dll", CharSet = CharSet.Auto)]
-		internal static extern bool GetMessage(ref MenuInfo m, int hwnd, uint wFilterMin, uint wFilterMax);
+		internal static extern bool GetMessage(ref NativeMessage m, int hwnd, uint wFilterMin, uint wFilterMax);
 		[DllImport("User32.dll", CharSet = CharSet.Auto)]
-		internal static extern bool PeekMessage(ref MenuInfo m, int hwnd, uint wFilterMin, uint wFilterMax, uint wFlag);
+		internal static extern bool PeekMessage(ref NativeMessage m, int hwnd, uint wFilterMin, uint wFilterMax, uint wFlag);
 		[DllImport("User32.dll", CharSet = CharSet.Auto)]
-		internal static extern IntPtr BeginPaint(IntPtr hWnd, ref WindowInfo ps);
+		internal static extern IntPtr BeginPaint(IntPtr hWnd, ref PaintStruct ps);
 		[DllImport("User32.dll", CharSet = CharSet.Auto)]
-		internal static extern bool EndPaint(IntPtr hWnd, ref WindowInfo ps);
+		internal static extern bool EndPaint(IntPtr hWnd, ref PaintStruct ps);
 		[DllImport("User32.dll", CharSet = CharSet.Auto)]
 		internal static extern IntPtr GetDC(IntPtr hWnd);
 		[DllImport("User32.dll", CharSet = CharSet.Auto)]
@@ -70,7 +70,7 @@ namespace Native
 		[DllImport("User32.dll", CharSet = CharSet.Auto)]
 		internal static extern int SetWindowPos(IntPtr hwnd, IntPtr hwndAfter, int x, int y, int cx, int cy, uint flags);
 		[DllImport("User32.dll", CharSet = CharSet.Auto)]
-		internal static extern bool UpdateLayeredWindow(IntPtr hdcDest, IntPtr hdcSrc, ref Point2 locDest, ref Position sizeWnd, IntPtr dcSrc, ref Point2 locSrc, int color, ref ColorBytes blend, int dw);
+		internal static extern bool UpdateLayeredWindow(IntPtr hdcDest, IntPtr hdcSrc, ref Point2 locDest, ref NativeSize sizeWnd, IntPtr dcSrc, ref Point2 locSrc, int color, ref ColorBytes blend, int dw);
 		[DllImport("User32.dll", CharSet = CharSet.Auto)]
 		internal static extern bool GetWindowRect(IntPtr hWnd, ref Margins rc);
 		[DllImport("User32.dll", CharSet = CharSet.Auto)]
@@ -78,7 +78,7 @@ namespace Native
 		[DllImport("User32.dll", CharSet = CharSet.Auto)]
 		internal static extern bool ScreenToClient(IntPtr hWnd, ref Point2 lpPoint);
 		[DllImport("User32.dll", CharSet = CharSet.Auto)]
-		internal static extern bool TrackMouseEvent(ref Header tm);
+		internal static extern bool TrackMouseEvent(ref TrackMouseEventInfo tm);
 		[DllImport("User32.dll", CharSet = CharSet.Auto)]
 		internal static extern bool SetWindowRgn(IntPtr hWnd, IntPtr hRgn, bool bRedraw);
 		[DllImport("User32.dll", CharSet = CharSet.Auto)]

@@ -1,6 +1,6 @@
 namespace Native
 {
-	internal struct Header
+	internal struct TrackMouseEventInfo
 	{
 		internal uint Size;
 		internal uint Flags;

@@ -1,6 +1,6 @@
 namespace Native
 {
-	internal struct Descriptor
+	internal struct WindowPos
 	{
 		internal nint Window;
 		internal nint InsertAfter;

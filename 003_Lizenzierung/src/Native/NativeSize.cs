@@ -1,6 +1,6 @@
 namespace Native
 {
-	internal struct Position
+	internal struct NativeSize
 	{
 		internal int X;
 		internal int Y;

@@ -2,7 +2,7 @@ using System.Drawing;
 
 namespace Native
 {
-	internal struct WindowInfo
+	internal struct PaintStruct
 	{
 		internal nint Handle;
 		internal int Code;

@@ -1,6 +1,6 @@
 namespace Native
 {
-	internal struct MenuInfo
+	internal struct NativeMessage
 	{
 		internal nint Window;
 		internal int Message;
