@@ -1,278 +1,363 @@
 namespace TELVORIX.Forms.TaskPane
 {
     using System;
-    using System.ComponentModel;
-    using System.Diagnostics;
+    using System.Drawing;
     using System.Windows.Forms;
 
-    [ToolboxItem(false)]
     public partial class BlendFillEditorUI : UserControl
     {
-        //UserControl overrides dispose to clean up the component list.
-        protected override void Dispose(bool disposing)
+        public BlendFillEditorUI(System.Windows.Forms.Design.IWindowsFormsEditorService in_svc, BlendFill in_blendFill, bool in_reverse) : base()
         {
-            if (disposing)
+            InitializeComponent();
+
+            EditorService = in_svc;
+            Style = in_blendFill.Style;
+            StartColor = in_blendFill.StartColor;
+            FinishColor = in_blendFill.FinishColor;
+            Reverse = in_reverse;
+
+            System.Resources.ResourceManager resources = new System.Resources.ResourceManager(typeof(TELVORIX.Forms.TaskPane.BlendFillEditorUI));
+
+            AddBlendStyle(resources);
+            AddColorsToColorLists(StartColorList, StartColor, resources);
+            AddColorsToColorLists(FinishColorList, FinishColor, resources);
+        }
+
+        private void AddBlendStyle(System.Resources.ResourceManager resources)
+        {
+            string s;
+            string[] values = { "Horizontal", "Vertical", "BackwardDiagonal", "ForwardDiagonal" };
+
+            for (int i = 0; i < values.Length; i++)
             {
-                if (Components != null)
+                s = resources.GetString(values[i]);
+                StyleCombo.Items.Add(s);
+            }
+
+            StyleCombo.SelectedIndex = ((int)Style);
+        }
+
+        private void AddColorsToColorLists(ListBox in_lb, Color in_defaultColor, System.Resources.ResourceManager in_resources)
+        {
+            ColorItem cli = new ColorItem();
+
+            AddColors(in_lb, typeof(SystemColors), in_defaultColor);
+            AddColors(in_lb, typeof(Color), in_defaultColor);
+
+            if(in_lb.SelectedIndex == -1)
+            {
+                string custom = in_resources.GetString("Custom");
+                cli = new ColorItem();
+                cli.Color = in_defaultColor;
+                cli.Label = custom;
+                in_lb.Items.Insert(0, cli);
+                in_lb.SelectedIndex = 0;
+            }
+        }
+
+        private void AddColors(ListBox in_lb, Type in_colorSource, Color in_defaultColor)
+        {
+            System.Reflection.PropertyInfo[] props = in_colorSource.GetProperties();
+            ColorItem cli;
+            int index;
+
+            foreach (System.Reflection.PropertyInfo prop in props)
+            {
+                if(prop.PropertyType == typeof(Color))
                 {
-                    Components.Dispose();
+                    cli = new ColorItem();
+                    cli.Color = (Color) prop.GetValue(null, null);
+                    cli.Label = prop.Name;
+                    index = in_lb.Items.Add(cli);
+
+                    if(in_defaultColor.Equals(cli.Color))
+                    {
+                        in_lb.SelectedIndex = index;
+                    }
                 }
             }
-            base.Dispose(disposing);
         }
 
-        [System.Diagnostics.DebuggerStepThrough()]
-        private void InitializeComponent()
+        /// <summary>
+        /// Internal class to represent the colors in the list boxes.
+        /// </summary>
+        private class ColorItem
         {
-            System.Resources.ResourceManager resources = new System.Resources.ResourceManager(typeof(TELVORIX.Forms.TaskPane.BlendFillEditorUI));
-            this.FinishColorList = new System.Windows.Forms.ListBox();
-            this.PageTabs = new System.Windows.Forms.TabControl();
-            this.StyleTab = new System.Windows.Forms.TabPage();
-            this.PreviewPanel = new System.Windows.Forms.Panel();
-            this.StyleCombo = new System.Windows.Forms.ComboBox();
-            this.StartColorTab = new System.Windows.Forms.TabPage();
-            this.StartColorList = new System.Windows.Forms.ListBox();
-            this.FinishColorTab = new System.Windows.Forms.TabPage();
-            this.PageTabs.SuspendLayout();
-            this.StyleTab.SuspendLayout();
-            this.StartColorTab.SuspendLayout();
-            this.FinishColorTab.SuspendLayout();
-            this.SuspendLayout();
-            // 
-            // lbFinishColor
-            // 
-            this.FinishColorList.AccessibleDescription = resources.GetString("lbFinishColor.AccessibleDescription");
-            this.FinishColorList.AccessibleName = resources.GetString("lbFinishColor.AccessibleName");
-            this.FinishColorList.Anchor = ((System.Windows.Forms.AnchorStyles)(resources.GetObject("lbFinishColor.Anchor")));
-            this.FinishColorList.BackgroundImage = ((System.Drawing.Image)(resources.GetObject("lbFinishColor.BackgroundImage")));
-            this.FinishColorList.ColumnWidth = ((int)(resources.GetObject("lbFinishColor.ColumnWidth")));
-            this.FinishColorList.Dock = ((System.Windows.Forms.DockStyle)(resources.GetObject("lbFinishColor.Dock")));
-            this.FinishColorList.DrawMode = System.Windows.Forms.DrawMode.OwnerDrawFixed;
-            this.FinishColorList.Enabled = ((bool)(resources.GetObject("lbFinishColor.Enabled")));
-            this.FinishColorList.Font = ((System.Drawing.Font)(resources.GetObject("lbFinishColor.Font")));
-            this.FinishColorList.HorizontalExtent = ((int)(resources.GetObject("lbFinishColor.HorizontalExtent")));
-            this.FinishColorList.HorizontalScrollbar = ((bool)(resources.GetObject("lbFinishColor.HorizontalScrollbar")));
-            this.FinishColorList.ImeMode = ((System.Windows.Forms.ImeMode)(resources.GetObject("lbFinishColor.ImeMode")));
-            this.FinishColorList.IntegralHeight = ((bool)(resources.GetObject("lbFinishColor.IntegralHeight")));
-            this.FinishColorList.ItemHeight = ((int)(resources.GetObject("lbFinishColor.ItemHeight")));
-            this.FinishColorList.Location = ((System.Drawing.Point)(resources.GetObject("lbFinishColor.Location")));
-            this.FinishColorList.Name = "lbFinishColor";
-            this.FinishColorList.RightToLeft = ((System.Windows.Forms.RightToLeft)(resources.GetObject("lbFinishColor.RightToLeft")));
-            this.FinishColorList.ScrollAlwaysVisible = ((bool)(resources.GetObject("lbFinishColor.ScrollAlwaysVisible")));
-            this.FinishColorList.Size = ((System.Drawing.Size)(resources.GetObject("lbFinishColor.Size")));
-            this.FinishColorList.TabIndex = ((int)(resources.GetObject("lbFinishColor.TabIndex")));
-            this.FinishColorList.Visible = ((bool)(resources.GetObject("lbFinishColor.Visible")));
-            this.FinishColorList.DrawItem += new System.Windows.Forms.DrawItemEventHandler(this.DrawColorItems);
-            this.FinishColorList.SelectedIndexChanged += new System.EventHandler(this.LbFinishColorSelectedIndexChanged);
-            this.FinishColorList.MouseUp += new System.Windows.Forms.MouseEventHandler(this.LbFinishColorMouseUp);
-            // 
-            // tabPane
-            // 
-            this.PageTabs.AccessibleDescription = resources.GetString("tabPane.AccessibleDescription");
-            this.PageTabs.AccessibleName = resources.GetString("tabPane.AccessibleName");
-            this.PageTabs.Alignment = ((System.Windows.Forms.TabAlignment)(resources.GetObject("tabPane.Alignment")));
-            this.PageTabs.Anchor = ((System.Windows.Forms.AnchorStyles)(resources.GetObject("tabPane.Anchor")));
-            this.PageTabs.Appearance = ((System.Windows.Forms.TabAppearance)(resources.GetObject("tabPane.Appearance")));
-            this.PageTabs.BackgroundImage = ((System.Drawing.Image)(resources.GetObject("tabPane.BackgroundImage")));
-            this.PageTabs.Controls.Add(this.StyleTab);
-            this.PageTabs.Controls.Add(this.StartColorTab);
-            this.PageTabs.Controls.Add(this.FinishColorTab);
-            this.PageTabs.Dock = ((System.Windows.Forms.DockStyle)(resources.GetObject("tabPane.Dock")));
-            this.PageTabs.Enabled = ((bool)(resources.GetObject("tabPane.Enabled")));
-            this.PageTabs.Font = ((System.Drawing.Font)(resources.GetObject("tabPane.Font")));
-            this.PageTabs.ImeMode = ((System.Windows.Forms.ImeMode)(resources.GetObject("tabPane.ImeMode")));
-            this.PageTabs.ItemSize = ((System.Drawing.Size)(resources.GetObject("tabPane.ItemSize")));
-            this.PageTabs.Location = ((System.Drawing.Point)(resources.GetObject("tabPane.Location")));
-            this.PageTabs.Name = "tabPane";
-            this.PageTabs.Padding = ((System.Drawing.Point)(resources.GetObject("tabPane.Padding")));
-            this.PageTabs.RightToLeft = ((System.Windows.Forms.RightToLeft)(resources.GetObject("tabPane.RightToLeft")));
-            this.PageTabs.SelectedIndex = 0;
-            this.PageTabs.ShowToolTips = ((bool)(resources.GetObject("tabPane.ShowToolTips")));
-            this.PageTabs.Size = ((System.Drawing.Size)(resources.GetObject("tabPane.Size")));
-            this.PageTabs.TabIndex = ((int)(resources.GetObject("tabPane.TabIndex")));
-            this.PageTabs.Text = resources.GetString("tabPane.Text");
-            this.PageTabs.Visible = ((bool)(resources.GetObject("tabPane.Visible")));
-            // 
-            // TabPage1
-            // 
-            this.StyleTab.AccessibleDescription = resources.GetString("TabPage1.AccessibleDescription");
-            this.StyleTab.AccessibleName = resources.GetString("TabPage1.AccessibleName");
-            this.StyleTab.Anchor = ((System.Windows.Forms.AnchorStyles)(resources.GetObject("TabPage1.Anchor")));
-            this.StyleTab.AutoScroll = ((bool)(resources.GetObject("TabPage1.AutoScroll")));
-            this.StyleTab.AutoScrollMargin = ((System.Drawing.Size)(resources.GetObject("TabPage1.AutoScrollMargin")));
-            this.StyleTab.AutoScrollMinSize = ((System.Drawing.Size)(resources.GetObject("TabPage1.AutoScrollMinSize")));
-            this.StyleTab.BackgroundImage = ((System.Drawing.Image)(resources.GetObject("TabPage1.BackgroundImage")));
-            this.StyleTab.Controls.Add(this.PreviewPanel);
-            this.StyleTab.Controls.Add(this.StyleCombo);
-            this.StyleTab.Dock = ((System.Windows.Forms.DockStyle)(resources.GetObject("TabPage1.Dock")));
-            this.StyleTab.Enabled = ((bool)(resources.GetObject("TabPage1.Enabled")));
-            this.StyleTab.Font = ((System.Drawing.Font)(resources.GetObject("TabPage1.Font")));
-            this.StyleTab.ImageIndex = ((int)(resources.GetObject("TabPage1.ImageIndex")));
-            this.StyleTab.ImeMode = ((System.Windows.Forms.ImeMode)(resources.GetObject("TabPage1.ImeMode")));
-            this.StyleTab.Location = ((System.Drawing.Point)(resources.GetObject("TabPage1.Location")));
-            this.StyleTab.Name = "TabPage1";
-            this.StyleTab.RightToLeft = ((System.Windows.Forms.RightToLeft)(resources.GetObject("TabPage1.RightToLeft")));
-            this.StyleTab.Size = ((System.Drawing.Size)(resources.GetObject("TabPage1.Size")));
-            this.StyleTab.TabIndex = ((int)(resources.GetObject("TabPage1.TabIndex")));
-            this.StyleTab.Text = resources.GetString("TabPage1.Text");
-            this.StyleTab.ToolTipText = resources.GetString("TabPage1.ToolTipText");
-            this.StyleTab.Visible = ((bool)(resources.GetObject("TabPage1.Visible")));
-            // 
-            // pictureBox1
-            // 
-            this.PreviewPanel.AccessibleDescription = resources.GetString("pictureBox1.AccessibleDescription");
-            this.PreviewPanel.AccessibleName = resources.GetString("pictureBox1.AccessibleName");
-            this.PreviewPanel.Anchor = ((System.Windows.Forms.AnchorStyles)(resources.GetObject("pictureBox1.Anchor")));
-            this.PreviewPanel.AutoScroll = ((bool)(resources.GetObject("pictureBox1.AutoScroll")));
-            this.PreviewPanel.AutoScrollMargin = ((System.Drawing.Size)(resources.GetObject("pictureBox1.AutoScrollMargin")));
-            this.PreviewPanel.AutoScrollMinSize = ((System.Drawing.Size)(resources.GetObject("pictureBox1.AutoScrollMinSize")));
-            this.PreviewPanel.BackgroundImage = ((System.Drawing.Image)(resources.GetObject("pictureBox1.BackgroundImage")));
-            this.PreviewPanel.Dock = ((System.Windows.Forms.DockStyle)(resources.GetObject("pictureBox1.Dock")));
-            this.PreviewPanel.Enabled = ((bool)(resources.GetObject("pictureBox1.Enabled")));
-            this.PreviewPanel.Font = ((System.Drawing.Font)(resources.GetObject("pictureBox1.Font")));
-            this.PreviewPanel.ImeMode = ((System.Windows.Forms.ImeMode)(resources.GetObject("pictureBox1.ImeMode")));
-            this.PreviewPanel.Location = ((System.Drawing.Point)(resources.GetObject("pictureBox1.Location")));
-            this.PreviewPanel.Name = "pictureBox1";
-            this.PreviewPanel.RightToLeft = ((System.Windows.Forms.RightToLeft)(resources.GetObject("pictureBox1.RightToLeft")));
-            this.PreviewPanel.Size = ((System.Drawing.Size)(resources.GetObject("pictureBox1.Size")));
-            this.PreviewPanel.TabIndex = ((int)(resources.GetObject("pictureBox1.TabIndex")));
-            this.PreviewPanel.Text = resources.GetString("pictureBox1.Text");
-            this.PreviewPanel.Visible = ((bool)(resources.GetObject("pictureBox1.Visible")));
-            this.PreviewPanel.Paint += new System.Windows.Forms.PaintEventHandler(this.Picture1Paint);
-            this.PreviewPanel.MouseDown += new System.Windows.Forms.MouseEventHandler(this.Picture1MouseDown);
-            this.PreviewPanel.MouseUp += new System.Windows.Forms.MouseEventHandler(this.Picture1MouseUp);
-            // 
-            // cboBlendStyle
-            // 
-            this.StyleCombo.AccessibleDescription = resources.GetString("cboBlendStyle.AccessibleDescription");
-            this.StyleCombo.AccessibleName = resources.GetString("cboBlendStyle.AccessibleName");
-            this.StyleCombo.Anchor = ((System.Windows.Forms.AnchorStyles)(resources.GetObject("cboBlendStyle.Anchor")));
-            this.StyleCombo.BackgroundImage = ((System.Drawing.Image)(resources.GetObject("cboBlendStyle.BackgroundImage")));
-            this.StyleCombo.Cursor = System.Windows.Forms.Cursors.Default;
-            this.StyleCombo.Dock = ((System.Windows.Forms.DockStyle)(resources.GetObject("cboBlendStyle.Dock")));
-            this.StyleCombo.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList;
-            this.StyleCombo.Enabled = ((bool)(resources.GetObject("cboBlendStyle.Enabled")));
-            this.StyleCombo.Font = ((System.Drawing.Font)(resources.GetObject("cboBlendStyle.Font")));
-            this.StyleCombo.ImeMode = ((System.Windows.Forms.ImeMode)(resources.GetObject("cboBlendStyle.ImeMode")));
-            this.StyleCombo.IntegralHeight = ((bool)(resources.GetObject("cboBlendStyle.IntegralHeight")));
-            this.StyleCombo.ItemHeight = ((int)(resources.GetObject("cboBlendStyle.ItemHeight")));
-            this.StyleCombo.Location = ((System.Drawing.Point)(resources.GetObject("cboBlendStyle.Location")));
-            this.StyleCombo.MaxDropDownItems = ((int)(resources.GetObject("cboBlendStyle.MaxDropDownItems")));
-            this.StyleCombo.MaxLength = ((int)(resources.GetObject("cboBlendStyle.MaxLength")));
-            this.StyleCombo.Name = "cboBlendStyle";
-            this.StyleCombo.RightToLeft = ((System.Windows.Forms.RightToLeft)(resources.GetObject("cboBlendStyle.RightToLeft")));
-            this.StyleCombo.Size = ((System.Drawing.Size)(resources.GetObject("cboBlendStyle.Size")));
-            this.StyleCombo.TabIndex = ((int)(resources.GetObject("cboBlendStyle.TabIndex")));
-            this.StyleCombo.Text = resources.GetString("cboBlendStyle.Text");
-            this.StyleCombo.Visible = ((bool)(resources.GetObject("cboBlendStyle.Visible")));
-            this.StyleCombo.SelectedIndexChanged += new System.EventHandler(this.CboBlendStyleSelectedIndexChanged);
-            // 
-            // TabPage2
-            // 
-            this.StartColorTab.AccessibleDescription = resources.GetString("TabPage2.AccessibleDescription");
-            this.StartColorTab.AccessibleName = resources.GetString("TabPage2.AccessibleName");
-            this.StartColorTab.Anchor = ((System.Windows.Forms.AnchorStyles)(resources.GetObject("TabPage2.Anchor")));
-            this.StartColorTab.AutoScroll = ((bool)(resources.GetObject("TabPage2.AutoScroll")));
-            this.StartColorTab.AutoScrollMargin = ((System.Drawing.Size)(resources.GetObject("TabPage2.AutoScrollMargin")));
-            this.StartColorTab.AutoScrollMinSize = ((System.Drawing.Size)(resources.GetObject("TabPage2.AutoScrollMinSize")));
-            this.StartColorTab.BackgroundImage = ((System.Drawing.Image)(resources.GetObject("TabPage2.BackgroundImage")));
-            this.StartColorTab.Controls.Add(this.StartColorList);
-            this.StartColorTab.Dock = ((System.Windows.Forms.DockStyle)(resources.GetObject("TabPage2.Dock")));
-            this.StartColorTab.Enabled = ((bool)(resources.GetObject("TabPage2.Enabled")));
-            this.StartColorTab.Font = ((System.Drawing.Font)(resources.GetObject("TabPage2.Font")));
-            this.StartColorTab.ImageIndex = ((int)(resources.GetObject("TabPage2.ImageIndex")));
-            this.StartColorTab.ImeMode = ((System.Windows.Forms.ImeMode)(resources.GetObject("TabPage2.ImeMode")));
-            this.StartColorTab.Location = ((System.Drawing.Point)(resources.GetObject("TabPage2.Location")));
-            this.StartColorTab.Name = "TabPage2";
-            this.StartColorTab.RightToLeft = ((System.Windows.Forms.RightToLeft)(resources.GetObject("TabPage2.RightToLeft")));
-            this.StartColorTab.Size = ((System.Drawing.Size)(resources.GetObject("TabPage2.Size")));
-            this.StartColorTab.TabIndex = ((int)(resources.GetObject("TabPage2.TabIndex")));
-            this.StartColorTab.Text = resources.GetString("TabPage2.Text");
-            this.StartColorTab.ToolTipText = resources.GetString("TabPage2.ToolTipText");
-            this.StartColorTab.Visible = ((bool)(resources.GetObject("TabPage2.Visible")));
-            // 
-            // lbStartColor
-            // 
-            this.StartColorList.AccessibleDescription = resources.GetString("lbStartColor.AccessibleDescription");
-            this.StartColorList.AccessibleName = resources.GetString("lbStartColor.AccessibleName");
-            this.StartColorList.Anchor = ((System.Windows.Forms.AnchorStyles)(resources.GetObject("lbStartColor.Anchor")));
-            this.StartColorList.BackgroundImage = ((System.Drawing.Image)(resources.GetObject("lbStartColor.BackgroundImage")));
-            this.StartColorList.ColumnWidth = ((int)(resources.GetObject("lbStartColor.ColumnWidth")));
-            this.StartColorList.Dock = ((System.Windows.Forms.DockStyle)(resources.GetObject("lbStartColor.Dock")));
-            this.StartColorList.DrawMode = System.Windows.Forms.DrawMode.OwnerDrawFixed;
-            this.StartColorList.Enabled = ((bool)(resources.GetObject("lbStartColor.Enabled")));
-            this.StartColorList.Font = ((System.Drawing.Font)(resources.GetObject("lbStartColor.Font")));
-            this.StartColorList.HorizontalExtent = ((int)(resources.GetObject("lbStartColor.HorizontalExtent")));
-            this.StartColorList.HorizontalScrollbar = ((bool)(resources.GetObject("lbStartColor.HorizontalScrollbar")));
-            this.StartColorList.ImeMode = ((System.Windows.Forms.ImeMode)(resources.GetObject("lbStartColor.ImeMode")));
-            this.StartColorList.IntegralHeight = ((bool)(resources.GetObject("lbStartColor.IntegralHeight")));
-            this.StartColorList.ItemHeight = ((int)(resources.GetObject("lbStartColor.ItemHeight")));
-            this.StartColorList.Location = ((System.Drawing.Point)(resources.GetObject("lbStartColor.Location")));
-            this.StartColorList.Name = "lbStartColor";
-            this.StartColorList.RightToLeft = ((System.Windows.Forms.RightToLeft)(resources.GetObject("lbStartColor.RightToLeft")));
-            this.StartColorList.ScrollAlwaysVisible = ((bool)(resources.GetObject("lbStartColor.ScrollAlwaysVisible")));
-            this.StartColorList.Size = ((System.Drawing.Size)(resources.GetObject("lbStartColor.Size")));
-            this.StartColorList.TabIndex = ((int)(resources.GetObject("lbStartColor.TabIndex")));
-            this.StartColorList.Visible = ((bool)(resources.GetObject("lbStartColor.Visible")));
-            this.StartColorList.DrawItem += new System.Windows.Forms.DrawItemEventHandler(this.DrawListItems);
-            this.StartColorList.SelectedIndexChanged += new System.EventHandler(this.LbStartColorSelectedIndexChanged);
-            this.StartColorList.MouseUp += new System.Windows.Forms.MouseEventHandler(this.LbStartColorMouseUp);
-            // 
-            // TabPage3
-            // 
-            this.FinishColorTab.AccessibleDescription = resources.GetString("TabPage3.AccessibleDescription");
-            this.FinishColorTab.AccessibleName = resources.GetString("TabPage3.AccessibleName");
-            this.FinishColorTab.Anchor = ((System.Windows.Forms.AnchorStyles)(resources.GetObject("TabPage3.Anchor")));
-            this.FinishColorTab.AutoScroll = ((bool)(resources.GetObject("TabPage3.AutoScroll")));
-            this.FinishColorTab.AutoScrollMargin = ((System.Drawing.Size)(resources.GetObject("TabPage3.AutoScrollMargin")));
-            this.FinishColorTab.AutoScrollMinSize = ((System.Drawing.Size)(resources.GetObject("TabPage3.AutoScrollMinSize")));
-            this.FinishColorTab.BackgroundImage = ((System.Drawing.Image)(resources.GetObject("TabPage3.BackgroundImage")));
-            this.FinishColorTab.Controls.Add(this.FinishColorList);
-            this.FinishColorTab.Dock = ((System.Windows.Forms.DockStyle)(resources.GetObject("TabPage3.Dock")));
-            this.FinishColorTab.Enabled = ((bool)(resources.GetObject("TabPage3.Enabled")));
-            this.FinishColorTab.Font = ((System.Drawing.Font)(resources.GetObject("TabPage3.Font")));
-            this.FinishColorTab.ImageIndex = ((int)(resources.GetObject("TabPage3.ImageIndex")));
-            this.FinishColorTab.ImeMode = ((System.Windows.Forms.ImeMode)(resources.GetObject("TabPage3.ImeMode")));
-            this.FinishColorTab.Location = ((System.Drawing.Point)(resources.GetObject("TabPage3.Location")));
-            this.FinishColorTab.Name = "TabPage3";
-            this.FinishColorTab.RightToLeft = ((System.Windows.Forms.RightToLeft)(resources.GetObject("TabPage3.RightToLeft")));
-            this.FinishColorTab.Size = ((System.Drawing.Size)(resources.GetObject("TabPage3.Size")));
-            this.FinishColorTab.TabIndex = ((int)(resources.GetObject("TabPage3.TabIndex")));
-            this.FinishColorTab.Text = resources.GetString("TabPage3.Text");
-            this.FinishColorTab.ToolTipText = resources.GetString("TabPage3.ToolTipText");
-            this.FinishColorTab.Visible = ((bool)(resources.GetObject("TabPage3.Visible")));
-            // 
-            // BlendFillEditorUI
-            // 
-            this.AccessibleDescription = resources.GetString("$this.AccessibleDescription");
-            this.AccessibleName = resources.GetString("$this.AccessibleName");
-            this.BackgroundImage = ((System.Drawing.Image)(resources.GetObject("$this.BackgroundImage")));
-            this.ClientSize = ((System.Drawing.Size)(resources.GetObject("$this.ClientSize")));
-            this.Controls.Add(this.PageTabs);
-            this.Enabled = ((bool)(resources.GetObject("$this.Enabled")));
-            this.Font = ((System.Drawing.Font)(resources.GetObject("$this.Font")));
-            this.ImeMode = ((System.Windows.Forms.ImeMode)(resources.GetObject("$this.ImeMode")));
-            this.Location = ((System.Drawing.Point)(resources.GetObject("$this.Location")));
-            this.Name = "BlendFillEditorUI";
-            this.RightToLeft = ((System.Windows.Forms.RightToLeft)(resources.GetObject("$this.RightToLeft")));
-            this.Text = resources.GetString("$this.Text");
-            this.PageTabs.ResumeLayout(false);
-            this.StyleTab.ResumeLayout(false);
-            this.StartColorTab.ResumeLayout(false);
-            this.FinishColorTab.ResumeLayout(false);
-            this.ResumeLayout(false);
+            internal Color Color;
+            internal string Label;
 
+            public ColorItem()
+            {}
+
+            public override string ToString()
+            {
+                return Label;
+            }
         }
 
-        internal System.ComponentModel.IContainer Components;
-        internal TabControl PageTabs;
-        internal TabPage StyleTab;
-        internal TabPage StartColorTab;
-        internal TabPage FinishColorTab;
-        internal ComboBox StyleCombo;
-        internal ListBox StartColorList;
-        internal ListBox FinishColorList;
-        internal Panel PreviewPanel;
+        internal BlendFill BuildBlendFill()
+        {
+            ColorItem cli;
 
+            Color startColor = Color.Empty;
+            Color finishColor = Color.Empty;
+
+            cli = (ColorItem) StartColorList.Items[StartColorList.SelectedIndex];
+
+            if(cli != null)
+            {
+                startColor = cli.Color;
+            }
+
+            cli = (ColorItem) FinishColorList.Items[FinishColorList.SelectedIndex];
+
+            if(cli != null)
+            {
+                finishColor = cli.Color;
+            }
+
+            BlendStyle newBlendStyle = (BlendStyle) StyleCombo.SelectedIndex;
+
+            return new BlendFill(newBlendStyle, startColor, finishColor);
+        }
+
+        private void DrawListItems(object sender, DrawItemEventArgs e)
+        {
+            DrawListbox((ListBox) sender, e);
+        }
+
+        private void DrawColorItems(object sender, DrawItemEventArgs e)
+        {
+            DrawListbox((ListBox) sender, e);
+        }
+
+        private void DrawListbox(ListBox in_lb, DrawItemEventArgs e)
+        {
+            if(in_lb == null)
+            {
+                return;
+            }
+
+            ColorItem cli;
+            SolidBrush brush = null;
+            System.Drawing.Rectangle r;
+            System.Drawing.Graphics g = null;
+            Pen pen = null;
+
+            e.DrawBackground();
+            g = e.Graphics;
+            r = e.Bounds;
+
+            cli = (ColorItem) in_lb.Items[e.Index];
+
+            if(cli == null)
+            {
+                return;
+            }
+
+            // Draw color block.
+            try
+            {
+                brush = new SolidBrush(cli.Color);
+                pen = new Pen(Color.Black);
+                g.FillRectangle(brush, r.Left + 2, r.Top + 2, 22, in_lb.ItemHeight - 4);
+                g.DrawRectangle(pen, r.Left + 2, r.Top + 2, 22, in_lb.ItemHeight - 4);
+            }
+            finally
+            {
+                if(brush != null)
+                {
+                    brush.Dispose();
+                }
+
+                if(pen != null)
+                {
+                    pen.Dispose();
+                }
+            }
+
+            // Draw text
+            try
+            {
+                if((e.State & DrawItemState.Selected) != DrawItemState.None)
+                {
+                    brush = new SolidBrush(in_lb.BackColor);
+                }
+                else
+                {
+                    brush = new SolidBrush(SystemColors.ControlText);
+                }
+
+                g.DrawString(cli.Label, in_lb.Font, brush, r.Left + 26, e.Bounds.Top + 2);
+            }
+            finally
+            {
+                if(brush != null)
+                {
+                    brush.Dispose();
+                }
+            }
+        }
+
+        private void Picture1Paint(object sender, PaintEventArgs e)
+        {
+            System.Drawing.Drawing2D.LinearGradientBrush br = null;
+            System.Drawing.Rectangle[] rects;
+            System.Drawing.Graphics g;
+            Pen pen = null;
+
+            g = e.Graphics;
+
+            rects = GetBlendRectangles();
+
+            for (int i = 0; i < rects.Length; i++)
+            {
+                try
+                {
+                    br = new System.Drawing.Drawing2D.LinearGradientBrush(rects[i],
+                        StartColor, FinishColor,
+                        GetAngle((BlendStyle) i));
+
+                    g.FillRectangle(br,rects[i] );
+
+                    if(i == ((int) Style))
+                        pen = new Pen(Color.Black, 3);
+                    else
+                        pen = new Pen(Color.Black, 1);
+
+                    g.DrawRectangle(pen, rects[i]);
+                }
+                finally
+                {
+                    if(br != null)
+                    {
+                        br.Dispose();
+                    }
+
+                    if(pen != null)
+                    {
+                        pen.Dispose();
+                    }
+                }
+            }
+        }
+
+        private float GetAngle(BlendStyle bs)
+        {
+            switch(bs)
+            {
+                case BlendStyle.Horizontal:
+                    if(!Reverse)
+                        return 0.0f;
+                    else
+                        return 180.0f;
+                case BlendStyle.Vertical:
+                    return 90.0f;
+                case BlendStyle.ForwardDiagonal:
+                    if(!Reverse)
+                        return 45.0f;
+                    else
+                        return 135.0f;
+                case BlendStyle.BackwardDiagonal:
+                    if(!Reverse)
+                        return 135.0f;
+                    else
+                        return 45.0f;
+                default:
+                    return 0.0f;
+            }
+        }
+
+        private Rectangle[] GetBlendRectangles()
+        {
+            Rectangle[] rects = new Rectangle[4];
+
+            int width = PreviewPanel.Width/2 - 8;
+            int height = PreviewPanel.Height/2 - 8;
+
+            rects[0] = new System.Drawing.Rectangle(4, 4, width, height);
+            rects[1] = new System.Drawing.Rectangle(width + 8, 4, width, height);
+            rects[2] = new System.Drawing.Rectangle(4, height + 8, width, height);
+            rects[3] = new System.Drawing.Rectangle(width + 8, height + 8, width, height);
+
+            return rects;
+        }
+
+        private void CboBlendStyleSelectedIndexChanged(object sender, EventArgs e)
+        {
+            Style = (BlendStyle)StyleCombo.SelectedIndex;
+            PreviewPanel.Refresh();
+        }
+
+        private void LbFinishColorSelectedIndexChanged(object sender, EventArgs e)
+        {
+            ColorItem cli = (ColorItem) FinishColorList.Items[FinishColorList.SelectedIndex];
+
+            if(cli != null)
+            {
+                FinishColor = cli.Color;
+            }
+
+            PreviewPanel.Refresh();
+        }
+
+        private void LbStartColorSelectedIndexChanged(object sender, EventArgs e)
+        {
+            ColorItem cli = (ColorItem) StartColorList.Items[StartColorList.SelectedIndex];
+
+            if(cli != null)
+            {
+                StartColor = cli.Color;
+            }
+
+            PreviewPanel.Refresh();
+        }
+
+        private void Picture1MouseDown(object sender, MouseEventArgs e)
+        {
+            System.Drawing.Rectangle[] rects = GetBlendRectangles();
+
+            for (int i = 0; i < rects.Length; i++)
+            {
+                if(rects[i].Contains(e.X, e.Y))
+                {
+                    Style = (BlendStyle)i;
+                    PreviewPanel.Refresh();
+                    StyleCombo.SelectedIndex = i;
+                }
+            }
+        }
+
+        private void Picture1MouseUp(object sender, EventArgs e)
+        {
+            if(EditorService != null)
+            {
+                EditorService.CloseDropDown();
+            }
+        }
+
+        private void LbStartColorMouseUp(object sender, System.EventArgs e)
+        {
+            if(EditorService != null)
+            {
+                EditorService.CloseDropDown();
+            }
+        }
+
+        private void LbFinishColorMouseUp(object sender, System.EventArgs e)
+        {
+            if(EditorService != null)
+            {
+                EditorService.CloseDropDown();
+            }
+        }
+
+        // Fields
+
+        internal BlendStyle Style;
+        internal Color StartColor;
+        internal Color FinishColor;
+        internal bool Reverse;
+        internal System.Windows.Forms.Design.IWindowsFormsEditorService EditorService;
     }
 }
