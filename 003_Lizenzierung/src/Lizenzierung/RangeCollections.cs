@@ -202,7 +202,7 @@ namespace Lizenzierung
 	}
 
 	// The IP address ranges of an IpRangeLicense: the members that the model calls. Its declaration
-	// (with [Serializable] and its constructor) stands in AARegistrationSettingUser.cs.
+	// (with [Serializable] and its constructor) stands in RegistrationForm.cs.
 	internal sealed partial class IpRangeCollection : RangeCollectionBase
 	{
 		protected override void OnInsertComplete(int index, object value)

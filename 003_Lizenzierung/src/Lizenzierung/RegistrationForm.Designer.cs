@@ -4,7 +4,7 @@ using System.Windows.Forms;
 
 namespace Lizenzierung
 {
-    // The designer half of RegistrationForm (AARegistrationSettingUser.cs): the name and the licence key.
+    // The designer half of RegistrationForm (RegistrationForm.cs): the name and the licence key.
     // Its captions are hidden strings: they stay empty here.
     internal partial class RegistrationForm
     {
