@@ -997,7 +997,7 @@ namespace Lizenzierung {
 
         private sealed class InnerTextBox : TextBox {
             internal MaskedEdit Owner;
-            internal bool InsertMode;
+            internal bool OverwriteMode;
             internal bool ProcessKeyPress = true;
             internal int CaretPosition;
             internal string SavedText;
@@ -1117,7 +1117,7 @@ namespace Lizenzierung {
                         this.Owner._output.Append(base.Text);
                         if (!((selectionLength > 0)
                                 ? this.Owner.ReplaceRange(this.Owner._output, text, selectionStart, (selectionStart + selectionLength) - 1, out endPosition)
-                                : this.InsertMode
+                                : this.OverwriteMode
                                     ? this.Owner.ReplaceRange(this.Owner._output, text, selectionStart, -1, out endPosition)
                                     : this.Owner.InsertAt(this.Owner._output, text, selectionStart, out endPosition))) {
                             return false;
@@ -1143,7 +1143,7 @@ namespace Lizenzierung {
                     this.ProcessKeyPress = false;
                 }
                 if ((key == Keys.Insert) && (e.Modifiers == 0)) {
-                    this.InsertMode = !this.InsertMode;
+                    this.OverwriteMode = !this.OverwriteMode;
                     return;
                 }
                 if (e.Control && char.IsLetter((char)key)) {
@@ -1198,7 +1198,7 @@ namespace Lizenzierung {
                 if (!this.ReadOnly) {
                     int selectionStart = this.SelectionStart;
                     int selectionLength = this.SelectionLength;
-                    if (this.ProcessChar(e.KeyChar, selectionStart, selectionLength, this.InsertMode)) {
+                    if (this.ProcessChar(e.KeyChar, selectionStart, selectionLength, this.OverwriteMode)) {
                         this.SelectionStart = this.CaretPosition + 1;
                         if (selectionLength > 0) {
                             this.SelectionLength = 0;
