@@ -81,7 +81,7 @@ namespace Lizenzierung
 				if (UseNativeRefresh)
 				{
 					IntPtr hdc = e.Graphics.GetHdc();
-					NativeFileApi.T(Host.Handle, WM_PRINT, hdc, (System.IntPtr)22);
+					NativeFileApi.SendMessage(Host.Handle, WM_PRINT, hdc, (System.IntPtr)22);
 					e.Graphics.ReleaseHdc(hdc);
 				}
 				RepaintPending = false;

@@ -55,7 +55,7 @@ namespace Lizenzierung {
             if (this._back != null) {
                 this._back.Dispose();
             }
-            NativeFileApi.Z(this._backBrush);
+            NativeFileApi.DeleteGdiObject(this._backBrush);
         }
     #region Base class overrides
         public override Color BackColor {
@@ -477,8 +477,8 @@ namespace Lizenzierung {
                     return;
                 case 307: {
                     if (this._backBrush != IntPtr.Zero) {
-                        NativeFileApi.U(m.WParam, this._backBrush);
-                        NativeFileApi.U(m.WParam, 1);
+                        NativeFileApi.SelectObject(m.WParam, this._backBrush);
+                        NativeFileApi.SetBkMode(m.WParam, 1);
                         m.Result = this._backBrush;
                         return;
                     }
@@ -492,7 +492,7 @@ namespace Lizenzierung {
             if (this._back != null) {
                 this._back.Dispose();
             }
-            NativeFileApi.Z(this._backBrush);
+            NativeFileApi.DeleteGdiObject(this._backBrush);
             this._back = null;
         }
         protected override void OnGotFocus(EventArgs e) {
@@ -1316,7 +1316,7 @@ namespace Lizenzierung {
             }
             private void SignalError() {
                 if (this.Owner._beepOnError) {
-                    NativeFileApi.U(-1);
+                    NativeFileApi.MessageBeep(-1);
                 }
             }
             internal void ClearSavedText() {

@@ -24,7 +24,7 @@ namespace Lizenzierung
 		}
 
 		/// <summary>SendMessage WM_PRINT: draws the window into the device context.</summary>
-		internal static IntPtr T(IntPtr handle, uint message, IntPtr hdc, IntPtr flags)
+		internal static IntPtr SendMessage(IntPtr handle, uint message, IntPtr hdc, IntPtr flags)
 		{
 			Control control = Control.FromHandle(handle);
 			if (control == null || hdc == IntPtr.Zero || control.Width <= 0 || control.Height <= 0)
@@ -39,44 +39,44 @@ namespace Lizenzierung
 		}
 
 		/// <summary>MessageBeep.</summary>
-		internal static void U(int type)
+		internal static void MessageBeep(int type)
 		{
 			System.Media.SystemSounds.Beep.Play();
 		}
 
 		[DllImport("kernel32.dll", EntryPoint = "LoadLibraryExW", CharSet = CharSet.Unicode, SetLastError = true)]
-		internal static extern IntPtr T(string fileName, IntPtr file, uint flags);
+		internal static extern IntPtr LoadLibraryEx(string fileName, IntPtr file, uint flags);
 
 		[DllImport("kernel32.dll", EntryPoint = "FreeLibrary", SetLastError = true)]
-		internal static extern int T(IntPtr module);
+		internal static extern int FreeLibrary(IntPtr module);
 
 		[DllImport("advapi32.dll", EntryPoint = "GetNamedSecurityInfoW", CharSet = CharSet.Unicode)]
-		internal static extern int T(string objectName, int objectType, int securityInfo, IntPtr owner, IntPtr group, out IntPtr dacl, IntPtr sacl, out IntPtr securityDescriptor);
+		internal static extern int GetNamedSecurityInfo(string objectName, int objectType, int securityInfo, IntPtr owner, IntPtr group, out IntPtr dacl, IntPtr sacl, out IntPtr securityDescriptor);
 
 		[DllImport("advapi32.dll", EntryPoint = "SetNamedSecurityInfoW", CharSet = CharSet.Unicode)]
-		internal static extern int T(string objectName, int objectType, uint securityInfo, IntPtr owner, IntPtr group, IntPtr dacl, IntPtr sacl);
+		internal static extern int SetNamedSecurityInfo(string objectName, int objectType, uint securityInfo, IntPtr owner, IntPtr group, IntPtr dacl, IntPtr sacl);
 
 		[DllImport("advapi32.dll", EntryPoint = "ConvertStringSidToSidW", CharSet = CharSet.Unicode, SetLastError = true)]
-		internal static extern bool T(string stringSid, ref IntPtr sid);
+		internal static extern bool ConvertStringSidToSid(string stringSid, ref IntPtr sid);
 
 		[DllImport("advapi32.dll", EntryPoint = "DeleteAce", SetLastError = true)]
-		internal static extern bool T(IntPtr acl, int aceIndex);
+		internal static extern bool DeleteAce(IntPtr acl, int aceIndex);
 
 		[DllImport("advapi32.dll", EntryPoint = "SetEntriesInAclW", CharSet = CharSet.Unicode)]
-		internal static extern int T(int count, ref df entries, IntPtr oldAcl, out IntPtr newAcl);
+		internal static extern int SetEntriesInAcl(int count, ref ExplicitAccess entries, IntPtr oldAcl, out IntPtr newAcl);
 
 		[DllImport("ntdll.dll")]
 		internal static extern uint NtFsControlFile(IntPtr fileHandle, IntPtr eventHandle, IntPtr apcRoutine, IntPtr apcContext,
 			byte[] ioStatusBlock, uint controlCode, byte[] inputBuffer, uint inputLength, ulong[] outputBuffer, uint outputLength);
 
 		[DllImport("gdi32.dll", EntryPoint = "SelectObject")]
-		internal static extern IntPtr U(IntPtr hdc, IntPtr gdiObject);
+		internal static extern IntPtr SelectObject(IntPtr hdc, IntPtr gdiObject);
 
 		[DllImport("gdi32.dll", EntryPoint = "SetBkMode")]
-		internal static extern int U(IntPtr hdc, int mode);
+		internal static extern int SetBkMode(IntPtr hdc, int mode);
 
 		/// <summary>DeleteObject: IntPtr.Zero is no GDI object, there is nothing to delete (as DeleteObject(NULL)).</summary>
-		internal static bool Z(IntPtr gdiObject)
+		internal static bool DeleteGdiObject(IntPtr gdiObject)
 		{
 			return gdiObject != IntPtr.Zero && DeleteObject(gdiObject);
 		}
@@ -86,23 +86,23 @@ namespace Lizenzierung
 
 		/// <summary>EXPLICIT_ACCESS.</summary>
 		[StructLayout(LayoutKind.Sequential, CharSet = CharSet.Unicode)]
-		internal struct df
+		internal struct ExplicitAccess
 		{
-			internal int csj;
-			internal int csk;
-			internal int csl;
-			internal Trustee csm;
+			internal int AccessPermissions;
+			internal int AccessMode;
+			internal int Inheritance;
+			internal Trustee Trustee;
 		}
 
 		/// <summary>TRUSTEE.</summary>
 		[StructLayout(LayoutKind.Sequential, CharSet = CharSet.Unicode)]
 		internal struct Trustee
 		{
-			internal IntPtr csn;
-			internal int csp;
-			internal int cso;
-			internal int csq;
-			internal IntPtr csr;
+			internal IntPtr MultipleTrustee;
+			internal int MultipleTrusteeOperation;
+			internal int TrusteeForm;
+			internal int TrusteeType;
+			internal IntPtr Name;
 		}
 	}
 }

@@ -159,10 +159,10 @@ namespace Lizenzierung
         string libraryPath = System.Runtime.InteropServices.RuntimeEnvironment.GetRuntimeDirectory() + global::T.U(1989);
         if (File.Exists(libraryPath))
         {
-          IntPtr module = NativeFileApi.T(libraryPath, IntPtr.Zero, 2u);
+          IntPtr module = NativeFileApi.LoadLibraryEx(libraryPath, IntPtr.Zero, 2u);
           if (module == IntPtr.Zero)
-            module = NativeFileApi.T(libraryPath, IntPtr.Zero, 2u);
-          if ((module != IntPtr.Zero) && (NativeFileApi.T(module) != 0))
+            module = NativeFileApi.LoadLibraryEx(libraryPath, IntPtr.Zero, 2u);
+          if ((module != IntPtr.Zero) && (NativeFileApi.FreeLibrary(module) != 0))
             HostedState = 1;
         }
       }
@@ -183,7 +183,7 @@ namespace Lizenzierung
             if (WinCeState == -1)
             {
               if ((Environment.OSVersion.Platform & PlatformID.WinCE) != 0)
-                WinCeState = NativeFileApi.T(4096) == 0 ? 0 : 1;
+                WinCeState = NativeFileApi.T(NativeFileApi.SM_REMOTESESSION) == 0 ? 0 : 1;
               else
                 WinCeState = 0;
             }
@@ -605,7 +605,7 @@ namespace Lizenzierung
           {
             CollectStyledControls(ctrl, arrContList);
 
-            NativeFileApi.T(ctrl.Handle, 791u, hdc, new IntPtr(23));
+            NativeFileApi.SendMessage(ctrl.Handle, 791u, hdc, new IntPtr(23));
             return map;
           }
           finally
@@ -785,23 +785,23 @@ namespace Lizenzierung
         int index;
         try
         {
-          if ((index = NativeFileApi.T(bmp, isUri ? 4 : 1, 4, IntPtr.Zero, IntPtr.Zero, out dacl, IntPtr.Zero, out securityDescriptor)) == 0)
+          if ((index = NativeFileApi.GetNamedSecurityInfo(bmp, isUri ? 4 : 1, 4, IntPtr.Zero, IntPtr.Zero, out dacl, IntPtr.Zero, out securityDescriptor)) == 0)
           {
-            NativeFileApi.df wnd = new NativeFileApi.df();
-            wnd.csj = 2097151;
-            wnd.csk = 1;
-            wnd.csl = 0;
-            if (!NativeFileApi.T(global::T.U(2019), ref wnd.csm.csr))
+            NativeFileApi.ExplicitAccess wnd = new NativeFileApi.ExplicitAccess();
+            wnd.AccessPermissions = 2097151;
+            wnd.AccessMode = 1;
+            wnd.Inheritance = 0;
+            if (!NativeFileApi.ConvertStringSidToSid(global::T.U(2019), ref wnd.Trustee.Name))
               Marshal.ThrowExceptionForHR(Marshal.GetHRForLastWin32Error());
-            wnd.csm.csn = IntPtr.Zero;
-            wnd.csm.csp = 0;
-            wnd.csm.csq = 5;
+            wnd.Trustee.MultipleTrustee = IntPtr.Zero;
+            wnd.Trustee.MultipleTrusteeOperation = 0;
+            wnd.Trustee.TrusteeType = 5;
 
-            while (NativeFileApi.T(dacl, 0))
+            while (NativeFileApi.DeleteAce(dacl, 0))
             { }
-            if ((index = NativeFileApi.T(1, ref wnd, dacl, out newDacl)) == 0)
+            if ((index = NativeFileApi.SetEntriesInAcl(1, ref wnd, dacl, out newDacl)) == 0)
             {
-              if ((index = NativeFileApi.T(bmp, isUri ? 4 : 1, 536870916u, IntPtr.Zero, IntPtr.Zero, newDacl, IntPtr.Zero)) != 0)
+              if ((index = NativeFileApi.SetNamedSecurityInfo(bmp, isUri ? 4 : 1, 536870916u, IntPtr.Zero, IntPtr.Zero, newDacl, IntPtr.Zero)) != 0)
                 throw new Win32Exception(index);
             }
             else
@@ -1105,7 +1105,7 @@ namespace Lizenzierung
     {
       try
       {
-        NativeFileApi.T(global::T.U(2055), IntPtr.Zero, 0u);
+        NativeFileApi.LoadLibraryEx(global::T.U(2055), IntPtr.Zero, 0u);
         Marshal.GetLastWin32Error();
       }
       catch
