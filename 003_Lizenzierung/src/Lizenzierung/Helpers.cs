@@ -107,7 +107,7 @@ internal static class ArgumentGuard
 		Clipboard.SetData(format, data);
 	}
 
-	internal static object V(string format)
+	internal static object GetData(string format)
 	{
 		return Clipboard.GetData(format);
 	}
@@ -167,7 +167,7 @@ namespace Lizenzierung
 	/// <summary>The lock objects of static state.</summary>
 	internal static class SyncLockHolder
 	{
-		internal static readonly object drk = new object();
+		internal static readonly object SyncRoot = new object();
 	}
 
 	internal static class Constants
@@ -192,7 +192,7 @@ namespace Lizenzierung
 			return Type.GetType(typeName, throwOnError);
 		}
 
-		internal static AssemblyDetails U(Assembly assembly)
+		internal static AssemblyDetails GetDetails(Assembly assembly)
 		{
 			return new AssemblyDetails(assembly);
 		}
@@ -209,7 +209,7 @@ namespace Lizenzierung
 		}
 
 		/// <summary>The value of the named assembly attribute (e.g. "Company" for AssemblyCompanyAttribute), or "".</summary>
-		internal string U(string name)
+		internal string GetAttributeValue(string name)
 		{
 			foreach (object attribute in Assembly.GetCustomAttributes(false))
 			{

@@ -1306,7 +1306,7 @@ namespace Lizenzierung {
             }
             private bool PasteClipboard() {
                 if (!this.ReadOnly) {
-                    string str = ArgumentGuard.V(DataFormats.Text) as string;
+                    string str = ArgumentGuard.GetData(DataFormats.Text) as string;
                     if (str != null && this.TryPasteText(str)) {
                         this.SavedSelectionLength = (str == null) ? 0 : str.Length;
                         return true;

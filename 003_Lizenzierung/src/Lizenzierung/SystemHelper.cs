@@ -178,7 +178,7 @@ namespace Lizenzierung
       {
         if (WinCeState == -1)
         {
-          lock (SyncLockHolder.drk)
+          lock (SyncLockHolder.SyncRoot)
           {
             if (WinCeState == -1)
             {
@@ -1015,9 +1015,9 @@ namespace Lizenzierung
           !asmName.Name.StartsWith(global::T.U(1110)) && !asmName.Name.StartsWith(global::T.U(1111)))
             builder.Append(global::T.U(2047));
           builder.Append(Environment.NewLine);
-          AssemblyDetails details = AssemblyInspector.U(tmp);
+          AssemblyDetails details = AssemblyInspector.GetDetails(tmp);
           builder.Append('\t');
-          builder.AppendFormat(CultureInfo.InvariantCulture, global::T.U(2048), asmName.Version, details.U(global::T.U(2049)));
+          builder.AppendFormat(CultureInfo.InvariantCulture, global::T.U(2048), asmName.Version, details.GetAttributeValue(global::T.U(2049)));
           builder.Append(Environment.NewLine);
           builder.Append('\t');
           if (!(tmp is AssemblyBuilder) && tmp.GetType().Name != global::T.U(806))
