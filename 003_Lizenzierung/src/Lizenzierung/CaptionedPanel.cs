@@ -100,7 +100,7 @@ namespace Lizenzierung
 				{
 					using (SolidBrush destbrush = new SolidBrush(ForeColor))
 					{
-						e.Graphics.DrawString(Text, Font, destbrush, new RectangleF(0f, 0f, (float)Width, (float)Height), StringFormat.GenericDefault);
+						e.Graphics.DrawString(Text, Font, destbrush, new RectangleF(0f, 0f, Width, Height), StringFormat.GenericDefault);
 					}
 				}
 			}

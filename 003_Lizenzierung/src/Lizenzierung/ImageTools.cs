@@ -536,12 +536,12 @@ namespace Lizenzierung
 					int[,] matrix = new int[matrix_radius, 1];
 
 					double PI_X2 = 2f * weight;
-					double PI = 1.0 / ((double)PI_X2 * System.Math.PI) * 10000.0;
+					double PI = 1.0 / (PI_X2 * System.Math.PI) * 10000.0;
 					int oneOverTwo = matrix_radius >> 1;
 		
 					for (int i=1; i<=oneOverTwo; i++)
 					{
-						int value = (int)System.Math.Round(PI * System.Math.Pow(System.Math.E, -((double)(i*i)/(double)PI_X2)));
+						int value = (int)System.Math.Round(PI * System.Math.Pow(System.Math.E, -((double)(i*i)/PI_X2)));
 
 						matrix[i+oneOverTwo, 0] = value;
 						matrix[oneOverTwo-i, 0] = value;
@@ -671,7 +671,7 @@ namespace Lizenzierung
 		/// </summary>
 		private static byte _Alpha_Adjust_Col(int v, int Amount)
 		{
-			int c = (Amount == 255) ? ((v > 0) ? 255 : 0) : ((int)(v * 255/(255-(Amount))));
+			int c = (Amount == 255) ? ((v > 0) ? 255 : 0) : (v * 255/(255-(Amount)));
 			return (c > 255) ? (byte)255 : (byte)c;
 		}
 
