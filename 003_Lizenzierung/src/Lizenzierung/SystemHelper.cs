@@ -733,11 +733,11 @@ namespace Lizenzierung
     }
     #endregion
 
-    public static void RunWithElevation(string bmp)
+    public static void GrantFullAccess(string path)
     {
-      if (bmp == null || bmp.Length == 0)
+      if (path == null || path.Length == 0)
         return;
-      bool isUri = bmp.StartsWith(global::T.U(2006));
+      bool isRegistryKey = path.StartsWith(global::T.U(2006));
       try
       {
         if (CleanupThreadStart == null)
@@ -751,57 +751,57 @@ namespace Lizenzierung
       }
       using (new CultureScope())
       {
-        if (isUri)
+        if (isRegistryKey)
         {
-          if (bmp.StartsWith(global::T.U(2007)))
-            bmp = bmp.Substring(10);
-          else if (bmp.StartsWith(global::T.U(2008)))
-            bmp = global::T.U(2009) + bmp.Substring(9);
-          else if (bmp.StartsWith(global::T.U(2010)))
-            bmp = global::T.U(2011) + bmp.Substring(24);
-          else if (bmp.StartsWith(global::T.U(2012)))
-            bmp = global::T.U(2011) + bmp.Substring(9);
-          else if (bmp.StartsWith(global::T.U(2013)))
-            bmp = bmp.Substring(9);
-          else if (bmp.StartsWith(global::T.U(2014)))
-            bmp = global::T.U(2015) + bmp.Substring(9);
-          else if (bmp.StartsWith(global::T.U(2016)))
-            bmp = bmp.Substring(10);
-          else if (bmp.StartsWith(global::T.U(2017)))
-            bmp = global::T.U(2018) + bmp.Substring(8);
+          if (path.StartsWith(global::T.U(2007)))
+            path = path.Substring(10);
+          else if (path.StartsWith(global::T.U(2008)))
+            path = global::T.U(2009) + path.Substring(9);
+          else if (path.StartsWith(global::T.U(2010)))
+            path = global::T.U(2011) + path.Substring(24);
+          else if (path.StartsWith(global::T.U(2012)))
+            path = global::T.U(2011) + path.Substring(9);
+          else if (path.StartsWith(global::T.U(2013)))
+            path = path.Substring(9);
+          else if (path.StartsWith(global::T.U(2014)))
+            path = global::T.U(2015) + path.Substring(9);
+          else if (path.StartsWith(global::T.U(2016)))
+            path = path.Substring(10);
+          else if (path.StartsWith(global::T.U(2017)))
+            path = global::T.U(2018) + path.Substring(8);
           else
-            bmp = bmp.Substring(5);
+            path = path.Substring(5);
         }
         else
         {
-          if (!File.Exists(bmp) && !Directory.Exists(bmp))
+          if (!File.Exists(path) && !Directory.Exists(path))
             return;
         }
         IntPtr dacl = IntPtr.Zero;
         IntPtr securityDescriptor = IntPtr.Zero;
         IntPtr newDacl = IntPtr.Zero;
-        if (bmp.IndexOf('\0') > -1)
-          bmp = bmp.Replace(global::T.U(619), "");
+        if (path.IndexOf('\0') > -1)
+          path = path.Replace(global::T.U(619), "");
         int index;
         try
         {
-          if ((index = NativeFileApi.GetNamedSecurityInfo(bmp, isUri ? 4 : 1, 4, IntPtr.Zero, IntPtr.Zero, out dacl, IntPtr.Zero, out securityDescriptor)) == 0)
+          if ((index = NativeFileApi.GetNamedSecurityInfo(path, isRegistryKey ? 4 : 1, 4, IntPtr.Zero, IntPtr.Zero, out dacl, IntPtr.Zero, out securityDescriptor)) == 0)
           {
-            NativeFileApi.ExplicitAccess wnd = new NativeFileApi.ExplicitAccess();
-            wnd.AccessPermissions = 2097151;
-            wnd.AccessMode = 1;
-            wnd.Inheritance = 0;
-            if (!NativeFileApi.ConvertStringSidToSid(global::T.U(2019), ref wnd.Trustee.Name))
+            NativeFileApi.ExplicitAccess access = new NativeFileApi.ExplicitAccess();
+            access.AccessPermissions = 2097151;
+            access.AccessMode = 1;
+            access.Inheritance = 0;
+            if (!NativeFileApi.ConvertStringSidToSid(global::T.U(2019), ref access.Trustee.Name))
               Marshal.ThrowExceptionForHR(Marshal.GetHRForLastWin32Error());
-            wnd.Trustee.MultipleTrustee = IntPtr.Zero;
-            wnd.Trustee.MultipleTrusteeOperation = 0;
-            wnd.Trustee.TrusteeType = 5;
+            access.Trustee.MultipleTrustee = IntPtr.Zero;
+            access.Trustee.MultipleTrusteeOperation = 0;
+            access.Trustee.TrusteeType = 5;
 
             while (NativeFileApi.DeleteAce(dacl, 0))
             { }
-            if ((index = NativeFileApi.SetEntriesInAcl(1, ref wnd, dacl, out newDacl)) == 0)
+            if ((index = NativeFileApi.SetEntriesInAcl(1, ref access, dacl, out newDacl)) == 0)
             {
-              if ((index = NativeFileApi.SetNamedSecurityInfo(bmp, isUri ? 4 : 1, 536870916u, IntPtr.Zero, IntPtr.Zero, newDacl, IntPtr.Zero)) != 0)
+              if ((index = NativeFileApi.SetNamedSecurityInfo(path, isRegistryKey ? 4 : 1, 536870916u, IntPtr.Zero, IntPtr.Zero, newDacl, IntPtr.Zero)) != 0)
                 throw new Win32Exception(index);
             }
             else
