@@ -127,10 +127,10 @@ namespace Lizenzierung
 	/// </summary>
 	internal sealed class LicenseOptions : ICloneable
 	{
-		internal string ProductName2;
-		internal string CompanyName2;
-		internal string Description2;
-		internal string Copyright2;
+		internal string ProductNameValue;
+		internal string CompanyNameValue;
+		internal string DescriptionValue;
+		internal string CopyrightValue;
 		internal string Trademark;
 		internal string SupportUrl;
 		internal string ContactEmail;
@@ -145,10 +145,10 @@ namespace Lizenzierung
 		}
 		public void Reset()
 		{
-			this.ProductName2 = null;
-			this.Copyright2 = null;
-			this.Description2 = null;
-			this.CompanyName2 = null;
+			this.ProductNameValue = null;
+			this.CopyrightValue = null;
+			this.DescriptionValue = null;
+			this.CompanyNameValue = null;
 
 			this.ShowBanner = true;
 			this.IsEnabled = !SystemHelper.IsWinCe;
@@ -164,26 +164,26 @@ namespace Lizenzierung
 		/// </summary>
 		public string ProductName
 		{
-			get{return ProductName2;}
-			set{ProductName2 = value;}
+			get{return ProductNameValue;}
+			set{ProductNameValue = value;}
 		}
 		public string CompanyName
 		{
-			get{return CompanyName2;}
-			set{CompanyName2 = value;}
+			get{return CompanyNameValue;}
+			set{CompanyNameValue = value;}
 		}
 		public string Description
 		{
-			get{return Description2;}
-			set{Description2 = value;}
+			get{return DescriptionValue;}
+			set{DescriptionValue = value;}
 		}
 		/// <summary>
 		/// Main Copyright information that appears on the Application Object
 		/// </summary>
 		public string Copyright
 		{
-			get{return Copyright2;}
-			set{Copyright2 = value;}
+			get{return CopyrightValue;}
+			set{CopyrightValue = value;}
 		}
 		public bool BannerVisible
 		{
