@@ -80,7 +80,7 @@ namespace Lizenzierung
 						// Get the configuration section
 						ConfigSection =
 						   System.Configuration.ConfigurationManager.GetSection (
-						   "licensing") as LicenseSettings;
+						   LicensingKey) as LicenseSettings;
 
 						// If the section wasn't found, create a default block
 						if (ConfigSection == null) {
