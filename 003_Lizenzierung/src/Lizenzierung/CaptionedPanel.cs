@@ -81,7 +81,7 @@ namespace Lizenzierung
 				if (UseNativeRefresh)
 				{
 					IntPtr hdc = e.Graphics.GetHdc();
-					NativeFileApi.T(Host.Handle, WM_PRINT, hdc, (System.IntPtr)22);
+					NativeFileApi.SendMessage(Host.Handle, WM_PRINT, hdc, (System.IntPtr)22);
 					e.Graphics.ReleaseHdc(hdc);
 				}
 				RepaintPending = false;
@@ -100,7 +100,7 @@ namespace Lizenzierung
 				{
 					using (SolidBrush destbrush = new SolidBrush(ForeColor))
 					{
-						e.Graphics.DrawString(Text, Font, destbrush, new RectangleF(0f, 0f, (float)Width, (float)Height), StringFormat.GenericDefault);
+						e.Graphics.DrawString(Text, Font, destbrush, new RectangleF(0f, 0f, Width, Height), StringFormat.GenericDefault);
 					}
 				}
 			}

@@ -55,7 +55,7 @@ namespace Lizenzierung {
             if (this._back != null) {
                 this._back.Dispose();
             }
-            NativeFileApi.Z(this._backBrush);
+            NativeFileApi.DeleteGdiObject(this._backBrush);
         }
     #region Base class overrides
         public override Color BackColor {
@@ -477,8 +477,8 @@ namespace Lizenzierung {
                     return;
                 case 307: {
                     if (this._backBrush != IntPtr.Zero) {
-                        NativeFileApi.U(m.WParam, this._backBrush);
-                        NativeFileApi.U(m.WParam, 1);
+                        NativeFileApi.SelectObject(m.WParam, this._backBrush);
+                        NativeFileApi.SetBkMode(m.WParam, 1);
                         m.Result = this._backBrush;
                         return;
                     }
@@ -492,7 +492,7 @@ namespace Lizenzierung {
             if (this._back != null) {
                 this._back.Dispose();
             }
-            NativeFileApi.Z(this._backBrush);
+            NativeFileApi.DeleteGdiObject(this._backBrush);
             this._back = null;
         }
         protected override void OnGotFocus(EventArgs e) {
@@ -997,7 +997,7 @@ namespace Lizenzierung {
 
         private sealed class InnerTextBox : TextBox {
             internal MaskedEdit Owner;
-            internal bool InsertMode;
+            internal bool OverwriteMode;
             internal bool ProcessKeyPress = true;
             internal int CaretPosition;
             internal string SavedText;
@@ -1117,7 +1117,7 @@ namespace Lizenzierung {
                         this.Owner._output.Append(base.Text);
                         if (!((selectionLength > 0)
                                 ? this.Owner.ReplaceRange(this.Owner._output, text, selectionStart, (selectionStart + selectionLength) - 1, out endPosition)
-                                : this.InsertMode
+                                : this.OverwriteMode
                                     ? this.Owner.ReplaceRange(this.Owner._output, text, selectionStart, -1, out endPosition)
                                     : this.Owner.InsertAt(this.Owner._output, text, selectionStart, out endPosition))) {
                             return false;
@@ -1143,7 +1143,7 @@ namespace Lizenzierung {
                     this.ProcessKeyPress = false;
                 }
                 if ((key == Keys.Insert) && (e.Modifiers == 0)) {
-                    this.InsertMode = !this.InsertMode;
+                    this.OverwriteMode = !this.OverwriteMode;
                     return;
                 }
                 if (e.Control && char.IsLetter((char)key)) {
@@ -1198,7 +1198,7 @@ namespace Lizenzierung {
                 if (!this.ReadOnly) {
                     int selectionStart = this.SelectionStart;
                     int selectionLength = this.SelectionLength;
-                    if (this.ProcessChar(e.KeyChar, selectionStart, selectionLength, this.InsertMode)) {
+                    if (this.ProcessChar(e.KeyChar, selectionStart, selectionLength, this.OverwriteMode)) {
                         this.SelectionStart = this.CaretPosition + 1;
                         if (selectionLength > 0) {
                             this.SelectionLength = 0;
@@ -1306,7 +1306,7 @@ namespace Lizenzierung {
             }
             private bool PasteClipboard() {
                 if (!this.ReadOnly) {
-                    string str = ArgumentGuard.V(DataFormats.Text) as string;
+                    string str = ArgumentGuard.GetData(DataFormats.Text) as string;
                     if (str != null && this.TryPasteText(str)) {
                         this.SavedSelectionLength = (str == null) ? 0 : str.Length;
                         return true;
@@ -1316,7 +1316,7 @@ namespace Lizenzierung {
             }
             private void SignalError() {
                 if (this.Owner._beepOnError) {
-                    NativeFileApi.U(-1);
+                    NativeFileApi.MessageBeep(-1);
                 }
             }
             internal void ClearSavedText() {

@@ -159,10 +159,10 @@ namespace Lizenzierung
         string libraryPath = System.Runtime.InteropServices.RuntimeEnvironment.GetRuntimeDirectory() + global::T.U(1989);
         if (File.Exists(libraryPath))
         {
-          IntPtr module = NativeFileApi.T(libraryPath, IntPtr.Zero, 2u);
+          IntPtr module = NativeFileApi.LoadLibraryEx(libraryPath, IntPtr.Zero, 2u);
           if (module == IntPtr.Zero)
-            module = NativeFileApi.T(libraryPath, IntPtr.Zero, 2u);
-          if ((module != IntPtr.Zero) && (NativeFileApi.T(module) != 0))
+            module = NativeFileApi.LoadLibraryEx(libraryPath, IntPtr.Zero, 2u);
+          if ((module != IntPtr.Zero) && (NativeFileApi.FreeLibrary(module) != 0))
             HostedState = 1;
         }
       }
@@ -178,12 +178,12 @@ namespace Lizenzierung
       {
         if (WinCeState == -1)
         {
-          lock (SyncLockHolder.drk)
+          lock (SyncLockHolder.SyncRoot)
           {
             if (WinCeState == -1)
             {
               if ((Environment.OSVersion.Platform & PlatformID.WinCE) != 0)
-                WinCeState = NativeFileApi.T(4096) == 0 ? 0 : 1;
+                WinCeState = NativeFileApi.T(NativeFileApi.SM_REMOTESESSION) == 0 ? 0 : 1;
               else
                 WinCeState = 0;
             }
@@ -605,7 +605,7 @@ namespace Lizenzierung
           {
             CollectStyledControls(ctrl, arrContList);
 
-            NativeFileApi.T(ctrl.Handle, 791u, hdc, new IntPtr(23));
+            NativeFileApi.SendMessage(ctrl.Handle, 791u, hdc, new IntPtr(23));
             return map;
           }
           finally
@@ -733,11 +733,11 @@ namespace Lizenzierung
     }
     #endregion
 
-    public static void RunWithElevation(string bmp)
+    public static void GrantFullAccess(string path)
     {
-      if (bmp == null || bmp.Length == 0)
+      if (path == null || path.Length == 0)
         return;
-      bool isUri = bmp.StartsWith(global::T.U(2006));
+      bool isRegistryKey = path.StartsWith(global::T.U(2006));
       try
       {
         if (CleanupThreadStart == null)
@@ -751,57 +751,57 @@ namespace Lizenzierung
       }
       using (new CultureScope())
       {
-        if (isUri)
+        if (isRegistryKey)
         {
-          if (bmp.StartsWith(global::T.U(2007)))
-            bmp = bmp.Substring(10);
-          else if (bmp.StartsWith(global::T.U(2008)))
-            bmp = global::T.U(2009) + bmp.Substring(9);
-          else if (bmp.StartsWith(global::T.U(2010)))
-            bmp = global::T.U(2011) + bmp.Substring(24);
-          else if (bmp.StartsWith(global::T.U(2012)))
-            bmp = global::T.U(2011) + bmp.Substring(9);
-          else if (bmp.StartsWith(global::T.U(2013)))
-            bmp = bmp.Substring(9);
-          else if (bmp.StartsWith(global::T.U(2014)))
-            bmp = global::T.U(2015) + bmp.Substring(9);
-          else if (bmp.StartsWith(global::T.U(2016)))
-            bmp = bmp.Substring(10);
-          else if (bmp.StartsWith(global::T.U(2017)))
-            bmp = global::T.U(2018) + bmp.Substring(8);
+          if (path.StartsWith(global::T.U(2007)))
+            path = path.Substring(10);
+          else if (path.StartsWith(global::T.U(2008)))
+            path = global::T.U(2009) + path.Substring(9);
+          else if (path.StartsWith(global::T.U(2010)))
+            path = global::T.U(2011) + path.Substring(24);
+          else if (path.StartsWith(global::T.U(2012)))
+            path = global::T.U(2011) + path.Substring(9);
+          else if (path.StartsWith(global::T.U(2013)))
+            path = path.Substring(9);
+          else if (path.StartsWith(global::T.U(2014)))
+            path = global::T.U(2015) + path.Substring(9);
+          else if (path.StartsWith(global::T.U(2016)))
+            path = path.Substring(10);
+          else if (path.StartsWith(global::T.U(2017)))
+            path = global::T.U(2018) + path.Substring(8);
           else
-            bmp = bmp.Substring(5);
+            path = path.Substring(5);
         }
         else
         {
-          if (!File.Exists(bmp) && !Directory.Exists(bmp))
+          if (!File.Exists(path) && !Directory.Exists(path))
             return;
         }
         IntPtr dacl = IntPtr.Zero;
         IntPtr securityDescriptor = IntPtr.Zero;
         IntPtr newDacl = IntPtr.Zero;
-        if (bmp.IndexOf('\0') > -1)
-          bmp = bmp.Replace(global::T.U(619), "");
+        if (path.IndexOf('\0') > -1)
+          path = path.Replace(global::T.U(619), "");
         int index;
         try
         {
-          if ((index = NativeFileApi.T(bmp, isUri ? 4 : 1, 4, IntPtr.Zero, IntPtr.Zero, out dacl, IntPtr.Zero, out securityDescriptor)) == 0)
+          if ((index = NativeFileApi.GetNamedSecurityInfo(path, isRegistryKey ? 4 : 1, 4, IntPtr.Zero, IntPtr.Zero, out dacl, IntPtr.Zero, out securityDescriptor)) == 0)
           {
-            NativeFileApi.df wnd = new NativeFileApi.df();
-            wnd.csj = 2097151;
-            wnd.csk = 1;
-            wnd.csl = 0;
-            if (!NativeFileApi.T(global::T.U(2019), ref wnd.csm.csr))
+            NativeFileApi.ExplicitAccess access = new NativeFileApi.ExplicitAccess();
+            access.AccessPermissions = 2097151;
+            access.AccessMode = 1;
+            access.Inheritance = 0;
+            if (!NativeFileApi.ConvertStringSidToSid(global::T.U(2019), ref access.Trustee.Name))
               Marshal.ThrowExceptionForHR(Marshal.GetHRForLastWin32Error());
-            wnd.csm.csn = IntPtr.Zero;
-            wnd.csm.csp = 0;
-            wnd.csm.csq = 5;
+            access.Trustee.MultipleTrustee = IntPtr.Zero;
+            access.Trustee.MultipleTrusteeOperation = 0;
+            access.Trustee.TrusteeType = 5;
 
-            while (NativeFileApi.T(dacl, 0))
+            while (NativeFileApi.DeleteAce(dacl, 0))
             { }
-            if ((index = NativeFileApi.T(1, ref wnd, dacl, out newDacl)) == 0)
+            if ((index = NativeFileApi.SetEntriesInAcl(1, ref access, dacl, out newDacl)) == 0)
             {
-              if ((index = NativeFileApi.T(bmp, isUri ? 4 : 1, 536870916u, IntPtr.Zero, IntPtr.Zero, newDacl, IntPtr.Zero)) != 0)
+              if ((index = NativeFileApi.SetNamedSecurityInfo(path, isRegistryKey ? 4 : 1, 536870916u, IntPtr.Zero, IntPtr.Zero, newDacl, IntPtr.Zero)) != 0)
                 throw new Win32Exception(index);
             }
             else
@@ -1015,9 +1015,9 @@ namespace Lizenzierung
           !asmName.Name.StartsWith(global::T.U(1110)) && !asmName.Name.StartsWith(global::T.U(1111)))
             builder.Append(global::T.U(2047));
           builder.Append(Environment.NewLine);
-          AssemblyDetails details = AssemblyInspector.U(tmp);
+          AssemblyDetails details = AssemblyInspector.GetDetails(tmp);
           builder.Append('\t');
-          builder.AppendFormat(CultureInfo.InvariantCulture, global::T.U(2048), asmName.Version, details.U(global::T.U(2049)));
+          builder.AppendFormat(CultureInfo.InvariantCulture, global::T.U(2048), asmName.Version, details.GetAttributeValue(global::T.U(2049)));
           builder.Append(Environment.NewLine);
           builder.Append('\t');
           if (!(tmp is AssemblyBuilder) && tmp.GetType().Name != global::T.U(806))
@@ -1105,7 +1105,7 @@ namespace Lizenzierung
     {
       try
       {
-        NativeFileApi.T(global::T.U(2055), IntPtr.Zero, 0u);
+        NativeFileApi.LoadLibraryEx(global::T.U(2055), IntPtr.Zero, 0u);
         Marshal.GetLastWin32Error();
       }
       catch
