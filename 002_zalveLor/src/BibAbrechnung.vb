@@ -59,7 +59,7 @@ Public Class BibAbrechnung
         SonderGNrStore = String.Empty
         GeschlechtStore = "Z"          '++V1.4.13
     End Sub
-    Friend Sub New(ByVal row As BibDataset.EntryRow3)
+    Friend Sub New(ByVal row As BibDataset.AbrechnungRow)
         RowIdStore = row.Id
         IkStore = row.Long1
         KvStore = row.Long2
@@ -286,14 +286,14 @@ Public Class BibAbrechnungen
             Return Nothing
         End If
         '
-        Dim ma As BibDataset.BibTable01
+        Dim ma As BibDataset.AbrechnungenDataTable
         ' The query object is disposed as soon as the table comes back; the loop below reads only
         ' the returned table.
         Using dbU As New Queries.AbrechnungQuery(cn)
             ma = dbU.V(newKV, 0)
         End Using
         '
-        Dim element As BibDataset.EntryRow3
+        Dim element As BibDataset.AbrechnungRow
         ' One BibAbrechnung per row, in the order the table yields them; rows with equal values
         ' are all kept.
         For Each element In ma

@@ -6,8 +6,8 @@ Partial Friend Class BibDataset
     
     <Global.System.Serializable(),  _
      Global.System.Xml.Serialization.XmlSchemaProviderAttribute("GetTypedTableSchema")>  _
-    Public Class BibTable01
-        Inherits Global.System.Data.TypedTableBase(Of EntryRow3)
+    Public Class AbrechnungenDataTable
+        Inherits Global.System.Data.TypedTableBase(Of AbrechnungRow)
         
         Friend IdColumn As Global.System.Data.DataColumn
         
@@ -255,34 +255,34 @@ Partial Friend Class BibDataset
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
-        Public Default ReadOnly Property Item(ByVal index As Integer) As EntryRow3
+        Public Default ReadOnly Property Item(ByVal index As Integer) As AbrechnungRow
             Get
-                Return CType(Me.Rows(index),EntryRow3)
+                Return CType(Me.Rows(index),AbrechnungRow)
             End Get
         End Property
         
         <Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
-        Public Event EntryRowChanging As EntryRowChangeEventHandler2
+        Public Event EntryRowChanging As AbrechnungRowChangeEventHandler
         
         <Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
-        Public Event EntryRowChanged As EntryRowChangeEventHandler2
+        Public Event EntryRowChanged As AbrechnungRowChangeEventHandler
         
         <Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
-        Public Event EntryRowDeleting As EntryRowChangeEventHandler2
+        Public Event EntryRowDeleting As AbrechnungRowChangeEventHandler
         
         <Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
-        Public Event EntryRowDeleted As EntryRowChangeEventHandler2
+        Public Event EntryRowDeleted As AbrechnungRowChangeEventHandler
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
-        Public Overloads Sub AddEntryRow(ByVal row As EntryRow3)
+        Public Overloads Sub AddEntryRow(ByVal row As AbrechnungRow)
             Me.Rows.Add(row)
         End Sub
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
-        Public Overloads Function AddEntryRow(ByVal long1 As Long, ByVal long2 As Long, ByVal long3 As Long, ByVal long4 As Long, ByVal long5 As Long, ByVal long6 As Long, ByVal long7 As Long, ByVal long8 As Long, ByVal long9 As Long, ByVal long10 As Long, ByVal bool1 As Boolean, ByVal bool2 As Boolean, ByVal bool3 As Boolean, ByVal bool4 As Boolean, ByVal text1 As String, ByVal text2 As String, ByVal text3 As String, ByVal text4 As String, ByVal text5 As String) As EntryRow3
-            Dim newEntryRow As EntryRow3 = CType(Me.NewRow,EntryRow3)
+        Public Overloads Function AddEntryRow(ByVal long1 As Long, ByVal long2 As Long, ByVal long3 As Long, ByVal long4 As Long, ByVal long5 As Long, ByVal long6 As Long, ByVal long7 As Long, ByVal long8 As Long, ByVal long9 As Long, ByVal long10 As Long, ByVal bool1 As Boolean, ByVal bool2 As Boolean, ByVal bool3 As Boolean, ByVal bool4 As Boolean, ByVal text1 As String, ByVal text2 As String, ByVal text3 As String, ByVal text4 As String, ByVal text5 As String) As AbrechnungRow
+            Dim newEntryRow As AbrechnungRow = CType(Me.NewRow,AbrechnungRow)
             Dim columnValuesArray() As Object = New Object() {Nothing, long1, long2, long3, long4, long5, long6, long7, long8, long9, long10, bool1, bool2, bool3, bool4, text1, text2, text3, text4, text5}
             newEntryRow.ItemArray = columnValuesArray
             Me.Rows.Add(newEntryRow)
@@ -291,14 +291,14 @@ Partial Friend Class BibDataset
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
-        Public Function FindById(ByVal id As Long) As EntryRow3
-            Return CType(Me.Rows.Find(New Object() {id}),EntryRow3)
+        Public Function FindById(ByVal id As Long) As AbrechnungRow
+            Return CType(Me.Rows.Find(New Object() {id}),AbrechnungRow)
         End Function
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
         Public Overrides Function Clone() As Global.System.Data.DataTable
-            Dim cln As BibTable01 = CType(MyBase.Clone,BibTable01)
+            Dim cln As AbrechnungenDataTable = CType(MyBase.Clone,AbrechnungenDataTable)
             cln.InitVars
             Return cln
         End Function
@@ -306,7 +306,7 @@ Partial Friend Class BibDataset
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
         Protected Overrides Function CreateInstance() As Global.System.Data.DataTable
-            Return New BibTable01()
+            Return New AbrechnungenDataTable()
         End Function
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
@@ -396,53 +396,53 @@ Partial Friend Class BibDataset
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
-        Public Function NewEntryRow() As EntryRow3
-            Return CType(Me.NewRow,EntryRow3)
+        Public Function NewEntryRow() As AbrechnungRow
+            Return CType(Me.NewRow,AbrechnungRow)
         End Function
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
         Protected Overrides Function NewRowFromBuilder(ByVal builder As Global.System.Data.DataRowBuilder) As Global.System.Data.DataRow
-            Return New EntryRow3(builder)
+            Return New AbrechnungRow(builder)
         End Function
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
         Protected Overrides Function GetRowType() As Global.System.Type
-            Return GetType(EntryRow3)
+            Return GetType(AbrechnungRow)
         End Function
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
         Protected Overrides Sub OnRowChanged(ByVal e As Global.System.Data.DataRowChangeEventArgs)
             MyBase.OnRowChanged(e)
-            RaiseEvent EntryRowChanged(Me, New EntryRowChangeEvent3(CType(e.Row,EntryRow3), e.Action))
+            RaiseEvent EntryRowChanged(Me, New AbrechnungRowChangeEvent(CType(e.Row,AbrechnungRow), e.Action))
         End Sub
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
         Protected Overrides Sub OnRowChanging(ByVal e As Global.System.Data.DataRowChangeEventArgs)
             MyBase.OnRowChanging(e)
-            RaiseEvent EntryRowChanging(Me, New EntryRowChangeEvent3(CType(e.Row,EntryRow3), e.Action))
+            RaiseEvent EntryRowChanging(Me, New AbrechnungRowChangeEvent(CType(e.Row,AbrechnungRow), e.Action))
         End Sub
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
         Protected Overrides Sub OnRowDeleted(ByVal e As Global.System.Data.DataRowChangeEventArgs)
             MyBase.OnRowDeleted(e)
-            RaiseEvent EntryRowDeleted(Me, New EntryRowChangeEvent3(CType(e.Row,EntryRow3), e.Action))
+            RaiseEvent EntryRowDeleted(Me, New AbrechnungRowChangeEvent(CType(e.Row,AbrechnungRow), e.Action))
         End Sub
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
         Protected Overrides Sub OnRowDeleting(ByVal e As Global.System.Data.DataRowChangeEventArgs)
             MyBase.OnRowDeleting(e)
-            RaiseEvent EntryRowDeleting(Me, New EntryRowChangeEvent3(CType(e.Row,EntryRow3), e.Action))
+            RaiseEvent EntryRowDeleting(Me, New AbrechnungRowChangeEvent(CType(e.Row,AbrechnungRow), e.Action))
         End Sub
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
-        Public Sub RemoveEntryRow(ByVal row As EntryRow3)
+        Public Sub RemoveEntryRow(ByVal row As AbrechnungRow)
             Me.Rows.Remove(row)
         End Sub
         

@@ -32,7 +32,7 @@ Partial Friend Class BibDataset
     Public Delegate Sub BibRow2ChangeEventHandler(ByVal sender As Object, ByVal e As BibRow2ChangeEvent)
     
     <Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
-    Public Delegate Sub EntryRowChangeEventHandler2(ByVal sender As Object, ByVal e As EntryRowChangeEvent3)
+    Public Delegate Sub AbrechnungRowChangeEventHandler(ByVal sender As Object, ByVal e As AbrechnungRowChangeEvent)
     
     <Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
     Public Delegate Sub MeasurementRowChangeEventHandler(ByVal sender As Object, ByVal e As MeasurementRowChangeEvent)
@@ -209,12 +209,12 @@ Partial Friend Class BibDataset
     '''Row event argument class
     '''</summary>
     <Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
-    Public Class EntryRowChangeEvent3
+    Public Class AbrechnungRowChangeEvent
         Inherits Global.System.EventArgs
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
-        Public Sub New(ByVal row As EntryRow3, ByVal action As Global.System.Data.DataRowAction)
+        Public Sub New(ByVal row As AbrechnungRow, ByVal action As Global.System.Data.DataRowAction)
             MyBase.New
         End Sub
         

@@ -14,7 +14,7 @@ Imports zalveLor
 Partial Friend Class BibDataset
     Inherits Global.System.Data.DataSet
     
-    Friend _table01 As BibTable01
+    Friend _table01 As AbrechnungenDataTable
     
     Friend _table02 As BibTable02
     
@@ -84,7 +84,7 @@ Partial Friend Class BibDataset
      Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0"),  _
      Global.System.ComponentModel.Browsable(false),  _
      Global.System.ComponentModel.DesignerSerializationVisibility(Global.System.ComponentModel.DesignerSerializationVisibility.Content)>  _
-    Public ReadOnly Property metadata() As BibTable01
+    Public ReadOnly Property metadata() As AbrechnungenDataTable
         Get
             Return Me._table01
         End Get
@@ -408,7 +408,7 @@ Partial Friend Class BibDataset
             Dim ds As Global.System.Data.DataSet = New Global.System.Data.DataSet()
             ds.ReadXml(reader)
             If (Not (ds.Tables(Global.ResourceStrings.GetResourceString(4))) Is Nothing) Then
-                MyBase.Tables.Add(New BibTable01(ds.Tables(Global.ResourceStrings.GetResourceString(4))))
+                MyBase.Tables.Add(New AbrechnungenDataTable(ds.Tables(Global.ResourceStrings.GetResourceString(4))))
             End If
             If (Not (ds.Tables(Global.ResourceStrings.GetResourceString(31))) Is Nothing) Then
                 MyBase.Tables.Add(New BibTable02(ds.Tables(Global.ResourceStrings.GetResourceString(31))))
@@ -517,7 +517,7 @@ Partial Friend Class BibDataset
     <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
      Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
     Friend Sub ApplyTables(ByVal initTable As Boolean)
-        Me._table01 = CType(MyBase.Tables(Global.ResourceStrings.GetResourceString(4)),BibTable01)
+        Me._table01 = CType(MyBase.Tables(Global.ResourceStrings.GetResourceString(4)),AbrechnungenDataTable)
         If (initTable = true) Then
             If (Not (Me._table01) Is Nothing) Then
                 Me._table01.InitVars
@@ -683,7 +683,7 @@ Partial Friend Class BibDataset
         Me.Namespace = Global.ResourceStrings.GetResourceString(323)
         Me.EnforceConstraints = true
         Me.SchemaSerializationMode = Global.System.Data.SchemaSerializationMode.IncludeSchema
-        Me._table01 = New BibTable01()
+        Me._table01 = New AbrechnungenDataTable()
         MyBase.Tables.Add(Me._table01)
         Me._table02 = New BibTable02()
         MyBase.Tables.Add(Me._table02)

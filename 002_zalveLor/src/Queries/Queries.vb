@@ -9,8 +9,8 @@ Namespace Queries
         Friend Sub New(ByVal cn As String)
             MyBase.New(cn)
         End Sub
-        Friend Function V(ByVal kv As Long, ByVal ik As Long) As BibDataset.BibTable01
-            Dim t As New BibDataset.BibTable01
+        Friend Function V(ByVal kv As Long, ByVal ik As Long) As BibDataset.AbrechnungenDataTable
+            Dim t As New BibDataset.AbrechnungenDataTable
             Return Fill(t, t.Columns(2), kv, t.Columns(1), ik)
         End Function
     End Class
