@@ -12,7 +12,7 @@ Public Class BibAltergruppe
     Friend Sub New()
 
     End Sub
-    Friend Sub New(ByVal row As BibDataset.LookupRow)
+    Friend Sub New(ByVal row As BibDataset.AltergruppeRow)
         GruppenNummer = CInt(row.U)
         VonCodiertValue = CInt(row.TargetId)
         BisCodiertValue = CInt(row.Fourth)
@@ -96,12 +96,12 @@ Public Class BibAltergruppen
     '
     Friend Sub New(ByVal cn As String)
         '++1.16.4 Refactoring
-        Dim maBibAltergruppen As BibDataset.BibTable02
+        Dim maBibAltergruppen As BibDataset.AltergruppenDataTable
         Using dbU As New Queries.AltergruppeQuery(cn)
             maBibAltergruppen = dbU.Y()
         End Using
         '
-        Dim element As BibDataset.LookupRow
+        Dim element As BibDataset.AltergruppeRow
         Dim myAltergruppe As BibAltergruppe
         For Each element In maBibAltergruppen
             myAltergruppe = New BibAltergruppe(element)

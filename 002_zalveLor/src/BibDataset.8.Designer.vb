@@ -518,8 +518,8 @@ Partial Friend Class BibDataset
     '''</summary>
     <Global.System.Serializable(),  _
      Global.System.Xml.Serialization.XmlSchemaProviderAttribute("GetTypedTableSchema")>  _
-    Partial Public Class BibTable02
-        Inherits Global.System.Data.TypedTableBase(Of LookupRow)
+    Partial Public Class AltergruppenDataTable
+        Inherits Global.System.Data.TypedTableBase(Of AltergruppeRow)
         
         Friend FirstColumn As Global.System.Data.DataColumn
         
@@ -617,27 +617,27 @@ Partial Friend Class BibDataset
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
-        Public Default ReadOnly Property Item(ByVal index As Integer) As LookupRow
+        Public Default ReadOnly Property Item(ByVal index As Integer) As AltergruppeRow
             Get
-                Return CType(Me.Rows(index),LookupRow)
+                Return CType(Me.Rows(index),AltergruppeRow)
             End Get
         End Property
         
         <Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
-        Public Shadows Event RowChanging As LookupRowChangeEventHandler2
+        Public Shadows Event RowChanging As AltergruppeRowChangeEventHandler
         
         <Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
-        Public Shadows Event RowChanged As LookupRowChangeEventHandler2
+        Public Shadows Event RowChanged As AltergruppeRowChangeEventHandler
         
         <Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
-        Public Shadows Event RowDeleting As LookupRowChangeEventHandler2
+        Public Shadows Event RowDeleting As AltergruppeRowChangeEventHandler
         
         <Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
-        Public Shadows Event RowDeleted As LookupRowChangeEventHandler2
+        Public Shadows Event RowDeleted As AltergruppeRowChangeEventHandler
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
-        Public Overloads Sub AddLookupRow(ByVal row As LookupRow)
+        Public Overloads Sub AddLookupRow(ByVal row As AltergruppeRow)
             Me.Rows.Add(row)
         End Sub
         

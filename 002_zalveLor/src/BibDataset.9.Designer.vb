@@ -1,21 +1,21 @@
 Partial Friend Class BibDataset
     Inherits Global.System.Data.DataSet
     
-    Partial Public Class BibTable02
-        Inherits Global.System.Data.TypedTableBase(Of LookupRow)
+    Partial Public Class AltergruppenDataTable
+        Inherits Global.System.Data.TypedTableBase(Of AltergruppeRow)
         
-        Friend LookupRowChangingHandler As LookupRowChangeEventHandler2
+        Friend LookupRowChangingHandler As AltergruppeRowChangeEventHandler
         
-        Friend LookupRowChangedHandler As LookupRowChangeEventHandler2
+        Friend LookupRowChangedHandler As AltergruppeRowChangeEventHandler
         
-        Friend LookupRowDeletingHandler As LookupRowChangeEventHandler2
+        Friend LookupRowDeletingHandler As AltergruppeRowChangeEventHandler
         
-        Friend LookupRowDeletedHandler As LookupRowChangeEventHandler2
+        Friend LookupRowDeletedHandler As AltergruppeRowChangeEventHandler
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
-        Public Function AddRecord(ByVal PID As Long, ByVal ZielID As Long, ByVal Guiid As Long, ByVal Zeichenkette As String) As LookupRow
-            Dim rowLookupRow As LookupRow = CType(Me.NewRow,LookupRow)
+        Public Function AddRecord(ByVal PID As Long, ByVal ZielID As Long, ByVal Guiid As Long, ByVal Zeichenkette As String) As AltergruppeRow
+            Dim rowLookupRow As AltergruppeRow = CType(Me.NewRow,AltergruppeRow)
             Dim Value(4) As Object
             Value(0) = Nothing
             Value(1) = PID
@@ -29,14 +29,14 @@ Partial Friend Class BibDataset
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
-        Public Function FindById(ByVal ID As Long) As LookupRow
-            Return CType(Me.Rows.Find(New Object() {ID}),LookupRow)
+        Public Function FindById(ByVal ID As Long) As AltergruppeRow
+            Return CType(Me.Rows.Find(New Object() {ID}),AltergruppeRow)
         End Function
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
         Public Overrides Function Clone() As Global.System.Data.DataTable
-            Dim cln As BibTable02 = CType(MyBase.Clone,BibTable02)
+            Dim cln As AltergruppenDataTable = CType(MyBase.Clone,AltergruppenDataTable)
             cln.InitializeColumns
             Return cln
         End Function
@@ -44,7 +44,7 @@ Partial Friend Class BibDataset
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
         Protected Overrides Function CreateInstance() As Global.System.Data.DataTable
-            Return New BibTable02()
+            Return New AltergruppenDataTable()
         End Function
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
@@ -84,20 +84,20 @@ Partial Friend Class BibDataset
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
-        Public Function NewRecordRow() As LookupRow
-            Return CType(Me.NewRow,LookupRow)
+        Public Function NewRecordRow() As AltergruppeRow
+            Return CType(Me.NewRow,AltergruppeRow)
         End Function
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
         Protected Overrides Function NewRowFromBuilder(ByVal builder As Global.System.Data.DataRowBuilder) As Global.System.Data.DataRow
-            Return New LookupRow(builder)
+            Return New AltergruppeRow(builder)
         End Function
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
         Protected Overrides Function GetRowType() As Global.System.Type
-            Return GetType(LookupRow)
+            Return GetType(AltergruppeRow)
         End Function
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
@@ -105,7 +105,7 @@ Partial Friend Class BibDataset
         Protected Overrides Sub OnRowChanged(ByVal e As Global.System.Data.DataRowChangeEventArgs)
             MyBase.OnRowChanged(e)
             If (Not (Me.RowChangedEvent) Is Nothing) Then
-                Me.RowChangedEvent.Invoke(Me, New RecordRowChangeEvent(CType(e.Row,LookupRow), e.Action))
+                Me.RowChangedEvent.Invoke(Me, New AltergruppeRowChangeEvent(CType(e.Row,AltergruppeRow), e.Action))
             End If
         End Sub
         
@@ -114,7 +114,7 @@ Partial Friend Class BibDataset
         Protected Overrides Sub OnRowChanging(ByVal e As Global.System.Data.DataRowChangeEventArgs)
             MyBase.OnRowChanging(e)
             If (Not (Me.RowChangingEvent) Is Nothing) Then
-                Me.RowChangingEvent.Invoke(Me, New RecordRowChangeEvent(CType(e.Row,LookupRow), e.Action))
+                Me.RowChangingEvent.Invoke(Me, New AltergruppeRowChangeEvent(CType(e.Row,AltergruppeRow), e.Action))
             End If
         End Sub
         
@@ -123,7 +123,7 @@ Partial Friend Class BibDataset
         Protected Overrides Sub OnRowDeleted(ByVal e As Global.System.Data.DataRowChangeEventArgs)
             MyBase.OnRowDeleted(e)
             If (Not (Me.RowDeletedEvent) Is Nothing) Then
-                Me.RowDeletedEvent.Invoke(Me, New RecordRowChangeEvent(CType(e.Row,LookupRow), e.Action))
+                Me.RowDeletedEvent.Invoke(Me, New AltergruppeRowChangeEvent(CType(e.Row,AltergruppeRow), e.Action))
             End If
         End Sub
         
@@ -132,13 +132,13 @@ Partial Friend Class BibDataset
         Protected Overrides Sub OnRowDeleting(ByVal e As Global.System.Data.DataRowChangeEventArgs)
             MyBase.OnRowDeleting(e)
             If (Not (Me.RowDeletingEvent) Is Nothing) Then
-                Me.RowDeletingEvent.Invoke(Me, New RecordRowChangeEvent(CType(e.Row,LookupRow), e.Action))
+                Me.RowDeletingEvent.Invoke(Me, New AltergruppeRowChangeEvent(CType(e.Row,AltergruppeRow), e.Action))
             End If
         End Sub
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
-        Public Sub RemoveRecord(ByVal row As LookupRow)
+        Public Sub RemoveRecord(ByVal row As AltergruppeRow)
             Me.Rows.Remove(row)
         End Sub
         

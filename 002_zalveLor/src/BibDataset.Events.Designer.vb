@@ -59,7 +59,7 @@ Partial Friend Class BibDataset
     Public Delegate Sub EntryRow2ChangeEventHandler(ByVal sender As Object, ByVal e As EntryRow2ChangeEvent)
     
     <Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
-    Public Delegate Sub LookupRowChangeEventHandler2(ByVal sender As Object, ByVal e As RecordRowChangeEvent)
+    Public Delegate Sub AltergruppeRowChangeEventHandler(ByVal sender As Object, ByVal e As AltergruppeRowChangeEvent)
     
     <Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
     Public Delegate Sub BibEntryRowChangeEventHandler2(ByVal sender As Object, ByVal e As BibEntryRowChangeEvent)
@@ -365,16 +365,16 @@ Partial Friend Class BibDataset
     '''Row event argument class
     '''</summary>
     <Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
-    Public Class RecordRowChangeEvent
+    Public Class AltergruppeRowChangeEvent
         Inherits Global.System.EventArgs
         
-        Friend _eventRow As LookupRow
+        Friend _eventRow As AltergruppeRow
         
         Friend _eventAction As Global.System.Data.DataRowAction
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
-        Public Sub New(ByVal row As LookupRow, ByVal action As Global.System.Data.DataRowAction)
+        Public Sub New(ByVal row As AltergruppeRow, ByVal action As Global.System.Data.DataRowAction)
             MyBase.New
             Me._eventRow = row
             Me._eventAction = action
@@ -382,7 +382,7 @@ Partial Friend Class BibDataset
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
-        Public ReadOnly Property Row() As LookupRow
+        Public ReadOnly Property Row() As AltergruppeRow
             Get
                 Return Me._eventRow
             End Get

@@ -16,7 +16,7 @@ Partial Friend Class BibDataset
     
     Friend _table01 As AbrechnungenDataTable
     
-    Friend _table02 As BibTable02
+    Friend _table02 As AltergruppenDataTable
     
     Friend _table03 As BibTable03
     
@@ -94,7 +94,7 @@ Partial Friend Class BibDataset
      Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0"),  _
      Global.System.ComponentModel.Browsable(false),  _
      Global.System.ComponentModel.DesignerSerializationVisibility(Global.System.ComponentModel.DesignerSerializationVisibility.Content)>  _
-    Public ReadOnly Property overridenames() As BibTable02
+    Public ReadOnly Property overridenames() As AltergruppenDataTable
         Get
             Return Me._table02
         End Get
@@ -411,7 +411,7 @@ Partial Friend Class BibDataset
                 MyBase.Tables.Add(New AbrechnungenDataTable(ds.Tables(Global.ResourceStrings.GetResourceString(4))))
             End If
             If (Not (ds.Tables(Global.ResourceStrings.GetResourceString(31))) Is Nothing) Then
-                MyBase.Tables.Add(New BibTable02(ds.Tables(Global.ResourceStrings.GetResourceString(31))))
+                MyBase.Tables.Add(New AltergruppenDataTable(ds.Tables(Global.ResourceStrings.GetResourceString(31))))
             End If
             If (Not (ds.Tables(Global.ResourceStrings.GetResourceString(37))) Is Nothing) Then
                 MyBase.Tables.Add(New BibTable03(ds.Tables(Global.ResourceStrings.GetResourceString(37))))
@@ -523,7 +523,7 @@ Partial Friend Class BibDataset
                 Me._table01.InitVars
             End If
         End If
-        Me._table02 = CType(MyBase.Tables(Global.ResourceStrings.GetResourceString(31)),BibTable02)
+        Me._table02 = CType(MyBase.Tables(Global.ResourceStrings.GetResourceString(31)),AltergruppenDataTable)
         If (initTable = true) Then
             If (Not (Me._table02) Is Nothing) Then
                 Me._table02.InitializeColumns
@@ -685,7 +685,7 @@ Partial Friend Class BibDataset
         Me.SchemaSerializationMode = Global.System.Data.SchemaSerializationMode.IncludeSchema
         Me._table01 = New AbrechnungenDataTable()
         MyBase.Tables.Add(Me._table01)
-        Me._table02 = New BibTable02()
+        Me._table02 = New AltergruppenDataTable()
         MyBase.Tables.Add(Me._table02)
         Me._table03 = New BibTable03()
         MyBase.Tables.Add(Me._table03)

@@ -23,8 +23,8 @@ Namespace Queries
         Friend Sub New(ByVal cn As String)
             MyBase.New(cn)
         End Sub
-        Friend Function Y() As BibDataset.BibTable02
-            Return Fill(New BibDataset.BibTable02)
+        Friend Function Y() As BibDataset.AltergruppenDataTable
+            Return Fill(New BibDataset.AltergruppenDataTable)
         End Function
     End Class
 

@@ -30,8 +30,8 @@ Public Class BibDatasetTests
 
     <Fact>
     Public Sub TypedTables_RaiseTheirRowEvents()
-        ' BibTable02 raises through the events its callers subscribe to; BibTable21 through its handler fields.
-        Dim lookup As New ZL.BibDataset.BibTable02()
+        ' AltergruppenDataTable raises through the events its callers subscribe to; BibTable21 through its handler fields.
+        Dim lookup As New ZL.BibDataset.AltergruppenDataTable()
         Dim seen As New List(Of String)
         AddHandler lookup.RowChanged, Sub(s, e) seen.Add("02 " & e.Action.ToString() & " " & e.Row.Fifth)
         lookup.AddRecord(1, 2, 3, "group")
