@@ -214,8 +214,8 @@ Partial Friend Class BibDataset
     '''</summary>
     <Global.System.Serializable(),  _
      Global.System.Xml.Serialization.XmlSchemaProviderAttribute("GetTypedTableSchema")>  _
-    Public Class BibTable03
-        Inherits Global.System.Data.TypedTableBase(Of MeasurementRow)
+    Public Class VersionenDataTable
+        Inherits Global.System.Data.TypedTableBase(Of VersionRow)
         
         Friend IdColumnField As Global.System.Data.DataColumn
         
@@ -303,34 +303,34 @@ Partial Friend Class BibDataset
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
-        Public Default ReadOnly Property Item(ByVal index As Integer) As MeasurementRow
+        Public Default ReadOnly Property Item(ByVal index As Integer) As VersionRow
             Get
-                Return CType(Me.Rows(index),MeasurementRow)
+                Return CType(Me.Rows(index),VersionRow)
             End Get
         End Property
         
         <Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
-        Public Event MeasurementRowChanging As MeasurementRowChangeEventHandler
+        Public Event MeasurementRowChanging As VersionRowChangeEventHandler
         
         <Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
-        Public Event MeasurementRowChanged As MeasurementRowChangeEventHandler
+        Public Event MeasurementRowChanged As VersionRowChangeEventHandler
         
         <Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
-        Public Event MeasurementRowDeleting As MeasurementRowChangeEventHandler
+        Public Event MeasurementRowDeleting As VersionRowChangeEventHandler
         
         <Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
-        Public Event MeasurementRowDeleted As MeasurementRowChangeEventHandler
+        Public Event MeasurementRowDeleted As VersionRowChangeEventHandler
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
-        Public Sub AddRow(ByVal row As MeasurementRow)
+        Public Sub AddRow(ByVal row As VersionRow)
             Me.Rows.Add(row)
         End Sub
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
-        Public Function AddMeasurement(ByVal Key As Long, ByVal Measurement As Double, ByVal RecordedAt As Date) As MeasurementRow
-            Dim rowMeasurement As MeasurementRow = CType(Me.NewRow,MeasurementRow)
+        Public Function AddMeasurement(ByVal Key As Long, ByVal Measurement As Double, ByVal RecordedAt As Date) As VersionRow
+            Dim rowMeasurement As VersionRow = CType(Me.NewRow,VersionRow)
             Dim Value(3) As Object
             Value(0) = Nothing
             Value(1) = Key
@@ -343,14 +343,14 @@ Partial Friend Class BibDataset
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
-        Public Function FindById(ByVal ID As Long) As MeasurementRow
-            Return CType(Me.Rows.Find(New Object() {ID}),MeasurementRow)
+        Public Function FindById(ByVal ID As Long) As VersionRow
+            Return CType(Me.Rows.Find(New Object() {ID}),VersionRow)
         End Function
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
         Public Overrides Function Clone() As Global.System.Data.DataTable
-            Dim cln As BibTable03 = CType(MyBase.Clone,BibTable03)
+            Dim cln As VersionenDataTable = CType(MyBase.Clone,VersionenDataTable)
             cln.InitializeColumns
             Return cln
         End Function
@@ -358,7 +358,7 @@ Partial Friend Class BibDataset
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
         Protected Overrides Function CreateInstance() As Global.System.Data.DataTable
-            Return New BibTable03()
+            Return New VersionenDataTable()
         End Function
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
@@ -396,20 +396,20 @@ Partial Friend Class BibDataset
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
-        Public Function NewMeasurementRow() As MeasurementRow
-            Return CType(Me.NewRow,MeasurementRow)
+        Public Function NewMeasurementRow() As VersionRow
+            Return CType(Me.NewRow,VersionRow)
         End Function
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
         Protected Overrides Function NewRowFromBuilder(ByVal builder As Global.System.Data.DataRowBuilder) As Global.System.Data.DataRow
-            Return New MeasurementRow(builder)
+            Return New VersionRow(builder)
         End Function
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
         Protected Overrides Function GetRowType() As Global.System.Type
-            Return GetType(MeasurementRow)
+            Return GetType(VersionRow)
         End Function
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
@@ -417,7 +417,7 @@ Partial Friend Class BibDataset
         Protected Overrides Sub OnRowChanged(ByVal e As Global.System.Data.DataRowChangeEventArgs)
             MyBase.OnRowChanged(e)
             If (Not (Me.MeasurementRowChangedEvent) Is Nothing) Then
-                RaiseEvent MeasurementRowChanged(Me, New MeasurementRowChangeEvent(CType(e.Row,MeasurementRow), e.Action))
+                RaiseEvent MeasurementRowChanged(Me, New VersionRowChangeEvent(CType(e.Row,VersionRow), e.Action))
             End If
         End Sub
         
@@ -426,7 +426,7 @@ Partial Friend Class BibDataset
         Protected Overrides Sub OnRowChanging(ByVal e As Global.System.Data.DataRowChangeEventArgs)
             MyBase.OnRowChanging(e)
             If (Not (Me.MeasurementRowChangingEvent) Is Nothing) Then
-                RaiseEvent MeasurementRowChanging(Me, New MeasurementRowChangeEvent(CType(e.Row,MeasurementRow), e.Action))
+                RaiseEvent MeasurementRowChanging(Me, New VersionRowChangeEvent(CType(e.Row,VersionRow), e.Action))
             End If
         End Sub
         
@@ -435,7 +435,7 @@ Partial Friend Class BibDataset
         Protected Overrides Sub OnRowDeleted(ByVal e As Global.System.Data.DataRowChangeEventArgs)
             MyBase.OnRowDeleted(e)
             If (Not (Me.MeasurementRowDeletedEvent) Is Nothing) Then
-                RaiseEvent MeasurementRowDeleted(Me, New MeasurementRowChangeEvent(CType(e.Row,MeasurementRow), e.Action))
+                RaiseEvent MeasurementRowDeleted(Me, New VersionRowChangeEvent(CType(e.Row,VersionRow), e.Action))
             End If
         End Sub
         
@@ -444,13 +444,13 @@ Partial Friend Class BibDataset
         Protected Overrides Sub OnRowDeleting(ByVal e As Global.System.Data.DataRowChangeEventArgs)
             MyBase.OnRowDeleting(e)
             If (Not (Me.MeasurementRowDeletingEvent) Is Nothing) Then
-                RaiseEvent MeasurementRowDeleting(Me, New MeasurementRowChangeEvent(CType(e.Row,MeasurementRow), e.Action))
+                RaiseEvent MeasurementRowDeleting(Me, New VersionRowChangeEvent(CType(e.Row,VersionRow), e.Action))
             End If
         End Sub
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
-        Public Sub RemoveRow(ByVal row As MeasurementRow)
+        Public Sub RemoveRow(ByVal row As VersionRow)
             Me.Rows.Remove(row)
         End Sub
         

@@ -35,7 +35,7 @@ Partial Friend Class BibDataset
     Public Delegate Sub AbrechnungRowChangeEventHandler(ByVal sender As Object, ByVal e As AbrechnungRowChangeEvent)
     
     <Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
-    Public Delegate Sub MeasurementRowChangeEventHandler(ByVal sender As Object, ByVal e As MeasurementRowChangeEvent)
+    Public Delegate Sub VersionRowChangeEventHandler(ByVal sender As Object, ByVal e As VersionRowChangeEvent)
     
     <Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
     Public Delegate Sub BibRowChangeEventHandler(ByVal sender As Object, ByVal e As BibRowChangeEvent)
@@ -224,12 +224,12 @@ Partial Friend Class BibDataset
     '''Row event argument class
     '''</summary>
     <Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
-    Public Class MeasurementRowChangeEvent
+    Public Class VersionRowChangeEvent
         Inherits Global.System.EventArgs
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
-        Public Sub New(ByVal row As MeasurementRow, ByVal action As Global.System.Data.DataRowAction)
+        Public Sub New(ByVal row As VersionRow, ByVal action As Global.System.Data.DataRowAction)
             MyBase.New
         End Sub
         

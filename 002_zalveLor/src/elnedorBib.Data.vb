@@ -7,7 +7,7 @@ Partial Public Class elnedorBib
     Private Sub getRemoteVersionsInfo()
         Try
             Using dbV As New Queries.TableQuery(ConnectionString)
-                For Each row As BibDataset.MeasurementRow In dbV.Fill(New BibDataset.BibTable03).Rows
+                For Each row As BibDataset.VersionRow In dbV.Fill(New BibDataset.VersionenDataTable).Rows
                     VersionNumber = row.Key
                     Datum = row.RecordedAt
                 Next

@@ -18,7 +18,7 @@ Partial Friend Class BibDataset
     
     Friend _table02 As AltergruppenDataTable
     
-    Friend _table03 As BibTable03
+    Friend _table03 As VersionenDataTable
     
     Friend _table04 As BibEntryTable2
     
@@ -104,7 +104,7 @@ Partial Friend Class BibDataset
      Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0"),  _
      Global.System.ComponentModel.Browsable(false),  _
      Global.System.ComponentModel.DesignerSerializationVisibility(Global.System.ComponentModel.DesignerSerializationVisibility.Content)>  _
-    Public ReadOnly Property references() As BibTable03
+    Public ReadOnly Property references() As VersionenDataTable
         Get
             Return Me._table03
         End Get
@@ -414,7 +414,7 @@ Partial Friend Class BibDataset
                 MyBase.Tables.Add(New AltergruppenDataTable(ds.Tables(Global.ResourceStrings.GetResourceString(31))))
             End If
             If (Not (ds.Tables(Global.ResourceStrings.GetResourceString(37))) Is Nothing) Then
-                MyBase.Tables.Add(New BibTable03(ds.Tables(Global.ResourceStrings.GetResourceString(37))))
+                MyBase.Tables.Add(New VersionenDataTable(ds.Tables(Global.ResourceStrings.GetResourceString(37))))
             End If
             If (Not (ds.Tables(Global.ResourceStrings.GetResourceString(43))) Is Nothing) Then
                 MyBase.Tables.Add(New BibEntryTable2(ds.Tables(Global.ResourceStrings.GetResourceString(43))))
@@ -529,7 +529,7 @@ Partial Friend Class BibDataset
                 Me._table02.InitializeColumns
             End If
         End If
-        Me._table03 = CType(MyBase.Tables(Global.ResourceStrings.GetResourceString(37)),BibTable03)
+        Me._table03 = CType(MyBase.Tables(Global.ResourceStrings.GetResourceString(37)),VersionenDataTable)
         If (initTable = true) Then
             If (Not (Me._table03) Is Nothing) Then
                 Me._table03.InitializeColumns
@@ -687,7 +687,7 @@ Partial Friend Class BibDataset
         MyBase.Tables.Add(Me._table01)
         Me._table02 = New AltergruppenDataTable()
         MyBase.Tables.Add(Me._table02)
-        Me._table03 = New BibTable03()
+        Me._table03 = New VersionenDataTable()
         MyBase.Tables.Add(Me._table03)
         Me._table04 = New BibEntryTable2()
         MyBase.Tables.Add(Me._table04)
