@@ -526,8 +526,8 @@ Partial Friend Class BibDataset
     '''</summary>
     <Global.System.Serializable(),  _
      Global.System.Xml.Serialization.XmlSchemaProviderAttribute("GetTypedTableSchema")>  _
-    Partial Public Class BibEntryTable2
-        Inherits Global.System.Data.TypedTableBase(Of BibEntryRow2)
+    Partial Public Class IndBerufeDataTable
+        Inherits Global.System.Data.TypedTableBase(Of IndBerufRow)
         
         Friend ColumnId As Global.System.Data.DataColumn
         
@@ -543,13 +543,13 @@ Partial Friend Class BibDataset
         
         Friend ColumnVolume As Global.System.Data.DataColumn
         
-        Friend RowChangingHandler As BibEntryRowChangeEventHandler2
+        Friend RowChangingHandler As IndBerufRowChangeEventHandler
         
-        Friend RowChangedHandler As BibEntryRowChangeEventHandler2
+        Friend RowChangedHandler As IndBerufRowChangeEventHandler
         
-        Friend RowDeletingHandler As BibEntryRowChangeEventHandler2
+        Friend RowDeletingHandler As IndBerufRowChangeEventHandler
         
-        Friend RowDeletedHandler As BibEntryRowChangeEventHandler2
+        Friend RowDeletedHandler As IndBerufRowChangeEventHandler
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _

@@ -62,7 +62,7 @@ Partial Friend Class BibDataset
     Public Delegate Sub AltergruppeRowChangeEventHandler(ByVal sender As Object, ByVal e As AltergruppeRowChangeEvent)
     
     <Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
-    Public Delegate Sub BibEntryRowChangeEventHandler2(ByVal sender As Object, ByVal e As BibEntryRowChangeEvent)
+    Public Delegate Sub IndBerufRowChangeEventHandler(ByVal sender As Object, ByVal e As IndBerufRowChangeEvent)
     
     <Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
     Public Delegate Sub BibRowChangeHandler(ByVal sender As Object, ByVal e As BibRowChangeEvent2)
@@ -401,12 +401,12 @@ Partial Friend Class BibDataset
     '''Row event argument class
     '''</summary>
     <Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
-    Public Class BibEntryRowChangeEvent
+    Public Class IndBerufRowChangeEvent
         Inherits Global.System.EventArgs
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
-        Public Sub New(ByVal row As BibEntryRow2, ByVal action As Global.System.Data.DataRowAction)
+        Public Sub New(ByVal row As IndBerufRow, ByVal action As Global.System.Data.DataRowAction)
             MyBase.New
         End Sub
         

@@ -344,7 +344,7 @@ Partial Friend Class BibDataset
     '''<summary>
     '''Represents strongly named DataRow class.
     '''</summary>
-    Partial Public Class BibEntryRow2
+    Partial Public Class IndBerufRow
         Inherits Global.System.Data.DataRow
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _

@@ -21,7 +21,7 @@ Public Class BibIndBerufe
     Friend Sub New(ByVal cn As String)
         BerufeByKey = New SortedList(Of String, BibIndBeruf)
         Using dbB As New Queries.TableQuery(cn)
-            For Each row As DataRow In dbB.Fill(New BibDataset.BibEntryTable2).Rows
+            For Each row As DataRow In dbB.Fill(New BibDataset.IndBerufeDataTable).Rows
                 Dim zeileB As New BibIndBeruf
                 zeileB.IdValue = Queries.TableQuery.IntOf(row(0))
                 zeileB.GuidValue = Queries.TableQuery.TextOf(row(1))

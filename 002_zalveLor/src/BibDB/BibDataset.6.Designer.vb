@@ -5,39 +5,39 @@ Imports zalveLor
 Partial Friend Class BibDataset
     Inherits Global.System.Data.DataSet
     
-    Partial Public Class BibEntryTable2
-        Inherits Global.System.Data.TypedTableBase(Of BibEntryRow2)
+    Partial Public Class IndBerufeDataTable
+        Inherits Global.System.Data.TypedTableBase(Of IndBerufRow)
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
-        Default Public ReadOnly Property Item(ByVal index As Integer) As BibEntryRow2
+        Default Public ReadOnly Property Item(ByVal index As Integer) As IndBerufRow
             Get
-                Return CType(Me.Rows(index),BibEntryRow2)
+                Return CType(Me.Rows(index),IndBerufRow)
             End Get
         End Property
         
         <Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
-        Public Shadows Event RowChanging As BibEntryRowChangeEventHandler2
+        Public Shadows Event RowChanging As IndBerufRowChangeEventHandler
         
         <Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
-        Public Shadows Event RowChanged As BibEntryRowChangeEventHandler2
+        Public Shadows Event RowChanged As IndBerufRowChangeEventHandler
         
         <Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
-        Public Shadows Event RowDeleting As BibEntryRowChangeEventHandler2
+        Public Shadows Event RowDeleting As IndBerufRowChangeEventHandler
         
         <Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
-        Public Shadows Event RowDeleted As BibEntryRowChangeEventHandler2
+        Public Shadows Event RowDeleted As IndBerufRowChangeEventHandler
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
-        Public Overloads Sub AddRow(ByVal row As BibEntryRow2)
+        Public Overloads Sub AddRow(ByVal row As IndBerufRow)
             Me.Rows.Add(row)
         End Sub
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
-        Public Overloads Function AddRowValues(ByVal code As String, ByVal title As String, ByVal author As String, ByVal pageStart As Long, ByVal pageEnd As Long, ByVal volume As Long) As BibEntryRow2
-            Dim rowBibEntry As BibEntryRow2 = CType(Me.NewRow,BibEntryRow2)
+        Public Overloads Function AddRowValues(ByVal code As String, ByVal title As String, ByVal author As String, ByVal pageStart As Long, ByVal pageEnd As Long, ByVal volume As Long) As IndBerufRow
+            Dim rowBibEntry As IndBerufRow = CType(Me.NewRow,IndBerufRow)
             Dim columnValuesArray() As Object = New Object() {Nothing, code, title, author, pageStart, pageEnd, volume}
             rowBibEntry.ItemArray = columnValuesArray
             Me.Rows.Add(rowBibEntry)
@@ -46,14 +46,14 @@ Partial Friend Class BibDataset
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
-        Public Function FindById(ByVal id As Long) As BibEntryRow2
-            Return CType(Me.Rows.Find(New Object() {id}),BibEntryRow2)
+        Public Function FindById(ByVal id As Long) As IndBerufRow
+            Return CType(Me.Rows.Find(New Object() {id}),IndBerufRow)
         End Function
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
         Public Overrides Function Clone() As Global.System.Data.DataTable
-            Dim cln As BibEntryTable2 = CType(MyBase.Clone,BibEntryTable2)
+            Dim cln As IndBerufeDataTable = CType(MyBase.Clone,IndBerufeDataTable)
             cln.InitVars
             Return cln
         End Function
@@ -61,7 +61,7 @@ Partial Friend Class BibDataset
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
         Protected Overrides Function CreateInstance() As Global.System.Data.DataTable
-            Return New BibEntryTable2()
+            Return New IndBerufeDataTable()
         End Function
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
@@ -107,20 +107,20 @@ Partial Friend Class BibDataset
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
-        Public Function CreateRow() As BibEntryRow2
-            Return CType(Me.NewRow,BibEntryRow2)
+        Public Function CreateRow() As IndBerufRow
+            Return CType(Me.NewRow,IndBerufRow)
         End Function
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
         Protected Overrides Function NewRowFromBuilder(ByVal builder As Global.System.Data.DataRowBuilder) As Global.System.Data.DataRow
-            Return New BibEntryRow2(builder)
+            Return New IndBerufRow(builder)
         End Function
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
         Protected Overrides Function GetRowType() As Global.System.Type
-            Return GetType(BibEntryRow2)
+            Return GetType(IndBerufRow)
         End Function
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
@@ -128,7 +128,7 @@ Partial Friend Class BibDataset
         Protected Overrides Sub OnRowChanged(ByVal e As Global.System.Data.DataRowChangeEventArgs)
             MyBase.OnRowChanged(e)
             If (Not (Me.RowChangedEvent) Is Nothing) Then
-                RaiseEvent RowChanged(Me, New BibEntryRowChangeEvent(CType(e.Row,BibEntryRow2), e.Action))
+                RaiseEvent RowChanged(Me, New IndBerufRowChangeEvent(CType(e.Row,IndBerufRow), e.Action))
             End If
         End Sub
         
@@ -137,7 +137,7 @@ Partial Friend Class BibDataset
         Protected Overrides Sub OnRowChanging(ByVal e As Global.System.Data.DataRowChangeEventArgs)
             MyBase.OnRowChanging(e)
             If (Not (Me.RowChangingEvent) Is Nothing) Then
-                RaiseEvent RowChanging(Me, New BibEntryRowChangeEvent(CType(e.Row,BibEntryRow2), e.Action))
+                RaiseEvent RowChanging(Me, New IndBerufRowChangeEvent(CType(e.Row,IndBerufRow), e.Action))
             End If
         End Sub
         
@@ -146,7 +146,7 @@ Partial Friend Class BibDataset
         Protected Overrides Sub OnRowDeleted(ByVal e As Global.System.Data.DataRowChangeEventArgs)
             MyBase.OnRowDeleted(e)
             If (Not (Me.RowDeletedEvent) Is Nothing) Then
-                RaiseEvent RowDeleted(Me, New BibEntryRowChangeEvent(CType(e.Row,BibEntryRow2), e.Action))
+                RaiseEvent RowDeleted(Me, New IndBerufRowChangeEvent(CType(e.Row,IndBerufRow), e.Action))
             End If
         End Sub
         
@@ -155,13 +155,13 @@ Partial Friend Class BibDataset
         Protected Overrides Sub OnRowDeleting(ByVal e As Global.System.Data.DataRowChangeEventArgs)
             MyBase.OnRowDeleting(e)
             If (Not (Me.RowDeletingEvent) Is Nothing) Then
-                RaiseEvent RowDeleting(Me, New BibEntryRowChangeEvent(CType(e.Row,BibEntryRow2), e.Action))
+                RaiseEvent RowDeleting(Me, New IndBerufRowChangeEvent(CType(e.Row,IndBerufRow), e.Action))
             End If
         End Sub
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
-        Public Sub RemoveRow(ByVal row As BibEntryRow2)
+        Public Sub RemoveRow(ByVal row As IndBerufRow)
             Me.Rows.Remove(row)
         End Sub
         

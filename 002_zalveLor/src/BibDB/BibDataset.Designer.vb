@@ -20,7 +20,7 @@ Partial Friend Class BibDataset
     
     Friend _table03 As VersionenDataTable
     
-    Friend _table04 As BibEntryTable2
+    Friend _table04 As IndBerufeDataTable
     
     Friend _table05 As BibTable05
     
@@ -114,7 +114,7 @@ Partial Friend Class BibDataset
      Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0"),  _
      Global.System.ComponentModel.Browsable(false),  _
      Global.System.ComponentModel.DesignerSerializationVisibility(Global.System.ComponentModel.DesignerSerializationVisibility.Content)>  _
-    Public ReadOnly Property author() As BibEntryTable2
+    Public ReadOnly Property author() As IndBerufeDataTable
         Get
             Return Me._table04
         End Get
@@ -417,7 +417,7 @@ Partial Friend Class BibDataset
                 MyBase.Tables.Add(New VersionenDataTable(ds.Tables(Global.ResourceStrings.GetResourceString(37))))
             End If
             If (Not (ds.Tables(Global.ResourceStrings.GetResourceString(43))) Is Nothing) Then
-                MyBase.Tables.Add(New BibEntryTable2(ds.Tables(Global.ResourceStrings.GetResourceString(43))))
+                MyBase.Tables.Add(New IndBerufeDataTable(ds.Tables(Global.ResourceStrings.GetResourceString(43))))
             End If
             If (Not (ds.Tables(Global.ResourceStrings.GetResourceString(51))) Is Nothing) Then
                 MyBase.Tables.Add(New BibTable05(ds.Tables(Global.ResourceStrings.GetResourceString(51))))
@@ -535,7 +535,7 @@ Partial Friend Class BibDataset
                 Me._table03.InitializeColumns
             End If
         End If
-        Me._table04 = CType(MyBase.Tables(Global.ResourceStrings.GetResourceString(43)),BibEntryTable2)
+        Me._table04 = CType(MyBase.Tables(Global.ResourceStrings.GetResourceString(43)),IndBerufeDataTable)
         If (initTable = true) Then
             If (Not (Me._table04) Is Nothing) Then
                 Me._table04.InitVars
@@ -689,7 +689,7 @@ Partial Friend Class BibDataset
         MyBase.Tables.Add(Me._table02)
         Me._table03 = New VersionenDataTable()
         MyBase.Tables.Add(Me._table03)
-        Me._table04 = New BibEntryTable2()
+        Me._table04 = New IndBerufeDataTable()
         MyBase.Tables.Add(Me._table04)
         Me._table05 = New BibTable05()
         MyBase.Tables.Add(Me._table05)
