@@ -107,16 +107,16 @@ Partial Class BibDataset
     '''<summary>
     '''Represents strongly named DataRow class.
     '''</summary>
-    Public Class BibRow
+    Public Class ImpfstoffPackungRow
         Inherits Global.System.Data.DataRow
         
-        Friend _bibTable As BibDataTable
+        Friend _bibTable As ImpfstoffPackungenDataTable
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
         Friend Sub New(ByVal rb As Global.System.Data.DataRowBuilder)
             MyBase.New(rb)
-            Me._bibTable = CType(Me.Table,BibDataTable)
+            Me._bibTable = CType(Me.Table,ImpfstoffPackungenDataTable)
         End Sub
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
@@ -317,8 +317,8 @@ Partial Class BibDataset
 
     <Global.System.Serializable(),  _
      Global.System.Xml.Serialization.XmlSchemaProviderAttribute("GetTypedTableSchema")>  _
-    Partial Public Class BibDataTable
-        Inherits Global.System.Data.TypedTableBase(Of BibRow)
+    Partial Public Class ImpfstoffPackungenDataTable
+        Inherits Global.System.Data.TypedTableBase(Of ImpfstoffPackungRow)
         
         Friend RowIdColumn As Global.System.Data.DataColumn
         
@@ -466,27 +466,27 @@ Partial Class BibDataset
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
-        Public Default ReadOnly Property Item(ByVal index As Integer) As BibRow
+        Public Default ReadOnly Property Item(ByVal index As Integer) As ImpfstoffPackungRow
             Get
-                Return CType(Me.Rows(index),BibRow)
+                Return CType(Me.Rows(index),ImpfstoffPackungRow)
             End Get
         End Property
         
         <Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
-        Public Shadows Event RowChanged As BibRowChangeEventHandler
+        Public Shadows Event RowChanged As ImpfstoffPackungRowChangeEventHandler
         
         <Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
-        Public Shadows Event RowChanging As BibRowChangeEventHandler
+        Public Shadows Event RowChanging As ImpfstoffPackungRowChangeEventHandler
         
         <Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
-        Public Shadows Event RowDeleted As BibRowChangeEventHandler
+        Public Shadows Event RowDeleted As ImpfstoffPackungRowChangeEventHandler
         
         <Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
-        Public Shadows Event RowDeleting As BibRowChangeEventHandler
+        Public Shadows Event RowDeleting As ImpfstoffPackungRowChangeEventHandler
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
-        Public Overloads Sub AddBibRow(ByVal row As BibRow)
+        Public Overloads Sub AddBibRow(ByVal row As ImpfstoffPackungRow)
             Me.Rows.Add(row)
         End Sub
         
@@ -501,8 +501,8 @@ Partial Class BibDataset
                     ByVal amount As Decimal,  _
                     ByVal flagged As Boolean,  _
                     ByVal pages As Long,  _
-                    ByVal copies As Long) As BibRow
-            Dim rowBibRow As BibRow = CType(Me.NewRow,BibRow)
+                    ByVal copies As Long) As ImpfstoffPackungRow
+            Dim rowBibRow As ImpfstoffPackungRow = CType(Me.NewRow,ImpfstoffPackungRow)
             Dim columnValuesArray() As Object = New Object() {Nothing, recordNumber, referenceNumber, volume, caption, issue, amount, flagged, pages, copies}
             rowBibRow.ItemArray = columnValuesArray
             Me.Rows.Add(rowBibRow)
@@ -511,14 +511,14 @@ Partial Class BibDataset
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
-        Public Function FindByRowId(ByVal rowId As Long) As BibRow
-            Return CType(Me.Rows.Find(New Object() {rowId}),BibRow)
+        Public Function FindByRowId(ByVal rowId As Long) As ImpfstoffPackungRow
+            Return CType(Me.Rows.Find(New Object() {rowId}),ImpfstoffPackungRow)
         End Function
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
         Public Overrides Function Clone() As Global.System.Data.DataTable
-            Dim cln As BibDataTable = CType(MyBase.Clone,BibDataTable)
+            Dim cln As ImpfstoffPackungenDataTable = CType(MyBase.Clone,ImpfstoffPackungenDataTable)
             cln.InitVars
             Return cln
         End Function
@@ -526,7 +526,7 @@ Partial Class BibDataset
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
         Protected Overrides Function CreateInstance() As Global.System.Data.DataTable
-            Return New BibDataTable()
+            Return New ImpfstoffPackungenDataTable()
         End Function
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
@@ -583,53 +583,53 @@ Partial Class BibDataset
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
-        Public Function NewBibRow() As BibRow
-            Return CType(Me.NewRow,BibRow)
+        Public Function NewBibRow() As ImpfstoffPackungRow
+            Return CType(Me.NewRow,ImpfstoffPackungRow)
         End Function
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
         Protected Overrides Function NewRowFromBuilder(ByVal builder As Global.System.Data.DataRowBuilder) As Global.System.Data.DataRow
-            Return New BibRow(builder)
+            Return New ImpfstoffPackungRow(builder)
         End Function
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
         Protected Overrides Function GetRowType() As Global.System.Type
-            Return GetType(BibRow)
+            Return GetType(ImpfstoffPackungRow)
         End Function
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
         Protected Overrides Sub OnRowChanged(ByVal e As Global.System.Data.DataRowChangeEventArgs)
             MyBase.OnRowChanged(e)
-            RaiseEvent RowChanged(Me, New BibRowChangeEvent(CType(e.Row,BibRow), e.Action))
+            RaiseEvent RowChanged(Me, New ImpfstoffPackungRowChangeEvent(CType(e.Row,ImpfstoffPackungRow), e.Action))
         End Sub
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
         Protected Overrides Sub OnRowChanging(ByVal e As Global.System.Data.DataRowChangeEventArgs)
             MyBase.OnRowChanging(e)
-            RaiseEvent RowChanging(Me, New BibRowChangeEvent(CType(e.Row,BibRow), e.Action))
+            RaiseEvent RowChanging(Me, New ImpfstoffPackungRowChangeEvent(CType(e.Row,ImpfstoffPackungRow), e.Action))
         End Sub
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
         Protected Overrides Sub OnRowDeleted(ByVal e As Global.System.Data.DataRowChangeEventArgs)
             MyBase.OnRowDeleted(e)
-            RaiseEvent RowDeleted(Me, New BibRowChangeEvent(CType(e.Row,BibRow), e.Action))
+            RaiseEvent RowDeleted(Me, New ImpfstoffPackungRowChangeEvent(CType(e.Row,ImpfstoffPackungRow), e.Action))
         End Sub
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
         Protected Overrides Sub OnRowDeleting(ByVal e As Global.System.Data.DataRowChangeEventArgs)
             MyBase.OnRowDeleting(e)
-            RaiseEvent RowDeleting(Me, New BibRowChangeEvent(CType(e.Row,BibRow), e.Action))
+            RaiseEvent RowDeleting(Me, New ImpfstoffPackungRowChangeEvent(CType(e.Row,ImpfstoffPackungRow), e.Action))
         End Sub
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
-        Public Sub RemoveBibRow(ByVal row As BibRow)
+        Public Sub RemoveBibRow(ByVal row As ImpfstoffPackungRow)
             Me.Rows.Remove(row)
         End Sub
     End Class

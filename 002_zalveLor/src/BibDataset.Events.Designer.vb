@@ -38,7 +38,7 @@ Partial Friend Class BibDataset
     Public Delegate Sub VersionRowChangeEventHandler(ByVal sender As Object, ByVal e As VersionRowChangeEvent)
     
     <Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
-    Public Delegate Sub BibRowChangeEventHandler(ByVal sender As Object, ByVal e As BibRowChangeEvent)
+    Public Delegate Sub ImpfstoffPackungRowChangeEventHandler(ByVal sender As Object, ByVal e As ImpfstoffPackungRowChangeEvent)
     
     <Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
     Public Delegate Sub BibRowChangeHandler2(ByVal sender As Object, ByVal e As BibRowChangeEvent3)
@@ -239,12 +239,12 @@ Partial Friend Class BibDataset
     '''Row event argument class
     '''</summary>
     <Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
-    Public Class BibRowChangeEvent
+    Public Class ImpfstoffPackungRowChangeEvent
         Inherits Global.System.EventArgs
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
-        Public Sub New(ByVal row As BibRow, ByVal action As Global.System.Data.DataRowAction)
+        Public Sub New(ByVal row As ImpfstoffPackungRow, ByVal action As Global.System.Data.DataRowAction)
             MyBase.New
         End Sub
         

@@ -25,7 +25,7 @@ Public Class BibImpfstoffPackung
 
     Private Sub New()
     End Sub
-    Friend Sub New(ByVal row As BibDataset.BibRow)
+    Friend Sub New(ByVal row As BibDataset.ImpfstoffPackungRow)
         PznValue = CInt(row.RecordNumber)
         ImpfstoffIdValue = CInt(row.ReferenceNumber)
         PackungMengeValue = CInt(row.Volume)

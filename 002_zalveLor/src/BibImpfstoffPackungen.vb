@@ -30,7 +30,7 @@ Public Class BibImpfstoffPackungen
         Me.ConnectionString = cn
         Me.PackungenByKey = New SortedList(Of String, BibImpfstoffPackung)
 
-        Dim impfstoff As BibDataset.BibDataTable
+        Dim impfstoff As BibDataset.ImpfstoffPackungenDataTable
 
         ' The query object is disposed before the loop; the rows are read afterwards from the
         ' returned table.
@@ -38,7 +38,7 @@ Public Class BibImpfstoffPackungen
             impfstoff = dba.Impfstoff(ImpfstoffId)
         End Using
 
-        Dim zeileI As BibDataset.BibRow
+        Dim zeileI As BibDataset.ImpfstoffPackungRow
         Dim Key As String
 
         For Each zeileI In impfstoff

@@ -26,7 +26,7 @@ Partial Friend Class BibDataset
     
     Friend _table06 As BibTable06
     
-    Friend _table07 As BibDataTable
+    Friend _table07 As ImpfstoffPackungenDataTable
     
     Friend _table08 As BibTable08
     
@@ -144,7 +144,7 @@ Partial Friend Class BibDataset
      Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0"),  _
      Global.System.ComponentModel.Browsable(false),  _
      Global.System.ComponentModel.DesignerSerializationVisibility(Global.System.ComponentModel.DesignerSerializationVisibility.Content)>  _
-    Public ReadOnly Property books() As BibDataTable
+    Public ReadOnly Property books() As ImpfstoffPackungenDataTable
         Get
             Return Me._table07
         End Get
@@ -426,7 +426,7 @@ Partial Friend Class BibDataset
                 MyBase.Tables.Add(New BibTable06(ds.Tables(Global.ResourceStrings.GetResourceString(58))))
             End If
             If (Not (ds.Tables(Global.ResourceStrings.GetResourceString(71))) Is Nothing) Then
-                MyBase.Tables.Add(New BibDataTable(ds.Tables(Global.ResourceStrings.GetResourceString(71))))
+                MyBase.Tables.Add(New ImpfstoffPackungenDataTable(ds.Tables(Global.ResourceStrings.GetResourceString(71))))
             End If
             If (Not (ds.Tables(Global.ResourceStrings.GetResourceString(81))) Is Nothing) Then
                 MyBase.Tables.Add(New BibTable08(ds.Tables(Global.ResourceStrings.GetResourceString(81))))
@@ -553,7 +553,7 @@ Partial Friend Class BibDataset
                 Me._table06.InitVars
             End If
         End If
-        Me._table07 = CType(MyBase.Tables(Global.ResourceStrings.GetResourceString(71)),BibDataTable)
+        Me._table07 = CType(MyBase.Tables(Global.ResourceStrings.GetResourceString(71)),ImpfstoffPackungenDataTable)
         If (initTable = true) Then
             If (Not (Me._table07) Is Nothing) Then
                 Me._table07.InitVars
@@ -695,7 +695,7 @@ Partial Friend Class BibDataset
         MyBase.Tables.Add(Me._table05)
         Me._table06 = New BibTable06()
         MyBase.Tables.Add(Me._table06)
-        Me._table07 = New BibDataTable()
+        Me._table07 = New ImpfstoffPackungenDataTable()
         MyBase.Tables.Add(Me._table07)
         Me._table08 = New BibTable08()
         MyBase.Tables.Add(Me._table08)

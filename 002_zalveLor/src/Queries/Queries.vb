@@ -49,8 +49,8 @@ Namespace Queries
         Friend Sub New(ByVal cn As String)
             MyBase.New(cn)
         End Sub
-        Friend Function Impfstoff(ByVal impfstoffId As Integer) As BibDataset.BibDataTable
-            Dim t As New BibDataset.BibDataTable
+        Friend Function Impfstoff(ByVal impfstoffId As Integer) As BibDataset.ImpfstoffPackungenDataTable
+            Dim t As New BibDataset.ImpfstoffPackungenDataTable
             Return Fill(t, t.Columns(2), impfstoffId)
         End Function
     End Class
