@@ -68,7 +68,7 @@ Partial Friend Class BibDataset
     Public Delegate Sub BibRowChangeHandler(ByVal sender As Object, ByVal e As BibRowChangeEvent2)
     
     <Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
-    Public Delegate Sub ReferenceRowChangeHandler(ByVal sender As Object, ByVal e As ReferenceRowChangeEvent)
+    Public Delegate Sub ImpfAbstandRowChangeEventHandler(ByVal sender As Object, ByVal e As ImpfAbstandRowChangeEvent)
     
     '''<summary>
     '''Row event argument class
@@ -431,12 +431,12 @@ Partial Friend Class BibDataset
     '''Row event argument class
     '''</summary>
     <Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
-    Public Class ReferenceRowChangeEvent
+    Public Class ImpfAbstandRowChangeEvent
         Inherits Global.System.EventArgs
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
-        Public Sub New(ByVal row As ReferenceRow, ByVal action As Global.System.Data.DataRowAction)
+        Public Sub New(ByVal row As ImpfAbstandRow, ByVal action As Global.System.Data.DataRowAction)
             MyBase.New
         End Sub
         

@@ -430,16 +430,16 @@ Partial Friend Class BibDataset
     '''<summary>
     '''Represents strongly named DataRow class.
     '''</summary>
-    Partial Public Class ReferenceRow
+    Partial Public Class ImpfAbstandRow
         Inherits Global.System.Data.DataRow
         
-        Friend TypedTable As BibTable08
+        Friend TypedTable As ImpfAbstaendeDataTable
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
         Friend Sub New(ByVal rb As Global.System.Data.DataRowBuilder)
             MyBase.New(rb)
-            Me.TypedTable = CType(Me.Table,BibTable08)
+            Me.TypedTable = CType(Me.Table,ImpfAbstaendeDataTable)
         End Sub
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _

@@ -283,8 +283,8 @@ Partial Friend Class BibDataset
     '''<summary>
     '''Represents the strongly named DataTable class.
     '''</summary>
-    Partial Public Class BibTable08
-        Inherits Global.System.Data.TypedTableBase(Of ReferenceRow)
+    Partial Public Class ImpfAbstaendeDataTable
+        Inherits Global.System.Data.TypedTableBase(Of ImpfAbstandRow)
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
@@ -315,10 +315,10 @@ Partial Friend Class BibDataset
         End Sub
         
         <Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
-        Public Shadows Event RowChanging As ReferenceRowChangeHandler
+        Public Shadows Event RowChanging As ImpfAbstandRowChangeEventHandler
         
         <Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
-        Public Shadows Event RowChanged As ReferenceRowChangeHandler
+        Public Shadows Event RowChanged As ImpfAbstandRowChangeEventHandler
         
     End Class
     

@@ -20,11 +20,11 @@ Public Class BibImpfAbstaende
     ''' </summary>
     Friend Sub New(ByVal cn As String)
         Intervals = New SortedList(Of String, BibImpfAbstand)
-        Dim iadt As BibDataset.BibTable08
+        Dim iadt As BibDataset.ImpfAbstaendeDataTable
         Using iadp As New Queries.ImpfAbstaendeTableAdapter(cn)
             iadt = iadp.GetAllData
         End Using
-        For Each ia As BibDataset.ReferenceRow In iadt
+        For Each ia As BibDataset.ImpfAbstandRow In iadt
             ' Keys are the ID formatted with the resource format string. Integer lookups in
             ' Item must use the same format to find them.
             Intervals.Add(ia.ID.ToString(Global.ResourceStrings.GetResourceString(491)), New BibImpfAbstand(ia))

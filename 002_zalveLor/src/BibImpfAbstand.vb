@@ -18,7 +18,7 @@ Public Class BibImpfAbstand
         ReDim IntervalDays(0)
         IntervalDays(0) = 0
     End Sub
-    Friend Sub New(ByVal row As BibDataset.ReferenceRow)
+    Friend Sub New(ByVal row As BibDataset.ImpfAbstandRow)
         _schemaId = CInt(row.Id)
         BaseCount = CInt(row.Key)
         IntervalDays = ScheduleHelper.ParseIntList(row.Text)

@@ -5,8 +5,8 @@ Imports zalveLor
 Partial Friend Class BibDataset
     Inherits Global.System.Data.DataSet
     
-    Partial Public Class BibTable08
-        Inherits Global.System.Data.TypedTableBase(Of ReferenceRow)
+    Partial Public Class ImpfAbstaendeDataTable
+        Inherits Global.System.Data.TypedTableBase(Of ImpfAbstandRow)
         
         Friend IdColumn As Global.System.Data.DataColumn
         
@@ -15,21 +15,21 @@ Partial Friend Class BibDataset
         Friend TextColumn As Global.System.Data.DataColumn
         
         <Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
-        Public Shadows Event RowDeleting As ReferenceRowChangeHandler
+        Public Shadows Event RowDeleting As ImpfAbstandRowChangeEventHandler
         
         <Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
-        Public Shadows Event RowDeleted As ReferenceRowChangeHandler
+        Public Shadows Event RowDeleted As ImpfAbstandRowChangeEventHandler
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
-        Public Overloads Sub AddRow(ByVal row As ReferenceRow)
+        Public Overloads Sub AddRow(ByVal row As ImpfAbstandRow)
             Me.Rows.Add(row)
         End Sub
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
-        Public Overloads Function AddRow(ByVal key As Long, ByVal text As String) As ReferenceRow
-            Dim row As ReferenceRow = CType(Me.NewRow,ReferenceRow)
+        Public Overloads Function AddRow(ByVal key As Long, ByVal text As String) As ImpfAbstandRow
+            Dim row As ImpfAbstandRow = CType(Me.NewRow,ImpfAbstandRow)
             Dim columnValuesArray As Object() = New Object() {Nothing, key, text}
             row.ItemArray = columnValuesArray
             Me.Rows.Add(row)
@@ -38,14 +38,14 @@ Partial Friend Class BibDataset
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
-        Public Function FindById(ByVal id As Long) As ReferenceRow
-            Return CType(Me.Rows.Find(New Object() {id}),ReferenceRow)
+        Public Function FindById(ByVal id As Long) As ImpfAbstandRow
+            Return CType(Me.Rows.Find(New Object() {id}),ImpfAbstandRow)
         End Function
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
         Public Overrides Function Clone() As Global.System.Data.DataTable
-            Dim cln As BibTable08 = CType(MyBase.Clone,BibTable08)
+            Dim cln As ImpfAbstaendeDataTable = CType(MyBase.Clone,ImpfAbstaendeDataTable)
             cln.InitVars
             Return cln
         End Function
@@ -53,7 +53,7 @@ Partial Friend Class BibDataset
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
         Protected Overrides Function CreateInstance() As Global.System.Data.DataTable
-            Return New BibTable08()
+            Return New ImpfAbstaendeDataTable()
         End Function
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
@@ -87,20 +87,20 @@ Partial Friend Class BibDataset
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
-        Public Function CreateReferenceRow() As ReferenceRow
-            Return CType(Me.NewRow,ReferenceRow)
+        Public Function CreateReferenceRow() As ImpfAbstandRow
+            Return CType(Me.NewRow,ImpfAbstandRow)
         End Function
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
         Protected Overrides Function NewRowFromBuilder(ByVal builder As Global.System.Data.DataRowBuilder) As Global.System.Data.DataRow
-            Return New ReferenceRow(builder)
+            Return New ImpfAbstandRow(builder)
         End Function
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
         Protected Overrides Function GetRowType() As Global.System.Type
-            Return GetType(ReferenceRow)
+            Return GetType(ImpfAbstandRow)
         End Function
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
@@ -108,7 +108,7 @@ Partial Friend Class BibDataset
         Protected Overrides Sub OnRowChanged(ByVal e As Global.System.Data.DataRowChangeEventArgs)
             MyBase.OnRowChanged(e)
             If (Not (Me.RowChangedEvent) Is Nothing) Then
-                RaiseEvent RowChanged(Me, New ReferenceRowChangeEvent(CType(e.Row,ReferenceRow), e.Action))
+                RaiseEvent RowChanged(Me, New ImpfAbstandRowChangeEvent(CType(e.Row,ImpfAbstandRow), e.Action))
             End If
         End Sub
         
@@ -117,7 +117,7 @@ Partial Friend Class BibDataset
         Protected Overrides Sub OnRowChanging(ByVal e As Global.System.Data.DataRowChangeEventArgs)
             MyBase.OnRowChanging(e)
             If (Not (Me.RowChangingEvent) Is Nothing) Then
-                RaiseEvent RowChanging(Me, New ReferenceRowChangeEvent(CType(e.Row,ReferenceRow), e.Action))
+                RaiseEvent RowChanging(Me, New ImpfAbstandRowChangeEvent(CType(e.Row,ImpfAbstandRow), e.Action))
             End If
         End Sub
         
@@ -126,7 +126,7 @@ Partial Friend Class BibDataset
         Protected Overrides Sub OnRowDeleted(ByVal e As Global.System.Data.DataRowChangeEventArgs)
             MyBase.OnRowDeleted(e)
             If (Not (Me.RowDeletedEvent) Is Nothing) Then
-                RaiseEvent RowDeleted(Me, New ReferenceRowChangeEvent(CType(e.Row,ReferenceRow), e.Action))
+                RaiseEvent RowDeleted(Me, New ImpfAbstandRowChangeEvent(CType(e.Row,ImpfAbstandRow), e.Action))
             End If
         End Sub
         
@@ -135,13 +135,13 @@ Partial Friend Class BibDataset
         Protected Overrides Sub OnRowDeleting(ByVal e As Global.System.Data.DataRowChangeEventArgs)
             MyBase.OnRowDeleting(e)
             If (Not (Me.RowDeletingEvent) Is Nothing) Then
-                RaiseEvent RowDeleting(Me, New ReferenceRowChangeEvent(CType(e.Row,ReferenceRow), e.Action))
+                RaiseEvent RowDeleting(Me, New ImpfAbstandRowChangeEvent(CType(e.Row,ImpfAbstandRow), e.Action))
             End If
         End Sub
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
-        Public Sub RemoveRow(ByVal row As ReferenceRow)
+        Public Sub RemoveRow(ByVal row As ImpfAbstandRow)
             Me.Rows.Remove(row)
         End Sub
         

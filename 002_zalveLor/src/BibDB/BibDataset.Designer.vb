@@ -28,7 +28,7 @@ Partial Friend Class BibDataset
     
     Friend _table07 As ImpfstoffPackungenDataTable
     
-    Friend _table08 As BibTable08
+    Friend _table08 As ImpfAbstaendeDataTable
     
     Friend _table09 As BibTable09
     
@@ -154,7 +154,7 @@ Partial Friend Class BibDataset
      Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0"),  _
      Global.System.ComponentModel.Browsable(false),  _
      Global.System.ComponentModel.DesignerSerializationVisibility(Global.System.ComponentModel.DesignerSerializationVisibility.Content)>  _
-    Public ReadOnly Property textbooks() As BibTable08
+    Public ReadOnly Property textbooks() As ImpfAbstaendeDataTable
         Get
             Return Me._table08
         End Get
@@ -429,7 +429,7 @@ Partial Friend Class BibDataset
                 MyBase.Tables.Add(New ImpfstoffPackungenDataTable(ds.Tables(Global.ResourceStrings.GetResourceString(71))))
             End If
             If (Not (ds.Tables(Global.ResourceStrings.GetResourceString(81))) Is Nothing) Then
-                MyBase.Tables.Add(New BibTable08(ds.Tables(Global.ResourceStrings.GetResourceString(81))))
+                MyBase.Tables.Add(New ImpfAbstaendeDataTable(ds.Tables(Global.ResourceStrings.GetResourceString(81))))
             End If
             If (Not (ds.Tables(Global.ResourceStrings.GetResourceString(84))) Is Nothing) Then
                 MyBase.Tables.Add(New BibTable09(ds.Tables(Global.ResourceStrings.GetResourceString(84))))
@@ -559,7 +559,7 @@ Partial Friend Class BibDataset
                 Me._table07.InitVars
             End If
         End If
-        Me._table08 = CType(MyBase.Tables(Global.ResourceStrings.GetResourceString(81)),BibTable08)
+        Me._table08 = CType(MyBase.Tables(Global.ResourceStrings.GetResourceString(81)),ImpfAbstaendeDataTable)
         If (initTable = true) Then
             If (Not (Me._table08) Is Nothing) Then
                 Me._table08.InitVars
@@ -697,7 +697,7 @@ Partial Friend Class BibDataset
         MyBase.Tables.Add(Me._table06)
         Me._table07 = New ImpfstoffPackungenDataTable()
         MyBase.Tables.Add(Me._table07)
-        Me._table08 = New BibTable08()
+        Me._table08 = New ImpfAbstaendeDataTable()
         MyBase.Tables.Add(Me._table08)
         Me._table09 = New BibTable09()
         MyBase.Tables.Add(Me._table09)

@@ -36,8 +36,8 @@ Namespace Queries
         Friend Sub New(ByVal cn As String)
             MyBase.New(cn)
         End Sub
-        Friend Function GetAllData() As BibDataset.BibTable08
-            Return Fill(New BibDataset.BibTable08)
+        Friend Function GetAllData() As BibDataset.ImpfAbstaendeDataTable
+            Return Fill(New BibDataset.ImpfAbstaendeDataTable)
         End Function
     End Class
 
