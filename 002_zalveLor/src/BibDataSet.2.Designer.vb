@@ -1,8 +1,8 @@
 Partial Friend Class BibDataset
     Inherits Global.System.Data.DataSet
     
-    Partial Public Class BibTable09
-        Inherits Global.System.Data.TypedTableBase(Of RecordRow2)
+    Partial Public Class ImpfempfehlungenDataTable
+        Inherits Global.System.Data.TypedTableBase(Of ImpfempfehlungRow)
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
@@ -49,53 +49,53 @@ Partial Friend Class BibDataset
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
-        Public Function NewReferenceRow() As RecordRow2
-            Return CType(Me.NewRow,RecordRow2)
+        Public Function NewReferenceRow() As ImpfempfehlungRow
+            Return CType(Me.NewRow,ImpfempfehlungRow)
         End Function
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
         Protected Overrides Function NewRowFromBuilder(ByVal builder As Global.System.Data.DataRowBuilder) As Global.System.Data.DataRow
-            Return New RecordRow2(builder)
+            Return New ImpfempfehlungRow(builder)
         End Function
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
         Protected Overrides Function GetRowType() As Global.System.Type
-            Return GetType(RecordRow2)
+            Return GetType(ImpfempfehlungRow)
         End Function
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
         Protected Overrides Sub OnRowChanged(ByVal e As Global.System.Data.DataRowChangeEventArgs)
             MyBase.OnRowChanged(e)
-            RaiseEvent RecordRowChanged(Me, New ReferenceRowChangeEvent2(CType(e.Row,RecordRow2), e.Action))
+            RaiseEvent RecordRowChanged(Me, New ImpfempfehlungRowChangeEvent(CType(e.Row,ImpfempfehlungRow), e.Action))
         End Sub
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
         Protected Overrides Sub OnRowChanging(ByVal e As Global.System.Data.DataRowChangeEventArgs)
             MyBase.OnRowChanging(e)
-            RaiseEvent RecordRowChanging(Me, New ReferenceRowChangeEvent2(CType(e.Row,RecordRow2), e.Action))
+            RaiseEvent RecordRowChanging(Me, New ImpfempfehlungRowChangeEvent(CType(e.Row,ImpfempfehlungRow), e.Action))
         End Sub
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
         Protected Overrides Sub OnRowDeleted(ByVal e As Global.System.Data.DataRowChangeEventArgs)
             MyBase.OnRowDeleted(e)
-            RaiseEvent RecordRowDeleted(Me, New ReferenceRowChangeEvent2(CType(e.Row,RecordRow2), e.Action))
+            RaiseEvent RecordRowDeleted(Me, New ImpfempfehlungRowChangeEvent(CType(e.Row,ImpfempfehlungRow), e.Action))
         End Sub
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
         Protected Overrides Sub OnRowDeleting(ByVal e As Global.System.Data.DataRowChangeEventArgs)
             MyBase.OnRowDeleting(e)
-            RaiseEvent RecordRowDeleting(Me, New ReferenceRowChangeEvent2(CType(e.Row,RecordRow2), e.Action))
+            RaiseEvent RecordRowDeleting(Me, New ImpfempfehlungRowChangeEvent(CType(e.Row,ImpfempfehlungRow), e.Action))
         End Sub
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
-        Public Sub RemoveReferenceRow(ByVal row As RecordRow2)
+        Public Sub RemoveReferenceRow(ByVal row As ImpfempfehlungRow)
             Me.Rows.Remove(row)
         End Sub
         

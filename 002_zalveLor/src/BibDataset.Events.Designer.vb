@@ -5,7 +5,7 @@ Partial Friend Class BibDataset
     Inherits Global.System.Data.DataSet
     
     <Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
-    Public Delegate Sub RecordRowChangeHandler(ByVal sender As Object, ByVal e As ReferenceRowChangeEvent2)
+    Public Delegate Sub ImpfempfehlungRowChangeEventHandler(ByVal sender As Object, ByVal e As ImpfempfehlungRowChangeEvent)
     
     <Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
     Public Delegate Sub KeywordRowChangeEventHandler(ByVal sender As Object, ByVal e As KeywordRowChangeEvent)
@@ -74,12 +74,12 @@ Partial Friend Class BibDataset
     '''Row event argument class
     '''</summary>
     <Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
-    Public Class ReferenceRowChangeEvent2
+    Public Class ImpfempfehlungRowChangeEvent
         Inherits Global.System.EventArgs
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
-        Public Sub New(ByVal row As RecordRow2, ByVal action As Global.System.Data.DataRowAction)
+        Public Sub New(ByVal row As ImpfempfehlungRow, ByVal action As Global.System.Data.DataRowAction)
             MyBase.New
         End Sub
         

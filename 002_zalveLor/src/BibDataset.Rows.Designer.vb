@@ -547,7 +547,7 @@ Partial Friend Class BibDataset
         
     End Class
     
-    Partial Public Class RecordRow2
+    Partial Public Class ImpfempfehlungRow
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _

@@ -33,7 +33,7 @@ Public Class BibImpfempfehlung
     ''' Every column is converted with CInt, so a column that is null or not numeric makes
     ''' construction throw.
     ''' </summary>
-    Friend Sub New(ByVal drw As BibDataset.RecordRow2)
+    Friend Sub New(ByVal drw As BibDataset.ImpfempfehlungRow)
         With drw
             _rowId = CInt(.Column1)
             ImpfIdValue = CInt(.Column2)

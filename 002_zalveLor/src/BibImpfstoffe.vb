@@ -32,8 +32,8 @@ Public Class BibImpfempfehlungen
     End Sub
 
     Private Sub load(newOKV As Integer)
-        Dim qy As BibTable09
-        Dim qx As RecordRow2
+        Dim qy As ImpfempfehlungenDataTable
+        Dim qx As ImpfempfehlungRow
 
         Dim newImpfempfehlung As BibImpfempfehlung
 

@@ -215,16 +215,16 @@ Partial Friend Class BibDataset
     '''<summary>
     '''Represents strongly named DataRow class.
     '''</summary>
-    Public Class RecordRow2
+    Public Class ImpfempfehlungRow
         Inherits Global.System.Data.DataRow
         
-        Friend TypedTable As BibTable09
+        Friend TypedTable As ImpfempfehlungenDataTable
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
         Friend Sub New(ByVal rb As Global.System.Data.DataRowBuilder)
             MyBase.New(rb)
-            Me.TypedTable = CType(Me.Table,BibTable09)
+            Me.TypedTable = CType(Me.Table,ImpfempfehlungenDataTable)
         End Sub
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
@@ -449,8 +449,8 @@ Partial Friend Class BibDataset
     '''</summary>
     <Global.System.Serializable(),  _
      Global.System.Xml.Serialization.XmlSchemaProviderAttribute("GetTypedTableSchema")>  _
-    Partial Public Class BibTable09
-        Inherits Global.System.Data.TypedTableBase(Of RecordRow2)
+    Partial Public Class ImpfempfehlungenDataTable
+        Inherits Global.System.Data.TypedTableBase(Of ImpfempfehlungRow)
         
         Friend ColumnData1 As Global.System.Data.DataColumn
         
@@ -588,34 +588,34 @@ Partial Friend Class BibDataset
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
-        Public Default ReadOnly Property Item(ByVal index As Integer) As RecordRow2
+        Public Default ReadOnly Property Item(ByVal index As Integer) As ImpfempfehlungRow
             Get
-                Return CType(Me.Rows(index),RecordRow2)
+                Return CType(Me.Rows(index),ImpfempfehlungRow)
             End Get
         End Property
         
         <Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
-        Public Event RecordRowChanging As RecordRowChangeHandler
+        Public Event RecordRowChanging As ImpfempfehlungRowChangeEventHandler
         
         <Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
-        Public Event RecordRowChanged As RecordRowChangeHandler
+        Public Event RecordRowChanged As ImpfempfehlungRowChangeEventHandler
         
         <Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
-        Public Event RecordRowDeleting As RecordRowChangeHandler
+        Public Event RecordRowDeleting As ImpfempfehlungRowChangeEventHandler
         
         <Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
-        Public Event RecordRowDeleted As RecordRowChangeHandler
+        Public Event RecordRowDeleted As ImpfempfehlungRowChangeEventHandler
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
-        Public Overloads Sub AddRow(ByVal row As RecordRow2)
+        Public Overloads Sub AddRow(ByVal row As ImpfempfehlungRow)
             Me.Rows.Add(row)
         End Sub
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
-        Public Overloads Function AddRow(ByVal value2 As Long, ByVal value3 As Long, ByVal value4 As Long, ByVal value5 As Long, ByVal value6 As Long, ByVal value7 As Long, ByVal value8 As Long, ByVal value9 As Long) As RecordRow2
-            Dim row As RecordRow2 = CType(Me.NewRow,RecordRow2)
+        Public Overloads Function AddRow(ByVal value2 As Long, ByVal value3 As Long, ByVal value4 As Long, ByVal value5 As Long, ByVal value6 As Long, ByVal value7 As Long, ByVal value8 As Long, ByVal value9 As Long) As ImpfempfehlungRow
+            Dim row As ImpfempfehlungRow = CType(Me.NewRow,ImpfempfehlungRow)
             Dim columnValuesArray As Object() = New Object() {Nothing, value2, value3, value4, value5, value6, value7, value8, value9}
             row.ItemArray = columnValuesArray
             Me.Rows.Add(row)
@@ -624,14 +624,14 @@ Partial Friend Class BibDataset
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
-        Public Function FindByColumn2(ByVal id As Long) As RecordRow2
-            Return CType(Me.Rows.Find(New Object() {id}),RecordRow2)
+        Public Function FindByColumn2(ByVal id As Long) As ImpfempfehlungRow
+            Return CType(Me.Rows.Find(New Object() {id}),ImpfempfehlungRow)
         End Function
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
         Public Overrides Function Clone() As Global.System.Data.DataTable
-            Dim cln As BibTable09 = CType(MyBase.Clone,BibTable09)
+            Dim cln As ImpfempfehlungenDataTable = CType(MyBase.Clone,ImpfempfehlungenDataTable)
             cln.InitVars
             Return cln
         End Function
@@ -639,7 +639,7 @@ Partial Friend Class BibDataset
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
         Protected Overrides Function CreateInstance() As Global.System.Data.DataTable
-            Return New BibTable09()
+            Return New ImpfempfehlungenDataTable()
         End Function
         
     End Class

@@ -30,7 +30,7 @@ Partial Friend Class BibDataset
     
     Friend _table08 As ImpfAbstaendeDataTable
     
-    Friend _table09 As BibTable09
+    Friend _table09 As ImpfempfehlungenDataTable
     
     Friend _table10 As BibTable10
     
@@ -164,7 +164,7 @@ Partial Friend Class BibDataset
      Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0"),  _
      Global.System.ComponentModel.Browsable(false),  _
      Global.System.ComponentModel.DesignerSerializationVisibility(Global.System.ComponentModel.DesignerSerializationVisibility.Content)>  _
-    Public ReadOnly Property reviewbooks() As BibTable09
+    Public ReadOnly Property reviewbooks() As ImpfempfehlungenDataTable
         Get
             Return Me._table09
         End Get
@@ -432,7 +432,7 @@ Partial Friend Class BibDataset
                 MyBase.Tables.Add(New ImpfAbstaendeDataTable(ds.Tables(Global.ResourceStrings.GetResourceString(81))))
             End If
             If (Not (ds.Tables(Global.ResourceStrings.GetResourceString(84))) Is Nothing) Then
-                MyBase.Tables.Add(New BibTable09(ds.Tables(Global.ResourceStrings.GetResourceString(84))))
+                MyBase.Tables.Add(New ImpfempfehlungenDataTable(ds.Tables(Global.ResourceStrings.GetResourceString(84))))
             End If
             If (Not (ds.Tables(Global.ResourceStrings.GetResourceString(92))) Is Nothing) Then
                 MyBase.Tables.Add(New BibTable10(ds.Tables(Global.ResourceStrings.GetResourceString(92))))
@@ -565,7 +565,7 @@ Partial Friend Class BibDataset
                 Me._table08.InitVars
             End If
         End If
-        Me._table09 = CType(MyBase.Tables(Global.ResourceStrings.GetResourceString(84)),BibTable09)
+        Me._table09 = CType(MyBase.Tables(Global.ResourceStrings.GetResourceString(84)),ImpfempfehlungenDataTable)
         If (initTable = true) Then
             If (Not (Me._table09) Is Nothing) Then
                 Me._table09.InitVars
@@ -699,7 +699,7 @@ Partial Friend Class BibDataset
         MyBase.Tables.Add(Me._table07)
         Me._table08 = New ImpfAbstaendeDataTable()
         MyBase.Tables.Add(Me._table08)
-        Me._table09 = New BibTable09()
+        Me._table09 = New ImpfempfehlungenDataTable()
         MyBase.Tables.Add(Me._table09)
         Me._table10 = New BibTable10()
         MyBase.Tables.Add(Me._table10)

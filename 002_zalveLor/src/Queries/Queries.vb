@@ -63,8 +63,8 @@ Namespace Queries
         Friend Sub New(ByVal cn As String)
             MyBase.New(cn)
         End Sub
-        Friend Function T(ByVal herkunft As Integer) As BibDataset.BibTable09
-            Dim tb As New BibDataset.BibTable09
+        Friend Function T(ByVal herkunft As Integer) As BibDataset.ImpfempfehlungenDataTable
+            Dim tb As New BibDataset.ImpfempfehlungenDataTable
             Return Fill(tb, tb.Columns(2), herkunft)
         End Function
     End Class
