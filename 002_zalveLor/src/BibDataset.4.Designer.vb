@@ -180,16 +180,16 @@ Partial Class BibDataset
     '''<summary>
     '''Represents strongly named DataRow class.
     '''</summary>
-    Public Class EntryRow
+    Public Class IndikationRow
         Inherits Global.System.Data.DataRow
         
-        Friend ParentTable As BibTable13
+        Friend ParentTable As IndikationenDataTable
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
         Friend Sub New(ByVal rb As Global.System.Data.DataRowBuilder)
             MyBase.New(rb)
-            Me.ParentTable = CType(Me.Table,BibTable13)
+            Me.ParentTable = CType(Me.Table,IndikationenDataTable)
         End Sub
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
@@ -294,8 +294,8 @@ Partial Class BibDataset
     '''</summary>
     <Global.System.Serializable(),  _
      Global.System.Xml.Serialization.XmlSchemaProviderAttribute("GetTypedTableSchema")>  _
-    Public Class BibTable13
-        Inherits Global.System.Data.TypedTableBase(Of EntryRow)
+    Public Class IndikationenDataTable
+        Inherits Global.System.Data.TypedTableBase(Of IndikationRow)
         
         Friend IdColumn As Global.System.Data.DataColumn
         
@@ -383,34 +383,34 @@ Partial Class BibDataset
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
-        Public Default ReadOnly Property Item(ByVal index As Integer) As EntryRow
+        Public Default ReadOnly Property Item(ByVal index As Integer) As IndikationRow
             Get
-                Return CType(Me.Rows(index),EntryRow)
+                Return CType(Me.Rows(index),IndikationRow)
             End Get
         End Property
         
         <Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
-        Public Event EntryRowChanging As EntryRowChangeHandler
+        Public Event EntryRowChanging As IndikationRowChangeEventHandler
         
         <Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
-        Public Event EntryRowChanged As EntryRowChangeHandler
+        Public Event EntryRowChanged As IndikationRowChangeEventHandler
         
         <Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
-        Public Event EntryRowDeleting As EntryRowChangeHandler
+        Public Event EntryRowDeleting As IndikationRowChangeEventHandler
         
         <Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
-        Public Event EntryRowDeleted As EntryRowChangeHandler
+        Public Event EntryRowDeleted As IndikationRowChangeEventHandler
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
-        Public Overloads Sub AddRow(ByVal row As EntryRow)
+        Public Overloads Sub AddRow(ByVal row As IndikationRow)
             Me.Rows.Add(row)
         End Sub
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
-        Public Overloads Function AddRow(ByVal number As Long, ByVal code As String, ByVal description As String) As EntryRow
-            Dim rowEntryRow As EntryRow = CType(Me.NewRow,EntryRow)
+        Public Overloads Function AddRow(ByVal number As Long, ByVal code As String, ByVal description As String) As IndikationRow
+            Dim rowEntryRow As IndikationRow = CType(Me.NewRow,IndikationRow)
             Dim columnValuesArray() As Object = New Object() {Nothing, number, code, description}
             rowEntryRow.ItemArray = columnValuesArray
             Me.Rows.Add(rowEntryRow)
@@ -419,14 +419,14 @@ Partial Class BibDataset
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
-        Public Function FindById(ByVal id As Long) As EntryRow
-            Return CType(Me.Rows.Find(New Object() {id}),EntryRow)
+        Public Function FindById(ByVal id As Long) As IndikationRow
+            Return CType(Me.Rows.Find(New Object() {id}),IndikationRow)
         End Function
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
         Public Overrides Function Clone() As Global.System.Data.DataTable
-            Dim cln As BibTable13 = CType(MyBase.Clone, BibTable13)
+            Dim cln As IndikationenDataTable = CType(MyBase.Clone, IndikationenDataTable)
             cln.InitColumns
             Return cln
         End Function
@@ -434,7 +434,7 @@ Partial Class BibDataset
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
         Protected Overrides Function CreateInstance() As Global.System.Data.DataTable
-            Return New BibTable13()
+            Return New IndikationenDataTable()
         End Function
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
@@ -469,20 +469,20 @@ Partial Class BibDataset
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
-        Public Function NewEntryRow() As EntryRow
-            Return CType(Me.NewRow,EntryRow)
+        Public Function NewEntryRow() As IndikationRow
+            Return CType(Me.NewRow,IndikationRow)
         End Function
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
         Protected Overrides Function NewRowFromBuilder(ByVal builder As Global.System.Data.DataRowBuilder) As Global.System.Data.DataRow
-            Return New EntryRow(builder)
+            Return New IndikationRow(builder)
         End Function
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
         Protected Overrides Function GetRowType() As Global.System.Type
-            Return GetType(EntryRow)
+            Return GetType(IndikationRow)
         End Function
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
@@ -490,7 +490,7 @@ Partial Class BibDataset
         Protected Overrides Sub OnRowChanged(ByVal e As Global.System.Data.DataRowChangeEventArgs)
             MyBase.OnRowChanged(e)
             If (Not (Me.EntryRowChangedEvent) Is Nothing) Then
-                RaiseEvent EntryRowChanged(Me, New EntryRowChangeEvent(CType(e.Row,EntryRow), e.Action))
+                RaiseEvent EntryRowChanged(Me, New IndikationRowChangeEvent(CType(e.Row,IndikationRow), e.Action))
             End If
         End Sub
         
@@ -499,7 +499,7 @@ Partial Class BibDataset
         Protected Overrides Sub OnRowChanging(ByVal e As Global.System.Data.DataRowChangeEventArgs)
             MyBase.OnRowChanging(e)
             If (Not (Me.EntryRowChangingEvent) Is Nothing) Then
-                RaiseEvent EntryRowChanging(Me, New EntryRowChangeEvent(CType(e.Row,EntryRow), e.Action))
+                RaiseEvent EntryRowChanging(Me, New IndikationRowChangeEvent(CType(e.Row,IndikationRow), e.Action))
             End If
         End Sub
         
@@ -508,7 +508,7 @@ Partial Class BibDataset
         Protected Overrides Sub OnRowDeleted(ByVal e As Global.System.Data.DataRowChangeEventArgs)
             MyBase.OnRowDeleted(e)
             If (Not (Me.EntryRowDeletedEvent) Is Nothing) Then
-                RaiseEvent EntryRowDeleted(Me, New EntryRowChangeEvent(CType(e.Row,EntryRow), e.Action))
+                RaiseEvent EntryRowDeleted(Me, New IndikationRowChangeEvent(CType(e.Row,IndikationRow), e.Action))
             End If
         End Sub
         
@@ -517,13 +517,13 @@ Partial Class BibDataset
         Protected Overrides Sub OnRowDeleting(ByVal e As Global.System.Data.DataRowChangeEventArgs)
             MyBase.OnRowDeleting(e)
             If (Not (Me.EntryRowDeletingEvent) Is Nothing) Then
-                RaiseEvent EntryRowDeleting(Me, New EntryRowChangeEvent(CType(e.Row,EntryRow), e.Action))
+                RaiseEvent EntryRowDeleting(Me, New IndikationRowChangeEvent(CType(e.Row,IndikationRow), e.Action))
             End If
         End Sub
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
-        Public Sub RemoveRow(ByVal row As EntryRow)
+        Public Sub RemoveRow(ByVal row As IndikationRow)
             Me.Rows.Remove(row)
         End Sub
         

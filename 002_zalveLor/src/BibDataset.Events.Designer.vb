@@ -17,7 +17,7 @@ Partial Friend Class BibDataset
     Public Delegate Sub AuthorRowChangeEventHandler(ByVal sender As Object, ByVal e As LinkRowChangeEvent)
     
     <Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
-    Public Delegate Sub EntryRowChangeHandler(ByVal sender As Object, ByVal e As EntryRowChangeEvent)
+    Public Delegate Sub IndikationRowChangeEventHandler(ByVal sender As Object, ByVal e As IndikationRowChangeEvent)
     
     <Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
     Public Delegate Sub LookupRowChangeEventHandler(ByVal sender As Object, ByVal e As LookupRowChangeEvent)
@@ -134,12 +134,12 @@ Partial Friend Class BibDataset
     '''Row event argument class
     '''</summary>
     <Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
-    Public Class EntryRowChangeEvent
+    Public Class IndikationRowChangeEvent
         Inherits Global.System.EventArgs
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
-        Public Sub New(ByVal row As EntryRow, ByVal action As Global.System.Data.DataRowAction)
+        Public Sub New(ByVal row As IndikationRow, ByVal action As Global.System.Data.DataRowAction)
             MyBase.New
         End Sub
         

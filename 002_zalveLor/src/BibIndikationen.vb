@@ -21,7 +21,7 @@ Public Class BibIndikationen
   Friend Sub New(ByVal cn As String)
     _indikationsByKey = New SortedList(Of String, BibIndikation)
     Using dbI As New Queries.TableQuery(cn)
-      For Each row As DataRow In dbI.Fill(New BibDataset.BibTable13).Rows
+      For Each row As DataRow In dbI.Fill(New BibDataset.IndikationenDataTable).Rows
         Dim ind As New BibIndikation
         ind.IdValue = Queries.TableQuery.IntOf(row(0))
         ind.KennungValue = Queries.TableQuery.TextOf(row(2))

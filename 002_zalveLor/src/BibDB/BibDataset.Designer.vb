@@ -38,7 +38,7 @@ Partial Friend Class BibDataset
     
     Friend _table12 As AuthorTable
     
-    Friend _table13 As BibTable13
+    Friend _table13 As IndikationenDataTable
     
     Friend _table14 As BibTable14
     
@@ -204,7 +204,7 @@ Partial Friend Class BibDataset
      Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0"),  _
      Global.System.ComponentModel.Browsable(false),  _
      Global.System.ComponentModel.DesignerSerializationVisibility(Global.System.ComponentModel.DesignerSerializationVisibility.Content)>  _
-    Public ReadOnly Property phdtheses() As BibTable13
+    Public ReadOnly Property phdtheses() As IndikationenDataTable
         Get
             Return Me._table13
         End Get
@@ -444,7 +444,7 @@ Partial Friend Class BibDataset
                 MyBase.Tables.Add(New AuthorTable(ds.Tables(Global.ResourceStrings.GetResourceString(103))))
             End If
             If (Not (ds.Tables(Global.ResourceStrings.GetResourceString(107))) Is Nothing) Then
-                MyBase.Tables.Add(New BibTable13(ds.Tables(Global.ResourceStrings.GetResourceString(107))))
+                MyBase.Tables.Add(New IndikationenDataTable(ds.Tables(Global.ResourceStrings.GetResourceString(107))))
             End If
             If (Not (ds.Tables(Global.ResourceStrings.GetResourceString(110))) Is Nothing) Then
                 MyBase.Tables.Add(New BibTable14(ds.Tables(Global.ResourceStrings.GetResourceString(110))))
@@ -589,7 +589,7 @@ Partial Friend Class BibDataset
                 Me._table12.InitColumns
             End If
         End If
-        Me._table13 = CType(MyBase.Tables(Global.ResourceStrings.GetResourceString(107)),BibTable13)
+        Me._table13 = CType(MyBase.Tables(Global.ResourceStrings.GetResourceString(107)),IndikationenDataTable)
         If (initTable = true) Then
             If (Not (Me._table13) Is Nothing) Then
                 Me._table13.InitColumns
@@ -707,7 +707,7 @@ Partial Friend Class BibDataset
         MyBase.Tables.Add(Me._table11)
         Me._table12 = New AuthorTable()
         MyBase.Tables.Add(Me._table12)
-        Me._table13 = New BibTable13()
+        Me._table13 = New IndikationenDataTable()
         MyBase.Tables.Add(Me._table13)
         Me._table14 = New BibTable14()
         MyBase.Tables.Add(Me._table14)
