@@ -1,8 +1,8 @@
 Partial Friend Class BibDataset
     Inherits Global.System.Data.DataSet
     
-    Partial Public Class BibTable15
-        Inherits Global.System.Data.TypedTableBase(Of LookupDataRow)
+    Partial Public Class ReisezieleDataTable
+        Inherits Global.System.Data.TypedTableBase(Of ReisezielRow)
         
         Friend IdColumn As Global.System.Data.DataColumn
         
@@ -52,20 +52,20 @@ Partial Friend Class BibDataset
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
-        Public Function NewLookupRow() As LookupDataRow
-            Return CType(Me.NewRow,LookupDataRow)
+        Public Function NewLookupRow() As ReisezielRow
+            Return CType(Me.NewRow,ReisezielRow)
         End Function
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
         Protected Overrides Function NewRowFromBuilder(ByVal builder As Global.System.Data.DataRowBuilder) As Global.System.Data.DataRow
-            Return New LookupDataRow(builder)
+            Return New ReisezielRow(builder)
         End Function
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
         Protected Overrides Function GetRowType() As Global.System.Type
-            Return GetType(LookupDataRow)
+            Return GetType(ReisezielRow)
         End Function
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
@@ -73,7 +73,7 @@ Partial Friend Class BibDataset
         Protected Overrides Sub OnRowChanged(ByVal e As Global.System.Data.DataRowChangeEventArgs)
             MyBase.OnRowChanged(e)
             If (Not (Me.RowChangedEvent) Is Nothing) Then
-                RaiseEvent RowChanged(Me, New LookupRowChangeEvent(CType(e.Row,LookupDataRow), e.Action))
+                RaiseEvent RowChanged(Me, New ReisezielRowChangeEvent(CType(e.Row,ReisezielRow), e.Action))
             End If
         End Sub
         
@@ -82,7 +82,7 @@ Partial Friend Class BibDataset
         Protected Overrides Sub OnRowChanging(ByVal e As Global.System.Data.DataRowChangeEventArgs)
             MyBase.OnRowChanging(e)
             If (Not (Me.RowChangingEvent) Is Nothing) Then
-                RaiseEvent RowChanging(Me, New LookupRowChangeEvent(CType(e.Row,LookupDataRow), e.Action))
+                RaiseEvent RowChanging(Me, New ReisezielRowChangeEvent(CType(e.Row,ReisezielRow), e.Action))
             End If
         End Sub
         
@@ -91,7 +91,7 @@ Partial Friend Class BibDataset
         Protected Overrides Sub OnRowDeleted(ByVal e As Global.System.Data.DataRowChangeEventArgs)
             MyBase.OnRowDeleted(e)
             If (Not (Me.RowDeletedEvent) Is Nothing) Then
-                RaiseEvent RowDeleted(Me, New LookupRowChangeEvent(CType(e.Row,LookupDataRow), e.Action))
+                RaiseEvent RowDeleted(Me, New ReisezielRowChangeEvent(CType(e.Row,ReisezielRow), e.Action))
             End If
         End Sub
         
@@ -100,13 +100,13 @@ Partial Friend Class BibDataset
         Protected Overrides Sub OnRowDeleting(ByVal e As Global.System.Data.DataRowChangeEventArgs)
             MyBase.OnRowDeleting(e)
             If (Not (Me.RowDeletingEvent) Is Nothing) Then
-                RaiseEvent RowDeleting(Me, New LookupRowChangeEvent(CType(e.Row,LookupDataRow), e.Action))
+                RaiseEvent RowDeleting(Me, New ReisezielRowChangeEvent(CType(e.Row,ReisezielRow), e.Action))
             End If
         End Sub
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
-        Public Sub RemoveLookupRow(ByVal row As LookupDataRow)
+        Public Sub RemoveLookupRow(ByVal row As ReisezielRow)
             Me.Rows.Remove(row)
         End Sub
         

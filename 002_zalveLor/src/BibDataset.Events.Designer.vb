@@ -20,7 +20,7 @@ Partial Friend Class BibDataset
     Public Delegate Sub IndikationRowChangeEventHandler(ByVal sender As Object, ByVal e As IndikationRowChangeEvent)
     
     <Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
-    Public Delegate Sub LookupRowChangeEventHandler(ByVal sender As Object, ByVal e As LookupRowChangeEvent)
+    Public Delegate Sub ReisezielRowChangeEventHandler(ByVal sender As Object, ByVal e As ReisezielRowChangeEvent)
     
     <Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
     Public Delegate Sub EntryRowChangeEventHandler(ByVal sender As Object, ByVal e As EntryRowChangeEvent2)
@@ -149,12 +149,12 @@ Partial Friend Class BibDataset
     '''Row event argument class
     '''</summary>
     <Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
-    Public Class LookupRowChangeEvent
+    Public Class ReisezielRowChangeEvent
         Inherits Global.System.EventArgs
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
-        Public Sub New(ByVal row As LookupDataRow, ByVal action As Global.System.Data.DataRowAction)
+        Public Sub New(ByVal row As ReisezielRow, ByVal action As Global.System.Data.DataRowAction)
             MyBase.New
         End Sub
         

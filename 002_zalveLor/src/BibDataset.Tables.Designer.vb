@@ -325,8 +325,8 @@ Partial Friend Class BibDataset
     '''<summary>
     '''Represents the strongly named DataTable class.
     '''</summary>
-    Partial Public Class BibTable15
-        Inherits Global.System.Data.TypedTableBase(Of LookupDataRow)
+    Partial Public Class ReisezieleDataTable
+        Inherits Global.System.Data.TypedTableBase(Of ReisezielRow)
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
@@ -357,16 +357,16 @@ Partial Friend Class BibDataset
         End Sub
         
         <Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
-        Public Shadows Event RowChanging As LookupRowChangeEventHandler
+        Public Shadows Event RowChanging As ReisezielRowChangeEventHandler
         
         <Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
-        Public Shadows Event RowChanged As LookupRowChangeEventHandler
+        Public Shadows Event RowChanged As ReisezielRowChangeEventHandler
         
         <Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
-        Public Shadows Event RowDeleting As LookupRowChangeEventHandler
+        Public Shadows Event RowDeleting As ReisezielRowChangeEventHandler
         
         <Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
-        Public Shadows Event RowDeleted As LookupRowChangeEventHandler
+        Public Shadows Event RowDeleted As ReisezielRowChangeEventHandler
         
     End Class
     

@@ -25,7 +25,7 @@ Public Class BibReiseziele
         Destinations = New SortedList(Of String, BibReiseziel)
         Dim laender As New BibReiselaender(cn, "")
         Using dbR As New Queries.TableQuery(cn)
-            For Each row As DataRow In dbR.Fill(New BibDataset.BibTable15).Rows
+            For Each row As DataRow In dbR.Fill(New BibDataset.ReisezieleDataTable).Rows
                 Dim ziel As New BibReiseziel
                 ziel.RecordId = Queries.TableQuery.IntOf(row(0))
                 ziel.CountryId = Queries.TableQuery.IntOf(row(1))

@@ -42,7 +42,7 @@ Partial Friend Class BibDataset
     
     Friend _table14 As BibTable14
     
-    Friend _table15 As BibTable15
+    Friend _table15 As ReisezieleDataTable
     
     Friend _table16 As BibTable16
     
@@ -224,7 +224,7 @@ Partial Friend Class BibDataset
      Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0"),  _
      Global.System.ComponentModel.Browsable(false),  _
      Global.System.ComponentModel.DesignerSerializationVisibility(Global.System.ComponentModel.DesignerSerializationVisibility.Content)>  _
-    Public ReadOnly Property proceedings() As BibTable15
+    Public ReadOnly Property proceedings() As ReisezieleDataTable
         Get
             Return Me._table15
         End Get
@@ -450,7 +450,7 @@ Partial Friend Class BibDataset
                 MyBase.Tables.Add(New BibTable14(ds.Tables(Global.ResourceStrings.GetResourceString(110))))
             End If
             If (Not (ds.Tables(Global.ResourceStrings.GetResourceString(114))) Is Nothing) Then
-                MyBase.Tables.Add(New BibTable15(ds.Tables(Global.ResourceStrings.GetResourceString(114))))
+                MyBase.Tables.Add(New ReisezieleDataTable(ds.Tables(Global.ResourceStrings.GetResourceString(114))))
             End If
             If (Not (ds.Tables(Global.ResourceStrings.GetResourceString(118))) Is Nothing) Then
                 MyBase.Tables.Add(New BibTable16(ds.Tables(Global.ResourceStrings.GetResourceString(118))))
@@ -601,7 +601,7 @@ Partial Friend Class BibDataset
                 Me._table14.InitVars
             End If
         End If
-        Me._table15 = CType(MyBase.Tables(Global.ResourceStrings.GetResourceString(114)),BibTable15)
+        Me._table15 = CType(MyBase.Tables(Global.ResourceStrings.GetResourceString(114)),ReisezieleDataTable)
         If (initTable = true) Then
             If (Not (Me._table15) Is Nothing) Then
                 Me._table15.InitVars
@@ -711,7 +711,7 @@ Partial Friend Class BibDataset
         MyBase.Tables.Add(Me._table13)
         Me._table14 = New BibTable14()
         MyBase.Tables.Add(Me._table14)
-        Me._table15 = New BibTable15()
+        Me._table15 = New ReisezieleDataTable()
         MyBase.Tables.Add(Me._table15)
         Me._table16 = New BibTable16()
         MyBase.Tables.Add(Me._table16)
