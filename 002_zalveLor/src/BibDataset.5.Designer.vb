@@ -177,16 +177,16 @@ Partial Friend Class BibDataset
         End Function
     End Class
     
-    Public Class EntryDataRow
+    Public Class FirmaRow
         Inherits Global.System.Data.DataRow
         
-        Friend OwnerTable As BibTable16
+        Friend OwnerTable As FirmenDataTable
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
         Friend Sub New(ByVal rb As Global.System.Data.DataRowBuilder)
             MyBase.New(rb)
-            Me.OwnerTable = CType(Me.Table,BibTable16)
+            Me.OwnerTable = CType(Me.Table,FirmenDataTable)
         End Sub
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
@@ -430,8 +430,8 @@ Partial Friend Class BibDataset
     
     <Global.System.Serializable(),  _
      Global.System.Xml.Serialization.XmlSchemaProviderAttribute("GetTypedTableSchema")>  _
-    Partial Public Class BibTable16
-        Inherits Global.System.Data.TypedTableBase(Of EntryDataRow)
+    Partial Public Class FirmenDataTable
+        Inherits Global.System.Data.TypedTableBase(Of FirmaRow)
         
         Friend IdColumn As Global.System.Data.DataColumn
         
@@ -587,34 +587,34 @@ Partial Friend Class BibDataset
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
-        Default Public ReadOnly Property Item(ByVal index As Integer) As EntryDataRow
+        Default Public ReadOnly Property Item(ByVal index As Integer) As FirmaRow
             Get
-                Return CType(Me.Rows(index),EntryDataRow)
+                Return CType(Me.Rows(index),FirmaRow)
             End Get
         End Property
         
         <Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
-        Public Shadows Event RowChanging As EntryRowChangeEventHandler
+        Public Shadows Event RowChanging As FirmaRowChangeEventHandler
         
         <Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
-        Public Shadows Event RowChanged As EntryRowChangeEventHandler
+        Public Shadows Event RowChanged As FirmaRowChangeEventHandler
         
         <Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
-        Public Shadows Event RowDeleting As EntryRowChangeEventHandler
+        Public Shadows Event RowDeleting As FirmaRowChangeEventHandler
         
         <Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
-        Public Shadows Event RowDeleted As EntryRowChangeEventHandler
+        Public Shadows Event RowDeleted As FirmaRowChangeEventHandler
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
-        Public Overloads Sub AddRow(ByVal row As EntryDataRow)
+        Public Overloads Sub AddRow(ByVal row As FirmaRow)
             Me.Rows.Add(row)
         End Sub
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
-        Public Function AddEntryRow(ByVal firstNumber As Long, ByVal secondNumber As Long, ByVal thirdNumber As Long, ByVal fourthNumber As Long, ByVal fifthNumber As Long, ByVal sixthNumber As Long, ByVal firstText As String, ByVal secondText As String, ByVal thirdText As String, ByVal fourthText As String) As EntryDataRow
-            Dim rowEntry As EntryDataRow = CType(Me.NewRow,EntryDataRow)
+        Public Function AddEntryRow(ByVal firstNumber As Long, ByVal secondNumber As Long, ByVal thirdNumber As Long, ByVal fourthNumber As Long, ByVal fifthNumber As Long, ByVal sixthNumber As Long, ByVal firstText As String, ByVal secondText As String, ByVal thirdText As String, ByVal fourthText As String) As FirmaRow
+            Dim rowEntry As FirmaRow = CType(Me.NewRow,FirmaRow)
             Dim columnValuesArray() As Object = New Object() {Nothing, firstNumber, secondNumber, thirdNumber, fourthNumber, fifthNumber, sixthNumber, firstText, secondText, thirdText, fourthText}
             rowEntry.ItemArray = columnValuesArray
             Me.Rows.Add(rowEntry)
@@ -623,14 +623,14 @@ Partial Friend Class BibDataset
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
-        Public Function FindById(ByVal id As Long) As EntryDataRow
-            Return CType(Me.Rows.Find(New Object() {id}),EntryDataRow)
+        Public Function FindById(ByVal id As Long) As FirmaRow
+            Return CType(Me.Rows.Find(New Object() {id}),FirmaRow)
         End Function
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
         Public Overrides Function Clone() As Global.System.Data.DataTable
-            Dim cln As BibTable16 = CType(MyBase.Clone,BibTable16)
+            Dim cln As FirmenDataTable = CType(MyBase.Clone,FirmenDataTable)
             cln.InitVars
             Return cln
         End Function
@@ -638,7 +638,7 @@ Partial Friend Class BibDataset
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
         Protected Overrides Function CreateInstance() As Global.System.Data.DataTable
-            Return New BibTable16()
+            Return New FirmenDataTable()
         End Function
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _

@@ -23,7 +23,7 @@ Partial Friend Class BibDataset
     Public Delegate Sub ReisezielRowChangeEventHandler(ByVal sender As Object, ByVal e As ReisezielRowChangeEvent)
     
     <Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
-    Public Delegate Sub EntryRowChangeEventHandler(ByVal sender As Object, ByVal e As EntryRowChangeEvent2)
+    Public Delegate Sub FirmaRowChangeEventHandler(ByVal sender As Object, ByVal e As FirmaRowChangeEvent)
     
     <Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
     Public Delegate Sub RowChangeEventHandler(ByVal sender As Object, ByVal e As RowChangeEvent2)
@@ -164,12 +164,12 @@ Partial Friend Class BibDataset
     '''Row event argument class
     '''</summary>
     <Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
-    Public Class EntryRowChangeEvent2
+    Public Class FirmaRowChangeEvent
         Inherits Global.System.EventArgs
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
-        Public Sub New(ByVal row As EntryDataRow, ByVal action As Global.System.Data.DataRowAction)
+        Public Sub New(ByVal row As FirmaRow, ByVal action As Global.System.Data.DataRowAction)
             MyBase.New
         End Sub
         

@@ -373,8 +373,8 @@ Partial Friend Class BibDataset
     '''<summary>
     '''Represents the strongly named DataTable class.
     '''</summary>
-    Partial Public Class BibTable16
-        Inherits Global.System.Data.TypedTableBase(Of EntryDataRow)
+    Partial Public Class FirmenDataTable
+        Inherits Global.System.Data.TypedTableBase(Of FirmaRow)
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
@@ -412,13 +412,13 @@ Partial Friend Class BibDataset
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
         Protected Overrides Function NewRowFromBuilder(ByVal builder As Global.System.Data.DataRowBuilder) As Global.System.Data.DataRow
-            Return New EntryDataRow(builder)
+            Return New FirmaRow(builder)
         End Function
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
         Protected Overrides Function GetRowType() As Global.System.Type
-            Return GetType(EntryDataRow)
+            Return GetType(FirmaRow)
         End Function
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
@@ -426,7 +426,7 @@ Partial Friend Class BibDataset
         Protected Overrides Sub OnRowChanged(ByVal e As Global.System.Data.DataRowChangeEventArgs)
             MyBase.OnRowChanged(e)
             If (Not (Me.RowChangedEvent) Is Nothing) Then
-                RaiseEvent RowChanged(Me, New EntryRowChangeEvent2(CType(e.Row,EntryDataRow), e.Action))
+                RaiseEvent RowChanged(Me, New FirmaRowChangeEvent(CType(e.Row,FirmaRow), e.Action))
             End If
         End Sub
         
@@ -435,7 +435,7 @@ Partial Friend Class BibDataset
         Protected Overrides Sub OnRowChanging(ByVal e As Global.System.Data.DataRowChangeEventArgs)
             MyBase.OnRowChanging(e)
             If (Not (Me.RowChangingEvent) Is Nothing) Then
-                RaiseEvent RowChanging(Me, New EntryRowChangeEvent2(CType(e.Row,EntryDataRow), e.Action))
+                RaiseEvent RowChanging(Me, New FirmaRowChangeEvent(CType(e.Row,FirmaRow), e.Action))
             End If
         End Sub
         
@@ -444,7 +444,7 @@ Partial Friend Class BibDataset
         Protected Overrides Sub OnRowDeleted(ByVal e As Global.System.Data.DataRowChangeEventArgs)
             MyBase.OnRowDeleted(e)
             If (Not (Me.RowDeletedEvent) Is Nothing) Then
-                RaiseEvent RowDeleted(Me, New EntryRowChangeEvent2(CType(e.Row,EntryDataRow), e.Action))
+                RaiseEvent RowDeleted(Me, New FirmaRowChangeEvent(CType(e.Row,FirmaRow), e.Action))
             End If
         End Sub
         
@@ -453,7 +453,7 @@ Partial Friend Class BibDataset
         Protected Overrides Sub OnRowDeleting(ByVal e As Global.System.Data.DataRowChangeEventArgs)
             MyBase.OnRowDeleting(e)
             If (Not (Me.RowDeletingEvent) Is Nothing) Then
-                RaiseEvent RowDeleting(Me, New EntryRowChangeEvent2(CType(e.Row,EntryDataRow), e.Action))
+                RaiseEvent RowDeleting(Me, New FirmaRowChangeEvent(CType(e.Row,FirmaRow), e.Action))
             End If
         End Sub
         

@@ -124,7 +124,7 @@ Public Class BibFirmen
     Friend Sub New(ByVal cn As String)
         Firmen = New SortedList(Of String, BibFirma)
         Using dbF As New Queries.TableQuery(cn)
-            For Each row As DataRow In dbF.Fill(New BibDataset.BibTable16).Rows
+            For Each row As DataRow In dbF.Fill(New BibDataset.FirmenDataTable).Rows
                 Dim myFirma As New BibFirma
                 myFirma.FirmaNummer = Queries.TableQuery.IntOf(row(0))
                 myFirma.SortRank = Queries.TableQuery.IntOf(row(1))

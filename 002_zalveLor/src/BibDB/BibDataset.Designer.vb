@@ -44,7 +44,7 @@ Partial Friend Class BibDataset
     
     Friend _table15 As ReisezieleDataTable
     
-    Friend _table16 As BibTable16
+    Friend _table16 As FirmenDataTable
     
     Friend _table17 As AnyContentTable
     
@@ -234,7 +234,7 @@ Partial Friend Class BibDataset
      Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0"),  _
      Global.System.ComponentModel.Browsable(false),  _
      Global.System.ComponentModel.DesignerSerializationVisibility(Global.System.ComponentModel.DesignerSerializationVisibility.Content)>  _
-    Public ReadOnly Property conferencepaper() As BibTable16
+    Public ReadOnly Property conferencepaper() As FirmenDataTable
         Get
             Return Me._table16
         End Get
@@ -453,7 +453,7 @@ Partial Friend Class BibDataset
                 MyBase.Tables.Add(New ReisezieleDataTable(ds.Tables(Global.ResourceStrings.GetResourceString(114))))
             End If
             If (Not (ds.Tables(Global.ResourceStrings.GetResourceString(118))) Is Nothing) Then
-                MyBase.Tables.Add(New BibTable16(ds.Tables(Global.ResourceStrings.GetResourceString(118))))
+                MyBase.Tables.Add(New FirmenDataTable(ds.Tables(Global.ResourceStrings.GetResourceString(118))))
             End If
             If (Not (ds.Tables(Global.ResourceStrings.GetResourceString(130))) Is Nothing) Then
                 MyBase.Tables.Add(New AnyContentTable(ds.Tables(Global.ResourceStrings.GetResourceString(130))))
@@ -607,7 +607,7 @@ Partial Friend Class BibDataset
                 Me._table15.InitVars
             End If
         End If
-        Me._table16 = CType(MyBase.Tables(Global.ResourceStrings.GetResourceString(118)),BibTable16)
+        Me._table16 = CType(MyBase.Tables(Global.ResourceStrings.GetResourceString(118)),FirmenDataTable)
         If (initTable = true) Then
             If (Not (Me._table16) Is Nothing) Then
                 Me._table16.InitVars
@@ -713,7 +713,7 @@ Partial Friend Class BibDataset
         MyBase.Tables.Add(Me._table14)
         Me._table15 = New ReisezieleDataTable()
         MyBase.Tables.Add(Me._table15)
-        Me._table16 = New BibTable16()
+        Me._table16 = New FirmenDataTable()
         MyBase.Tables.Add(Me._table16)
         Me._table17 = New AnyContentTable()
         MyBase.Tables.Add(Me._table17)
