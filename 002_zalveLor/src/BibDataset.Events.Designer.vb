@@ -56,7 +56,7 @@ Partial Friend Class BibDataset
     Public Delegate Sub RecordRowChangeEventHandler(ByVal sender As Object, ByVal e As RecordRowChangeEvent2)
     
     <Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
-    Public Delegate Sub EntryRow2ChangeEventHandler(ByVal sender As Object, ByVal e As EntryRow2ChangeEvent)
+    Public Delegate Sub WarnhinweisRowChangeEventHandler(ByVal sender As Object, ByVal e As WarnhinweisRowChangeEvent)
     
     <Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
     Public Delegate Sub AltergruppeRowChangeEventHandler(ByVal sender As Object, ByVal e As AltergruppeRowChangeEvent)
@@ -350,12 +350,12 @@ Partial Friend Class BibDataset
     '''Row event argument class
     '''</summary>
     <Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
-    Public Class EntryRow2ChangeEvent
+    Public Class WarnhinweisRowChangeEvent
         Inherits Global.System.EventArgs
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
-        Public Sub New(ByVal row As EntryRow2, ByVal action As Global.System.Data.DataRowAction)
+        Public Sub New(ByVal row As WarnhinweisRow, ByVal action As Global.System.Data.DataRowAction)
             MyBase.New
         End Sub
         

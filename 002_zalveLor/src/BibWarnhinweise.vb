@@ -24,7 +24,7 @@ Public Class BibWarnhinweise
     Friend Sub New(ByVal cn As String)
         Warnings = New SortedList(Of String, String)
         Using dbW As New Queries.TableQuery(cn)
-            For Each row As DataRow In dbW.Fill(New BibDataset.BibTable18).Rows
+            For Each row As DataRow In dbW.Fill(New BibDataset.WarnhinweiseDataTable).Rows
                 Warnings.Add(Queries.TableQuery.IntOf(row(0)).ToString(Global.ResourceStrings.GetResourceString(469)), Queries.TableQuery.TextOf(row(2)))
             Next
         End Using

@@ -78,16 +78,16 @@ Partial Friend Class BibDataset
     '''<summary>
     '''Represents strongly named DataRow class.
     '''</summary>
-    Public Class EntryRow2
+    Public Class WarnhinweisRow
         Inherits Global.System.Data.DataRow
         
-        Friend _entryTable As BibTable18
+        Friend _entryTable As WarnhinweiseDataTable
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
         Friend Sub New(ByVal rb As Global.System.Data.DataRowBuilder)
             MyBase.New(rb)
-            Me._entryTable = CType(Me.Table,BibTable18)
+            Me._entryTable = CType(Me.Table,WarnhinweiseDataTable)
         End Sub
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
@@ -134,8 +134,8 @@ Partial Friend Class BibDataset
     '''</summary>
     <Global.System.Serializable(),  _
      Global.System.Xml.Serialization.XmlSchemaProviderAttribute("GetTypedTableSchema")>  _
-    Public Class BibTable18
-        Inherits Global.System.Data.TypedTableBase(Of EntryRow2)
+    Public Class WarnhinweiseDataTable
+        Inherits Global.System.Data.TypedTableBase(Of WarnhinweisRow)
         
         Friend _idColumn As Global.System.Data.DataColumn
         
@@ -213,34 +213,34 @@ Partial Friend Class BibDataset
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
-        Public Default ReadOnly Property Item(ByVal index As Integer) As EntryRow2
+        Public Default ReadOnly Property Item(ByVal index As Integer) As WarnhinweisRow
             Get
-                Return CType(Me.Rows(index),EntryRow2)
+                Return CType(Me.Rows(index),WarnhinweisRow)
             End Get
         End Property
         
         <Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
-        Public Shadows Event RowChanging As EntryRow2ChangeEventHandler
+        Public Shadows Event RowChanging As WarnhinweisRowChangeEventHandler
         
         <Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
-        Public Shadows Event RowChanged As EntryRow2ChangeEventHandler
+        Public Shadows Event RowChanged As WarnhinweisRowChangeEventHandler
         
         <Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
-        Public Shadows Event RowDeleting As EntryRow2ChangeEventHandler
+        Public Shadows Event RowDeleting As WarnhinweisRowChangeEventHandler
         
         <Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
-        Public Shadows Event RowDeleted As EntryRow2ChangeEventHandler
+        Public Shadows Event RowDeleted As WarnhinweisRowChangeEventHandler
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
-        Public Overloads Sub AddRow(ByVal row As EntryRow2)
+        Public Overloads Sub AddRow(ByVal row As WarnhinweisRow)
             Me.Rows.Add(row)
         End Sub
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
-        Public Overloads Function AddRow(ByVal number As Long, ByVal text As String) As EntryRow2
-            Dim rowEntryRow As EntryRow2 = CType(Me.NewRow,EntryRow2)
+        Public Overloads Function AddRow(ByVal number As Long, ByVal text As String) As WarnhinweisRow
+            Dim rowEntryRow As WarnhinweisRow = CType(Me.NewRow,WarnhinweisRow)
             Dim columnValuesArray() As Object = New Object() {Nothing, number, text}
             rowEntryRow.ItemArray = columnValuesArray
             Me.Rows.Add(rowEntryRow)
@@ -249,14 +249,14 @@ Partial Friend Class BibDataset
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
-        Public Function FindById(ByVal id As Long) As EntryRow2
-            Return CType(Me.Rows.Find(New Object() {id}),EntryRow2)
+        Public Function FindById(ByVal id As Long) As WarnhinweisRow
+            Return CType(Me.Rows.Find(New Object() {id}),WarnhinweisRow)
         End Function
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
         Public Overrides Function Clone() As Global.System.Data.DataTable
-            Dim cln As BibTable18 = CType(MyBase.Clone,BibTable18)
+            Dim cln As WarnhinweiseDataTable = CType(MyBase.Clone,WarnhinweiseDataTable)
             cln.InitVars
             Return cln
         End Function
@@ -264,7 +264,7 @@ Partial Friend Class BibDataset
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
         Protected Overrides Function CreateInstance() As Global.System.Data.DataTable
-            Return New BibTable18
+            Return New WarnhinweiseDataTable
         End Function
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
@@ -296,53 +296,53 @@ Partial Friend Class BibDataset
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
-        Public Function NewEntryRow() As EntryRow2
-            Return CType(Me.NewRow,EntryRow2)
+        Public Function NewEntryRow() As WarnhinweisRow
+            Return CType(Me.NewRow,WarnhinweisRow)
         End Function
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
         Protected Overrides Function NewRowFromBuilder(ByVal builder As Global.System.Data.DataRowBuilder) As Global.System.Data.DataRow
-            Return New EntryRow2(builder)
+            Return New WarnhinweisRow(builder)
         End Function
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
         Protected Overrides Function GetRowType() As Global.System.Type
-            Return GetType(EntryRow2)
+            Return GetType(WarnhinweisRow)
         End Function
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
         Protected Overrides Sub OnRowChanged(ByVal e As Global.System.Data.DataRowChangeEventArgs)
             MyBase.OnRowChanged(e)
-            RaiseEvent RowChanged(Me, New EntryRow2ChangeEvent(CType(e.Row,EntryRow2), e.Action))
+            RaiseEvent RowChanged(Me, New WarnhinweisRowChangeEvent(CType(e.Row,WarnhinweisRow), e.Action))
         End Sub
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
         Protected Overrides Sub OnRowChanging(ByVal e As Global.System.Data.DataRowChangeEventArgs)
             MyBase.OnRowChanging(e)
-            RaiseEvent RowChanging(Me, New EntryRow2ChangeEvent(CType(e.Row,EntryRow2), e.Action))
+            RaiseEvent RowChanging(Me, New WarnhinweisRowChangeEvent(CType(e.Row,WarnhinweisRow), e.Action))
         End Sub
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
         Protected Overrides Sub OnRowDeleted(ByVal e As Global.System.Data.DataRowChangeEventArgs)
             MyBase.OnRowDeleted(e)
-            RaiseEvent RowDeleted(Me, New EntryRow2ChangeEvent(CType(e.Row,EntryRow2), e.Action))
+            RaiseEvent RowDeleted(Me, New WarnhinweisRowChangeEvent(CType(e.Row,WarnhinweisRow), e.Action))
         End Sub
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
         Protected Overrides Sub OnRowDeleting(ByVal e As Global.System.Data.DataRowChangeEventArgs)
             MyBase.OnRowDeleting(e)
-            RaiseEvent RowDeleting(Me, New EntryRow2ChangeEvent(CType(e.Row,EntryRow2), e.Action))
+            RaiseEvent RowDeleting(Me, New WarnhinweisRowChangeEvent(CType(e.Row,WarnhinweisRow), e.Action))
         End Sub
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
-        Public Sub RemoveRow(ByVal row As EntryRow2)
+        Public Sub RemoveRow(ByVal row As WarnhinweisRow)
             Me.Rows.Remove(row)
         End Sub
         

@@ -48,7 +48,7 @@ Partial Friend Class BibDataset
     
     Friend _table17 As AnyContentTable
     
-    Friend _table18 As BibTable18
+    Friend _table18 As WarnhinweiseDataTable
     
     Friend _table19 As BibTable19
     
@@ -254,7 +254,7 @@ Partial Friend Class BibDataset
      Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0"),  _
      Global.System.ComponentModel.Browsable(false),  _
      Global.System.ComponentModel.DesignerSerializationVisibility(Global.System.ComponentModel.DesignerSerializationVisibility.Content)>  _
-    Public ReadOnly Property unpublisheditems() As BibTable18
+    Public ReadOnly Property unpublisheditems() As WarnhinweiseDataTable
         Get
             Return Me._table18
         End Get
@@ -459,7 +459,7 @@ Partial Friend Class BibDataset
                 MyBase.Tables.Add(New AnyContentTable(ds.Tables(Global.ResourceStrings.GetResourceString(130))))
             End If
             If (Not (ds.Tables(Global.ResourceStrings.GetResourceString(136))) Is Nothing) Then
-                MyBase.Tables.Add(New BibTable18(ds.Tables(Global.ResourceStrings.GetResourceString(136))))
+                MyBase.Tables.Add(New WarnhinweiseDataTable(ds.Tables(Global.ResourceStrings.GetResourceString(136))))
             End If
             If (Not (ds.Tables(Global.ResourceStrings.GetResourceString(139))) Is Nothing) Then
                 MyBase.Tables.Add(New BibTable19(ds.Tables(Global.ResourceStrings.GetResourceString(139))))
@@ -619,7 +619,7 @@ Partial Friend Class BibDataset
                 Me._table17.InitVars
             End If
         End If
-        Me._table18 = CType(MyBase.Tables(Global.ResourceStrings.GetResourceString(136)),BibTable18)
+        Me._table18 = CType(MyBase.Tables(Global.ResourceStrings.GetResourceString(136)),WarnhinweiseDataTable)
         If (initTable = true) Then
             If (Not (Me._table18) Is Nothing) Then
                 Me._table18.InitVars
@@ -717,7 +717,7 @@ Partial Friend Class BibDataset
         MyBase.Tables.Add(Me._table16)
         Me._table17 = New AnyContentTable()
         MyBase.Tables.Add(Me._table17)
-        Me._table18 = New BibTable18()
+        Me._table18 = New WarnhinweiseDataTable()
         MyBase.Tables.Add(Me._table18)
         Me._table19 = New BibTable19()
         MyBase.Tables.Add(Me._table19)
