@@ -47,7 +47,7 @@ Partial Friend Class BibDataset
     Public Delegate Sub ReferenceRowChangeEventHandler(ByVal sender As Object, ByVal e As ReferenceRow2ChangeEvent)
     
     <Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
-    Public Delegate Sub PublicationRowChangeEventHandler(ByVal sender As Object, ByVal e As PublicationRowChangeEvent)
+    Public Delegate Sub DiagnoseRowChangeEventHandler(ByVal sender As Object, ByVal e As DiagnoseRowChangeEvent)
     
     <Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
     Public Delegate Sub BibTable21RowChangeEventHandler(ByVal sender As Object, ByVal e As BibTable21RowChangeEvent)
@@ -284,12 +284,12 @@ Partial Friend Class BibDataset
     '''Row event argument class
     '''</summary>
     <Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
-    Public Class PublicationRowChangeEvent
+    Public Class DiagnoseRowChangeEvent
         Inherits Global.System.EventArgs
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
-        Public Sub New(ByVal row As PublicationRow, ByVal action As Global.System.Data.DataRowAction)
+        Public Sub New(ByVal row As DiagnoseRow, ByVal action As Global.System.Data.DataRowAction)
             MyBase.New
         End Sub
         

@@ -139,7 +139,7 @@ Public Class BibDiagnosen
         FallbackDiagnose = New BibDiagnose
         Dim liste As New System.Text.StringBuilder
         Using dbD As New Queries.TableQuery(cn)
-            For Each row As DataRow In dbD.Fill(New BibDataset.BibTable19).Rows
+            For Each row As DataRow In dbD.Fill(New BibDataset.DiagnosenDataTable).Rows
                 Dim myDiagnose As New BibDiagnose
                 myDiagnose.RowNumber = Queries.TableQuery.IntOf(row(0))
                 myDiagnose.ValidityDays = Queries.TableQuery.IntOf(row(1))

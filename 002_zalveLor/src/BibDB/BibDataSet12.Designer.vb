@@ -416,16 +416,16 @@ Partial Friend Class BibDataset
     '''<summary>
     '''Represents strongly named DataRow class.
     '''</summary>
-    Public Class PublicationRow
+    Public Class DiagnoseRow
         Inherits Global.System.Data.DataRow
         
-        Friend _referenceTable As BibTable19
+        Friend _referenceTable As DiagnosenDataTable
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
         Friend Sub New(ByVal rb As Global.System.Data.DataRowBuilder)
             MyBase.New(rb)
-            Me._referenceTable = CType(Me.Table,BibTable19)
+            Me._referenceTable = CType(Me.Table,DiagnosenDataTable)
         End Sub
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
@@ -553,8 +553,8 @@ Partial Friend Class BibDataset
     '''</summary>
     <Global.System.Serializable(),  _
      Global.System.Xml.Serialization.XmlSchemaProviderAttribute("GetTypedTableSchema")>  _
-    Partial Public Class BibTable19
-        Inherits Global.System.Data.TypedTableBase(Of PublicationRow)
+    Partial Public Class DiagnosenDataTable
+        Inherits Global.System.Data.TypedTableBase(Of DiagnoseRow)
         
         Friend Id As Global.System.Data.DataColumn
         
@@ -662,17 +662,17 @@ Partial Friend Class BibDataset
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
-        Public Default ReadOnly Property Item(ByVal index As Integer) As PublicationRow
+        Public Default ReadOnly Property Item(ByVal index As Integer) As DiagnoseRow
             Get
-                Return CType(Me.Rows(index),PublicationRow)
+                Return CType(Me.Rows(index),DiagnoseRow)
             End Get
         End Property
         
         <Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
-        Public Shadows Event RowChanging As PublicationRowChangeEventHandler
+        Public Shadows Event RowChanging As DiagnoseRowChangeEventHandler
         
         <Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
-        Public Shadows Event RowChanged As PublicationRowChangeEventHandler
+        Public Shadows Event RowChanged As DiagnoseRowChangeEventHandler
         
     End Class
     

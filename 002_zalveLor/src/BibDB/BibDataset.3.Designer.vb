@@ -5,25 +5,25 @@ Imports zalveLor
 Partial Friend Class BibDataset
     Inherits Global.System.Data.DataSet
     
-    Partial Public Class BibTable19
-        Inherits Global.System.Data.TypedTableBase(Of PublicationRow)
+    Partial Public Class DiagnosenDataTable
+        Inherits Global.System.Data.TypedTableBase(Of DiagnoseRow)
         
         <Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
-        Public Shadows Event RowDeleting As PublicationRowChangeEventHandler
+        Public Shadows Event RowDeleting As DiagnoseRowChangeEventHandler
         
         <Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
-        Public Shadows Event RowDeleted As PublicationRowChangeEventHandler
+        Public Shadows Event RowDeleted As DiagnoseRowChangeEventHandler
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
-        Public Sub Add(ByVal row As PublicationRow)
+        Public Sub Add(ByVal row As DiagnoseRow)
             Me.Rows.Add(row)
         End Sub
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
-        Public Function AddRow(ByVal number As Long, ByVal language As String, ByVal code As String, ByVal kind As String, ByVal title As String) As PublicationRow
-            Dim rowPublicationRow As PublicationRow = CType(Me.NewRow,PublicationRow)
+        Public Function AddRow(ByVal number As Long, ByVal language As String, ByVal code As String, ByVal kind As String, ByVal title As String) As DiagnoseRow
+            Dim rowPublicationRow As DiagnoseRow = CType(Me.NewRow,DiagnoseRow)
             Dim columnValuesArray() As Object = New Object() {Nothing, number, language, code, kind, title}
             rowPublicationRow.ItemArray = columnValuesArray
             Me.Rows.Add(rowPublicationRow)
@@ -32,14 +32,14 @@ Partial Friend Class BibDataset
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
-        Public Function FindById(ByVal id As Long) As PublicationRow
-            Return CType(Me.Rows.Find(New Object() {id}),PublicationRow)
+        Public Function FindById(ByVal id As Long) As DiagnoseRow
+            Return CType(Me.Rows.Find(New Object() {id}),DiagnoseRow)
         End Function
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
         Public Overrides Function Clone() As Global.System.Data.DataTable
-            Dim cln As BibTable19 = CType(MyBase.Clone,BibTable19)
+            Dim cln As DiagnosenDataTable = CType(MyBase.Clone,DiagnosenDataTable)
             cln.InitVars
             Return cln
         End Function
@@ -47,7 +47,7 @@ Partial Friend Class BibDataset
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
         Protected Overrides Function CreateInstance() As Global.System.Data.DataTable
-            Return New BibTable19()
+            Return New DiagnosenDataTable()
         End Function
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
@@ -93,53 +93,53 @@ Partial Friend Class BibDataset
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
-        Public Function CreateRow() As PublicationRow
-            Return CType(Me.NewRow,PublicationRow)
+        Public Function CreateRow() As DiagnoseRow
+            Return CType(Me.NewRow,DiagnoseRow)
         End Function
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
         Protected Overrides Function NewRowFromBuilder(ByVal builder As Global.System.Data.DataRowBuilder) As Global.System.Data.DataRow
-            Return New PublicationRow(builder)
+            Return New DiagnoseRow(builder)
         End Function
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
         Protected Overrides Function GetRowType() As Global.System.Type
-            Return GetType(PublicationRow)
+            Return GetType(DiagnoseRow)
         End Function
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
         Protected Overrides Sub OnRowChanged(ByVal e As Global.System.Data.DataRowChangeEventArgs)
             MyBase.OnRowChanged(e)
-            RaiseEvent RowChanged(Me, New PublicationRowChangeEvent(CType(e.Row,PublicationRow), e.Action))
+            RaiseEvent RowChanged(Me, New DiagnoseRowChangeEvent(CType(e.Row,DiagnoseRow), e.Action))
         End Sub
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
         Protected Overrides Sub OnRowChanging(ByVal e As Global.System.Data.DataRowChangeEventArgs)
             MyBase.OnRowChanging(e)
-            RaiseEvent RowChanging(Me, New PublicationRowChangeEvent(CType(e.Row,PublicationRow), e.Action))
+            RaiseEvent RowChanging(Me, New DiagnoseRowChangeEvent(CType(e.Row,DiagnoseRow), e.Action))
         End Sub
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
         Protected Overrides Sub OnRowDeleted(ByVal e As Global.System.Data.DataRowChangeEventArgs)
             MyBase.OnRowDeleted(e)
-            RaiseEvent RowDeleted(Me, New PublicationRowChangeEvent(CType(e.Row,PublicationRow), e.Action))
+            RaiseEvent RowDeleted(Me, New DiagnoseRowChangeEvent(CType(e.Row,DiagnoseRow), e.Action))
         End Sub
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
         Protected Overrides Sub OnRowDeleting(ByVal e As Global.System.Data.DataRowChangeEventArgs)
             MyBase.OnRowDeleting(e)
-            RaiseEvent RowDeleting(Me, New PublicationRowChangeEvent(CType(e.Row,PublicationRow), e.Action))
+            RaiseEvent RowDeleting(Me, New DiagnoseRowChangeEvent(CType(e.Row,DiagnoseRow), e.Action))
         End Sub
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
-        Public Sub Remove(ByVal row As PublicationRow)
+        Public Sub Remove(ByVal row As DiagnoseRow)
             Me.Rows.Remove(row)
         End Sub
         

@@ -50,7 +50,7 @@ Partial Friend Class BibDataset
     
     Friend _table18 As WarnhinweiseDataTable
     
-    Friend _table19 As BibTable19
+    Friend _table19 As DiagnosenDataTable
     
     Friend _table20 As BibTable20
     
@@ -264,7 +264,7 @@ Partial Friend Class BibDataset
      Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0"),  _
      Global.System.ComponentModel.Browsable(false),  _
      Global.System.ComponentModel.DesignerSerializationVisibility(Global.System.ComponentModel.DesignerSerializationVisibility.Content)>  _
-    Public ReadOnly Property techreports() As BibTable19
+    Public ReadOnly Property techreports() As DiagnosenDataTable
         Get
             Return Me._table19
         End Get
@@ -462,7 +462,7 @@ Partial Friend Class BibDataset
                 MyBase.Tables.Add(New WarnhinweiseDataTable(ds.Tables(Global.ResourceStrings.GetResourceString(136))))
             End If
             If (Not (ds.Tables(Global.ResourceStrings.GetResourceString(139))) Is Nothing) Then
-                MyBase.Tables.Add(New BibTable19(ds.Tables(Global.ResourceStrings.GetResourceString(139))))
+                MyBase.Tables.Add(New DiagnosenDataTable(ds.Tables(Global.ResourceStrings.GetResourceString(139))))
             End If
             If (Not (ds.Tables(Global.ResourceStrings.GetResourceString(144))) Is Nothing) Then
                 MyBase.Tables.Add(New BibTable20(ds.Tables(Global.ResourceStrings.GetResourceString(144))))
@@ -625,7 +625,7 @@ Partial Friend Class BibDataset
                 Me._table18.InitVars
             End If
         End If
-        Me._table19 = CType(MyBase.Tables(Global.ResourceStrings.GetResourceString(139)),BibTable19)
+        Me._table19 = CType(MyBase.Tables(Global.ResourceStrings.GetResourceString(139)),DiagnosenDataTable)
         If (initTable = true) Then
             If (Not (Me._table19) Is Nothing) Then
                 Me._table19.InitVars
@@ -719,7 +719,7 @@ Partial Friend Class BibDataset
         MyBase.Tables.Add(Me._table17)
         Me._table18 = New WarnhinweiseDataTable()
         MyBase.Tables.Add(Me._table18)
-        Me._table19 = New BibTable19()
+        Me._table19 = New DiagnosenDataTable()
         MyBase.Tables.Add(Me._table19)
         Me._table20 = New BibTable20()
         MyBase.Tables.Add(Me._table20)
