@@ -44,7 +44,7 @@ Partial Friend Class BibDataset
     Public Delegate Sub BibRowChangeHandler2(ByVal sender As Object, ByVal e As BibRowChangeEvent3)
     
     <Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
-    Public Delegate Sub ReferenceRowChangeEventHandler(ByVal sender As Object, ByVal e As ReferenceRow2ChangeEvent)
+    Public Delegate Sub IndikationRegelRowChangeEventHandler(ByVal sender As Object, ByVal e As IndikationRegelRowChangeEvent)
     
     <Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
     Public Delegate Sub DiagnoseRowChangeEventHandler(ByVal sender As Object, ByVal e As DiagnoseRowChangeEvent)
@@ -269,12 +269,12 @@ Partial Friend Class BibDataset
     '''Row event argument class
     '''</summary>
     <Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
-    Public Class ReferenceRow2ChangeEvent
+    Public Class IndikationRegelRowChangeEvent
         Inherits Global.System.EventArgs
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
-        Public Sub New(ByVal row As ReferenceRow2, ByVal action As Global.System.Data.DataRowAction)
+        Public Sub New(ByVal row As IndikationRegelRow, ByVal action As Global.System.Data.DataRowAction)
             MyBase.New
         End Sub
         

@@ -562,7 +562,7 @@ Partial Friend Class BibDataset
         
     End Class
     
-    Partial Public Class ReferenceRow2
+    Partial Public Class IndikationRegelRow
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _

@@ -462,19 +462,19 @@ Partial Friend Class BibDataset
     '''<summary>
     '''Represents the strongly named DataTable class.
     '''</summary>
-    Partial Public Class BibTable20
-        Inherits Global.System.Data.TypedTableBase(Of ReferenceRow2)
+    Partial Public Class IndikationRegelnDataTable
+        Inherits Global.System.Data.TypedTableBase(Of IndikationRegelRow)
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
         Protected Overrides Function NewRowFromBuilder(ByVal builder As Global.System.Data.DataRowBuilder) As Global.System.Data.DataRow
-            Return New ReferenceRow2(builder)
+            Return New IndikationRegelRow(builder)
         End Function
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
         Protected Overrides Function GetRowType() As Global.System.Type
-            Return GetType(ReferenceRow2)
+            Return GetType(IndikationRegelRow)
         End Function
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
@@ -482,7 +482,7 @@ Partial Friend Class BibDataset
         Protected Overrides Sub OnRowChanged(ByVal e As Global.System.Data.DataRowChangeEventArgs)
             MyBase.OnRowChanged(e)
             If (Not (Me.RowChangedEvent) Is Nothing) Then
-                RaiseEvent RowChanged(Me, New ReferenceRow2ChangeEvent(CType(e.Row,ReferenceRow2), e.Action))
+                RaiseEvent RowChanged(Me, New IndikationRegelRowChangeEvent(CType(e.Row,IndikationRegelRow), e.Action))
             End If
         End Sub
         
@@ -491,7 +491,7 @@ Partial Friend Class BibDataset
         Protected Overrides Sub OnRowChanging(ByVal e As Global.System.Data.DataRowChangeEventArgs)
             MyBase.OnRowChanging(e)
             If (Not (Me.RowChangingEvent) Is Nothing) Then
-                RaiseEvent RowChanging(Me, New ReferenceRow2ChangeEvent(CType(e.Row,ReferenceRow2), e.Action))
+                RaiseEvent RowChanging(Me, New IndikationRegelRowChangeEvent(CType(e.Row,IndikationRegelRow), e.Action))
             End If
         End Sub
         
@@ -500,7 +500,7 @@ Partial Friend Class BibDataset
         Protected Overrides Sub OnRowDeleted(ByVal e As Global.System.Data.DataRowChangeEventArgs)
             MyBase.OnRowDeleted(e)
             If (Not (Me.RowDeletedEvent) Is Nothing) Then
-                RaiseEvent RowDeleted(Me, New ReferenceRow2ChangeEvent(CType(e.Row,ReferenceRow2), e.Action))
+                RaiseEvent RowDeleted(Me, New IndikationRegelRowChangeEvent(CType(e.Row,IndikationRegelRow), e.Action))
             End If
         End Sub
         
@@ -509,7 +509,7 @@ Partial Friend Class BibDataset
         Protected Overrides Sub OnRowDeleting(ByVal e As Global.System.Data.DataRowChangeEventArgs)
             MyBase.OnRowDeleting(e)
             If (Not (Me.RowDeletingEvent) Is Nothing) Then
-                RaiseEvent RowDeleting(Me, New ReferenceRow2ChangeEvent(CType(e.Row,ReferenceRow2), e.Action))
+                RaiseEvent RowDeleting(Me, New IndikationRegelRowChangeEvent(CType(e.Row,IndikationRegelRow), e.Action))
             End If
         End Sub
         

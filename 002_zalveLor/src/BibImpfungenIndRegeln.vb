@@ -38,8 +38,8 @@ Public Class BibImpfungenIndRegeln
         ' keeps the entries added so far.
         Try
             lastImpfung = 0
-            Dim Ind As BibDataset.BibTable20
-            Dim RegelZeileI As BibDataset.ReferenceRow2
+            Dim Ind As BibDataset.IndikationRegelnDataTable
+            Dim RegelZeileI As BibDataset.IndikationRegelRow
 
             Using dba = New Queries.IndRegelnQuery(Me.ConnectionString)
                 Ind = dba.IndikationsRegeln(newIndId)

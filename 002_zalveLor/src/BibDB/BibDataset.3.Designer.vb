@@ -213,16 +213,16 @@ Partial Friend Class BibDataset
     '''<summary>
     '''Represents strongly named DataRow class.
     '''</summary>
-    Public Class ReferenceRow2
+    Public Class IndikationRegelRow
         Inherits Global.System.Data.DataRow
         
-        Friend TypedTable As BibTable20
+        Friend TypedTable As IndikationRegelnDataTable
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
         Friend Sub New(ByVal rb As Global.System.Data.DataRowBuilder)
             MyBase.New(rb)
-            Me.TypedTable = CType(Me.Table,BibTable20)
+            Me.TypedTable = CType(Me.Table,IndikationRegelnDataTable)
         End Sub
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
@@ -393,8 +393,8 @@ Partial Friend Class BibDataset
     '''</summary>
     <Global.System.Serializable(),  _
      Global.System.Xml.Serialization.XmlSchemaProviderAttribute("GetTypedTableSchema")>  _
-    Partial Public Class BibTable20
-        Inherits Global.System.Data.TypedTableBase(Of ReferenceRow2)
+    Partial Public Class IndikationRegelnDataTable
+        Inherits Global.System.Data.TypedTableBase(Of IndikationRegelRow)
         
         Friend Id As Global.System.Data.DataColumn
         
@@ -512,34 +512,34 @@ Partial Friend Class BibDataset
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
-        Public Default ReadOnly Property Item(ByVal index As Integer) As ReferenceRow2
+        Public Default ReadOnly Property Item(ByVal index As Integer) As IndikationRegelRow
             Get
-                Return CType(Me.Rows(index),ReferenceRow2)
+                Return CType(Me.Rows(index),IndikationRegelRow)
             End Get
         End Property
         
         <Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
-        Public Shadows Event RowChanging As ReferenceRowChangeEventHandler
+        Public Shadows Event RowChanging As IndikationRegelRowChangeEventHandler
         
         <Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
-        Public Shadows Event RowChanged As ReferenceRowChangeEventHandler
+        Public Shadows Event RowChanged As IndikationRegelRowChangeEventHandler
         
         <Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
-        Public Shadows Event RowDeleting As ReferenceRowChangeEventHandler
+        Public Shadows Event RowDeleting As IndikationRegelRowChangeEventHandler
         
         <Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
-        Public Shadows Event RowDeleted As ReferenceRowChangeEventHandler
+        Public Shadows Event RowDeleted As IndikationRegelRowChangeEventHandler
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
-        Public Sub Add(ByVal row As ReferenceRow2)
+        Public Sub Add(ByVal row As IndikationRegelRow)
             Me.Rows.Add(row)
         End Sub
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
-        Public Function AddRow(ByVal sourceId As Long, ByVal targetId As Long, ByVal position As Long, ByVal level As Long, ByVal name As String, ByVal notes As String) As ReferenceRow2
-            Dim rowReferenceRow2 As ReferenceRow2 = CType(Me.NewRow,ReferenceRow2)
+        Public Function AddRow(ByVal sourceId As Long, ByVal targetId As Long, ByVal position As Long, ByVal level As Long, ByVal name As String, ByVal notes As String) As IndikationRegelRow
+            Dim rowReferenceRow2 As IndikationRegelRow = CType(Me.NewRow,IndikationRegelRow)
             Dim columnValuesArray() As Object = New Object() {Nothing, sourceId, targetId, position, level, name, notes}
             rowReferenceRow2.ItemArray = columnValuesArray
             Me.Rows.Add(rowReferenceRow2)
@@ -548,14 +548,14 @@ Partial Friend Class BibDataset
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
-        Public Function FindById(ByVal id As Long) As ReferenceRow2
-            Return CType(Me.Rows.Find(New Object() {id}),ReferenceRow2)
+        Public Function FindById(ByVal id As Long) As IndikationRegelRow
+            Return CType(Me.Rows.Find(New Object() {id}),IndikationRegelRow)
         End Function
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
         Public Overrides Function Clone() As Global.System.Data.DataTable
-            Dim cln As BibTable20 = CType(MyBase.Clone,BibTable20)
+            Dim cln As IndikationRegelnDataTable = CType(MyBase.Clone,IndikationRegelnDataTable)
             cln.InitVars
             Return cln
         End Function
@@ -563,7 +563,7 @@ Partial Friend Class BibDataset
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
         Protected Overrides Function CreateInstance() As Global.System.Data.DataTable
-            Return New BibTable20()
+            Return New IndikationRegelnDataTable()
         End Function
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
@@ -607,8 +607,8 @@ Partial Friend Class BibDataset
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
-        Public Function CreateRow() As ReferenceRow2
-            Return CType(Me.NewRow,ReferenceRow2)
+        Public Function CreateRow() As IndikationRegelRow
+            Return CType(Me.NewRow,IndikationRegelRow)
         End Function
         
     End Class

@@ -52,7 +52,7 @@ Partial Friend Class BibDataset
     
     Friend _table19 As DiagnosenDataTable
     
-    Friend _table20 As BibTable20
+    Friend _table20 As IndikationRegelnDataTable
     
     Friend _table21 As BibTable21
     
@@ -274,7 +274,7 @@ Partial Friend Class BibDataset
      Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0"),  _
      Global.System.ComponentModel.Browsable(false),  _
      Global.System.ComponentModel.DesignerSerializationVisibility(Global.System.ComponentModel.DesignerSerializationVisibility.Content)>  _
-    Public ReadOnly Property articles() As BibTable20
+    Public ReadOnly Property articles() As IndikationRegelnDataTable
         Get
             Return Me._table20
         End Get
@@ -465,7 +465,7 @@ Partial Friend Class BibDataset
                 MyBase.Tables.Add(New DiagnosenDataTable(ds.Tables(Global.ResourceStrings.GetResourceString(139))))
             End If
             If (Not (ds.Tables(Global.ResourceStrings.GetResourceString(144))) Is Nothing) Then
-                MyBase.Tables.Add(New BibTable20(ds.Tables(Global.ResourceStrings.GetResourceString(144))))
+                MyBase.Tables.Add(New IndikationRegelnDataTable(ds.Tables(Global.ResourceStrings.GetResourceString(144))))
             End If
             If (Not (ds.Tables(Global.ResourceStrings.GetResourceString(150))) Is Nothing) Then
                 MyBase.Tables.Add(New BibTable21(ds.Tables(Global.ResourceStrings.GetResourceString(150))))
@@ -631,7 +631,7 @@ Partial Friend Class BibDataset
                 Me._table19.InitVars
             End If
         End If
-        Me._table20 = CType(MyBase.Tables(Global.ResourceStrings.GetResourceString(144)),BibTable20)
+        Me._table20 = CType(MyBase.Tables(Global.ResourceStrings.GetResourceString(144)),IndikationRegelnDataTable)
         If (initTable = true) Then
             If (Not (Me._table20) Is Nothing) Then
                 Me._table20.InitVars
@@ -721,7 +721,7 @@ Partial Friend Class BibDataset
         MyBase.Tables.Add(Me._table18)
         Me._table19 = New DiagnosenDataTable()
         MyBase.Tables.Add(Me._table19)
-        Me._table20 = New BibTable20()
+        Me._table20 = New IndikationRegelnDataTable()
         MyBase.Tables.Add(Me._table20)
         Me._table21 = New BibTable21()
         MyBase.Tables.Add(Me._table21)

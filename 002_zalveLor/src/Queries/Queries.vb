@@ -77,12 +77,12 @@ Namespace Queries
         Friend Sub New(ByVal cn As String)
             MyBase.New(cn)
         End Sub
-        Friend Function IndikationsRegeln(ByVal indId As Integer) As BibDataset.BibTable20
-            Dim t As New BibDataset.BibTable20
+        Friend Function IndikationsRegeln(ByVal indId As Integer) As BibDataset.IndikationRegelnDataTable
+            Dim t As New BibDataset.IndikationRegelnDataTable
             Return Fill(t, t.Columns(2), indId)
         End Function
-        Friend Function AlleRegeln() As BibDataset.BibTable20
-            Return Fill(New BibDataset.BibTable20)
+        Friend Function AlleRegeln() As BibDataset.IndikationRegelnDataTable
+            Return Fill(New BibDataset.IndikationRegelnDataTable)
         End Function
     End Class
 
