@@ -50,7 +50,7 @@ Partial Friend Class BibDataset
     Public Delegate Sub DiagnoseRowChangeEventHandler(ByVal sender As Object, ByVal e As DiagnoseRowChangeEvent)
     
     <Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
-    Public Delegate Sub BibTable21RowChangeEventHandler(ByVal sender As Object, ByVal e As BibTable21RowChangeEvent)
+    Public Delegate Sub GefaehrdungRowChangeEventHandler(ByVal sender As Object, ByVal e As GefaehrdungRowChangeEvent)
     
     <Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
     Public Delegate Sub RecordRowChangeEventHandler(ByVal sender As Object, ByVal e As RecordRowChangeEvent2)
@@ -299,16 +299,16 @@ Partial Friend Class BibDataset
     '''Row event argument class
     '''</summary>
     <Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
-    Public Class BibTable21RowChangeEvent
+    Public Class GefaehrdungRowChangeEvent
         Inherits Global.System.EventArgs
         
-        Friend _eventRow As BibTable21Row
+        Friend _eventRow As GefaehrdungRow
         
         Friend _eventAction As Global.System.Data.DataRowAction
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
-        Public Sub New(ByVal row As BibTable21Row, ByVal action As Global.System.Data.DataRowAction)
+        Public Sub New(ByVal row As GefaehrdungRow, ByVal action As Global.System.Data.DataRowAction)
             MyBase.New
             Me._eventRow = row
             Me._eventAction = action
@@ -316,7 +316,7 @@ Partial Friend Class BibDataset
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
-        Public ReadOnly Property Row() As BibTable21Row
+        Public ReadOnly Property Row() As GefaehrdungRow
             Get
                 Return Me._eventRow
             End Get

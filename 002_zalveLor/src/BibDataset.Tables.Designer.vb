@@ -518,8 +518,8 @@ Partial Friend Class BibDataset
     '''<summary>
     '''Represents the strongly named DataTable class.
     '''</summary>
-    Partial Public Class BibTable21
-        Inherits Global.System.Data.TypedTableBase(Of BibTable21Row)
+    Partial Public Class GefaehrdungenDataTable
+        Inherits Global.System.Data.TypedTableBase(Of GefaehrdungRow)
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
@@ -550,14 +550,14 @@ Partial Friend Class BibDataset
         End Sub
         
         <Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
-        Public Shadows Custom Event RowChanging As BibTable21RowChangeEventHandler
-            AddHandler(ByVal value As BibTable21RowChangeEventHandler)
-                Me._changingHandler = CType(Global.System.Delegate.Combine(Me._changingHandler, value),BibTable21RowChangeEventHandler)
+        Public Shadows Custom Event RowChanging As GefaehrdungRowChangeEventHandler
+            AddHandler(ByVal value As GefaehrdungRowChangeEventHandler)
+                Me._changingHandler = CType(Global.System.Delegate.Combine(Me._changingHandler, value),GefaehrdungRowChangeEventHandler)
             End AddHandler
-            RemoveHandler(ByVal value As BibTable21RowChangeEventHandler)
-                Me._changingHandler = CType(Global.System.Delegate.Remove(Me._changingHandler, value),BibTable21RowChangeEventHandler)
+            RemoveHandler(ByVal value As GefaehrdungRowChangeEventHandler)
+                Me._changingHandler = CType(Global.System.Delegate.Remove(Me._changingHandler, value),GefaehrdungRowChangeEventHandler)
             End RemoveHandler
-            RaiseEvent(ByVal sender As Object, ByVal e As BibTable21RowChangeEvent)
+            RaiseEvent(ByVal sender As Object, ByVal e As GefaehrdungRowChangeEvent)
                 If (Not (Me._changingHandler) Is Nothing) Then
                     Me._changingHandler.Invoke(sender, e)
                 End If
@@ -565,14 +565,14 @@ Partial Friend Class BibDataset
         End Event
         
         <Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
-        Public Shadows Custom Event RowChanged As BibTable21RowChangeEventHandler
-            AddHandler(ByVal value As BibTable21RowChangeEventHandler)
-                Me._changedHandler = CType(Global.System.Delegate.Combine(Me._changedHandler, value),BibTable21RowChangeEventHandler)
+        Public Shadows Custom Event RowChanged As GefaehrdungRowChangeEventHandler
+            AddHandler(ByVal value As GefaehrdungRowChangeEventHandler)
+                Me._changedHandler = CType(Global.System.Delegate.Combine(Me._changedHandler, value),GefaehrdungRowChangeEventHandler)
             End AddHandler
-            RemoveHandler(ByVal value As BibTable21RowChangeEventHandler)
-                Me._changedHandler = CType(Global.System.Delegate.Remove(Me._changedHandler, value),BibTable21RowChangeEventHandler)
+            RemoveHandler(ByVal value As GefaehrdungRowChangeEventHandler)
+                Me._changedHandler = CType(Global.System.Delegate.Remove(Me._changedHandler, value),GefaehrdungRowChangeEventHandler)
             End RemoveHandler
-            RaiseEvent(ByVal sender As Object, ByVal e As BibTable21RowChangeEvent)
+            RaiseEvent(ByVal sender As Object, ByVal e As GefaehrdungRowChangeEvent)
                 If (Not (Me._changedHandler) Is Nothing) Then
                     Me._changedHandler.Invoke(sender, e)
                 End If
@@ -580,14 +580,14 @@ Partial Friend Class BibDataset
         End Event
         
         <Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
-        Public Shadows Custom Event RowDeleting As BibTable21RowChangeEventHandler
-            AddHandler(ByVal value As BibTable21RowChangeEventHandler)
-                Me._deletingHandler = CType(Global.System.Delegate.Combine(Me._deletingHandler, value),BibTable21RowChangeEventHandler)
+        Public Shadows Custom Event RowDeleting As GefaehrdungRowChangeEventHandler
+            AddHandler(ByVal value As GefaehrdungRowChangeEventHandler)
+                Me._deletingHandler = CType(Global.System.Delegate.Combine(Me._deletingHandler, value),GefaehrdungRowChangeEventHandler)
             End AddHandler
-            RemoveHandler(ByVal value As BibTable21RowChangeEventHandler)
-                Me._deletingHandler = CType(Global.System.Delegate.Remove(Me._deletingHandler, value),BibTable21RowChangeEventHandler)
+            RemoveHandler(ByVal value As GefaehrdungRowChangeEventHandler)
+                Me._deletingHandler = CType(Global.System.Delegate.Remove(Me._deletingHandler, value),GefaehrdungRowChangeEventHandler)
             End RemoveHandler
-            RaiseEvent(ByVal sender As Object, ByVal e As BibTable21RowChangeEvent)
+            RaiseEvent(ByVal sender As Object, ByVal e As GefaehrdungRowChangeEvent)
                 If (Not (Me._deletingHandler) Is Nothing) Then
                     Me._deletingHandler.Invoke(sender, e)
                 End If
@@ -595,14 +595,14 @@ Partial Friend Class BibDataset
         End Event
         
         <Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
-        Public Shadows Custom Event RowDeleted As BibTable21RowChangeEventHandler
-            AddHandler(ByVal value As BibTable21RowChangeEventHandler)
-                Me._deletedHandler = CType(Global.System.Delegate.Combine(Me._deletedHandler, value),BibTable21RowChangeEventHandler)
+        Public Shadows Custom Event RowDeleted As GefaehrdungRowChangeEventHandler
+            AddHandler(ByVal value As GefaehrdungRowChangeEventHandler)
+                Me._deletedHandler = CType(Global.System.Delegate.Combine(Me._deletedHandler, value),GefaehrdungRowChangeEventHandler)
             End AddHandler
-            RemoveHandler(ByVal value As BibTable21RowChangeEventHandler)
-                Me._deletedHandler = CType(Global.System.Delegate.Remove(Me._deletedHandler, value),BibTable21RowChangeEventHandler)
+            RemoveHandler(ByVal value As GefaehrdungRowChangeEventHandler)
+                Me._deletedHandler = CType(Global.System.Delegate.Remove(Me._deletedHandler, value),GefaehrdungRowChangeEventHandler)
             End RemoveHandler
-            RaiseEvent(ByVal sender As Object, ByVal e As BibTable21RowChangeEvent)
+            RaiseEvent(ByVal sender As Object, ByVal e As GefaehrdungRowChangeEvent)
                 If (Not (Me._deletedHandler) Is Nothing) Then
                     Me._deletedHandler.Invoke(sender, e)
                 End If
@@ -611,7 +611,7 @@ Partial Friend Class BibDataset
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
-        Public Sub AddEntryRow(ByVal row As BibTable21Row)
+        Public Sub AddEntryRow(ByVal row As GefaehrdungRow)
             Me.Rows.Add(row)
         End Sub
         

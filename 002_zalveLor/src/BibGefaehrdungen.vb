@@ -27,7 +27,7 @@ Public Class BibGefaehrdungen
     Friend Sub New(ByVal cn As String)
         Entries = New SortedList(Of String, BibGefaehrdung)
         Using dbG As New Queries.TableQuery(cn)
-            For Each row As DataRow In dbG.Fill(New BibDataset.BibTable21).Rows
+            For Each row As DataRow In dbG.Fill(New BibDataset.GefaehrdungenDataTable).Rows
                 Dim mg As New BibGefaehrdung
                 mg.RecordId = Queries.TableQuery.IntOf(row(0))
                 mg.GuidValue = Queries.TableQuery.TextOf(row(2))

@@ -2,8 +2,8 @@ Imports zalveLor
 Partial Friend Class BibDataset
     Inherits Global.System.Data.DataSet
     
-    Partial Public Class BibTable21
-        Inherits Global.System.Data.TypedTableBase(Of BibTable21Row)
+    Partial Public Class GefaehrdungenDataTable
+        Inherits Global.System.Data.TypedTableBase(Of GefaehrdungRow)
         
         Friend _idColumn As Global.System.Data.DataColumn
         
@@ -31,24 +31,24 @@ Partial Friend Class BibDataset
         
         Friend _revisionColumn As Global.System.Data.DataColumn
         
-        Friend _changingHandler As BibTable21RowChangeEventHandler
+        Friend _changingHandler As GefaehrdungRowChangeEventHandler
         
-        Friend _changedHandler As BibTable21RowChangeEventHandler
+        Friend _changedHandler As GefaehrdungRowChangeEventHandler
         
-        Friend _deletingHandler As BibTable21RowChangeEventHandler
+        Friend _deletingHandler As GefaehrdungRowChangeEventHandler
         
-        Friend _deletedHandler As BibTable21RowChangeEventHandler
+        Friend _deletedHandler As GefaehrdungRowChangeEventHandler
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
-        Public Function FindById(ByVal id As Long) As BibTable21Row
-            Return CType(Me.Rows.Find(New Object() {id}),BibTable21Row)
+        Public Function FindById(ByVal id As Long) As GefaehrdungRow
+            Return CType(Me.Rows.Find(New Object() {id}),GefaehrdungRow)
         End Function
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
         Public Overrides Function Clone() As Global.System.Data.DataTable
-            Dim cln As BibTable21 = CType(MyBase.Clone,BibTable21)
+            Dim cln As GefaehrdungenDataTable = CType(MyBase.Clone,GefaehrdungenDataTable)
             cln.InitColumns
             Return cln
         End Function
@@ -56,7 +56,7 @@ Partial Friend Class BibDataset
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
         Protected Overrides Function CreateInstance() As Global.System.Data.DataTable
-            Return New BibTable21()
+            Return New GefaehrdungenDataTable()
         End Function
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
@@ -128,20 +128,20 @@ Partial Friend Class BibDataset
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
-        Public Function NewEntryRow() As BibTable21Row
-            Return CType(Me.NewRow,BibTable21Row)
+        Public Function NewEntryRow() As GefaehrdungRow
+            Return CType(Me.NewRow,GefaehrdungRow)
         End Function
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
         Protected Overrides Function NewRowFromBuilder(ByVal builder As Global.System.Data.DataRowBuilder) As Global.System.Data.DataRow
-            Return New BibTable21Row(builder)
+            Return New GefaehrdungRow(builder)
         End Function
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
         Protected Overrides Function GetRowType() As Global.System.Type
-            Return GetType(BibTable21Row)
+            Return GetType(GefaehrdungRow)
         End Function
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
@@ -149,7 +149,7 @@ Partial Friend Class BibDataset
         Protected Overrides Sub OnRowChanged(ByVal e As Global.System.Data.DataRowChangeEventArgs)
             MyBase.OnRowChanged(e)
             If (Not (Me._changedHandler) Is Nothing) Then
-                Me._changedHandler.Invoke(Me, New BibTable21RowChangeEvent(CType(e.Row,BibTable21Row), e.Action))
+                Me._changedHandler.Invoke(Me, New GefaehrdungRowChangeEvent(CType(e.Row,GefaehrdungRow), e.Action))
             End If
         End Sub
         
@@ -158,7 +158,7 @@ Partial Friend Class BibDataset
         Protected Overrides Sub OnRowChanging(ByVal e As Global.System.Data.DataRowChangeEventArgs)
             MyBase.OnRowChanging(e)
             If (Not (Me._changingHandler) Is Nothing) Then
-                Me._changingHandler.Invoke(Me, New BibTable21RowChangeEvent(CType(e.Row,BibTable21Row), e.Action))
+                Me._changingHandler.Invoke(Me, New GefaehrdungRowChangeEvent(CType(e.Row,GefaehrdungRow), e.Action))
             End If
         End Sub
         
@@ -167,7 +167,7 @@ Partial Friend Class BibDataset
         Protected Overrides Sub OnRowDeleted(ByVal e As Global.System.Data.DataRowChangeEventArgs)
             MyBase.OnRowDeleted(e)
             If (Not (Me._deletedHandler) Is Nothing) Then
-                Me._deletedHandler.Invoke(Me, New BibTable21RowChangeEvent(CType(e.Row,BibTable21Row), e.Action))
+                Me._deletedHandler.Invoke(Me, New GefaehrdungRowChangeEvent(CType(e.Row,GefaehrdungRow), e.Action))
             End If
         End Sub
         
@@ -176,13 +176,13 @@ Partial Friend Class BibDataset
         Protected Overrides Sub OnRowDeleting(ByVal e As Global.System.Data.DataRowChangeEventArgs)
             MyBase.OnRowDeleting(e)
             If (Not (Me._deletingHandler) Is Nothing) Then
-                Me._deletingHandler.Invoke(Me, New BibTable21RowChangeEvent(CType(e.Row,BibTable21Row), e.Action))
+                Me._deletingHandler.Invoke(Me, New GefaehrdungRowChangeEvent(CType(e.Row,GefaehrdungRow), e.Action))
             End If
         End Sub
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
-        Public Sub RemoveRow(ByVal row As BibTable21Row)
+        Public Sub RemoveRow(ByVal row As GefaehrdungRow)
             Me.Rows.Remove(row)
         End Sub
         

@@ -54,7 +54,7 @@ Partial Friend Class BibDataset
     
     Friend _table20 As IndikationRegelnDataTable
     
-    Friend _table21 As BibTable21
+    Friend _table21 As GefaehrdungenDataTable
     
     Friend _table22 As BibDataTable2
     
@@ -284,7 +284,7 @@ Partial Friend Class BibDataset
      Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0"),  _
      Global.System.ComponentModel.Browsable(false),  _
      Global.System.ComponentModel.DesignerSerializationVisibility(Global.System.ComponentModel.DesignerSerializationVisibility.Content)>  _
-    Public ReadOnly Property newspaperarticles() As BibTable21
+    Public ReadOnly Property newspaperarticles() As GefaehrdungenDataTable
         Get
             Return Me._table21
         End Get
@@ -468,7 +468,7 @@ Partial Friend Class BibDataset
                 MyBase.Tables.Add(New IndikationRegelnDataTable(ds.Tables(Global.ResourceStrings.GetResourceString(144))))
             End If
             If (Not (ds.Tables(Global.ResourceStrings.GetResourceString(150))) Is Nothing) Then
-                MyBase.Tables.Add(New BibTable21(ds.Tables(Global.ResourceStrings.GetResourceString(150))))
+                MyBase.Tables.Add(New GefaehrdungenDataTable(ds.Tables(Global.ResourceStrings.GetResourceString(150))))
             End If
             If (Not (ds.Tables(Global.ResourceStrings.GetResourceString(160))) Is Nothing) Then
                 MyBase.Tables.Add(New BibDataTable2(ds.Tables(Global.ResourceStrings.GetResourceString(160))))
@@ -637,7 +637,7 @@ Partial Friend Class BibDataset
                 Me._table20.InitVars
             End If
         End If
-        Me._table21 = CType(MyBase.Tables(Global.ResourceStrings.GetResourceString(150)),BibTable21)
+        Me._table21 = CType(MyBase.Tables(Global.ResourceStrings.GetResourceString(150)),GefaehrdungenDataTable)
         If (initTable = true) Then
             If (Not (Me._table21) Is Nothing) Then
                 Me._table21.InitColumns
@@ -723,7 +723,7 @@ Partial Friend Class BibDataset
         MyBase.Tables.Add(Me._table19)
         Me._table20 = New IndikationRegelnDataTable()
         MyBase.Tables.Add(Me._table20)
-        Me._table21 = New BibTable21()
+        Me._table21 = New GefaehrdungenDataTable()
         MyBase.Tables.Add(Me._table21)
         Me._table22 = New BibDataTable2()
         MyBase.Tables.Add(Me._table22)

@@ -30,15 +30,15 @@ Public Class BibDatasetTests
 
     <Fact>
     Public Sub TypedTables_RaiseTheirRowEvents()
-        ' AltergruppenDataTable raises through the events its callers subscribe to; BibTable21 through its handler fields.
+        ' AltergruppenDataTable raises through the events its callers subscribe to; GefaehrdungenDataTable through its handler fields.
         Dim lookup As New ZL.BibDataset.AltergruppenDataTable()
         Dim seen As New List(Of String)
         AddHandler lookup.RowChanged, Sub(s, e) seen.Add("02 " & e.Action.ToString() & " " & e.Row.Fifth)
         lookup.AddRecord(1, 2, 3, "group")
-        Dim entries As New ZL.BibDataset.BibTable21()
+        Dim entries As New ZL.BibDataset.GefaehrdungenDataTable()
         AddHandler entries.RowChanged, Sub(s, e) seen.Add("21 " & e.Action.ToString() & " " & e.Row.Key)
         AddHandler entries.RowDeleting, Sub(s, e) seen.Add("21 deleting")
-        Dim r As ZL.BibDataset.BibTable21Row = entries.NewEntryRow()
+        Dim r As ZL.BibDataset.GefaehrdungRow = entries.NewEntryRow()
         r.Key = "k1"
         entries.AddEntryRow(r)
         r.Delete()
