@@ -65,7 +65,7 @@ Partial Friend Class BibDataset
     Public Delegate Sub IndBerufRowChangeEventHandler(ByVal sender As Object, ByVal e As IndBerufRowChangeEvent)
     
     <Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
-    Public Delegate Sub BibRowChangeHandler(ByVal sender As Object, ByVal e As BibRowChangeEvent2)
+    Public Delegate Sub ImpfstoffRowChangeEventHandler(ByVal sender As Object, ByVal e As ImpfstoffRowChangeEvent)
     
     <Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
     Public Delegate Sub ImpfAbstandRowChangeEventHandler(ByVal sender As Object, ByVal e As ImpfAbstandRowChangeEvent)
@@ -416,12 +416,12 @@ Partial Friend Class BibDataset
     '''Row event argument class
     '''</summary>
     <Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
-    Public Class BibRowChangeEvent2
+    Public Class ImpfstoffRowChangeEvent
         Inherits Global.System.EventArgs
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
-        Public Sub New(ByVal row As BibRecord, ByVal action As Global.System.Data.DataRowAction)
+        Public Sub New(ByVal row As ImpfstoffRow, ByVal action As Global.System.Data.DataRowAction)
             MyBase.New
         End Sub
         

@@ -9,7 +9,7 @@ Partial Public Class BibImpfstoffe
         _packageConnectionString = cn
         _vaccines = New SortedList(Of String, BibImpfstoff)
         Using dbV As New Queries.TableQuery(cn)
-            For Each row As DataRow In dbV.Fill(New BibDataset.BibDataTable2).Rows
+            For Each row As DataRow In dbV.Fill(New BibDataset.ImpfstoffeDataTable).Rows
                 Dim impfstoff As New BibImpfstoff(row)
                 If Not unbenannt AndAlso IstUnbenannt(impfstoff.Id) Then Continue For
                 If impfstoff.Id > _maxVaccineId Then _maxVaccineId = impfstoff.Id

@@ -256,16 +256,16 @@ Partial Friend Class BibDataset
     '''<summary>
     '''Represents strongly named DataRow class.
     '''</summary>
-    Public Class BibRecord
+    Public Class ImpfstoffRow
         Inherits Global.System.Data.DataRow
         
-        Friend _table As BibDataTable2
+        Friend _table As ImpfstoffeDataTable
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
         Friend Sub New(ByVal rb As Global.System.Data.DataRowBuilder)
             MyBase.New(rb)
-            Me._table = CType(Me.Table,BibDataTable2)
+            Me._table = CType(Me.Table,ImpfstoffeDataTable)
         End Sub
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
@@ -422,8 +422,8 @@ Partial Friend Class BibDataset
     '''</summary>
     <Global.System.Serializable(),  _
      Global.System.Xml.Serialization.XmlSchemaProviderAttribute("GetTypedTableSchema")>  _
-    Partial Public Class BibDataTable2
-        Inherits Global.System.Data.TypedTableBase(Of BibRecord)
+    Partial Public Class ImpfstoffeDataTable
+        Inherits Global.System.Data.TypedTableBase(Of ImpfstoffRow)
         
         Friend IdColumn As Global.System.Data.DataColumn
         
@@ -601,34 +601,34 @@ Partial Friend Class BibDataset
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
-        Public Default ReadOnly Property Item(ByVal index As Integer) As BibRecord
+        Public Default ReadOnly Property Item(ByVal index As Integer) As ImpfstoffRow
             Get
-                Return CType(Me.Rows(index),BibRecord)
+                Return CType(Me.Rows(index),ImpfstoffRow)
             End Get
         End Property
         
         <Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
-        Public Event BibRecordRowChanging As BibRowChangeHandler
+        Public Event BibRecordRowChanging As ImpfstoffRowChangeEventHandler
         
         <Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
-        Public Event BibRecordRowChanged As BibRowChangeHandler
+        Public Event BibRecordRowChanged As ImpfstoffRowChangeEventHandler
         
         <Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
-        Public Event BibRecordRowDeleting As BibRowChangeHandler
+        Public Event BibRecordRowDeleting As ImpfstoffRowChangeEventHandler
         
         <Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
-        Public Event BibRecordRowDeleted As BibRowChangeHandler
+        Public Event BibRecordRowDeleted As ImpfstoffRowChangeEventHandler
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
-        Public Overloads Sub AddRow(ByVal row As BibRecord)
+        Public Overloads Sub AddRow(ByVal row As ImpfstoffRow)
             Me.Rows.Add(row)
         End Sub
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
-        Public Function AddRowWithValues(ByVal sequence As Long, ByVal guid As String, ByVal reference As Long, ByVal title As String, ByVal code As String, ByVal shortCode As String, ByVal kind As String, ByVal count As Integer, ByVal isActive As Boolean, ByVal isDeleted As Boolean, ByVal isLocked As Boolean, ByVal isPublic As Boolean) As BibRecord
-            Dim rowBibRecord As BibRecord = CType(Me.NewRow,BibRecord)
+        Public Function AddRowWithValues(ByVal sequence As Long, ByVal guid As String, ByVal reference As Long, ByVal title As String, ByVal code As String, ByVal shortCode As String, ByVal kind As String, ByVal count As Integer, ByVal isActive As Boolean, ByVal isDeleted As Boolean, ByVal isLocked As Boolean, ByVal isPublic As Boolean) As ImpfstoffRow
+            Dim rowBibRecord As ImpfstoffRow = CType(Me.NewRow,ImpfstoffRow)
             Dim columnValuesArray() As Object = New Object() {Nothing, sequence, guid, reference, title, code, shortCode, kind, count, isActive, isDeleted, isLocked, isPublic}
             rowBibRecord.ItemArray = columnValuesArray
             Me.Rows.Add(rowBibRecord)
@@ -637,14 +637,14 @@ Partial Friend Class BibDataset
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
-        Public Function FindById(ByVal id As Long) As BibRecord
-            Return CType(Me.Rows.Find(New Object() {id}),BibRecord)
+        Public Function FindById(ByVal id As Long) As ImpfstoffRow
+            Return CType(Me.Rows.Find(New Object() {id}),ImpfstoffRow)
         End Function
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
         Public Overrides Function Clone() As Global.System.Data.DataTable
-            Dim cln As BibDataTable2 = CType(MyBase.Clone,BibDataTable2)
+            Dim cln As ImpfstoffeDataTable = CType(MyBase.Clone,ImpfstoffeDataTable)
             cln.InitColumns
             Return cln
         End Function
@@ -652,7 +652,7 @@ Partial Friend Class BibDataset
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
         Protected Overrides Function CreateInstance() As Global.System.Data.DataTable
-            Return New BibDataTable2()
+            Return New ImpfstoffeDataTable()
         End Function
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _

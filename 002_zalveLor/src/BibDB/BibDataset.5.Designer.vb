@@ -5,16 +5,16 @@ Imports zalveLor
 Partial Friend Class BibDataset
     Inherits Global.System.Data.DataSet
     
-    Partial Public Class BibDataTable2
-        Inherits Global.System.Data.TypedTableBase(Of BibRecord)
+    Partial Public Class ImpfstoffeDataTable
+        Inherits Global.System.Data.TypedTableBase(Of ImpfstoffRow)
         
-        Public Event BookRowChanged As BibRowChangeHandler
+        Public Event BookRowChanged As ImpfstoffRowChangeEventHandler
         
-        Public Event BookRowChanging As BibRowChangeHandler
+        Public Event BookRowChanging As ImpfstoffRowChangeEventHandler
         
-        Public Event BookRowDeleted As BibRowChangeHandler
+        Public Event BookRowDeleted As ImpfstoffRowChangeEventHandler
         
-        Public Event BookRowDeleting As BibRowChangeHandler
+        Public Event BookRowDeleting As ImpfstoffRowChangeEventHandler
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
@@ -75,20 +75,20 @@ Partial Friend Class BibDataset
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
-        Public Function NewBibRow() As BibRecord
-            Return CType(Me.NewRow,BibRecord)
+        Public Function NewBibRow() As ImpfstoffRow
+            Return CType(Me.NewRow,ImpfstoffRow)
         End Function
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
         Protected Overrides Function NewRowFromBuilder(ByVal builder As Global.System.Data.DataRowBuilder) As Global.System.Data.DataRow
-            Return New BibRecord(builder)
+            Return New ImpfstoffRow(builder)
         End Function
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
         Protected Overrides Function GetRowType() As Global.System.Type
-            Return GetType(BibRecord)
+            Return GetType(ImpfstoffRow)
         End Function
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
@@ -96,7 +96,7 @@ Partial Friend Class BibDataset
         Protected Overrides Sub OnRowChanged(ByVal e As Global.System.Data.DataRowChangeEventArgs)
             MyBase.OnRowChanged(e)
             If (Not (Me.BookRowChangedEvent) Is Nothing) Then
-                RaiseEvent BookRowChanged(Me, New BibRowChangeEvent2(CType(e.Row,BibRecord), e.Action))
+                RaiseEvent BookRowChanged(Me, New ImpfstoffRowChangeEvent(CType(e.Row,ImpfstoffRow), e.Action))
             End If
         End Sub
         
@@ -105,7 +105,7 @@ Partial Friend Class BibDataset
         Protected Overrides Sub OnRowChanging(ByVal e As Global.System.Data.DataRowChangeEventArgs)
             MyBase.OnRowChanging(e)
             If (Not (Me.BookRowChangingEvent) Is Nothing) Then
-                RaiseEvent BookRowChanging(Me, New BibRowChangeEvent2(CType(e.Row,BibRecord), e.Action))
+                RaiseEvent BookRowChanging(Me, New ImpfstoffRowChangeEvent(CType(e.Row,ImpfstoffRow), e.Action))
             End If
         End Sub
         
@@ -114,7 +114,7 @@ Partial Friend Class BibDataset
         Protected Overrides Sub OnRowDeleted(ByVal e As Global.System.Data.DataRowChangeEventArgs)
             MyBase.OnRowDeleted(e)
             If (Not (Me.BookRowDeletedEvent) Is Nothing) Then
-                RaiseEvent BookRowDeleted(Me, New BibRowChangeEvent2(CType(e.Row,BibRecord), e.Action))
+                RaiseEvent BookRowDeleted(Me, New ImpfstoffRowChangeEvent(CType(e.Row,ImpfstoffRow), e.Action))
             End If
         End Sub
         
@@ -123,13 +123,13 @@ Partial Friend Class BibDataset
         Protected Overrides Sub OnRowDeleting(ByVal e As Global.System.Data.DataRowChangeEventArgs)
             MyBase.OnRowDeleting(e)
             If (Not (Me.BookRowDeletingEvent) Is Nothing) Then
-                RaiseEvent BookRowDeleting(Me, New BibRowChangeEvent2(CType(e.Row,BibRecord), e.Action))
+                RaiseEvent BookRowDeleting(Me, New ImpfstoffRowChangeEvent(CType(e.Row,ImpfstoffRow), e.Action))
             End If
         End Sub
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
-        Public Sub RemoveBibRow(ByVal row As BibRecord)
+        Public Sub RemoveBibRow(ByVal row As ImpfstoffRow)
             Me.Rows.Remove(row)
         End Sub
         

@@ -56,7 +56,7 @@ Partial Friend Class BibDataset
     
     Friend _table21 As GefaehrdungenDataTable
     
-    Friend _table22 As BibDataTable2
+    Friend _table22 As ImpfstoffeDataTable
     
     Friend _table23 As BibColumnIndex
     
@@ -294,7 +294,7 @@ Partial Friend Class BibDataset
      Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0"),  _
      Global.System.ComponentModel.Browsable(false),  _
      Global.System.ComponentModel.DesignerSerializationVisibility(Global.System.ComponentModel.DesignerSerializationVisibility.Content)>  _
-    Public ReadOnly Property magazinearticles() As BibDataTable2
+    Public ReadOnly Property magazinearticles() As ImpfstoffeDataTable
         Get
             Return Me._table22
         End Get
@@ -471,7 +471,7 @@ Partial Friend Class BibDataset
                 MyBase.Tables.Add(New GefaehrdungenDataTable(ds.Tables(Global.ResourceStrings.GetResourceString(150))))
             End If
             If (Not (ds.Tables(Global.ResourceStrings.GetResourceString(160))) Is Nothing) Then
-                MyBase.Tables.Add(New BibDataTable2(ds.Tables(Global.ResourceStrings.GetResourceString(160))))
+                MyBase.Tables.Add(New ImpfstoffeDataTable(ds.Tables(Global.ResourceStrings.GetResourceString(160))))
             End If
             If (Not (ds.Tables(Global.ResourceStrings.GetResourceString(20))) Is Nothing) Then
                 MyBase.Tables.Add(New BibColumnIndex(ds.Tables(Global.ResourceStrings.GetResourceString(20))))
@@ -643,7 +643,7 @@ Partial Friend Class BibDataset
                 Me._table21.InitColumns
             End If
         End If
-        Me._table22 = CType(MyBase.Tables(Global.ResourceStrings.GetResourceString(160)),BibDataTable2)
+        Me._table22 = CType(MyBase.Tables(Global.ResourceStrings.GetResourceString(160)),ImpfstoffeDataTable)
         If (initTable = true) Then
             If (Not (Me._table22) Is Nothing) Then
                 Me._table22.InitColumns
@@ -725,7 +725,7 @@ Partial Friend Class BibDataset
         MyBase.Tables.Add(Me._table20)
         Me._table21 = New GefaehrdungenDataTable()
         MyBase.Tables.Add(Me._table21)
-        Me._table22 = New BibDataTable2()
+        Me._table22 = New ImpfstoffeDataTable()
         MyBase.Tables.Add(Me._table22)
         Me._table23 = New BibColumnIndex()
         MyBase.Tables.Add(Me._table23)
