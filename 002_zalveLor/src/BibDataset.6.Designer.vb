@@ -6,8 +6,8 @@ Partial Friend Class BibDataset
     
     <Global.System.Serializable(),  _
      Global.System.Xml.Serialization.XmlSchemaProviderAttribute("GetTypedTableSchema")>  _
-    Partial Public Class BibColumnIndex
-        Inherits Global.System.Data.TypedTableBase(Of BibDataRow)
+    Partial Public Class ImpfungenDataTable
+        Inherits Global.System.Data.TypedTableBase(Of ImpfungRow)
         
         Private _idColumn As Global.System.Data.DataColumn
         
@@ -245,34 +245,34 @@ Partial Friend Class BibDataset
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
-        Public Default ReadOnly Property Item(ByVal index As Integer) As BibDataRow
+        Public Default ReadOnly Property Item(ByVal index As Integer) As ImpfungRow
             Get
-                Return CType(Me.Rows(index),BibDataRow)
+                Return CType(Me.Rows(index),ImpfungRow)
             End Get
         End Property
         
         <Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
-        Public Event BibDataRowChanging As RowChangeEventHandler
+        Public Event BibDataRowChanging As ImpfungRowChangeEventHandler
         
         <Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
-        Public Event BibDataRowChanged As RowChangeEventHandler
+        Public Event BibDataRowChanged As ImpfungRowChangeEventHandler
         
         <Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
-        Public Event BibDataRowDeleting As RowChangeEventHandler
+        Public Event BibDataRowDeleting As ImpfungRowChangeEventHandler
         
         <Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
-        Public Event BibDataRowDeleted As RowChangeEventHandler
+        Public Event BibDataRowDeleted As ImpfungRowChangeEventHandler
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
-        Public Overloads Sub AddRow(ByVal row As BibDataRow)
+        Public Overloads Sub AddRow(ByVal row As ImpfungRow)
             Me.Rows.Add(row)
         End Sub
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
-        Public Overloads Function AddRow(ByVal key As Long, ByVal guid As String, ByVal parentId As Long, ByVal title As String, ByVal author As String, ByVal year As String, ByVal publisher As String, ByVal pages As String, ByVal volume As Long, ByVal issue As Long, ByVal revision As Long, ByVal sequence As Long, ByVal ownerId As Long, ByVal keywords As String, ByVal notes As String, ByVal abstractText As String, ByVal status As String, ByVal url As String) As BibDataRow
-            Dim rowBibDataRow As BibDataRow = CType(Me.NewRow,BibDataRow)
+        Public Overloads Function AddRow(ByVal key As Long, ByVal guid As String, ByVal parentId As Long, ByVal title As String, ByVal author As String, ByVal year As String, ByVal publisher As String, ByVal pages As String, ByVal volume As Long, ByVal issue As Long, ByVal revision As Long, ByVal sequence As Long, ByVal ownerId As Long, ByVal keywords As String, ByVal notes As String, ByVal abstractText As String, ByVal status As String, ByVal url As String) As ImpfungRow
+            Dim rowBibDataRow As ImpfungRow = CType(Me.NewRow,ImpfungRow)
             Dim columnValuesArray(18) As Object
             columnValuesArray(0) = Nothing
             columnValuesArray(1) = key
@@ -300,14 +300,14 @@ Partial Friend Class BibDataset
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
-        Public Function FindById(ByVal id As Long) As BibDataRow
-            Return CType(Me.Rows.Find(New Object() {id}),BibDataRow)
+        Public Function FindById(ByVal id As Long) As ImpfungRow
+            Return CType(Me.Rows.Find(New Object() {id}),ImpfungRow)
         End Function
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
         Public Overrides Function Clone() As Global.System.Data.DataTable
-            Dim cln As BibColumnIndex = CType(MyBase.Clone,BibColumnIndex)
+            Dim cln As ImpfungenDataTable = CType(MyBase.Clone,ImpfungenDataTable)
             cln.InitVars
             Return cln
         End Function
@@ -315,7 +315,7 @@ Partial Friend Class BibDataset
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
         Protected Overrides Function CreateInstance() As Global.System.Data.DataTable
-            Return New BibColumnIndex()
+            Return New ImpfungenDataTable()
         End Function
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
@@ -412,20 +412,20 @@ Partial Friend Class BibDataset
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
-        Public Function NewBibDataRow() As BibDataRow
-            Return CType(Me.NewRow,BibDataRow)
+        Public Function NewBibDataRow() As ImpfungRow
+            Return CType(Me.NewRow,ImpfungRow)
         End Function
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
         Protected Overrides Function NewRowFromBuilder(ByVal builder As Global.System.Data.DataRowBuilder) As Global.System.Data.DataRow
-            Return New BibDataRow(builder)
+            Return New ImpfungRow(builder)
         End Function
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
         Protected Overrides Function GetRowType() As Global.System.Type
-            Return GetType(BibDataRow)
+            Return GetType(ImpfungRow)
         End Function
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
@@ -433,7 +433,7 @@ Partial Friend Class BibDataset
         Protected Overrides Sub OnRowChanged(ByVal e As Global.System.Data.DataRowChangeEventArgs)
             MyBase.OnRowChanged(e)
             If (Not (Me.BibDataRowChangedEvent) Is Nothing) Then
-                RaiseEvent BibDataRowChanged(Me, New RowChangeEvent2(CType(e.Row,BibDataRow), e.Action))
+                RaiseEvent BibDataRowChanged(Me, New ImpfungRowChangeEvent(CType(e.Row,ImpfungRow), e.Action))
             End If
         End Sub
         
@@ -442,7 +442,7 @@ Partial Friend Class BibDataset
         Protected Overrides Sub OnRowChanging(ByVal e As Global.System.Data.DataRowChangeEventArgs)
             MyBase.OnRowChanging(e)
             If (Not (Me.BibDataRowChangingEvent) Is Nothing) Then
-                RaiseEvent BibDataRowChanging(Me, New RowChangeEvent2(CType(e.Row,BibDataRow), e.Action))
+                RaiseEvent BibDataRowChanging(Me, New ImpfungRowChangeEvent(CType(e.Row,ImpfungRow), e.Action))
             End If
         End Sub
         
@@ -451,7 +451,7 @@ Partial Friend Class BibDataset
         Protected Overrides Sub OnRowDeleted(ByVal e As Global.System.Data.DataRowChangeEventArgs)
             MyBase.OnRowDeleted(e)
             If (Not (Me.BibDataRowDeletedEvent) Is Nothing) Then
-                RaiseEvent BibDataRowDeleted(Me, New RowChangeEvent2(CType(e.Row,BibDataRow), e.Action))
+                RaiseEvent BibDataRowDeleted(Me, New ImpfungRowChangeEvent(CType(e.Row,ImpfungRow), e.Action))
             End If
         End Sub
         
@@ -460,13 +460,13 @@ Partial Friend Class BibDataset
         Protected Overrides Sub OnRowDeleting(ByVal e As Global.System.Data.DataRowChangeEventArgs)
             MyBase.OnRowDeleting(e)
             If (Not (Me.BibDataRowDeletingEvent) Is Nothing) Then
-                RaiseEvent BibDataRowDeleting(Me, New RowChangeEvent2(CType(e.Row,BibDataRow), e.Action))
+                RaiseEvent BibDataRowDeleting(Me, New ImpfungRowChangeEvent(CType(e.Row,ImpfungRow), e.Action))
             End If
         End Sub
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
-        Public Sub RemoveRow(ByVal row As BibDataRow)
+        Public Sub RemoveRow(ByVal row As ImpfungRow)
             Me.Rows.Remove(row)
         End Sub
         

@@ -26,7 +26,7 @@ Partial Friend Class BibDataset
     Public Delegate Sub FirmaRowChangeEventHandler(ByVal sender As Object, ByVal e As FirmaRowChangeEvent)
     
     <Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
-    Public Delegate Sub RowChangeEventHandler(ByVal sender As Object, ByVal e As RowChangeEvent2)
+    Public Delegate Sub ImpfungRowChangeEventHandler(ByVal sender As Object, ByVal e As ImpfungRowChangeEvent)
     
     <Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
     Public Delegate Sub BibRow2ChangeEventHandler(ByVal sender As Object, ByVal e As BibRow2ChangeEvent)
@@ -179,12 +179,12 @@ Partial Friend Class BibDataset
     '''Row event argument class
     '''</summary>
     <Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
-    Public Class RowChangeEvent2
+    Public Class ImpfungRowChangeEvent
         Inherits Global.System.EventArgs
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
-        Public Sub New(ByVal row As BibDataRow, ByVal action As Global.System.Data.DataRowAction)
+        Public Sub New(ByVal row As ImpfungRow, ByVal action As Global.System.Data.DataRowAction)
             MyBase.New
         End Sub
         

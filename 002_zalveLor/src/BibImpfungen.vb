@@ -36,7 +36,7 @@ Public Class BibImpfungen
         ImpfungenWithDiagnosis = New SortedList(Of String, BibImpfung)
         KombiImpfungenById = New Dictionary(Of Integer, String)
         Using dbI As New Queries.TableQuery(cn)
-            For Each row As DataRow In dbI.Fill(New BibDataset.BibColumnIndex).Rows
+            For Each row As DataRow In dbI.Fill(New BibDataset.ImpfungenDataTable).Rows
                 Dim impfung As New BibImpfung(row)
                 Dim key As String = impfung.Id.ToString(Global.ResourceStrings.GetResourceString(469))
                 ImpfungenByKuerzel.Add(key, impfung)

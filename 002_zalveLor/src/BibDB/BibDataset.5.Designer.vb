@@ -203,16 +203,16 @@ Partial Friend Class BibDataset
     '''<summary>
     '''Represents strongly named DataRow class.
     '''</summary>
-    Public Class BibDataRow
+    Public Class ImpfungRow
         Inherits Global.System.Data.DataRow
         
-        Friend Columns As BibColumnIndex
+        Friend Columns As ImpfungenDataTable
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
         Friend Sub New(ByVal rb As Global.System.Data.DataRowBuilder)
             MyBase.New(rb)
-            Me.Columns = CType(Me.Table,BibColumnIndex)
+            Me.Columns = CType(Me.Table,ImpfungenDataTable)
         End Sub
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _

@@ -58,7 +58,7 @@ Partial Friend Class BibDataset
     
     Friend _table22 As ImpfstoffeDataTable
     
-    Friend _table23 As BibColumnIndex
+    Friend _table23 As ImpfungenDataTable
     
     Friend _table24 As BibRecordTable
     
@@ -304,7 +304,7 @@ Partial Friend Class BibDataset
      Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0"),  _
      Global.System.ComponentModel.Browsable(false),  _
      Global.System.ComponentModel.DesignerSerializationVisibility(Global.System.ComponentModel.DesignerSerializationVisibility.Content)>  _
-    Public ReadOnly Property attachedfiles() As BibColumnIndex
+    Public ReadOnly Property attachedfiles() As ImpfungenDataTable
         Get
             Return Me._table23
         End Get
@@ -474,7 +474,7 @@ Partial Friend Class BibDataset
                 MyBase.Tables.Add(New ImpfstoffeDataTable(ds.Tables(Global.ResourceStrings.GetResourceString(160))))
             End If
             If (Not (ds.Tables(Global.ResourceStrings.GetResourceString(20))) Is Nothing) Then
-                MyBase.Tables.Add(New BibColumnIndex(ds.Tables(Global.ResourceStrings.GetResourceString(20))))
+                MyBase.Tables.Add(New ImpfungenDataTable(ds.Tables(Global.ResourceStrings.GetResourceString(20))))
             End If
             If (Not (ds.Tables(Global.ResourceStrings.GetResourceString(185))) Is Nothing) Then
                 MyBase.Tables.Add(New BibRecordTable(ds.Tables(Global.ResourceStrings.GetResourceString(185))))
@@ -649,7 +649,7 @@ Partial Friend Class BibDataset
                 Me._table22.InitColumns
             End If
         End If
-        Me._table23 = CType(MyBase.Tables(Global.ResourceStrings.GetResourceString(20)),BibColumnIndex)
+        Me._table23 = CType(MyBase.Tables(Global.ResourceStrings.GetResourceString(20)),ImpfungenDataTable)
         If (initTable = true) Then
             If (Not (Me._table23) Is Nothing) Then
                 Me._table23.InitVars
@@ -727,7 +727,7 @@ Partial Friend Class BibDataset
         MyBase.Tables.Add(Me._table21)
         Me._table22 = New ImpfstoffeDataTable()
         MyBase.Tables.Add(Me._table22)
-        Me._table23 = New BibColumnIndex()
+        Me._table23 = New ImpfungenDataTable()
         MyBase.Tables.Add(Me._table23)
         Me._table24 = New BibRecordTable()
         MyBase.Tables.Add(Me._table24)

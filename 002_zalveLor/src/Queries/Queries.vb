@@ -132,7 +132,7 @@ Namespace Queries
             Return GetText(id, 18)
         End Function
         Private Function GetText(ByVal id As Integer, ByVal column As Integer) As String
-            Dim t As New BibDataset.BibColumnIndex
+            Dim t As New BibDataset.ImpfungenDataTable
             Fill(t, t.Columns(0), id)
             If t.Rows.Count = 0 Then Return String.Empty
             Return t.Rows(0)(column).ToString
