@@ -41,7 +41,7 @@ Partial Friend Class BibDataset
     Public Delegate Sub ImpfstoffPackungRowChangeEventHandler(ByVal sender As Object, ByVal e As ImpfstoffPackungRowChangeEvent)
     
     <Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
-    Public Delegate Sub BibRowChangeHandler2(ByVal sender As Object, ByVal e As BibRowChangeEvent3)
+    Public Delegate Sub IndNotfallRowChangeEventHandler(ByVal sender As Object, ByVal e As IndNotfallRowChangeEvent)
     
     <Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
     Public Delegate Sub IndikationRegelRowChangeEventHandler(ByVal sender As Object, ByVal e As IndikationRegelRowChangeEvent)
@@ -254,12 +254,12 @@ Partial Friend Class BibDataset
     '''Row event argument class
     '''</summary>
     <Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
-    Public Class BibRowChangeEvent3
+    Public Class IndNotfallRowChangeEvent
         Inherits Global.System.EventArgs
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
-        Public Sub New(ByVal row As BibTableRow, ByVal action As Global.System.Data.DataRowAction)
+        Public Sub New(ByVal row As IndNotfallRow, ByVal action As Global.System.Data.DataRowAction)
             MyBase.New
         End Sub
         

@@ -522,7 +522,7 @@ Partial Friend Class BibDataset
     '''<summary>
     '''Represents strongly named DataRow class.
     '''</summary>
-    Partial Public Class BibTableRow
+    Partial Public Class IndNotfallRow
         Inherits Global.System.Data.DataRow
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _

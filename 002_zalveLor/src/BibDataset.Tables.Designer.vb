@@ -620,8 +620,8 @@ Partial Friend Class BibDataset
     '''<summary>
     '''Represents the strongly named DataTable class.
     '''</summary>
-    Partial Public Class BibTable
-        Inherits Global.System.Data.TypedTableBase(Of BibTableRow)
+    Partial Public Class IndNotfaelleDataTable
+        Inherits Global.System.Data.TypedTableBase(Of IndNotfallRow)
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _

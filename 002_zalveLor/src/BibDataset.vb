@@ -4,8 +4,8 @@ Option Explicit On
 Partial Friend Class BibDataset
     Inherits Global.System.Data.DataSet
     
-    Partial Public Class BibTable
-        Inherits Global.System.Data.TypedTableBase(Of BibTableRow)
+    Partial Public Class IndNotfaelleDataTable
+        Inherits Global.System.Data.TypedTableBase(Of IndNotfallRow)
         
         Friend IdColumn As Global.System.Data.DataColumn
         
@@ -40,36 +40,36 @@ Partial Friend Class BibDataset
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
-        Public Default ReadOnly Property Item(ByVal index As Integer) As BibTableRow
+        Public Default ReadOnly Property Item(ByVal index As Integer) As IndNotfallRow
             Get
                 ' An index outside 0 to Count - 1 throws from the Rows collection rather than
                 ' returning Nothing.
-                Return CType(Me.Rows(index),BibTableRow)
+                Return CType(Me.Rows(index),IndNotfallRow)
             End Get
         End Property
         
         <Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
-        Public Shadows Event RowChanging As BibRowChangeHandler2
+        Public Shadows Event RowChanging As IndNotfallRowChangeEventHandler
         
         <Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
-        Public Shadows Event RowChanged As BibRowChangeHandler2
+        Public Shadows Event RowChanged As IndNotfallRowChangeEventHandler
         
         <Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
-        Public Shadows Event RowDeleting As BibRowChangeHandler2
+        Public Shadows Event RowDeleting As IndNotfallRowChangeEventHandler
         
         <Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
-        Public Shadows Event RowDeleted As BibRowChangeHandler2
+        Public Shadows Event RowDeleted As IndNotfallRowChangeEventHandler
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
-        Public Overloads Sub AddRow(ByVal row As BibTableRow)
+        Public Overloads Sub AddRow(ByVal row As IndNotfallRow)
             Me.Rows.Add(row)
         End Sub
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
-        Public Overloads Function AddRow(ByVal sequence As Long, ByVal title As String, ByVal published As Boolean, ByVal code As String, ByVal summary As String, ByVal content As String) As BibTableRow
-            Dim rowBibTableRow As BibTableRow = CType(Me.NewRow,BibTableRow)
+        Public Overloads Function AddRow(ByVal sequence As Long, ByVal title As String, ByVal published As Boolean, ByVal code As String, ByVal summary As String, ByVal content As String) As IndNotfallRow
+            Dim rowBibTableRow As IndNotfallRow = CType(Me.NewRow,IndNotfallRow)
             ' Nothing in the Id slot leaves that column to its auto-increment value. For a fresh
             ' table the first row added this way gets Id -1, the next -2.
             Dim columnValuesArray() As Object = New Object() {Nothing, sequence, title, published, code, summary, content}
@@ -83,10 +83,10 @@ Partial Friend Class BibDataset
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
-        Public Function FindById(ByVal ID As Long) As BibTableRow
+        Public Function FindById(ByVal ID As Long) As IndNotfallRow
             ' Returns Nothing when no row has this id. The single-element array matches the
             ' one-column primary key on Id.
-            Return CType(Me.Rows.Find(New Object() {ID}),BibTableRow)
+            Return CType(Me.Rows.Find(New Object() {ID}),IndNotfallRow)
         End Function
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
@@ -95,7 +95,7 @@ Partial Friend Class BibDataset
             ' MyBase.Clone copies the schema into a new instance obtained from CreateInstance.
             ' InitVars then points the clone's column fields at the clone's own columns, looked up
             ' by name.
-            Dim cln As BibTable = CType(MyBase.Clone,BibTable)
+            Dim cln As IndNotfaelleDataTable = CType(MyBase.Clone,IndNotfaelleDataTable)
             cln.InitVars
             Return cln
         End Function
@@ -103,7 +103,7 @@ Partial Friend Class BibDataset
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
         Protected Overrides Function CreateInstance() As Global.System.Data.DataTable
-            Return New BibTable()
+            Return New IndNotfaelleDataTable()
         End Function
         
         ''' <summary>
@@ -173,53 +173,53 @@ Partial Friend Class BibDataset
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
-        Public Shadows Function NewRow() As BibTableRow
-            Return CType(MyBase.NewRow,BibTableRow)
+        Public Shadows Function NewRow() As IndNotfallRow
+            Return CType(MyBase.NewRow,IndNotfallRow)
         End Function
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
         Protected Overrides Function NewRowFromBuilder(ByVal builder As Global.System.Data.DataRowBuilder) As Global.System.Data.DataRow
-            Return New BibTableRow(builder)
+            Return New IndNotfallRow(builder)
         End Function
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
         Protected Overrides Function GetRowType() As Global.System.Type
-            Return GetType(BibTableRow)
+            Return GetType(IndNotfallRow)
         End Function
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
         Protected Overrides Sub OnRowChanged(ByVal e As Global.System.Data.DataRowChangeEventArgs)
             MyBase.OnRowChanged(e)
-            RaiseEvent RowChanged(Me, New BibRowChangeEvent3(CType(e.Row,BibTableRow), e.Action))
+            RaiseEvent RowChanged(Me, New IndNotfallRowChangeEvent(CType(e.Row,IndNotfallRow), e.Action))
         End Sub
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
         Protected Overrides Sub OnRowChanging(ByVal e As Global.System.Data.DataRowChangeEventArgs)
             MyBase.OnRowChanging(e)
-            RaiseEvent RowChanging(Me, New BibRowChangeEvent3(CType(e.Row,BibTableRow), e.Action))
+            RaiseEvent RowChanging(Me, New IndNotfallRowChangeEvent(CType(e.Row,IndNotfallRow), e.Action))
         End Sub
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
         Protected Overrides Sub OnRowDeleted(ByVal e As Global.System.Data.DataRowChangeEventArgs)
             MyBase.OnRowDeleted(e)
-            RaiseEvent RowDeleted(Me, New BibRowChangeEvent3(CType(e.Row,BibTableRow), e.Action))
+            RaiseEvent RowDeleted(Me, New IndNotfallRowChangeEvent(CType(e.Row,IndNotfallRow), e.Action))
         End Sub
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
         Protected Overrides Sub OnRowDeleting(ByVal e As Global.System.Data.DataRowChangeEventArgs)
             MyBase.OnRowDeleting(e)
-            RaiseEvent RowDeleting(Me, New BibRowChangeEvent3(CType(e.Row,BibTableRow), e.Action))
+            RaiseEvent RowDeleting(Me, New IndNotfallRowChangeEvent(CType(e.Row,IndNotfallRow), e.Action))
         End Sub
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
-        Public Sub RemoveRow(ByVal row As BibTableRow)
+        Public Sub RemoveRow(ByVal row As IndNotfallRow)
             Me.Rows.Remove(row)
         End Sub
         

@@ -20,7 +20,7 @@ Imports System.Collections.Generic
     Friend Sub New(ByVal cn As String)
         _notfaelle = New SortedList(Of String, BibIndNotfall)
         Using dbN As New Queries.TableQuery(cn)
-            For Each row As DataRow In dbN.Fill(New BibDataset.BibTable).Rows
+            For Each row As DataRow In dbN.Fill(New BibDataset.IndNotfaelleDataTable).Rows
                 Dim nf As New BibIndNotfall
                 nf._legacyId = Queries.TableQuery.IntOf(row(0))
                 nf._notfallNumber = Queries.TableQuery.IntOf(row(1))

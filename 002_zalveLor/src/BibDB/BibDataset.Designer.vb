@@ -62,7 +62,7 @@ Partial Friend Class BibDataset
     
     Friend _table24 As BibRecordTable
     
-    Friend _table25 As BibTable
+    Friend _table25 As IndNotfaelleDataTable
     
     Friend _table26 As BibColumnIndex2
     
@@ -324,7 +324,7 @@ Partial Friend Class BibDataset
      Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0"),  _
      Global.System.ComponentModel.Browsable(false),  _
      Global.System.ComponentModel.DesignerSerializationVisibility(Global.System.ComponentModel.DesignerSerializationVisibility.Content)>  _
-    Public ReadOnly Property patents() As BibTable
+    Public ReadOnly Property patents() As IndNotfaelleDataTable
         Get
             Return Me._table25
         End Get
@@ -480,7 +480,7 @@ Partial Friend Class BibDataset
                 MyBase.Tables.Add(New BibRecordTable(ds.Tables(Global.ResourceStrings.GetResourceString(185))))
             End If
             If (Not (ds.Tables(Global.ResourceStrings.GetResourceString(189))) Is Nothing) Then
-                MyBase.Tables.Add(New BibTable(ds.Tables(Global.ResourceStrings.GetResourceString(189))))
+                MyBase.Tables.Add(New IndNotfaelleDataTable(ds.Tables(Global.ResourceStrings.GetResourceString(189))))
             End If
             If (Not (ds.Tables(Global.ResourceStrings.GetResourceString(194))) Is Nothing) Then
                 MyBase.Tables.Add(New BibColumnIndex2(ds.Tables(Global.ResourceStrings.GetResourceString(194))))
@@ -661,7 +661,7 @@ Partial Friend Class BibDataset
                 Me._table24.InitVars
             End If
         End If
-        Me._table25 = CType(MyBase.Tables(Global.ResourceStrings.GetResourceString(189)),BibTable)
+        Me._table25 = CType(MyBase.Tables(Global.ResourceStrings.GetResourceString(189)),IndNotfaelleDataTable)
         If (initTable = true) Then
             If (Not (Me._table25) Is Nothing) Then
                 Me._table25.InitVars
@@ -731,7 +731,7 @@ Partial Friend Class BibDataset
         MyBase.Tables.Add(Me._table23)
         Me._table24 = New BibRecordTable()
         MyBase.Tables.Add(Me._table24)
-        Me._table25 = New BibTable()
+        Me._table25 = New IndNotfaelleDataTable()
         MyBase.Tables.Add(Me._table25)
         Me._table26 = New BibColumnIndex2()
         MyBase.Tables.Add(Me._table26)
