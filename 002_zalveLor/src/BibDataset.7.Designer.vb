@@ -4,10 +4,10 @@ Option Explicit On
 Partial Friend Class BibDataset
     Inherits Global.System.Data.DataSet
     
-    Partial Public Class BibRow2
+    Partial Public Class ReiselandRow
         Inherits Global.System.Data.DataRow
         
-        Friend TableColumns As BibColumnIndex2
+        Friend TableColumns As ReiselaenderDataTable
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
@@ -129,8 +129,8 @@ Partial Friend Class BibDataset
     '''</summary>
     <Global.System.Serializable(),  _
      Global.System.Xml.Serialization.XmlSchemaProviderAttribute("GetTypedTableSchema")>  _
-    Partial Public Class BibColumnIndex2
-        Inherits Global.System.Data.TypedTableBase(Of BibRow2)
+    Partial Public Class ReiselaenderDataTable
+        Inherits Global.System.Data.TypedTableBase(Of ReiselandRow)
         
         Friend _idColumn As Global.System.Data.DataColumn
         
@@ -388,34 +388,34 @@ Partial Friend Class BibDataset
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
-        Public Default ReadOnly Property Item(ByVal index As Integer) As BibRow2
+        Public Default ReadOnly Property Item(ByVal index As Integer) As ReiselandRow
             Get
-                Return CType(Me.Rows(index),BibRow2)
+                Return CType(Me.Rows(index),ReiselandRow)
             End Get
         End Property
         
         <Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
-        Public Shadows Event RowChanging As BibRow2ChangeEventHandler
+        Public Shadows Event RowChanging As ReiselandRowChangeEventHandler
         
         <Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
-        Public Shadows Event RowChanged As BibRow2ChangeEventHandler
+        Public Shadows Event RowChanged As ReiselandRowChangeEventHandler
         
         <Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
-        Public Shadows Event RowDeleting As BibRow2ChangeEventHandler
+        Public Shadows Event RowDeleting As ReiselandRowChangeEventHandler
         
         <Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
-        Public Shadows Event RowDeleted As BibRow2ChangeEventHandler
+        Public Shadows Event RowDeleted As ReiselandRowChangeEventHandler
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
-        Public Overloads Sub AddRow(ByVal row As BibRow2)
+        Public Overloads Sub AddRow(ByVal row As ReiselandRow)
             Me.Rows.Add(row)
         End Sub
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
-        Public Overloads Function AddNewRow(ByVal uniqueNumber As Long, ByVal uniqueKey As String, ByVal uniqueCode As String, ByVal text80 As String, ByVal text80Second As String, ByVal number As Long, ByVal numberSecond As Long, ByVal text50 As String, ByVal text50Second As String, ByVal text50Third As String, ByVal text50Fourth As String, ByVal numberThird As Long, ByVal text512 As String, ByVal flag As Boolean, ByVal numberFourth As Long, ByVal numberFifth As Long, ByVal numberSixth As Long, ByVal numberSeventh As Long, ByVal longText As String, ByVal text20 As String) As BibRow2
-            Dim newBibRow As BibRow2 = CType(Me.NewRow,BibRow2)
+        Public Overloads Function AddNewRow(ByVal uniqueNumber As Long, ByVal uniqueKey As String, ByVal uniqueCode As String, ByVal text80 As String, ByVal text80Second As String, ByVal number As Long, ByVal numberSecond As Long, ByVal text50 As String, ByVal text50Second As String, ByVal text50Third As String, ByVal text50Fourth As String, ByVal numberThird As Long, ByVal text512 As String, ByVal flag As Boolean, ByVal numberFourth As Long, ByVal numberFifth As Long, ByVal numberSixth As Long, ByVal numberSeventh As Long, ByVal longText As String, ByVal text20 As String) As ReiselandRow
+            Dim newBibRow As ReiselandRow = CType(Me.NewRow,ReiselandRow)
             Dim columnValuesArray() As Object = New Object() {Nothing, uniqueNumber, uniqueKey, uniqueCode, text80, text80Second, number, numberSecond, text50, text50Second, text50Third, text50Fourth, numberThird, text512, flag, numberFourth, numberFifth, numberSixth, numberSeventh, longText, text20}
             newBibRow.ItemArray = columnValuesArray
             Me.Rows.Add(newBibRow)
@@ -424,14 +424,14 @@ Partial Friend Class BibDataset
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
-        Public Function FindById(ByVal id As Long) As BibRow2
-            Return CType(Me.Rows.Find(New Object() {id}),BibRow2)
+        Public Function FindById(ByVal id As Long) As ReiselandRow
+            Return CType(Me.Rows.Find(New Object() {id}),ReiselandRow)
         End Function
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
         Public Overrides Function Clone() As Global.System.Data.DataTable
-            Dim cln As BibColumnIndex2 = CType(MyBase.Clone,BibColumnIndex2)
+            Dim cln As ReiselaenderDataTable = CType(MyBase.Clone,ReiselaenderDataTable)
             cln.InitVars
             Return cln
         End Function
@@ -439,7 +439,7 @@ Partial Friend Class BibDataset
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
         Protected Overrides Function CreateInstance() As Global.System.Data.DataTable
-            Return New BibColumnIndex2()
+            Return New ReiselaenderDataTable()
         End Function
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
@@ -544,20 +544,20 @@ Partial Friend Class BibDataset
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
-        Public Function CreateBibRow() As BibRow2
-            Return CType(Me.NewRow,BibRow2)
+        Public Function CreateBibRow() As ReiselandRow
+            Return CType(Me.NewRow,ReiselandRow)
         End Function
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
         Protected Overrides Function NewRowFromBuilder(ByVal builder As Global.System.Data.DataRowBuilder) As Global.System.Data.DataRow
-            Return New BibRow2(builder)
+            Return New ReiselandRow(builder)
         End Function
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
         Protected Overrides Function GetRowType() As Global.System.Type
-            Return GetType(BibRow2)
+            Return GetType(ReiselandRow)
         End Function
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
@@ -565,7 +565,7 @@ Partial Friend Class BibDataset
         Protected Overrides Sub OnRowChanged(ByVal e As Global.System.Data.DataRowChangeEventArgs)
             MyBase.OnRowChanged(e)
             If (Not (Me.RowChangedEvent) Is Nothing) Then
-                RaiseEvent RowChanged(Me, New BibRow2ChangeEvent(CType(e.Row,BibRow2), e.Action))
+                RaiseEvent RowChanged(Me, New ReiselandRowChangeEvent(CType(e.Row,ReiselandRow), e.Action))
             End If
         End Sub
         
@@ -574,7 +574,7 @@ Partial Friend Class BibDataset
         Protected Overrides Sub OnRowChanging(ByVal e As Global.System.Data.DataRowChangeEventArgs)
             MyBase.OnRowChanging(e)
             If (Not (Me.RowChangingEvent) Is Nothing) Then
-                RaiseEvent RowChanging(Me, New BibRow2ChangeEvent(CType(e.Row,BibRow2), e.Action))
+                RaiseEvent RowChanging(Me, New ReiselandRowChangeEvent(CType(e.Row,ReiselandRow), e.Action))
             End If
         End Sub
         
@@ -583,7 +583,7 @@ Partial Friend Class BibDataset
         Protected Overrides Sub OnRowDeleted(ByVal e As Global.System.Data.DataRowChangeEventArgs)
             MyBase.OnRowDeleted(e)
             If (Not (Me.RowDeletedEvent) Is Nothing) Then
-                RaiseEvent RowDeleted(Me, New BibRow2ChangeEvent(CType(e.Row,BibRow2), e.Action))
+                RaiseEvent RowDeleted(Me, New ReiselandRowChangeEvent(CType(e.Row,ReiselandRow), e.Action))
             End If
         End Sub
         
@@ -592,13 +592,13 @@ Partial Friend Class BibDataset
         Protected Overrides Sub OnRowDeleting(ByVal e As Global.System.Data.DataRowChangeEventArgs)
             MyBase.OnRowDeleting(e)
             If (Not (Me.RowDeletingEvent) Is Nothing) Then
-                RaiseEvent RowDeleting(Me, New BibRow2ChangeEvent(CType(e.Row,BibRow2), e.Action))
+                RaiseEvent RowDeleting(Me, New ReiselandRowChangeEvent(CType(e.Row,ReiselandRow), e.Action))
             End If
         End Sub
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
-        Public Sub RemoveRow(ByVal row As BibRow2)
+        Public Sub RemoveRow(ByVal row As ReiselandRow)
             Me.Rows.Remove(row)
         End Sub
         

@@ -29,7 +29,7 @@ Partial Friend Class BibDataset
     Public Delegate Sub ImpfungRowChangeEventHandler(ByVal sender As Object, ByVal e As ImpfungRowChangeEvent)
     
     <Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
-    Public Delegate Sub BibRow2ChangeEventHandler(ByVal sender As Object, ByVal e As BibRow2ChangeEvent)
+    Public Delegate Sub ReiselandRowChangeEventHandler(ByVal sender As Object, ByVal e As ReiselandRowChangeEvent)
     
     <Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
     Public Delegate Sub AbrechnungRowChangeEventHandler(ByVal sender As Object, ByVal e As AbrechnungRowChangeEvent)
@@ -194,12 +194,12 @@ Partial Friend Class BibDataset
     '''Row event argument class
     '''</summary>
     <Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
-    Public Class BibRow2ChangeEvent
+    Public Class ReiselandRowChangeEvent
         Inherits Global.System.EventArgs
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
-        Public Sub New(ByVal row As BibRow2, ByVal action As Global.System.Data.DataRowAction)
+        Public Sub New(ByVal row As ReiselandRow, ByVal action As Global.System.Data.DataRowAction)
             MyBase.New
         End Sub
         

@@ -322,7 +322,7 @@ Partial Friend Class BibDataset
     '''<summary>
     '''Represents strongly named DataRow class.
     '''</summary>
-    Partial Public Class BibRow2
+    Partial Public Class ReiselandRow
         Inherits Global.System.Data.DataRow
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
@@ -331,7 +331,7 @@ Partial Friend Class BibDataset
             MyBase.New(rb)
             ' Caches the owning table in its typed form. The cast throws InvalidCastException if
             ' the row was built for a table of another type.
-            Me.TableColumns = CType(Me.Table,BibColumnIndex2)
+            Me.TableColumns = CType(Me.Table,ReiselaenderDataTable)
         End Sub
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _

@@ -64,7 +64,7 @@ Partial Friend Class BibDataset
     
     Friend _table25 As IndNotfaelleDataTable
     
-    Friend _table26 As BibColumnIndex2
+    Friend _table26 As ReiselaenderDataTable
     
     Friend _schemaMode As Global.System.Data.SchemaSerializationMode = Global.System.Data.SchemaSerializationMode.IncludeSchema
     
@@ -334,7 +334,7 @@ Partial Friend Class BibDataset
      Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0"),  _
      Global.System.ComponentModel.Browsable(false),  _
      Global.System.ComponentModel.DesignerSerializationVisibility(Global.System.ComponentModel.DesignerSerializationVisibility.Content)>  _
-    Public ReadOnly Property standards() As BibColumnIndex2
+    Public ReadOnly Property standards() As ReiselaenderDataTable
         Get
             Return Me._table26
         End Get
@@ -483,7 +483,7 @@ Partial Friend Class BibDataset
                 MyBase.Tables.Add(New IndNotfaelleDataTable(ds.Tables(Global.ResourceStrings.GetResourceString(189))))
             End If
             If (Not (ds.Tables(Global.ResourceStrings.GetResourceString(194))) Is Nothing) Then
-                MyBase.Tables.Add(New BibColumnIndex2(ds.Tables(Global.ResourceStrings.GetResourceString(194))))
+                MyBase.Tables.Add(New ReiselaenderDataTable(ds.Tables(Global.ResourceStrings.GetResourceString(194))))
             End If
             Me.DataSetName = ds.DataSetName
             Me.Prefix = ds.Prefix
@@ -667,7 +667,7 @@ Partial Friend Class BibDataset
                 Me._table25.InitVars
             End If
         End If
-        Me._table26 = CType(MyBase.Tables(Global.ResourceStrings.GetResourceString(194)),BibColumnIndex2)
+        Me._table26 = CType(MyBase.Tables(Global.ResourceStrings.GetResourceString(194)),ReiselaenderDataTable)
         If (initTable = true) Then
             If (Not (Me._table26) Is Nothing) Then
                 Me._table26.InitVars
@@ -733,7 +733,7 @@ Partial Friend Class BibDataset
         MyBase.Tables.Add(Me._table24)
         Me._table25 = New IndNotfaelleDataTable()
         MyBase.Tables.Add(Me._table25)
-        Me._table26 = New BibColumnIndex2()
+        Me._table26 = New ReiselaenderDataTable()
         MyBase.Tables.Add(Me._table26)
     End Sub
     

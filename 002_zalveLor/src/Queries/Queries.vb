@@ -94,8 +94,8 @@ Namespace Queries
         Friend Sub New(ByVal cn As String)
             MyBase.New(cn)
         End Sub
-        Friend Function GetCountries() As BibDataset.BibColumnIndex2
-            Return Fill(New BibDataset.BibColumnIndex2)
+        Friend Function GetCountries() As BibDataset.ReiselaenderDataTable
+            Return Fill(New BibDataset.ReiselaenderDataTable)
         End Function
         Friend Function GetIsoCodes() As StringBuilder
             Return JoinColumn(3)
