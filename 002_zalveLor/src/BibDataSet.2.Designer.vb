@@ -69,28 +69,28 @@ Partial Friend Class BibDataset
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
         Protected Overrides Sub OnRowChanged(ByVal e As Global.System.Data.DataRowChangeEventArgs)
             MyBase.OnRowChanged(e)
-            RaiseEvent RecordRowChanged(Me, New ImpfempfehlungRowChangeEvent(CType(e.Row,ImpfempfehlungRow), e.Action))
+            RaiseEvent ImpfempfehlungRowChanged(Me, New ImpfempfehlungRowChangeEvent(CType(e.Row,ImpfempfehlungRow), e.Action))
         End Sub
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
         Protected Overrides Sub OnRowChanging(ByVal e As Global.System.Data.DataRowChangeEventArgs)
             MyBase.OnRowChanging(e)
-            RaiseEvent RecordRowChanging(Me, New ImpfempfehlungRowChangeEvent(CType(e.Row,ImpfempfehlungRow), e.Action))
+            RaiseEvent ImpfempfehlungRowChanging(Me, New ImpfempfehlungRowChangeEvent(CType(e.Row,ImpfempfehlungRow), e.Action))
         End Sub
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
         Protected Overrides Sub OnRowDeleted(ByVal e As Global.System.Data.DataRowChangeEventArgs)
             MyBase.OnRowDeleted(e)
-            RaiseEvent RecordRowDeleted(Me, New ImpfempfehlungRowChangeEvent(CType(e.Row,ImpfempfehlungRow), e.Action))
+            RaiseEvent ImpfempfehlungRowDeleted(Me, New ImpfempfehlungRowChangeEvent(CType(e.Row,ImpfempfehlungRow), e.Action))
         End Sub
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
         Protected Overrides Sub OnRowDeleting(ByVal e As Global.System.Data.DataRowChangeEventArgs)
             MyBase.OnRowDeleting(e)
-            RaiseEvent RecordRowDeleting(Me, New ImpfempfehlungRowChangeEvent(CType(e.Row,ImpfempfehlungRow), e.Action))
+            RaiseEvent ImpfempfehlungRowDeleting(Me, New ImpfempfehlungRowChangeEvent(CType(e.Row,ImpfempfehlungRow), e.Action))
         End Sub
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _

@@ -390,16 +390,16 @@ Partial Class BibDataset
         End Property
         
         <Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
-        Public Event EntryRowChanging As IndikationRowChangeEventHandler
+        Public Event IndikationRowChanging As IndikationRowChangeEventHandler
         
         <Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
-        Public Event EntryRowChanged As IndikationRowChangeEventHandler
+        Public Event IndikationRowChanged As IndikationRowChangeEventHandler
         
         <Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
-        Public Event EntryRowDeleting As IndikationRowChangeEventHandler
+        Public Event IndikationRowDeleting As IndikationRowChangeEventHandler
         
         <Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
-        Public Event EntryRowDeleted As IndikationRowChangeEventHandler
+        Public Event IndikationRowDeleted As IndikationRowChangeEventHandler
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
@@ -489,8 +489,8 @@ Partial Class BibDataset
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
         Protected Overrides Sub OnRowChanged(ByVal e As Global.System.Data.DataRowChangeEventArgs)
             MyBase.OnRowChanged(e)
-            If (Not (Me.EntryRowChangedEvent) Is Nothing) Then
-                RaiseEvent EntryRowChanged(Me, New IndikationRowChangeEvent(CType(e.Row,IndikationRow), e.Action))
+            If (Not (Me.IndikationRowChangedEvent) Is Nothing) Then
+                RaiseEvent IndikationRowChanged(Me, New IndikationRowChangeEvent(CType(e.Row,IndikationRow), e.Action))
             End If
         End Sub
         
@@ -498,8 +498,8 @@ Partial Class BibDataset
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
         Protected Overrides Sub OnRowChanging(ByVal e As Global.System.Data.DataRowChangeEventArgs)
             MyBase.OnRowChanging(e)
-            If (Not (Me.EntryRowChangingEvent) Is Nothing) Then
-                RaiseEvent EntryRowChanging(Me, New IndikationRowChangeEvent(CType(e.Row,IndikationRow), e.Action))
+            If (Not (Me.IndikationRowChangingEvent) Is Nothing) Then
+                RaiseEvent IndikationRowChanging(Me, New IndikationRowChangeEvent(CType(e.Row,IndikationRow), e.Action))
             End If
         End Sub
         
@@ -507,8 +507,8 @@ Partial Class BibDataset
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
         Protected Overrides Sub OnRowDeleted(ByVal e As Global.System.Data.DataRowChangeEventArgs)
             MyBase.OnRowDeleted(e)
-            If (Not (Me.EntryRowDeletedEvent) Is Nothing) Then
-                RaiseEvent EntryRowDeleted(Me, New IndikationRowChangeEvent(CType(e.Row,IndikationRow), e.Action))
+            If (Not (Me.IndikationRowDeletedEvent) Is Nothing) Then
+                RaiseEvent IndikationRowDeleted(Me, New IndikationRowChangeEvent(CType(e.Row,IndikationRow), e.Action))
             End If
         End Sub
         
@@ -516,8 +516,8 @@ Partial Class BibDataset
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
         Protected Overrides Sub OnRowDeleting(ByVal e As Global.System.Data.DataRowChangeEventArgs)
             MyBase.OnRowDeleting(e)
-            If (Not (Me.EntryRowDeletingEvent) Is Nothing) Then
-                RaiseEvent EntryRowDeleting(Me, New IndikationRowChangeEvent(CType(e.Row,IndikationRow), e.Action))
+            If (Not (Me.IndikationRowDeletingEvent) Is Nothing) Then
+                RaiseEvent IndikationRowDeleting(Me, New IndikationRowChangeEvent(CType(e.Row,IndikationRow), e.Action))
             End If
         End Sub
         

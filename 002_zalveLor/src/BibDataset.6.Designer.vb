@@ -252,16 +252,16 @@ Partial Friend Class BibDataset
         End Property
         
         <Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
-        Public Event BibDataRowChanging As ImpfungRowChangeEventHandler
+        Public Event ImpfungRowChanging As ImpfungRowChangeEventHandler
         
         <Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
-        Public Event BibDataRowChanged As ImpfungRowChangeEventHandler
+        Public Event ImpfungRowChanged As ImpfungRowChangeEventHandler
         
         <Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
-        Public Event BibDataRowDeleting As ImpfungRowChangeEventHandler
+        Public Event ImpfungRowDeleting As ImpfungRowChangeEventHandler
         
         <Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
-        Public Event BibDataRowDeleted As ImpfungRowChangeEventHandler
+        Public Event ImpfungRowDeleted As ImpfungRowChangeEventHandler
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
@@ -432,8 +432,8 @@ Partial Friend Class BibDataset
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
         Protected Overrides Sub OnRowChanged(ByVal e As Global.System.Data.DataRowChangeEventArgs)
             MyBase.OnRowChanged(e)
-            If (Not (Me.BibDataRowChangedEvent) Is Nothing) Then
-                RaiseEvent BibDataRowChanged(Me, New ImpfungRowChangeEvent(CType(e.Row,ImpfungRow), e.Action))
+            If (Not (Me.ImpfungRowChangedEvent) Is Nothing) Then
+                RaiseEvent ImpfungRowChanged(Me, New ImpfungRowChangeEvent(CType(e.Row,ImpfungRow), e.Action))
             End If
         End Sub
         
@@ -441,8 +441,8 @@ Partial Friend Class BibDataset
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
         Protected Overrides Sub OnRowChanging(ByVal e As Global.System.Data.DataRowChangeEventArgs)
             MyBase.OnRowChanging(e)
-            If (Not (Me.BibDataRowChangingEvent) Is Nothing) Then
-                RaiseEvent BibDataRowChanging(Me, New ImpfungRowChangeEvent(CType(e.Row,ImpfungRow), e.Action))
+            If (Not (Me.ImpfungRowChangingEvent) Is Nothing) Then
+                RaiseEvent ImpfungRowChanging(Me, New ImpfungRowChangeEvent(CType(e.Row,ImpfungRow), e.Action))
             End If
         End Sub
         
@@ -450,8 +450,8 @@ Partial Friend Class BibDataset
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
         Protected Overrides Sub OnRowDeleted(ByVal e As Global.System.Data.DataRowChangeEventArgs)
             MyBase.OnRowDeleted(e)
-            If (Not (Me.BibDataRowDeletedEvent) Is Nothing) Then
-                RaiseEvent BibDataRowDeleted(Me, New ImpfungRowChangeEvent(CType(e.Row,ImpfungRow), e.Action))
+            If (Not (Me.ImpfungRowDeletedEvent) Is Nothing) Then
+                RaiseEvent ImpfungRowDeleted(Me, New ImpfungRowChangeEvent(CType(e.Row,ImpfungRow), e.Action))
             End If
         End Sub
         
@@ -459,8 +459,8 @@ Partial Friend Class BibDataset
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
         Protected Overrides Sub OnRowDeleting(ByVal e As Global.System.Data.DataRowChangeEventArgs)
             MyBase.OnRowDeleting(e)
-            If (Not (Me.BibDataRowDeletingEvent) Is Nothing) Then
-                RaiseEvent BibDataRowDeleting(Me, New ImpfungRowChangeEvent(CType(e.Row,ImpfungRow), e.Action))
+            If (Not (Me.ImpfungRowDeletingEvent) Is Nothing) Then
+                RaiseEvent ImpfungRowDeleting(Me, New ImpfungRowChangeEvent(CType(e.Row,ImpfungRow), e.Action))
             End If
         End Sub
         

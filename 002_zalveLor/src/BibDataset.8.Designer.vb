@@ -262,16 +262,16 @@ Partial Friend Class BibDataset
         End Property
         
         <Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
-        Public Event EntryRowChanging As AbrechnungRowChangeEventHandler
+        Public Event AbrechnungRowChanging As AbrechnungRowChangeEventHandler
         
         <Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
-        Public Event EntryRowChanged As AbrechnungRowChangeEventHandler
+        Public Event AbrechnungRowChanged As AbrechnungRowChangeEventHandler
         
         <Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
-        Public Event EntryRowDeleting As AbrechnungRowChangeEventHandler
+        Public Event AbrechnungRowDeleting As AbrechnungRowChangeEventHandler
         
         <Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
-        Public Event EntryRowDeleted As AbrechnungRowChangeEventHandler
+        Public Event AbrechnungRowDeleted As AbrechnungRowChangeEventHandler
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
@@ -416,28 +416,28 @@ Partial Friend Class BibDataset
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
         Protected Overrides Sub OnRowChanged(ByVal e As Global.System.Data.DataRowChangeEventArgs)
             MyBase.OnRowChanged(e)
-            RaiseEvent EntryRowChanged(Me, New AbrechnungRowChangeEvent(CType(e.Row,AbrechnungRow), e.Action))
+            RaiseEvent AbrechnungRowChanged(Me, New AbrechnungRowChangeEvent(CType(e.Row,AbrechnungRow), e.Action))
         End Sub
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
         Protected Overrides Sub OnRowChanging(ByVal e As Global.System.Data.DataRowChangeEventArgs)
             MyBase.OnRowChanging(e)
-            RaiseEvent EntryRowChanging(Me, New AbrechnungRowChangeEvent(CType(e.Row,AbrechnungRow), e.Action))
+            RaiseEvent AbrechnungRowChanging(Me, New AbrechnungRowChangeEvent(CType(e.Row,AbrechnungRow), e.Action))
         End Sub
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
         Protected Overrides Sub OnRowDeleted(ByVal e As Global.System.Data.DataRowChangeEventArgs)
             MyBase.OnRowDeleted(e)
-            RaiseEvent EntryRowDeleted(Me, New AbrechnungRowChangeEvent(CType(e.Row,AbrechnungRow), e.Action))
+            RaiseEvent AbrechnungRowDeleted(Me, New AbrechnungRowChangeEvent(CType(e.Row,AbrechnungRow), e.Action))
         End Sub
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
         Protected Overrides Sub OnRowDeleting(ByVal e As Global.System.Data.DataRowChangeEventArgs)
             MyBase.OnRowDeleting(e)
-            RaiseEvent EntryRowDeleting(Me, New AbrechnungRowChangeEvent(CType(e.Row,AbrechnungRow), e.Action))
+            RaiseEvent AbrechnungRowDeleting(Me, New AbrechnungRowChangeEvent(CType(e.Row,AbrechnungRow), e.Action))
         End Sub
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _

@@ -310,16 +310,16 @@ Partial Friend Class BibDataset
         End Property
         
         <Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
-        Public Event MeasurementRowChanging As VersionRowChangeEventHandler
+        Public Event VersionRowChanging As VersionRowChangeEventHandler
         
         <Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
-        Public Event MeasurementRowChanged As VersionRowChangeEventHandler
+        Public Event VersionRowChanged As VersionRowChangeEventHandler
         
         <Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
-        Public Event MeasurementRowDeleting As VersionRowChangeEventHandler
+        Public Event VersionRowDeleting As VersionRowChangeEventHandler
         
         <Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
-        Public Event MeasurementRowDeleted As VersionRowChangeEventHandler
+        Public Event VersionRowDeleted As VersionRowChangeEventHandler
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
@@ -416,8 +416,8 @@ Partial Friend Class BibDataset
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
         Protected Overrides Sub OnRowChanged(ByVal e As Global.System.Data.DataRowChangeEventArgs)
             MyBase.OnRowChanged(e)
-            If (Not (Me.MeasurementRowChangedEvent) Is Nothing) Then
-                RaiseEvent MeasurementRowChanged(Me, New VersionRowChangeEvent(CType(e.Row,VersionRow), e.Action))
+            If (Not (Me.VersionRowChangedEvent) Is Nothing) Then
+                RaiseEvent VersionRowChanged(Me, New VersionRowChangeEvent(CType(e.Row,VersionRow), e.Action))
             End If
         End Sub
         
@@ -425,8 +425,8 @@ Partial Friend Class BibDataset
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
         Protected Overrides Sub OnRowChanging(ByVal e As Global.System.Data.DataRowChangeEventArgs)
             MyBase.OnRowChanging(e)
-            If (Not (Me.MeasurementRowChangingEvent) Is Nothing) Then
-                RaiseEvent MeasurementRowChanging(Me, New VersionRowChangeEvent(CType(e.Row,VersionRow), e.Action))
+            If (Not (Me.VersionRowChangingEvent) Is Nothing) Then
+                RaiseEvent VersionRowChanging(Me, New VersionRowChangeEvent(CType(e.Row,VersionRow), e.Action))
             End If
         End Sub
         
@@ -434,8 +434,8 @@ Partial Friend Class BibDataset
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
         Protected Overrides Sub OnRowDeleted(ByVal e As Global.System.Data.DataRowChangeEventArgs)
             MyBase.OnRowDeleted(e)
-            If (Not (Me.MeasurementRowDeletedEvent) Is Nothing) Then
-                RaiseEvent MeasurementRowDeleted(Me, New VersionRowChangeEvent(CType(e.Row,VersionRow), e.Action))
+            If (Not (Me.VersionRowDeletedEvent) Is Nothing) Then
+                RaiseEvent VersionRowDeleted(Me, New VersionRowChangeEvent(CType(e.Row,VersionRow), e.Action))
             End If
         End Sub
         
@@ -443,8 +443,8 @@ Partial Friend Class BibDataset
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
         Protected Overrides Sub OnRowDeleting(ByVal e As Global.System.Data.DataRowChangeEventArgs)
             MyBase.OnRowDeleting(e)
-            If (Not (Me.MeasurementRowDeletingEvent) Is Nothing) Then
-                RaiseEvent MeasurementRowDeleting(Me, New VersionRowChangeEvent(CType(e.Row,VersionRow), e.Action))
+            If (Not (Me.VersionRowDeletingEvent) Is Nothing) Then
+                RaiseEvent VersionRowDeleting(Me, New VersionRowChangeEvent(CType(e.Row,VersionRow), e.Action))
             End If
         End Sub
         

@@ -595,16 +595,16 @@ Partial Friend Class BibDataset
         End Property
         
         <Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
-        Public Event RecordRowChanging As ImpfempfehlungRowChangeEventHandler
+        Public Event ImpfempfehlungRowChanging As ImpfempfehlungRowChangeEventHandler
         
         <Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
-        Public Event RecordRowChanged As ImpfempfehlungRowChangeEventHandler
+        Public Event ImpfempfehlungRowChanged As ImpfempfehlungRowChangeEventHandler
         
         <Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
-        Public Event RecordRowDeleting As ImpfempfehlungRowChangeEventHandler
+        Public Event ImpfempfehlungRowDeleting As ImpfempfehlungRowChangeEventHandler
         
         <Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
-        Public Event RecordRowDeleted As ImpfempfehlungRowChangeEventHandler
+        Public Event ImpfempfehlungRowDeleted As ImpfempfehlungRowChangeEventHandler
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _

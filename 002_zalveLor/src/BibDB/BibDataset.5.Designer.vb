@@ -8,13 +8,13 @@ Partial Friend Class BibDataset
     Partial Public Class ImpfstoffeDataTable
         Inherits Global.System.Data.TypedTableBase(Of ImpfstoffRow)
         
-        Public Event BookRowChanged As ImpfstoffRowChangeEventHandler
+        Public Event ImpfstoffRowChanged As ImpfstoffRowChangeEventHandler
         
-        Public Event BookRowChanging As ImpfstoffRowChangeEventHandler
+        Public Event ImpfstoffRowChanging As ImpfstoffRowChangeEventHandler
         
-        Public Event BookRowDeleted As ImpfstoffRowChangeEventHandler
+        Public Event ImpfstoffRowDeleted As ImpfstoffRowChangeEventHandler
         
-        Public Event BookRowDeleting As ImpfstoffRowChangeEventHandler
+        Public Event ImpfstoffRowDeleting As ImpfstoffRowChangeEventHandler
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
@@ -95,8 +95,8 @@ Partial Friend Class BibDataset
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
         Protected Overrides Sub OnRowChanged(ByVal e As Global.System.Data.DataRowChangeEventArgs)
             MyBase.OnRowChanged(e)
-            If (Not (Me.BookRowChangedEvent) Is Nothing) Then
-                RaiseEvent BookRowChanged(Me, New ImpfstoffRowChangeEvent(CType(e.Row,ImpfstoffRow), e.Action))
+            If (Not (Me.ImpfstoffRowChangedEvent) Is Nothing) Then
+                RaiseEvent ImpfstoffRowChanged(Me, New ImpfstoffRowChangeEvent(CType(e.Row,ImpfstoffRow), e.Action))
             End If
         End Sub
         
@@ -104,8 +104,8 @@ Partial Friend Class BibDataset
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
         Protected Overrides Sub OnRowChanging(ByVal e As Global.System.Data.DataRowChangeEventArgs)
             MyBase.OnRowChanging(e)
-            If (Not (Me.BookRowChangingEvent) Is Nothing) Then
-                RaiseEvent BookRowChanging(Me, New ImpfstoffRowChangeEvent(CType(e.Row,ImpfstoffRow), e.Action))
+            If (Not (Me.ImpfstoffRowChangingEvent) Is Nothing) Then
+                RaiseEvent ImpfstoffRowChanging(Me, New ImpfstoffRowChangeEvent(CType(e.Row,ImpfstoffRow), e.Action))
             End If
         End Sub
         
@@ -113,8 +113,8 @@ Partial Friend Class BibDataset
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
         Protected Overrides Sub OnRowDeleted(ByVal e As Global.System.Data.DataRowChangeEventArgs)
             MyBase.OnRowDeleted(e)
-            If (Not (Me.BookRowDeletedEvent) Is Nothing) Then
-                RaiseEvent BookRowDeleted(Me, New ImpfstoffRowChangeEvent(CType(e.Row,ImpfstoffRow), e.Action))
+            If (Not (Me.ImpfstoffRowDeletedEvent) Is Nothing) Then
+                RaiseEvent ImpfstoffRowDeleted(Me, New ImpfstoffRowChangeEvent(CType(e.Row,ImpfstoffRow), e.Action))
             End If
         End Sub
         
@@ -122,8 +122,8 @@ Partial Friend Class BibDataset
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
         Protected Overrides Sub OnRowDeleting(ByVal e As Global.System.Data.DataRowChangeEventArgs)
             MyBase.OnRowDeleting(e)
-            If (Not (Me.BookRowDeletingEvent) Is Nothing) Then
-                RaiseEvent BookRowDeleting(Me, New ImpfstoffRowChangeEvent(CType(e.Row,ImpfstoffRow), e.Action))
+            If (Not (Me.ImpfstoffRowDeletingEvent) Is Nothing) Then
+                RaiseEvent ImpfstoffRowDeleting(Me, New ImpfstoffRowChangeEvent(CType(e.Row,ImpfstoffRow), e.Action))
             End If
         End Sub
         
