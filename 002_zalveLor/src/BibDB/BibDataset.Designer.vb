@@ -84,7 +84,7 @@ Partial Friend Class BibDataset
      Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0"),  _
      Global.System.ComponentModel.Browsable(false),  _
      Global.System.ComponentModel.DesignerSerializationVisibility(Global.System.ComponentModel.DesignerSerializationVisibility.Content)>  _
-    Public ReadOnly Property metadata() As AbrechnungenDataTable
+    Public ReadOnly Property Abrechnungen() As AbrechnungenDataTable
         Get
             Return Me._table01
         End Get
@@ -94,7 +94,7 @@ Partial Friend Class BibDataset
      Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0"),  _
      Global.System.ComponentModel.Browsable(false),  _
      Global.System.ComponentModel.DesignerSerializationVisibility(Global.System.ComponentModel.DesignerSerializationVisibility.Content)>  _
-    Public ReadOnly Property overridenames() As AltergruppenDataTable
+    Public ReadOnly Property Altergruppen() As AltergruppenDataTable
         Get
             Return Me._table02
         End Get
@@ -104,7 +104,7 @@ Partial Friend Class BibDataset
      Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0"),  _
      Global.System.ComponentModel.Browsable(false),  _
      Global.System.ComponentModel.DesignerSerializationVisibility(Global.System.ComponentModel.DesignerSerializationVisibility.Content)>  _
-    Public ReadOnly Property references() As VersionenDataTable
+    Public ReadOnly Property Versionen() As VersionenDataTable
         Get
             Return Me._table03
         End Get
@@ -114,7 +114,7 @@ Partial Friend Class BibDataset
      Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0"),  _
      Global.System.ComponentModel.Browsable(false),  _
      Global.System.ComponentModel.DesignerSerializationVisibility(Global.System.ComponentModel.DesignerSerializationVisibility.Content)>  _
-    Public ReadOnly Property author() As IndBerufeDataTable
+    Public ReadOnly Property IndBerufe() As IndBerufeDataTable
         Get
             Return Me._table04
         End Get
@@ -144,7 +144,7 @@ Partial Friend Class BibDataset
      Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0"),  _
      Global.System.ComponentModel.Browsable(false),  _
      Global.System.ComponentModel.DesignerSerializationVisibility(Global.System.ComponentModel.DesignerSerializationVisibility.Content)>  _
-    Public ReadOnly Property books() As ImpfstoffPackungenDataTable
+    Public ReadOnly Property ImpfstoffPackungen() As ImpfstoffPackungenDataTable
         Get
             Return Me._table07
         End Get
@@ -154,7 +154,7 @@ Partial Friend Class BibDataset
      Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0"),  _
      Global.System.ComponentModel.Browsable(false),  _
      Global.System.ComponentModel.DesignerSerializationVisibility(Global.System.ComponentModel.DesignerSerializationVisibility.Content)>  _
-    Public ReadOnly Property textbooks() As ImpfAbstaendeDataTable
+    Public ReadOnly Property ImpfAbstaende() As ImpfAbstaendeDataTable
         Get
             Return Me._table08
         End Get
@@ -164,7 +164,7 @@ Partial Friend Class BibDataset
      Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0"),  _
      Global.System.ComponentModel.Browsable(false),  _
      Global.System.ComponentModel.DesignerSerializationVisibility(Global.System.ComponentModel.DesignerSerializationVisibility.Content)>  _
-    Public ReadOnly Property reviewbooks() As ImpfempfehlungenDataTable
+    Public ReadOnly Property Impfempfehlungen() As ImpfempfehlungenDataTable
         Get
             Return Me._table09
         End Get
@@ -204,7 +204,7 @@ Partial Friend Class BibDataset
      Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0"),  _
      Global.System.ComponentModel.Browsable(false),  _
      Global.System.ComponentModel.DesignerSerializationVisibility(Global.System.ComponentModel.DesignerSerializationVisibility.Content)>  _
-    Public ReadOnly Property phdtheses() As IndikationenDataTable
+    Public ReadOnly Property Indikationen() As IndikationenDataTable
         Get
             Return Me._table13
         End Get
@@ -224,7 +224,7 @@ Partial Friend Class BibDataset
      Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0"),  _
      Global.System.ComponentModel.Browsable(false),  _
      Global.System.ComponentModel.DesignerSerializationVisibility(Global.System.ComponentModel.DesignerSerializationVisibility.Content)>  _
-    Public ReadOnly Property proceedings() As ReisezieleDataTable
+    Public ReadOnly Property Reiseziele() As ReisezieleDataTable
         Get
             Return Me._table15
         End Get
@@ -234,7 +234,7 @@ Partial Friend Class BibDataset
      Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0"),  _
      Global.System.ComponentModel.Browsable(false),  _
      Global.System.ComponentModel.DesignerSerializationVisibility(Global.System.ComponentModel.DesignerSerializationVisibility.Content)>  _
-    Public ReadOnly Property conferencepaper() As FirmenDataTable
+    Public ReadOnly Property Firmen() As FirmenDataTable
         Get
             Return Me._table16
         End Get
@@ -254,7 +254,7 @@ Partial Friend Class BibDataset
      Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0"),  _
      Global.System.ComponentModel.Browsable(false),  _
      Global.System.ComponentModel.DesignerSerializationVisibility(Global.System.ComponentModel.DesignerSerializationVisibility.Content)>  _
-    Public ReadOnly Property unpublisheditems() As WarnhinweiseDataTable
+    Public ReadOnly Property Warnhinweise() As WarnhinweiseDataTable
         Get
             Return Me._table18
         End Get
@@ -264,7 +264,7 @@ Partial Friend Class BibDataset
      Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0"),  _
      Global.System.ComponentModel.Browsable(false),  _
      Global.System.ComponentModel.DesignerSerializationVisibility(Global.System.ComponentModel.DesignerSerializationVisibility.Content)>  _
-    Public ReadOnly Property techreports() As DiagnosenDataTable
+    Public ReadOnly Property Diagnosen() As DiagnosenDataTable
         Get
             Return Me._table19
         End Get
@@ -274,7 +274,7 @@ Partial Friend Class BibDataset
      Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0"),  _
      Global.System.ComponentModel.Browsable(false),  _
      Global.System.ComponentModel.DesignerSerializationVisibility(Global.System.ComponentModel.DesignerSerializationVisibility.Content)>  _
-    Public ReadOnly Property articles() As IndikationRegelnDataTable
+    Public ReadOnly Property IndikationRegeln() As IndikationRegelnDataTable
         Get
             Return Me._table20
         End Get
@@ -284,7 +284,7 @@ Partial Friend Class BibDataset
      Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0"),  _
      Global.System.ComponentModel.Browsable(false),  _
      Global.System.ComponentModel.DesignerSerializationVisibility(Global.System.ComponentModel.DesignerSerializationVisibility.Content)>  _
-    Public ReadOnly Property newspaperarticles() As GefaehrdungenDataTable
+    Public ReadOnly Property Gefaehrdungen() As GefaehrdungenDataTable
         Get
             Return Me._table21
         End Get
@@ -294,7 +294,7 @@ Partial Friend Class BibDataset
      Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0"),  _
      Global.System.ComponentModel.Browsable(false),  _
      Global.System.ComponentModel.DesignerSerializationVisibility(Global.System.ComponentModel.DesignerSerializationVisibility.Content)>  _
-    Public ReadOnly Property magazinearticles() As ImpfstoffeDataTable
+    Public ReadOnly Property Impfstoffe() As ImpfstoffeDataTable
         Get
             Return Me._table22
         End Get
@@ -304,7 +304,7 @@ Partial Friend Class BibDataset
      Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0"),  _
      Global.System.ComponentModel.Browsable(false),  _
      Global.System.ComponentModel.DesignerSerializationVisibility(Global.System.ComponentModel.DesignerSerializationVisibility.Content)>  _
-    Public ReadOnly Property attachedfiles() As ImpfungenDataTable
+    Public ReadOnly Property Impfungen() As ImpfungenDataTable
         Get
             Return Me._table23
         End Get
@@ -324,7 +324,7 @@ Partial Friend Class BibDataset
      Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0"),  _
      Global.System.ComponentModel.Browsable(false),  _
      Global.System.ComponentModel.DesignerSerializationVisibility(Global.System.ComponentModel.DesignerSerializationVisibility.Content)>  _
-    Public ReadOnly Property patents() As IndNotfaelleDataTable
+    Public ReadOnly Property IndNotfaelle() As IndNotfaelleDataTable
         Get
             Return Me._table25
         End Get
@@ -334,7 +334,7 @@ Partial Friend Class BibDataset
      Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0"),  _
      Global.System.ComponentModel.Browsable(false),  _
      Global.System.ComponentModel.DesignerSerializationVisibility(Global.System.ComponentModel.DesignerSerializationVisibility.Content)>  _
-    Public ReadOnly Property standards() As ReiselaenderDataTable
+    Public ReadOnly Property Reiselaender() As ReiselaenderDataTable
         Get
             Return Me._table26
         End Get
