@@ -14,23 +14,23 @@ Imports zalveLor
 Partial Friend Class BibDataset
     Inherits Global.System.Data.DataSet
     
-    Friend _table01 As AbrechnungenDataTable
+    Friend _abrechnungen As AbrechnungenDataTable
     
-    Friend _table02 As AltergruppenDataTable
+    Friend _altergruppen As AltergruppenDataTable
     
-    Friend _table03 As VersionenDataTable
+    Friend _versionen As VersionenDataTable
     
-    Friend _table04 As IndBerufeDataTable
+    Friend _indBerufe As IndBerufeDataTable
     
     Friend _table05 As BibTable05
     
     Friend _table06 As BibTable06
     
-    Friend _table07 As ImpfstoffPackungenDataTable
+    Friend _impfstoffPackungen As ImpfstoffPackungenDataTable
     
-    Friend _table08 As ImpfAbstaendeDataTable
+    Friend _impfAbstaende As ImpfAbstaendeDataTable
     
-    Friend _table09 As ImpfempfehlungenDataTable
+    Friend _impfempfehlungen As ImpfempfehlungenDataTable
     
     Friend _table10 As BibTable10
     
@@ -38,33 +38,33 @@ Partial Friend Class BibDataset
     
     Friend _table12 As AuthorTable
     
-    Friend _table13 As IndikationenDataTable
+    Friend _indikationen As IndikationenDataTable
     
     Friend _table14 As BibTable14
     
-    Friend _table15 As ReisezieleDataTable
+    Friend _reiseziele As ReisezieleDataTable
     
-    Friend _table16 As FirmenDataTable
+    Friend _firmen As FirmenDataTable
     
     Friend _table17 As AnyContentTable
     
-    Friend _table18 As WarnhinweiseDataTable
+    Friend _warnhinweise As WarnhinweiseDataTable
     
-    Friend _table19 As DiagnosenDataTable
+    Friend _diagnosen As DiagnosenDataTable
     
-    Friend _table20 As IndikationRegelnDataTable
+    Friend _indikationRegeln As IndikationRegelnDataTable
     
-    Friend _table21 As GefaehrdungenDataTable
+    Friend _gefaehrdungen As GefaehrdungenDataTable
     
-    Friend _table22 As ImpfstoffeDataTable
+    Friend _impfstoffe As ImpfstoffeDataTable
     
-    Friend _table23 As ImpfungenDataTable
+    Friend _impfungen As ImpfungenDataTable
     
     Friend _table24 As BibRecordTable
     
-    Friend _table25 As IndNotfaelleDataTable
+    Friend _indNotfaelle As IndNotfaelleDataTable
     
-    Friend _table26 As ReiselaenderDataTable
+    Friend _reiselaender As ReiselaenderDataTable
     
     Friend _schemaMode As Global.System.Data.SchemaSerializationMode = Global.System.Data.SchemaSerializationMode.IncludeSchema
     
@@ -86,7 +86,7 @@ Partial Friend Class BibDataset
      Global.System.ComponentModel.DesignerSerializationVisibility(Global.System.ComponentModel.DesignerSerializationVisibility.Content)>  _
     Public ReadOnly Property Abrechnungen() As AbrechnungenDataTable
         Get
-            Return Me._table01
+            Return Me._abrechnungen
         End Get
     End Property
     
@@ -96,7 +96,7 @@ Partial Friend Class BibDataset
      Global.System.ComponentModel.DesignerSerializationVisibility(Global.System.ComponentModel.DesignerSerializationVisibility.Content)>  _
     Public ReadOnly Property Altergruppen() As AltergruppenDataTable
         Get
-            Return Me._table02
+            Return Me._altergruppen
         End Get
     End Property
     
@@ -106,7 +106,7 @@ Partial Friend Class BibDataset
      Global.System.ComponentModel.DesignerSerializationVisibility(Global.System.ComponentModel.DesignerSerializationVisibility.Content)>  _
     Public ReadOnly Property Versionen() As VersionenDataTable
         Get
-            Return Me._table03
+            Return Me._versionen
         End Get
     End Property
     
@@ -116,7 +116,7 @@ Partial Friend Class BibDataset
      Global.System.ComponentModel.DesignerSerializationVisibility(Global.System.ComponentModel.DesignerSerializationVisibility.Content)>  _
     Public ReadOnly Property IndBerufe() As IndBerufeDataTable
         Get
-            Return Me._table04
+            Return Me._indBerufe
         End Get
     End Property
     
@@ -146,7 +146,7 @@ Partial Friend Class BibDataset
      Global.System.ComponentModel.DesignerSerializationVisibility(Global.System.ComponentModel.DesignerSerializationVisibility.Content)>  _
     Public ReadOnly Property ImpfstoffPackungen() As ImpfstoffPackungenDataTable
         Get
-            Return Me._table07
+            Return Me._impfstoffPackungen
         End Get
     End Property
     
@@ -156,7 +156,7 @@ Partial Friend Class BibDataset
      Global.System.ComponentModel.DesignerSerializationVisibility(Global.System.ComponentModel.DesignerSerializationVisibility.Content)>  _
     Public ReadOnly Property ImpfAbstaende() As ImpfAbstaendeDataTable
         Get
-            Return Me._table08
+            Return Me._impfAbstaende
         End Get
     End Property
     
@@ -166,7 +166,7 @@ Partial Friend Class BibDataset
      Global.System.ComponentModel.DesignerSerializationVisibility(Global.System.ComponentModel.DesignerSerializationVisibility.Content)>  _
     Public ReadOnly Property Impfempfehlungen() As ImpfempfehlungenDataTable
         Get
-            Return Me._table09
+            Return Me._impfempfehlungen
         End Get
     End Property
     
@@ -206,7 +206,7 @@ Partial Friend Class BibDataset
      Global.System.ComponentModel.DesignerSerializationVisibility(Global.System.ComponentModel.DesignerSerializationVisibility.Content)>  _
     Public ReadOnly Property Indikationen() As IndikationenDataTable
         Get
-            Return Me._table13
+            Return Me._indikationen
         End Get
     End Property
     
@@ -226,7 +226,7 @@ Partial Friend Class BibDataset
      Global.System.ComponentModel.DesignerSerializationVisibility(Global.System.ComponentModel.DesignerSerializationVisibility.Content)>  _
     Public ReadOnly Property Reiseziele() As ReisezieleDataTable
         Get
-            Return Me._table15
+            Return Me._reiseziele
         End Get
     End Property
     
@@ -236,7 +236,7 @@ Partial Friend Class BibDataset
      Global.System.ComponentModel.DesignerSerializationVisibility(Global.System.ComponentModel.DesignerSerializationVisibility.Content)>  _
     Public ReadOnly Property Firmen() As FirmenDataTable
         Get
-            Return Me._table16
+            Return Me._firmen
         End Get
     End Property
     
@@ -256,7 +256,7 @@ Partial Friend Class BibDataset
      Global.System.ComponentModel.DesignerSerializationVisibility(Global.System.ComponentModel.DesignerSerializationVisibility.Content)>  _
     Public ReadOnly Property Warnhinweise() As WarnhinweiseDataTable
         Get
-            Return Me._table18
+            Return Me._warnhinweise
         End Get
     End Property
     
@@ -266,7 +266,7 @@ Partial Friend Class BibDataset
      Global.System.ComponentModel.DesignerSerializationVisibility(Global.System.ComponentModel.DesignerSerializationVisibility.Content)>  _
     Public ReadOnly Property Diagnosen() As DiagnosenDataTable
         Get
-            Return Me._table19
+            Return Me._diagnosen
         End Get
     End Property
     
@@ -276,7 +276,7 @@ Partial Friend Class BibDataset
      Global.System.ComponentModel.DesignerSerializationVisibility(Global.System.ComponentModel.DesignerSerializationVisibility.Content)>  _
     Public ReadOnly Property IndikationRegeln() As IndikationRegelnDataTable
         Get
-            Return Me._table20
+            Return Me._indikationRegeln
         End Get
     End Property
     
@@ -286,7 +286,7 @@ Partial Friend Class BibDataset
      Global.System.ComponentModel.DesignerSerializationVisibility(Global.System.ComponentModel.DesignerSerializationVisibility.Content)>  _
     Public ReadOnly Property Gefaehrdungen() As GefaehrdungenDataTable
         Get
-            Return Me._table21
+            Return Me._gefaehrdungen
         End Get
     End Property
     
@@ -296,7 +296,7 @@ Partial Friend Class BibDataset
      Global.System.ComponentModel.DesignerSerializationVisibility(Global.System.ComponentModel.DesignerSerializationVisibility.Content)>  _
     Public ReadOnly Property Impfstoffe() As ImpfstoffeDataTable
         Get
-            Return Me._table22
+            Return Me._impfstoffe
         End Get
     End Property
     
@@ -306,7 +306,7 @@ Partial Friend Class BibDataset
      Global.System.ComponentModel.DesignerSerializationVisibility(Global.System.ComponentModel.DesignerSerializationVisibility.Content)>  _
     Public ReadOnly Property Impfungen() As ImpfungenDataTable
         Get
-            Return Me._table23
+            Return Me._impfungen
         End Get
     End Property
     
@@ -326,7 +326,7 @@ Partial Friend Class BibDataset
      Global.System.ComponentModel.DesignerSerializationVisibility(Global.System.ComponentModel.DesignerSerializationVisibility.Content)>  _
     Public ReadOnly Property IndNotfaelle() As IndNotfaelleDataTable
         Get
-            Return Me._table25
+            Return Me._indNotfaelle
         End Get
     End Property
     
@@ -336,7 +336,7 @@ Partial Friend Class BibDataset
      Global.System.ComponentModel.DesignerSerializationVisibility(Global.System.ComponentModel.DesignerSerializationVisibility.Content)>  _
     Public ReadOnly Property Reiselaender() As ReiselaenderDataTable
         Get
-            Return Me._table26
+            Return Me._reiselaender
         End Get
     End Property
     
@@ -517,28 +517,28 @@ Partial Friend Class BibDataset
     <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
      Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
     Friend Sub ApplyTables(ByVal initTable As Boolean)
-        Me._table01 = CType(MyBase.Tables(Global.ResourceStrings.GetResourceString(4)),AbrechnungenDataTable)
+        Me._abrechnungen = CType(MyBase.Tables(Global.ResourceStrings.GetResourceString(4)),AbrechnungenDataTable)
         If (initTable = true) Then
-            If (Not (Me._table01) Is Nothing) Then
-                Me._table01.InitVars
+            If (Not (Me._abrechnungen) Is Nothing) Then
+                Me._abrechnungen.InitVars
             End If
         End If
-        Me._table02 = CType(MyBase.Tables(Global.ResourceStrings.GetResourceString(31)),AltergruppenDataTable)
+        Me._altergruppen = CType(MyBase.Tables(Global.ResourceStrings.GetResourceString(31)),AltergruppenDataTable)
         If (initTable = true) Then
-            If (Not (Me._table02) Is Nothing) Then
-                Me._table02.InitializeColumns
+            If (Not (Me._altergruppen) Is Nothing) Then
+                Me._altergruppen.InitializeColumns
             End If
         End If
-        Me._table03 = CType(MyBase.Tables(Global.ResourceStrings.GetResourceString(37)),VersionenDataTable)
+        Me._versionen = CType(MyBase.Tables(Global.ResourceStrings.GetResourceString(37)),VersionenDataTable)
         If (initTable = true) Then
-            If (Not (Me._table03) Is Nothing) Then
-                Me._table03.InitializeColumns
+            If (Not (Me._versionen) Is Nothing) Then
+                Me._versionen.InitializeColumns
             End If
         End If
-        Me._table04 = CType(MyBase.Tables(Global.ResourceStrings.GetResourceString(43)),IndBerufeDataTable)
+        Me._indBerufe = CType(MyBase.Tables(Global.ResourceStrings.GetResourceString(43)),IndBerufeDataTable)
         If (initTable = true) Then
-            If (Not (Me._table04) Is Nothing) Then
-                Me._table04.InitVars
+            If (Not (Me._indBerufe) Is Nothing) Then
+                Me._indBerufe.InitVars
             End If
         End If
         Me._table05 = CType(MyBase.Tables(Global.ResourceStrings.GetResourceString(51)),BibTable05)
@@ -553,22 +553,22 @@ Partial Friend Class BibDataset
                 Me._table06.InitVars
             End If
         End If
-        Me._table07 = CType(MyBase.Tables(Global.ResourceStrings.GetResourceString(71)),ImpfstoffPackungenDataTable)
+        Me._impfstoffPackungen = CType(MyBase.Tables(Global.ResourceStrings.GetResourceString(71)),ImpfstoffPackungenDataTable)
         If (initTable = true) Then
-            If (Not (Me._table07) Is Nothing) Then
-                Me._table07.InitVars
+            If (Not (Me._impfstoffPackungen) Is Nothing) Then
+                Me._impfstoffPackungen.InitVars
             End If
         End If
-        Me._table08 = CType(MyBase.Tables(Global.ResourceStrings.GetResourceString(81)),ImpfAbstaendeDataTable)
+        Me._impfAbstaende = CType(MyBase.Tables(Global.ResourceStrings.GetResourceString(81)),ImpfAbstaendeDataTable)
         If (initTable = true) Then
-            If (Not (Me._table08) Is Nothing) Then
-                Me._table08.InitVars
+            If (Not (Me._impfAbstaende) Is Nothing) Then
+                Me._impfAbstaende.InitVars
             End If
         End If
-        Me._table09 = CType(MyBase.Tables(Global.ResourceStrings.GetResourceString(84)),ImpfempfehlungenDataTable)
+        Me._impfempfehlungen = CType(MyBase.Tables(Global.ResourceStrings.GetResourceString(84)),ImpfempfehlungenDataTable)
         If (initTable = true) Then
-            If (Not (Me._table09) Is Nothing) Then
-                Me._table09.InitVars
+            If (Not (Me._impfempfehlungen) Is Nothing) Then
+                Me._impfempfehlungen.InitVars
             End If
         End If
         Me._table10 = CType(MyBase.Tables(Global.ResourceStrings.GetResourceString(92)),BibTable10)
@@ -589,10 +589,10 @@ Partial Friend Class BibDataset
                 Me._table12.InitColumns
             End If
         End If
-        Me._table13 = CType(MyBase.Tables(Global.ResourceStrings.GetResourceString(107)),IndikationenDataTable)
+        Me._indikationen = CType(MyBase.Tables(Global.ResourceStrings.GetResourceString(107)),IndikationenDataTable)
         If (initTable = true) Then
-            If (Not (Me._table13) Is Nothing) Then
-                Me._table13.InitColumns
+            If (Not (Me._indikationen) Is Nothing) Then
+                Me._indikationen.InitColumns
             End If
         End If
         Me._table14 = CType(MyBase.Tables(Global.ResourceStrings.GetResourceString(110)),BibTable14)
@@ -601,16 +601,16 @@ Partial Friend Class BibDataset
                 Me._table14.InitVars
             End If
         End If
-        Me._table15 = CType(MyBase.Tables(Global.ResourceStrings.GetResourceString(114)),ReisezieleDataTable)
+        Me._reiseziele = CType(MyBase.Tables(Global.ResourceStrings.GetResourceString(114)),ReisezieleDataTable)
         If (initTable = true) Then
-            If (Not (Me._table15) Is Nothing) Then
-                Me._table15.InitVars
+            If (Not (Me._reiseziele) Is Nothing) Then
+                Me._reiseziele.InitVars
             End If
         End If
-        Me._table16 = CType(MyBase.Tables(Global.ResourceStrings.GetResourceString(118)),FirmenDataTable)
+        Me._firmen = CType(MyBase.Tables(Global.ResourceStrings.GetResourceString(118)),FirmenDataTable)
         If (initTable = true) Then
-            If (Not (Me._table16) Is Nothing) Then
-                Me._table16.InitVars
+            If (Not (Me._firmen) Is Nothing) Then
+                Me._firmen.InitVars
             End If
         End If
         Me._table17 = CType(MyBase.Tables(Global.ResourceStrings.GetResourceString(130)),AnyContentTable)
@@ -619,40 +619,40 @@ Partial Friend Class BibDataset
                 Me._table17.InitVars
             End If
         End If
-        Me._table18 = CType(MyBase.Tables(Global.ResourceStrings.GetResourceString(136)),WarnhinweiseDataTable)
+        Me._warnhinweise = CType(MyBase.Tables(Global.ResourceStrings.GetResourceString(136)),WarnhinweiseDataTable)
         If (initTable = true) Then
-            If (Not (Me._table18) Is Nothing) Then
-                Me._table18.InitVars
+            If (Not (Me._warnhinweise) Is Nothing) Then
+                Me._warnhinweise.InitVars
             End If
         End If
-        Me._table19 = CType(MyBase.Tables(Global.ResourceStrings.GetResourceString(139)),DiagnosenDataTable)
+        Me._diagnosen = CType(MyBase.Tables(Global.ResourceStrings.GetResourceString(139)),DiagnosenDataTable)
         If (initTable = true) Then
-            If (Not (Me._table19) Is Nothing) Then
-                Me._table19.InitVars
+            If (Not (Me._diagnosen) Is Nothing) Then
+                Me._diagnosen.InitVars
             End If
         End If
-        Me._table20 = CType(MyBase.Tables(Global.ResourceStrings.GetResourceString(144)),IndikationRegelnDataTable)
+        Me._indikationRegeln = CType(MyBase.Tables(Global.ResourceStrings.GetResourceString(144)),IndikationRegelnDataTable)
         If (initTable = true) Then
-            If (Not (Me._table20) Is Nothing) Then
-                Me._table20.InitVars
+            If (Not (Me._indikationRegeln) Is Nothing) Then
+                Me._indikationRegeln.InitVars
             End If
         End If
-        Me._table21 = CType(MyBase.Tables(Global.ResourceStrings.GetResourceString(150)),GefaehrdungenDataTable)
+        Me._gefaehrdungen = CType(MyBase.Tables(Global.ResourceStrings.GetResourceString(150)),GefaehrdungenDataTable)
         If (initTable = true) Then
-            If (Not (Me._table21) Is Nothing) Then
-                Me._table21.InitColumns
+            If (Not (Me._gefaehrdungen) Is Nothing) Then
+                Me._gefaehrdungen.InitColumns
             End If
         End If
-        Me._table22 = CType(MyBase.Tables(Global.ResourceStrings.GetResourceString(160)),ImpfstoffeDataTable)
+        Me._impfstoffe = CType(MyBase.Tables(Global.ResourceStrings.GetResourceString(160)),ImpfstoffeDataTable)
         If (initTable = true) Then
-            If (Not (Me._table22) Is Nothing) Then
-                Me._table22.InitColumns
+            If (Not (Me._impfstoffe) Is Nothing) Then
+                Me._impfstoffe.InitColumns
             End If
         End If
-        Me._table23 = CType(MyBase.Tables(Global.ResourceStrings.GetResourceString(20)),ImpfungenDataTable)
+        Me._impfungen = CType(MyBase.Tables(Global.ResourceStrings.GetResourceString(20)),ImpfungenDataTable)
         If (initTable = true) Then
-            If (Not (Me._table23) Is Nothing) Then
-                Me._table23.InitVars
+            If (Not (Me._impfungen) Is Nothing) Then
+                Me._impfungen.InitVars
             End If
         End If
         Me._table24 = CType(MyBase.Tables(Global.ResourceStrings.GetResourceString(185)),BibRecordTable)
@@ -661,16 +661,16 @@ Partial Friend Class BibDataset
                 Me._table24.InitVars
             End If
         End If
-        Me._table25 = CType(MyBase.Tables(Global.ResourceStrings.GetResourceString(189)),IndNotfaelleDataTable)
+        Me._indNotfaelle = CType(MyBase.Tables(Global.ResourceStrings.GetResourceString(189)),IndNotfaelleDataTable)
         If (initTable = true) Then
-            If (Not (Me._table25) Is Nothing) Then
-                Me._table25.InitVars
+            If (Not (Me._indNotfaelle) Is Nothing) Then
+                Me._indNotfaelle.InitVars
             End If
         End If
-        Me._table26 = CType(MyBase.Tables(Global.ResourceStrings.GetResourceString(194)),ReiselaenderDataTable)
+        Me._reiselaender = CType(MyBase.Tables(Global.ResourceStrings.GetResourceString(194)),ReiselaenderDataTable)
         If (initTable = true) Then
-            If (Not (Me._table26) Is Nothing) Then
-                Me._table26.InitVars
+            If (Not (Me._reiselaender) Is Nothing) Then
+                Me._reiselaender.InitVars
             End If
         End If
     End Sub
@@ -683,58 +683,58 @@ Partial Friend Class BibDataset
         Me.Namespace = Global.ResourceStrings.GetResourceString(323)
         Me.EnforceConstraints = true
         Me.SchemaSerializationMode = Global.System.Data.SchemaSerializationMode.IncludeSchema
-        Me._table01 = New AbrechnungenDataTable()
-        MyBase.Tables.Add(Me._table01)
-        Me._table02 = New AltergruppenDataTable()
-        MyBase.Tables.Add(Me._table02)
-        Me._table03 = New VersionenDataTable()
-        MyBase.Tables.Add(Me._table03)
-        Me._table04 = New IndBerufeDataTable()
-        MyBase.Tables.Add(Me._table04)
+        Me._abrechnungen = New AbrechnungenDataTable()
+        MyBase.Tables.Add(Me._abrechnungen)
+        Me._altergruppen = New AltergruppenDataTable()
+        MyBase.Tables.Add(Me._altergruppen)
+        Me._versionen = New VersionenDataTable()
+        MyBase.Tables.Add(Me._versionen)
+        Me._indBerufe = New IndBerufeDataTable()
+        MyBase.Tables.Add(Me._indBerufe)
         Me._table05 = New BibTable05()
         MyBase.Tables.Add(Me._table05)
         Me._table06 = New BibTable06()
         MyBase.Tables.Add(Me._table06)
-        Me._table07 = New ImpfstoffPackungenDataTable()
-        MyBase.Tables.Add(Me._table07)
-        Me._table08 = New ImpfAbstaendeDataTable()
-        MyBase.Tables.Add(Me._table08)
-        Me._table09 = New ImpfempfehlungenDataTable()
-        MyBase.Tables.Add(Me._table09)
+        Me._impfstoffPackungen = New ImpfstoffPackungenDataTable()
+        MyBase.Tables.Add(Me._impfstoffPackungen)
+        Me._impfAbstaende = New ImpfAbstaendeDataTable()
+        MyBase.Tables.Add(Me._impfAbstaende)
+        Me._impfempfehlungen = New ImpfempfehlungenDataTable()
+        MyBase.Tables.Add(Me._impfempfehlungen)
         Me._table10 = New BibTable10()
         MyBase.Tables.Add(Me._table10)
         Me._table11 = New BibEntryTable()
         MyBase.Tables.Add(Me._table11)
         Me._table12 = New AuthorTable()
         MyBase.Tables.Add(Me._table12)
-        Me._table13 = New IndikationenDataTable()
-        MyBase.Tables.Add(Me._table13)
+        Me._indikationen = New IndikationenDataTable()
+        MyBase.Tables.Add(Me._indikationen)
         Me._table14 = New BibTable14()
         MyBase.Tables.Add(Me._table14)
-        Me._table15 = New ReisezieleDataTable()
-        MyBase.Tables.Add(Me._table15)
-        Me._table16 = New FirmenDataTable()
-        MyBase.Tables.Add(Me._table16)
+        Me._reiseziele = New ReisezieleDataTable()
+        MyBase.Tables.Add(Me._reiseziele)
+        Me._firmen = New FirmenDataTable()
+        MyBase.Tables.Add(Me._firmen)
         Me._table17 = New AnyContentTable()
         MyBase.Tables.Add(Me._table17)
-        Me._table18 = New WarnhinweiseDataTable()
-        MyBase.Tables.Add(Me._table18)
-        Me._table19 = New DiagnosenDataTable()
-        MyBase.Tables.Add(Me._table19)
-        Me._table20 = New IndikationRegelnDataTable()
-        MyBase.Tables.Add(Me._table20)
-        Me._table21 = New GefaehrdungenDataTable()
-        MyBase.Tables.Add(Me._table21)
-        Me._table22 = New ImpfstoffeDataTable()
-        MyBase.Tables.Add(Me._table22)
-        Me._table23 = New ImpfungenDataTable()
-        MyBase.Tables.Add(Me._table23)
+        Me._warnhinweise = New WarnhinweiseDataTable()
+        MyBase.Tables.Add(Me._warnhinweise)
+        Me._diagnosen = New DiagnosenDataTable()
+        MyBase.Tables.Add(Me._diagnosen)
+        Me._indikationRegeln = New IndikationRegelnDataTable()
+        MyBase.Tables.Add(Me._indikationRegeln)
+        Me._gefaehrdungen = New GefaehrdungenDataTable()
+        MyBase.Tables.Add(Me._gefaehrdungen)
+        Me._impfstoffe = New ImpfstoffeDataTable()
+        MyBase.Tables.Add(Me._impfstoffe)
+        Me._impfungen = New ImpfungenDataTable()
+        MyBase.Tables.Add(Me._impfungen)
         Me._table24 = New BibRecordTable()
         MyBase.Tables.Add(Me._table24)
-        Me._table25 = New IndNotfaelleDataTable()
-        MyBase.Tables.Add(Me._table25)
-        Me._table26 = New ReiselaenderDataTable()
-        MyBase.Tables.Add(Me._table26)
+        Me._indNotfaelle = New IndNotfaelleDataTable()
+        MyBase.Tables.Add(Me._indNotfaelle)
+        Me._reiselaender = New ReiselaenderDataTable()
+        MyBase.Tables.Add(Me._reiselaender)
     End Sub
     
     <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
