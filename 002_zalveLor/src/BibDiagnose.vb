@@ -52,7 +52,7 @@ Public Class BibDiagnose
     Friend GefaehrdungIds() As Integer
     Public ReadOnly Property GefaehrdungenCount() As Integer
         Get
-            GefaehrdungenCount = CType(GefaehrdungIds.Length, Integer)
+            GefaehrdungenCount = GefaehrdungIds.Length
         End Get
     End Property
 
@@ -98,7 +98,7 @@ Public Class BibDiagnose
                 If (Stichtag > DiagDatum) Then
                     ' Days holds only the whole-day part of the difference, so partial days are
                     ' dropped.
-                    Dim Tage As Integer = CType((Stichtag - DiagDatum).Days, Integer)
+                    Dim Tage As Integer = (Stichtag - DiagDatum).Days
                     '
                     If (Tage > (ValidityDays + 2 * QuestionDays)) Then
                         myRet = -1
