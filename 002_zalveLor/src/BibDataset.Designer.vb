@@ -502,11 +502,11 @@ Partial Class BibDataset
                     ByVal flagged As Boolean,  _
                     ByVal pages As Long,  _
                     ByVal copies As Long) As ImpfstoffPackungRow
-            Dim rowBibRow As ImpfstoffPackungRow = CType(Me.NewRow,ImpfstoffPackungRow)
+            Dim rowImpfstoffPackungRow As ImpfstoffPackungRow = CType(Me.NewRow,ImpfstoffPackungRow)
             Dim columnValuesArray() As Object = New Object() {Nothing, recordNumber, referenceNumber, volume, caption, issue, amount, flagged, pages, copies}
-            rowBibRow.ItemArray = columnValuesArray
-            Me.Rows.Add(rowBibRow)
-            Return rowBibRow
+            rowImpfstoffPackungRow.ItemArray = columnValuesArray
+            Me.Rows.Add(rowImpfstoffPackungRow)
+            Return rowImpfstoffPackungRow
         End Function
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _

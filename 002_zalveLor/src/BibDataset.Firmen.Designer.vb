@@ -614,11 +614,11 @@ Partial Friend Class BibDataset
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
         Public Function AddEntryRow(ByVal firstNumber As Long, ByVal secondNumber As Long, ByVal thirdNumber As Long, ByVal fourthNumber As Long, ByVal fifthNumber As Long, ByVal sixthNumber As Long, ByVal firstText As String, ByVal secondText As String, ByVal thirdText As String, ByVal fourthText As String) As FirmaRow
-            Dim rowEntry As FirmaRow = CType(Me.NewRow,FirmaRow)
+            Dim rowFirmaRow As FirmaRow = CType(Me.NewRow,FirmaRow)
             Dim columnValuesArray() As Object = New Object() {Nothing, firstNumber, secondNumber, thirdNumber, fourthNumber, fifthNumber, sixthNumber, firstText, secondText, thirdText, fourthText}
-            rowEntry.ItemArray = columnValuesArray
-            Me.Rows.Add(rowEntry)
-            Return rowEntry
+            rowFirmaRow.ItemArray = columnValuesArray
+            Me.Rows.Add(rowFirmaRow)
+            Return rowFirmaRow
         End Function
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _

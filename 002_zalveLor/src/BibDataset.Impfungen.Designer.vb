@@ -272,7 +272,7 @@ Partial Friend Class BibDataset
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
         Public Overloads Function AddRow(ByVal key As Long, ByVal guid As String, ByVal parentId As Long, ByVal title As String, ByVal author As String, ByVal year As String, ByVal publisher As String, ByVal pages As String, ByVal volume As Long, ByVal issue As Long, ByVal revision As Long, ByVal sequence As Long, ByVal ownerId As Long, ByVal keywords As String, ByVal notes As String, ByVal abstractText As String, ByVal status As String, ByVal url As String) As ImpfungRow
-            Dim rowBibDataRow As ImpfungRow = CType(Me.NewRow,ImpfungRow)
+            Dim rowImpfungRow As ImpfungRow = CType(Me.NewRow,ImpfungRow)
             Dim columnValuesArray(18) As Object
             columnValuesArray(0) = Nothing
             columnValuesArray(1) = key
@@ -293,9 +293,9 @@ Partial Friend Class BibDataset
             columnValuesArray(16) = abstractText
             columnValuesArray(17) = status
             columnValuesArray(18) = url
-            rowBibDataRow.ItemArray = columnValuesArray
-            Me.Rows.Add(rowBibDataRow)
-            Return rowBibDataRow
+            rowImpfungRow.ItemArray = columnValuesArray
+            Me.Rows.Add(rowImpfungRow)
+            Return rowImpfungRow
         End Function
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _

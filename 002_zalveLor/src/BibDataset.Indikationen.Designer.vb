@@ -410,11 +410,11 @@ Partial Class BibDataset
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
         Public Overloads Function AddRow(ByVal number As Long, ByVal code As String, ByVal description As String) As IndikationRow
-            Dim rowEntryRow As IndikationRow = CType(Me.NewRow,IndikationRow)
+            Dim rowIndikationRow As IndikationRow = CType(Me.NewRow,IndikationRow)
             Dim columnValuesArray() As Object = New Object() {Nothing, number, code, description}
-            rowEntryRow.ItemArray = columnValuesArray
-            Me.Rows.Add(rowEntryRow)
-            Return rowEntryRow
+            rowIndikationRow.ItemArray = columnValuesArray
+            Me.Rows.Add(rowIndikationRow)
+            Return rowIndikationRow
         End Function
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _

@@ -15,16 +15,16 @@ Partial Friend Class BibDataset
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
         Public Function AddRecord(ByVal PID As Long, ByVal ZielID As Long, ByVal Guiid As Long, ByVal Zeichenkette As String) As AltergruppeRow
-            Dim rowLookupRow As AltergruppeRow = CType(Me.NewRow,AltergruppeRow)
+            Dim rowAltergruppeRow As AltergruppeRow = CType(Me.NewRow,AltergruppeRow)
             Dim Value(4) As Object
             Value(0) = Nothing
             Value(1) = PID
             Value(2) = ZielID
             Value(3) = Guiid
             Value(4) = Zeichenkette
-            rowLookupRow.ItemArray = Value
-            Me.Rows.Add(rowLookupRow)
-            Return rowLookupRow
+            rowAltergruppeRow.ItemArray = Value
+            Me.Rows.Add(rowAltergruppeRow)
+            Return rowAltergruppeRow
         End Function
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
@@ -330,15 +330,15 @@ Partial Friend Class BibDataset
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
         Public Function AddMeasurement(ByVal Key As Long, ByVal Measurement As Double, ByVal RecordedAt As Date) As VersionRow
-            Dim rowMeasurement As VersionRow = CType(Me.NewRow,VersionRow)
+            Dim rowVersionRow As VersionRow = CType(Me.NewRow,VersionRow)
             Dim Value(3) As Object
             Value(0) = Nothing
             Value(1) = Key
             Value(2) = Measurement
             Value(3) = RecordedAt
-            rowMeasurement.ItemArray = Value
-            Me.Rows.Add(rowMeasurement)
-            Return rowMeasurement
+            rowVersionRow.ItemArray = Value
+            Me.Rows.Add(rowVersionRow)
+            Return rowVersionRow
         End Function
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _

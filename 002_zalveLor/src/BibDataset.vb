@@ -69,16 +69,16 @@ Partial Friend Class BibDataset
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
         Public Overloads Function AddRow(ByVal sequence As Long, ByVal title As String, ByVal published As Boolean, ByVal code As String, ByVal summary As String, ByVal content As String) As IndNotfallRow
-            Dim rowBibTableRow As IndNotfallRow = CType(Me.NewRow,IndNotfallRow)
+            Dim rowIndNotfallRow As IndNotfallRow = CType(Me.NewRow,IndNotfallRow)
             ' Nothing in the Id slot leaves that column to its auto-increment value. For a fresh
             ' table the first row added this way gets Id -1, the next -2.
             Dim columnValuesArray() As Object = New Object() {Nothing, sequence, title, published, code, summary, content}
             ' ItemArray is set before the row joins the table. Rows.Add then applies the unique,
             ' non-null and length rules and throws on a breach, in which case the row is not
             ' added.
-            rowBibTableRow.ItemArray = columnValuesArray
-            Me.Rows.Add(rowBibTableRow)
-            Return rowBibTableRow
+            rowIndNotfallRow.ItemArray = columnValuesArray
+            Me.Rows.Add(rowIndNotfallRow)
+            Return rowIndNotfallRow
         End Function
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _

@@ -628,11 +628,11 @@ Partial Friend Class BibDataset
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
         Public Function AddRowWithValues(ByVal sequence As Long, ByVal guid As String, ByVal reference As Long, ByVal title As String, ByVal code As String, ByVal shortCode As String, ByVal kind As String, ByVal count As Integer, ByVal isActive As Boolean, ByVal isDeleted As Boolean, ByVal isLocked As Boolean, ByVal isPublic As Boolean) As ImpfstoffRow
-            Dim rowBibRecord As ImpfstoffRow = CType(Me.NewRow,ImpfstoffRow)
+            Dim rowImpfstoffRow As ImpfstoffRow = CType(Me.NewRow,ImpfstoffRow)
             Dim columnValuesArray() As Object = New Object() {Nothing, sequence, guid, reference, title, code, shortCode, kind, count, isActive, isDeleted, isLocked, isPublic}
-            rowBibRecord.ItemArray = columnValuesArray
-            Me.Rows.Add(rowBibRecord)
-            Return rowBibRecord
+            rowImpfstoffRow.ItemArray = columnValuesArray
+            Me.Rows.Add(rowImpfstoffRow)
+            Return rowImpfstoffRow
         End Function
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _

@@ -37,11 +37,11 @@ Partial Friend Class BibDataset
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
         Public Overloads Function AddRowValues(ByVal code As String, ByVal title As String, ByVal author As String, ByVal pageStart As Long, ByVal pageEnd As Long, ByVal volume As Long) As IndBerufRow
-            Dim rowBibEntry As IndBerufRow = CType(Me.NewRow,IndBerufRow)
+            Dim rowIndBerufRow As IndBerufRow = CType(Me.NewRow,IndBerufRow)
             Dim columnValuesArray() As Object = New Object() {Nothing, code, title, author, pageStart, pageEnd, volume}
-            rowBibEntry.ItemArray = columnValuesArray
-            Me.Rows.Add(rowBibEntry)
-            Return rowBibEntry
+            rowIndBerufRow.ItemArray = columnValuesArray
+            Me.Rows.Add(rowIndBerufRow)
+            Return rowIndBerufRow
         End Function
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _

@@ -23,11 +23,11 @@ Partial Friend Class BibDataset
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
         Public Function AddRow(ByVal number As Long, ByVal language As String, ByVal code As String, ByVal kind As String, ByVal title As String) As DiagnoseRow
-            Dim rowPublicationRow As DiagnoseRow = CType(Me.NewRow,DiagnoseRow)
+            Dim rowDiagnoseRow As DiagnoseRow = CType(Me.NewRow,DiagnoseRow)
             Dim columnValuesArray() As Object = New Object() {Nothing, number, language, code, kind, title}
-            rowPublicationRow.ItemArray = columnValuesArray
-            Me.Rows.Add(rowPublicationRow)
-            Return rowPublicationRow
+            rowDiagnoseRow.ItemArray = columnValuesArray
+            Me.Rows.Add(rowDiagnoseRow)
+            Return rowDiagnoseRow
         End Function
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
@@ -539,11 +539,11 @@ Partial Friend Class BibDataset
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
         Public Function AddRow(ByVal sourceId As Long, ByVal targetId As Long, ByVal position As Long, ByVal level As Long, ByVal name As String, ByVal notes As String) As IndikationRegelRow
-            Dim rowReferenceRow2 As IndikationRegelRow = CType(Me.NewRow,IndikationRegelRow)
+            Dim rowIndikationRegelRow As IndikationRegelRow = CType(Me.NewRow,IndikationRegelRow)
             Dim columnValuesArray() As Object = New Object() {Nothing, sourceId, targetId, position, level, name, notes}
-            rowReferenceRow2.ItemArray = columnValuesArray
-            Me.Rows.Add(rowReferenceRow2)
-            Return rowReferenceRow2
+            rowIndikationRegelRow.ItemArray = columnValuesArray
+            Me.Rows.Add(rowIndikationRegelRow)
+            Return rowIndikationRegelRow
         End Function
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _

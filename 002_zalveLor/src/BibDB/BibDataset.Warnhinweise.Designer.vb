@@ -240,11 +240,11 @@ Partial Friend Class BibDataset
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
         Public Overloads Function AddRow(ByVal number As Long, ByVal text As String) As WarnhinweisRow
-            Dim rowEntryRow As WarnhinweisRow = CType(Me.NewRow,WarnhinweisRow)
+            Dim rowWarnhinweisRow As WarnhinweisRow = CType(Me.NewRow,WarnhinweisRow)
             Dim columnValuesArray() As Object = New Object() {Nothing, number, text}
-            rowEntryRow.ItemArray = columnValuesArray
-            Me.Rows.Add(rowEntryRow)
-            Return rowEntryRow
+            rowWarnhinweisRow.ItemArray = columnValuesArray
+            Me.Rows.Add(rowWarnhinweisRow)
+            Return rowWarnhinweisRow
         End Function
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
