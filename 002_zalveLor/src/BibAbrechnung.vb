@@ -290,7 +290,7 @@ Public Class BibAbrechnungen
         ' The query object is disposed as soon as the table comes back; the loop below reads only
         ' the returned table.
         Using dbU As New Queries.AbrechnungQuery(cn)
-            ma = dbU.V(newKV, 0)
+            ma = dbU.GetAbrechnungen(newKV, 0)
         End Using
         '
         Dim element As BibDataset.AbrechnungRow

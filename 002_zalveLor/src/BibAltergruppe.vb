@@ -98,7 +98,7 @@ Public Class BibAltergruppen
         '++1.16.4 Refactoring
         Dim maBibAltergruppen As BibDataset.AltergruppenDataTable
         Using dbU As New Queries.AltergruppeQuery(cn)
-            maBibAltergruppen = dbU.Y()
+            maBibAltergruppen = dbU.GetAltergruppen()
         End Using
         '
         Dim element As BibDataset.AltergruppeRow

@@ -46,7 +46,7 @@ Public Class BibImpfempfehlungen
             _idCounter = 0
 
             Using dbIMP As New zalveLor.Queries.RecommendationDatabase(_connectionString)
-                qy = dbIMP.T(newOKV)
+                qy = dbIMP.GetImpfempfehlungen(newOKV)
             End Using
 
 

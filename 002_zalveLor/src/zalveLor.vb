@@ -435,7 +435,7 @@ Public Class BibReiseland
     Public Function getLandesInfo() As String
         ' A query collection is opened and disposed on every call.
         Using lcI As New Queries.cILandInfoCollection
-            Return lcI.T(Queries.cILandInfoIDs.Landesinformation, LandNumber)
+            Return lcI.GetText(Queries.cILandInfoIDs.Landesinformation, LandNumber)
         End Using
     End Function
 

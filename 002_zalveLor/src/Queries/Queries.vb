@@ -9,7 +9,7 @@ Namespace Queries
         Friend Sub New(ByVal cn As String)
             MyBase.New(cn)
         End Sub
-        Friend Function V(ByVal kv As Long, ByVal ik As Long) As BibDataset.AbrechnungenDataTable
+        Friend Function GetAbrechnungen(ByVal kv As Long, ByVal ik As Long) As BibDataset.AbrechnungenDataTable
             Dim t As New BibDataset.AbrechnungenDataTable
             Return Fill(t, t.Columns(2), kv, t.Columns(1), ik)
         End Function
@@ -23,7 +23,7 @@ Namespace Queries
         Friend Sub New(ByVal cn As String)
             MyBase.New(cn)
         End Sub
-        Friend Function Y() As BibDataset.AltergruppenDataTable
+        Friend Function GetAltergruppen() As BibDataset.AltergruppenDataTable
             Return Fill(New BibDataset.AltergruppenDataTable)
         End Function
     End Class
@@ -63,7 +63,7 @@ Namespace Queries
         Friend Sub New(ByVal cn As String)
             MyBase.New(cn)
         End Sub
-        Friend Function T(ByVal herkunft As Integer) As BibDataset.ImpfempfehlungenDataTable
+        Friend Function GetImpfempfehlungen(ByVal herkunft As Integer) As BibDataset.ImpfempfehlungenDataTable
             Dim tb As New BibDataset.ImpfempfehlungenDataTable
             Return Fill(tb, tb.Columns(2), herkunft)
         End Function
@@ -163,7 +163,7 @@ Namespace Queries
         ''' The text of the entry with the sequence number landId in the group id; "" if there is
         ''' none.
         ''' </summary>
-        Friend Function T(ByVal id As cILandInfoIDs, ByVal landId As Integer) As String
+        Friend Function GetText(ByVal id As cILandInfoIDs, ByVal landId As Integer) As String
             For Each u As TextDataset.EntryRow In Adapter.GetDataByGruppe(id)
                 If u.LfdNr = landId Then Return u.Label
             Next
