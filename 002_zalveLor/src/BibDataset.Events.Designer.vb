@@ -5,7 +5,7 @@ Partial Friend Class BibDataset
     Inherits Global.System.Data.DataSet
     
     <Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
-    Public Delegate Sub RecordRowChangeHandler(ByVal sender As Object, ByVal e As ReferenceRowChangeEvent2)
+    Public Delegate Sub ImpfempfehlungRowChangeEventHandler(ByVal sender As Object, ByVal e As ImpfempfehlungRowChangeEvent)
     
     <Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
     Public Delegate Sub KeywordRowChangeEventHandler(ByVal sender As Object, ByVal e As KeywordRowChangeEvent)
@@ -17,69 +17,69 @@ Partial Friend Class BibDataset
     Public Delegate Sub AuthorRowChangeEventHandler(ByVal sender As Object, ByVal e As LinkRowChangeEvent)
     
     <Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
-    Public Delegate Sub EntryRowChangeHandler(ByVal sender As Object, ByVal e As EntryRowChangeEvent)
+    Public Delegate Sub IndikationRowChangeEventHandler(ByVal sender As Object, ByVal e As IndikationRowChangeEvent)
     
     <Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
-    Public Delegate Sub LookupRowChangeEventHandler(ByVal sender As Object, ByVal e As LookupRowChangeEvent)
+    Public Delegate Sub ReisezielRowChangeEventHandler(ByVal sender As Object, ByVal e As ReisezielRowChangeEvent)
     
     <Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
-    Public Delegate Sub EntryRowChangeEventHandler(ByVal sender As Object, ByVal e As EntryRowChangeEvent2)
+    Public Delegate Sub FirmaRowChangeEventHandler(ByVal sender As Object, ByVal e As FirmaRowChangeEvent)
     
     <Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
-    Public Delegate Sub RowChangeEventHandler(ByVal sender As Object, ByVal e As RowChangeEvent2)
+    Public Delegate Sub ImpfungRowChangeEventHandler(ByVal sender As Object, ByVal e As ImpfungRowChangeEvent)
     
     <Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
-    Public Delegate Sub BibRow2ChangeEventHandler(ByVal sender As Object, ByVal e As BibRow2ChangeEvent)
+    Public Delegate Sub ReiselandRowChangeEventHandler(ByVal sender As Object, ByVal e As ReiselandRowChangeEvent)
     
     <Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
-    Public Delegate Sub EntryRowChangeEventHandler2(ByVal sender As Object, ByVal e As EntryRowChangeEvent3)
+    Public Delegate Sub AbrechnungRowChangeEventHandler(ByVal sender As Object, ByVal e As AbrechnungRowChangeEvent)
     
     <Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
-    Public Delegate Sub MeasurementRowChangeEventHandler(ByVal sender As Object, ByVal e As MeasurementRowChangeEvent)
+    Public Delegate Sub VersionRowChangeEventHandler(ByVal sender As Object, ByVal e As VersionRowChangeEvent)
     
     <Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
-    Public Delegate Sub BibRowChangeEventHandler(ByVal sender As Object, ByVal e As BibRowChangeEvent)
+    Public Delegate Sub ImpfstoffPackungRowChangeEventHandler(ByVal sender As Object, ByVal e As ImpfstoffPackungRowChangeEvent)
     
     <Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
-    Public Delegate Sub BibRowChangeHandler2(ByVal sender As Object, ByVal e As BibRowChangeEvent3)
+    Public Delegate Sub IndNotfallRowChangeEventHandler(ByVal sender As Object, ByVal e As IndNotfallRowChangeEvent)
     
     <Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
-    Public Delegate Sub ReferenceRowChangeEventHandler(ByVal sender As Object, ByVal e As ReferenceRow2ChangeEvent)
+    Public Delegate Sub IndikationRegelRowChangeEventHandler(ByVal sender As Object, ByVal e As IndikationRegelRowChangeEvent)
     
     <Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
-    Public Delegate Sub PublicationRowChangeEventHandler(ByVal sender As Object, ByVal e As PublicationRowChangeEvent)
+    Public Delegate Sub DiagnoseRowChangeEventHandler(ByVal sender As Object, ByVal e As DiagnoseRowChangeEvent)
     
     <Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
-    Public Delegate Sub BibTable21RowChangeEventHandler(ByVal sender As Object, ByVal e As BibTable21RowChangeEvent)
+    Public Delegate Sub GefaehrdungRowChangeEventHandler(ByVal sender As Object, ByVal e As GefaehrdungRowChangeEvent)
     
     <Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
     Public Delegate Sub RecordRowChangeEventHandler(ByVal sender As Object, ByVal e As RecordRowChangeEvent2)
     
     <Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
-    Public Delegate Sub EntryRow2ChangeEventHandler(ByVal sender As Object, ByVal e As EntryRow2ChangeEvent)
+    Public Delegate Sub WarnhinweisRowChangeEventHandler(ByVal sender As Object, ByVal e As WarnhinweisRowChangeEvent)
     
     <Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
-    Public Delegate Sub LookupRowChangeEventHandler2(ByVal sender As Object, ByVal e As RecordRowChangeEvent)
+    Public Delegate Sub AltergruppeRowChangeEventHandler(ByVal sender As Object, ByVal e As AltergruppeRowChangeEvent)
     
     <Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
-    Public Delegate Sub BibEntryRowChangeEventHandler2(ByVal sender As Object, ByVal e As BibEntryRowChangeEvent)
+    Public Delegate Sub IndBerufRowChangeEventHandler(ByVal sender As Object, ByVal e As IndBerufRowChangeEvent)
     
     <Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
-    Public Delegate Sub BibRowChangeHandler(ByVal sender As Object, ByVal e As BibRowChangeEvent2)
+    Public Delegate Sub ImpfstoffRowChangeEventHandler(ByVal sender As Object, ByVal e As ImpfstoffRowChangeEvent)
     
     <Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
-    Public Delegate Sub ReferenceRowChangeHandler(ByVal sender As Object, ByVal e As ReferenceRowChangeEvent)
+    Public Delegate Sub ImpfAbstandRowChangeEventHandler(ByVal sender As Object, ByVal e As ImpfAbstandRowChangeEvent)
     
     '''<summary>
     '''Row event argument class
     '''</summary>
     <Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
-    Public Class ReferenceRowChangeEvent2
+    Public Class ImpfempfehlungRowChangeEvent
         Inherits Global.System.EventArgs
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
-        Public Sub New(ByVal row As RecordRow2, ByVal action As Global.System.Data.DataRowAction)
+        Public Sub New(ByVal row As ImpfempfehlungRow, ByVal action As Global.System.Data.DataRowAction)
             MyBase.New
         End Sub
         
@@ -134,12 +134,12 @@ Partial Friend Class BibDataset
     '''Row event argument class
     '''</summary>
     <Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
-    Public Class EntryRowChangeEvent
+    Public Class IndikationRowChangeEvent
         Inherits Global.System.EventArgs
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
-        Public Sub New(ByVal row As EntryRow, ByVal action As Global.System.Data.DataRowAction)
+        Public Sub New(ByVal row As IndikationRow, ByVal action As Global.System.Data.DataRowAction)
             MyBase.New
         End Sub
         
@@ -149,12 +149,12 @@ Partial Friend Class BibDataset
     '''Row event argument class
     '''</summary>
     <Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
-    Public Class LookupRowChangeEvent
+    Public Class ReisezielRowChangeEvent
         Inherits Global.System.EventArgs
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
-        Public Sub New(ByVal row As LookupDataRow, ByVal action As Global.System.Data.DataRowAction)
+        Public Sub New(ByVal row As ReisezielRow, ByVal action As Global.System.Data.DataRowAction)
             MyBase.New
         End Sub
         
@@ -164,12 +164,12 @@ Partial Friend Class BibDataset
     '''Row event argument class
     '''</summary>
     <Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
-    Public Class EntryRowChangeEvent2
+    Public Class FirmaRowChangeEvent
         Inherits Global.System.EventArgs
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
-        Public Sub New(ByVal row As EntryDataRow, ByVal action As Global.System.Data.DataRowAction)
+        Public Sub New(ByVal row As FirmaRow, ByVal action As Global.System.Data.DataRowAction)
             MyBase.New
         End Sub
         
@@ -179,12 +179,12 @@ Partial Friend Class BibDataset
     '''Row event argument class
     '''</summary>
     <Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
-    Public Class RowChangeEvent2
+    Public Class ImpfungRowChangeEvent
         Inherits Global.System.EventArgs
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
-        Public Sub New(ByVal row As BibDataRow, ByVal action As Global.System.Data.DataRowAction)
+        Public Sub New(ByVal row As ImpfungRow, ByVal action As Global.System.Data.DataRowAction)
             MyBase.New
         End Sub
         
@@ -194,12 +194,12 @@ Partial Friend Class BibDataset
     '''Row event argument class
     '''</summary>
     <Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
-    Public Class BibRow2ChangeEvent
+    Public Class ReiselandRowChangeEvent
         Inherits Global.System.EventArgs
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
-        Public Sub New(ByVal row As BibRow2, ByVal action As Global.System.Data.DataRowAction)
+        Public Sub New(ByVal row As ReiselandRow, ByVal action As Global.System.Data.DataRowAction)
             MyBase.New
         End Sub
         
@@ -209,12 +209,12 @@ Partial Friend Class BibDataset
     '''Row event argument class
     '''</summary>
     <Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
-    Public Class EntryRowChangeEvent3
+    Public Class AbrechnungRowChangeEvent
         Inherits Global.System.EventArgs
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
-        Public Sub New(ByVal row As EntryRow3, ByVal action As Global.System.Data.DataRowAction)
+        Public Sub New(ByVal row As AbrechnungRow, ByVal action As Global.System.Data.DataRowAction)
             MyBase.New
         End Sub
         
@@ -224,12 +224,12 @@ Partial Friend Class BibDataset
     '''Row event argument class
     '''</summary>
     <Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
-    Public Class MeasurementRowChangeEvent
+    Public Class VersionRowChangeEvent
         Inherits Global.System.EventArgs
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
-        Public Sub New(ByVal row As MeasurementRow, ByVal action As Global.System.Data.DataRowAction)
+        Public Sub New(ByVal row As VersionRow, ByVal action As Global.System.Data.DataRowAction)
             MyBase.New
         End Sub
         
@@ -239,12 +239,12 @@ Partial Friend Class BibDataset
     '''Row event argument class
     '''</summary>
     <Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
-    Public Class BibRowChangeEvent
+    Public Class ImpfstoffPackungRowChangeEvent
         Inherits Global.System.EventArgs
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
-        Public Sub New(ByVal row As BibRow, ByVal action As Global.System.Data.DataRowAction)
+        Public Sub New(ByVal row As ImpfstoffPackungRow, ByVal action As Global.System.Data.DataRowAction)
             MyBase.New
         End Sub
         
@@ -254,12 +254,12 @@ Partial Friend Class BibDataset
     '''Row event argument class
     '''</summary>
     <Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
-    Public Class BibRowChangeEvent3
+    Public Class IndNotfallRowChangeEvent
         Inherits Global.System.EventArgs
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
-        Public Sub New(ByVal row As BibTableRow, ByVal action As Global.System.Data.DataRowAction)
+        Public Sub New(ByVal row As IndNotfallRow, ByVal action As Global.System.Data.DataRowAction)
             MyBase.New
         End Sub
         
@@ -269,12 +269,12 @@ Partial Friend Class BibDataset
     '''Row event argument class
     '''</summary>
     <Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
-    Public Class ReferenceRow2ChangeEvent
+    Public Class IndikationRegelRowChangeEvent
         Inherits Global.System.EventArgs
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
-        Public Sub New(ByVal row As ReferenceRow2, ByVal action As Global.System.Data.DataRowAction)
+        Public Sub New(ByVal row As IndikationRegelRow, ByVal action As Global.System.Data.DataRowAction)
             MyBase.New
         End Sub
         
@@ -284,12 +284,12 @@ Partial Friend Class BibDataset
     '''Row event argument class
     '''</summary>
     <Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
-    Public Class PublicationRowChangeEvent
+    Public Class DiagnoseRowChangeEvent
         Inherits Global.System.EventArgs
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
-        Public Sub New(ByVal row As PublicationRow, ByVal action As Global.System.Data.DataRowAction)
+        Public Sub New(ByVal row As DiagnoseRow, ByVal action As Global.System.Data.DataRowAction)
             MyBase.New
         End Sub
         
@@ -299,16 +299,16 @@ Partial Friend Class BibDataset
     '''Row event argument class
     '''</summary>
     <Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
-    Public Class BibTable21RowChangeEvent
+    Public Class GefaehrdungRowChangeEvent
         Inherits Global.System.EventArgs
         
-        Friend _eventRow As BibTable21Row
+        Friend _eventRow As GefaehrdungRow
         
         Friend _eventAction As Global.System.Data.DataRowAction
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
-        Public Sub New(ByVal row As BibTable21Row, ByVal action As Global.System.Data.DataRowAction)
+        Public Sub New(ByVal row As GefaehrdungRow, ByVal action As Global.System.Data.DataRowAction)
             MyBase.New
             Me._eventRow = row
             Me._eventAction = action
@@ -316,7 +316,7 @@ Partial Friend Class BibDataset
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
-        Public ReadOnly Property Row() As BibTable21Row
+        Public ReadOnly Property Row() As GefaehrdungRow
             Get
                 Return Me._eventRow
             End Get
@@ -350,12 +350,12 @@ Partial Friend Class BibDataset
     '''Row event argument class
     '''</summary>
     <Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
-    Public Class EntryRow2ChangeEvent
+    Public Class WarnhinweisRowChangeEvent
         Inherits Global.System.EventArgs
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
-        Public Sub New(ByVal row As EntryRow2, ByVal action As Global.System.Data.DataRowAction)
+        Public Sub New(ByVal row As WarnhinweisRow, ByVal action As Global.System.Data.DataRowAction)
             MyBase.New
         End Sub
         
@@ -365,16 +365,16 @@ Partial Friend Class BibDataset
     '''Row event argument class
     '''</summary>
     <Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
-    Public Class RecordRowChangeEvent
+    Public Class AltergruppeRowChangeEvent
         Inherits Global.System.EventArgs
         
-        Friend _eventRow As LookupRow
+        Friend _eventRow As AltergruppeRow
         
         Friend _eventAction As Global.System.Data.DataRowAction
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
-        Public Sub New(ByVal row As LookupRow, ByVal action As Global.System.Data.DataRowAction)
+        Public Sub New(ByVal row As AltergruppeRow, ByVal action As Global.System.Data.DataRowAction)
             MyBase.New
             Me._eventRow = row
             Me._eventAction = action
@@ -382,7 +382,7 @@ Partial Friend Class BibDataset
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
-        Public ReadOnly Property Row() As LookupRow
+        Public ReadOnly Property Row() As AltergruppeRow
             Get
                 Return Me._eventRow
             End Get
@@ -401,12 +401,12 @@ Partial Friend Class BibDataset
     '''Row event argument class
     '''</summary>
     <Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
-    Public Class BibEntryRowChangeEvent
+    Public Class IndBerufRowChangeEvent
         Inherits Global.System.EventArgs
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
-        Public Sub New(ByVal row As BibEntryRow2, ByVal action As Global.System.Data.DataRowAction)
+        Public Sub New(ByVal row As IndBerufRow, ByVal action As Global.System.Data.DataRowAction)
             MyBase.New
         End Sub
         
@@ -416,12 +416,12 @@ Partial Friend Class BibDataset
     '''Row event argument class
     '''</summary>
     <Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
-    Public Class BibRowChangeEvent2
+    Public Class ImpfstoffRowChangeEvent
         Inherits Global.System.EventArgs
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
-        Public Sub New(ByVal row As BibRecord, ByVal action As Global.System.Data.DataRowAction)
+        Public Sub New(ByVal row As ImpfstoffRow, ByVal action As Global.System.Data.DataRowAction)
             MyBase.New
         End Sub
         
@@ -431,12 +431,12 @@ Partial Friend Class BibDataset
     '''Row event argument class
     '''</summary>
     <Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
-    Public Class ReferenceRowChangeEvent
+    Public Class ImpfAbstandRowChangeEvent
         Inherits Global.System.EventArgs
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
-        Public Sub New(ByVal row As ReferenceRow, ByVal action As Global.System.Data.DataRowAction)
+        Public Sub New(ByVal row As ImpfAbstandRow, ByVal action As Global.System.Data.DataRowAction)
             MyBase.New
         End Sub
         

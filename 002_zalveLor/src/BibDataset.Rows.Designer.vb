@@ -7,16 +7,16 @@ Partial Friend Class BibDataset
     '''<summary>
     '''Represents strongly named DataRow class.
     '''</summary>
-    Partial Public Class EntryRow3
+    Partial Public Class AbrechnungRow
         Inherits Global.System.Data.DataRow
         
-        Friend TypedTable As BibTable01
+        Friend TypedTable As AbrechnungenDataTable
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
         Friend Sub New(ByVal rb As Global.System.Data.DataRowBuilder)
             MyBase.New(rb)
-            Me.TypedTable = CType(Me.Table,BibTable01)
+            Me.TypedTable = CType(Me.Table,AbrechnungenDataTable)
         End Sub
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
@@ -244,16 +244,16 @@ Partial Friend Class BibDataset
     '''<summary>
     '''Represents strongly named DataRow class.
     '''</summary>
-    Partial Public Class LookupRow
+    Partial Public Class AltergruppeRow
         Inherits Global.System.Data.DataRow
         
-        Friend TypedTable As BibTable02
+        Friend TypedTable As AltergruppenDataTable
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
         Friend Sub New(ByVal rb As Global.System.Data.DataRowBuilder)
             MyBase.New(rb)
-            Me.TypedTable = CType(Me.Table,BibTable02)
+            Me.TypedTable = CType(Me.Table,AltergruppenDataTable)
         End Sub
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
@@ -305,16 +305,16 @@ Partial Friend Class BibDataset
     '''<summary>
     '''Represents strongly named DataRow class.
     '''</summary>
-    Partial Public Class MeasurementRow
+    Partial Public Class VersionRow
         Inherits Global.System.Data.DataRow
         
-        Friend TypedTable As BibTable03
+        Friend TypedTable As VersionenDataTable
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
         Friend Sub New(ByVal rb As Global.System.Data.DataRowBuilder)
             MyBase.New(rb)
-            Me.TypedTable = CType(Me.Table,BibTable03)
+            Me.TypedTable = CType(Me.Table,VersionenDataTable)
         End Sub
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
@@ -344,7 +344,7 @@ Partial Friend Class BibDataset
     '''<summary>
     '''Represents strongly named DataRow class.
     '''</summary>
-    Partial Public Class BibEntryRow2
+    Partial Public Class IndBerufRow
         Inherits Global.System.Data.DataRow
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
@@ -430,16 +430,16 @@ Partial Friend Class BibDataset
     '''<summary>
     '''Represents strongly named DataRow class.
     '''</summary>
-    Partial Public Class ReferenceRow
+    Partial Public Class ImpfAbstandRow
         Inherits Global.System.Data.DataRow
         
-        Friend TypedTable As BibTable08
+        Friend TypedTable As ImpfAbstaendeDataTable
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
         Friend Sub New(ByVal rb As Global.System.Data.DataRowBuilder)
             MyBase.New(rb)
-            Me.TypedTable = CType(Me.Table,BibTable08)
+            Me.TypedTable = CType(Me.Table,ImpfAbstaendeDataTable)
         End Sub
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
@@ -480,7 +480,7 @@ Partial Friend Class BibDataset
     '''<summary>
     '''Represents strongly named DataRow class.
     '''</summary>
-    Partial Public Class LookupDataRow
+    Partial Public Class ReisezielRow
         Inherits Global.System.Data.DataRow
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
@@ -494,16 +494,16 @@ Partial Friend Class BibDataset
     '''<summary>
     '''Represents strongly named DataRow class.
     '''</summary>
-    Partial Public Class BibTable21Row
+    Partial Public Class GefaehrdungRow
         Inherits Global.System.Data.DataRow
         
-        Friend TypedTable As BibTable21
+        Friend TypedTable As GefaehrdungenDataTable
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
         Friend Sub New(ByVal rb As Global.System.Data.DataRowBuilder)
             MyBase.New(rb)
-            Me.TypedTable = CType(Me.Table,BibTable21)
+            Me.TypedTable = CType(Me.Table,GefaehrdungenDataTable)
         End Sub
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
@@ -522,7 +522,7 @@ Partial Friend Class BibDataset
     '''<summary>
     '''Represents strongly named DataRow class.
     '''</summary>
-    Partial Public Class BibTableRow
+    Partial Public Class IndNotfallRow
         Inherits Global.System.Data.DataRow
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
@@ -547,7 +547,7 @@ Partial Friend Class BibDataset
         
     End Class
     
-    Partial Public Class RecordRow2
+    Partial Public Class ImpfempfehlungRow
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
@@ -562,7 +562,7 @@ Partial Friend Class BibDataset
         
     End Class
     
-    Partial Public Class ReferenceRow2
+    Partial Public Class IndikationRegelRow
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _

@@ -283,8 +283,8 @@ Partial Friend Class BibDataset
     '''<summary>
     '''Represents the strongly named DataTable class.
     '''</summary>
-    Partial Public Class BibTable08
-        Inherits Global.System.Data.TypedTableBase(Of ReferenceRow)
+    Partial Public Class ImpfAbstaendeDataTable
+        Inherits Global.System.Data.TypedTableBase(Of ImpfAbstandRow)
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
@@ -315,18 +315,18 @@ Partial Friend Class BibDataset
         End Sub
         
         <Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
-        Public Shadows Event RowChanging As ReferenceRowChangeHandler
+        Public Shadows Event RowChanging As ImpfAbstandRowChangeEventHandler
         
         <Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
-        Public Shadows Event RowChanged As ReferenceRowChangeHandler
+        Public Shadows Event RowChanged As ImpfAbstandRowChangeEventHandler
         
     End Class
     
     '''<summary>
     '''Represents the strongly named DataTable class.
     '''</summary>
-    Partial Public Class BibTable15
-        Inherits Global.System.Data.TypedTableBase(Of LookupDataRow)
+    Partial Public Class ReisezieleDataTable
+        Inherits Global.System.Data.TypedTableBase(Of ReisezielRow)
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
@@ -357,24 +357,24 @@ Partial Friend Class BibDataset
         End Sub
         
         <Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
-        Public Shadows Event RowChanging As LookupRowChangeEventHandler
+        Public Shadows Event RowChanging As ReisezielRowChangeEventHandler
         
         <Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
-        Public Shadows Event RowChanged As LookupRowChangeEventHandler
+        Public Shadows Event RowChanged As ReisezielRowChangeEventHandler
         
         <Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
-        Public Shadows Event RowDeleting As LookupRowChangeEventHandler
+        Public Shadows Event RowDeleting As ReisezielRowChangeEventHandler
         
         <Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
-        Public Shadows Event RowDeleted As LookupRowChangeEventHandler
+        Public Shadows Event RowDeleted As ReisezielRowChangeEventHandler
         
     End Class
     
     '''<summary>
     '''Represents the strongly named DataTable class.
     '''</summary>
-    Partial Public Class BibTable16
-        Inherits Global.System.Data.TypedTableBase(Of EntryDataRow)
+    Partial Public Class FirmenDataTable
+        Inherits Global.System.Data.TypedTableBase(Of FirmaRow)
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
@@ -412,13 +412,13 @@ Partial Friend Class BibDataset
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
         Protected Overrides Function NewRowFromBuilder(ByVal builder As Global.System.Data.DataRowBuilder) As Global.System.Data.DataRow
-            Return New EntryDataRow(builder)
+            Return New FirmaRow(builder)
         End Function
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
         Protected Overrides Function GetRowType() As Global.System.Type
-            Return GetType(EntryDataRow)
+            Return GetType(FirmaRow)
         End Function
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
@@ -426,7 +426,7 @@ Partial Friend Class BibDataset
         Protected Overrides Sub OnRowChanged(ByVal e As Global.System.Data.DataRowChangeEventArgs)
             MyBase.OnRowChanged(e)
             If (Not (Me.RowChangedEvent) Is Nothing) Then
-                RaiseEvent RowChanged(Me, New EntryRowChangeEvent2(CType(e.Row,EntryDataRow), e.Action))
+                RaiseEvent RowChanged(Me, New FirmaRowChangeEvent(CType(e.Row,FirmaRow), e.Action))
             End If
         End Sub
         
@@ -435,7 +435,7 @@ Partial Friend Class BibDataset
         Protected Overrides Sub OnRowChanging(ByVal e As Global.System.Data.DataRowChangeEventArgs)
             MyBase.OnRowChanging(e)
             If (Not (Me.RowChangingEvent) Is Nothing) Then
-                RaiseEvent RowChanging(Me, New EntryRowChangeEvent2(CType(e.Row,EntryDataRow), e.Action))
+                RaiseEvent RowChanging(Me, New FirmaRowChangeEvent(CType(e.Row,FirmaRow), e.Action))
             End If
         End Sub
         
@@ -444,7 +444,7 @@ Partial Friend Class BibDataset
         Protected Overrides Sub OnRowDeleted(ByVal e As Global.System.Data.DataRowChangeEventArgs)
             MyBase.OnRowDeleted(e)
             If (Not (Me.RowDeletedEvent) Is Nothing) Then
-                RaiseEvent RowDeleted(Me, New EntryRowChangeEvent2(CType(e.Row,EntryDataRow), e.Action))
+                RaiseEvent RowDeleted(Me, New FirmaRowChangeEvent(CType(e.Row,FirmaRow), e.Action))
             End If
         End Sub
         
@@ -453,7 +453,7 @@ Partial Friend Class BibDataset
         Protected Overrides Sub OnRowDeleting(ByVal e As Global.System.Data.DataRowChangeEventArgs)
             MyBase.OnRowDeleting(e)
             If (Not (Me.RowDeletingEvent) Is Nothing) Then
-                RaiseEvent RowDeleting(Me, New EntryRowChangeEvent2(CType(e.Row,EntryDataRow), e.Action))
+                RaiseEvent RowDeleting(Me, New FirmaRowChangeEvent(CType(e.Row,FirmaRow), e.Action))
             End If
         End Sub
         
@@ -462,19 +462,19 @@ Partial Friend Class BibDataset
     '''<summary>
     '''Represents the strongly named DataTable class.
     '''</summary>
-    Partial Public Class BibTable20
-        Inherits Global.System.Data.TypedTableBase(Of ReferenceRow2)
+    Partial Public Class IndikationRegelnDataTable
+        Inherits Global.System.Data.TypedTableBase(Of IndikationRegelRow)
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
         Protected Overrides Function NewRowFromBuilder(ByVal builder As Global.System.Data.DataRowBuilder) As Global.System.Data.DataRow
-            Return New ReferenceRow2(builder)
+            Return New IndikationRegelRow(builder)
         End Function
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
         Protected Overrides Function GetRowType() As Global.System.Type
-            Return GetType(ReferenceRow2)
+            Return GetType(IndikationRegelRow)
         End Function
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
@@ -482,7 +482,7 @@ Partial Friend Class BibDataset
         Protected Overrides Sub OnRowChanged(ByVal e As Global.System.Data.DataRowChangeEventArgs)
             MyBase.OnRowChanged(e)
             If (Not (Me.RowChangedEvent) Is Nothing) Then
-                RaiseEvent RowChanged(Me, New ReferenceRow2ChangeEvent(CType(e.Row,ReferenceRow2), e.Action))
+                RaiseEvent RowChanged(Me, New IndikationRegelRowChangeEvent(CType(e.Row,IndikationRegelRow), e.Action))
             End If
         End Sub
         
@@ -491,7 +491,7 @@ Partial Friend Class BibDataset
         Protected Overrides Sub OnRowChanging(ByVal e As Global.System.Data.DataRowChangeEventArgs)
             MyBase.OnRowChanging(e)
             If (Not (Me.RowChangingEvent) Is Nothing) Then
-                RaiseEvent RowChanging(Me, New ReferenceRow2ChangeEvent(CType(e.Row,ReferenceRow2), e.Action))
+                RaiseEvent RowChanging(Me, New IndikationRegelRowChangeEvent(CType(e.Row,IndikationRegelRow), e.Action))
             End If
         End Sub
         
@@ -500,7 +500,7 @@ Partial Friend Class BibDataset
         Protected Overrides Sub OnRowDeleted(ByVal e As Global.System.Data.DataRowChangeEventArgs)
             MyBase.OnRowDeleted(e)
             If (Not (Me.RowDeletedEvent) Is Nothing) Then
-                RaiseEvent RowDeleted(Me, New ReferenceRow2ChangeEvent(CType(e.Row,ReferenceRow2), e.Action))
+                RaiseEvent RowDeleted(Me, New IndikationRegelRowChangeEvent(CType(e.Row,IndikationRegelRow), e.Action))
             End If
         End Sub
         
@@ -509,7 +509,7 @@ Partial Friend Class BibDataset
         Protected Overrides Sub OnRowDeleting(ByVal e As Global.System.Data.DataRowChangeEventArgs)
             MyBase.OnRowDeleting(e)
             If (Not (Me.RowDeletingEvent) Is Nothing) Then
-                RaiseEvent RowDeleting(Me, New ReferenceRow2ChangeEvent(CType(e.Row,ReferenceRow2), e.Action))
+                RaiseEvent RowDeleting(Me, New IndikationRegelRowChangeEvent(CType(e.Row,IndikationRegelRow), e.Action))
             End If
         End Sub
         
@@ -518,8 +518,8 @@ Partial Friend Class BibDataset
     '''<summary>
     '''Represents the strongly named DataTable class.
     '''</summary>
-    Partial Public Class BibTable21
-        Inherits Global.System.Data.TypedTableBase(Of BibTable21Row)
+    Partial Public Class GefaehrdungenDataTable
+        Inherits Global.System.Data.TypedTableBase(Of GefaehrdungRow)
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
@@ -550,14 +550,14 @@ Partial Friend Class BibDataset
         End Sub
         
         <Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
-        Public Shadows Custom Event RowChanging As BibTable21RowChangeEventHandler
-            AddHandler(ByVal value As BibTable21RowChangeEventHandler)
-                Me._changingHandler = CType(Global.System.Delegate.Combine(Me._changingHandler, value),BibTable21RowChangeEventHandler)
+        Public Shadows Custom Event RowChanging As GefaehrdungRowChangeEventHandler
+            AddHandler(ByVal value As GefaehrdungRowChangeEventHandler)
+                Me._changingHandler = CType(Global.System.Delegate.Combine(Me._changingHandler, value),GefaehrdungRowChangeEventHandler)
             End AddHandler
-            RemoveHandler(ByVal value As BibTable21RowChangeEventHandler)
-                Me._changingHandler = CType(Global.System.Delegate.Remove(Me._changingHandler, value),BibTable21RowChangeEventHandler)
+            RemoveHandler(ByVal value As GefaehrdungRowChangeEventHandler)
+                Me._changingHandler = CType(Global.System.Delegate.Remove(Me._changingHandler, value),GefaehrdungRowChangeEventHandler)
             End RemoveHandler
-            RaiseEvent(ByVal sender As Object, ByVal e As BibTable21RowChangeEvent)
+            RaiseEvent(ByVal sender As Object, ByVal e As GefaehrdungRowChangeEvent)
                 If (Not (Me._changingHandler) Is Nothing) Then
                     Me._changingHandler.Invoke(sender, e)
                 End If
@@ -565,14 +565,14 @@ Partial Friend Class BibDataset
         End Event
         
         <Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
-        Public Shadows Custom Event RowChanged As BibTable21RowChangeEventHandler
-            AddHandler(ByVal value As BibTable21RowChangeEventHandler)
-                Me._changedHandler = CType(Global.System.Delegate.Combine(Me._changedHandler, value),BibTable21RowChangeEventHandler)
+        Public Shadows Custom Event RowChanged As GefaehrdungRowChangeEventHandler
+            AddHandler(ByVal value As GefaehrdungRowChangeEventHandler)
+                Me._changedHandler = CType(Global.System.Delegate.Combine(Me._changedHandler, value),GefaehrdungRowChangeEventHandler)
             End AddHandler
-            RemoveHandler(ByVal value As BibTable21RowChangeEventHandler)
-                Me._changedHandler = CType(Global.System.Delegate.Remove(Me._changedHandler, value),BibTable21RowChangeEventHandler)
+            RemoveHandler(ByVal value As GefaehrdungRowChangeEventHandler)
+                Me._changedHandler = CType(Global.System.Delegate.Remove(Me._changedHandler, value),GefaehrdungRowChangeEventHandler)
             End RemoveHandler
-            RaiseEvent(ByVal sender As Object, ByVal e As BibTable21RowChangeEvent)
+            RaiseEvent(ByVal sender As Object, ByVal e As GefaehrdungRowChangeEvent)
                 If (Not (Me._changedHandler) Is Nothing) Then
                     Me._changedHandler.Invoke(sender, e)
                 End If
@@ -580,14 +580,14 @@ Partial Friend Class BibDataset
         End Event
         
         <Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
-        Public Shadows Custom Event RowDeleting As BibTable21RowChangeEventHandler
-            AddHandler(ByVal value As BibTable21RowChangeEventHandler)
-                Me._deletingHandler = CType(Global.System.Delegate.Combine(Me._deletingHandler, value),BibTable21RowChangeEventHandler)
+        Public Shadows Custom Event RowDeleting As GefaehrdungRowChangeEventHandler
+            AddHandler(ByVal value As GefaehrdungRowChangeEventHandler)
+                Me._deletingHandler = CType(Global.System.Delegate.Combine(Me._deletingHandler, value),GefaehrdungRowChangeEventHandler)
             End AddHandler
-            RemoveHandler(ByVal value As BibTable21RowChangeEventHandler)
-                Me._deletingHandler = CType(Global.System.Delegate.Remove(Me._deletingHandler, value),BibTable21RowChangeEventHandler)
+            RemoveHandler(ByVal value As GefaehrdungRowChangeEventHandler)
+                Me._deletingHandler = CType(Global.System.Delegate.Remove(Me._deletingHandler, value),GefaehrdungRowChangeEventHandler)
             End RemoveHandler
-            RaiseEvent(ByVal sender As Object, ByVal e As BibTable21RowChangeEvent)
+            RaiseEvent(ByVal sender As Object, ByVal e As GefaehrdungRowChangeEvent)
                 If (Not (Me._deletingHandler) Is Nothing) Then
                     Me._deletingHandler.Invoke(sender, e)
                 End If
@@ -595,14 +595,14 @@ Partial Friend Class BibDataset
         End Event
         
         <Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
-        Public Shadows Custom Event RowDeleted As BibTable21RowChangeEventHandler
-            AddHandler(ByVal value As BibTable21RowChangeEventHandler)
-                Me._deletedHandler = CType(Global.System.Delegate.Combine(Me._deletedHandler, value),BibTable21RowChangeEventHandler)
+        Public Shadows Custom Event RowDeleted As GefaehrdungRowChangeEventHandler
+            AddHandler(ByVal value As GefaehrdungRowChangeEventHandler)
+                Me._deletedHandler = CType(Global.System.Delegate.Combine(Me._deletedHandler, value),GefaehrdungRowChangeEventHandler)
             End AddHandler
-            RemoveHandler(ByVal value As BibTable21RowChangeEventHandler)
-                Me._deletedHandler = CType(Global.System.Delegate.Remove(Me._deletedHandler, value),BibTable21RowChangeEventHandler)
+            RemoveHandler(ByVal value As GefaehrdungRowChangeEventHandler)
+                Me._deletedHandler = CType(Global.System.Delegate.Remove(Me._deletedHandler, value),GefaehrdungRowChangeEventHandler)
             End RemoveHandler
-            RaiseEvent(ByVal sender As Object, ByVal e As BibTable21RowChangeEvent)
+            RaiseEvent(ByVal sender As Object, ByVal e As GefaehrdungRowChangeEvent)
                 If (Not (Me._deletedHandler) Is Nothing) Then
                     Me._deletedHandler.Invoke(sender, e)
                 End If
@@ -611,7 +611,7 @@ Partial Friend Class BibDataset
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
-        Public Sub AddEntryRow(ByVal row As BibTable21Row)
+        Public Sub AddEntryRow(ByVal row As GefaehrdungRow)
             Me.Rows.Add(row)
         End Sub
         
@@ -620,8 +620,8 @@ Partial Friend Class BibDataset
     '''<summary>
     '''Represents the strongly named DataTable class.
     '''</summary>
-    Partial Public Class BibTable
-        Inherits Global.System.Data.TypedTableBase(Of BibTableRow)
+    Partial Public Class IndNotfaelleDataTable
+        Inherits Global.System.Data.TypedTableBase(Of IndNotfallRow)
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _

@@ -32,8 +32,8 @@ Public Class BibImpfempfehlungen
     End Sub
 
     Private Sub load(newOKV As Integer)
-        Dim qy As BibTable09
-        Dim qx As RecordRow2
+        Dim qy As ImpfempfehlungenDataTable
+        Dim qx As ImpfempfehlungRow
 
         Dim newImpfempfehlung As BibImpfempfehlung
 
@@ -46,7 +46,7 @@ Public Class BibImpfempfehlungen
             _idCounter = 0
 
             Using dbIMP As New zalveLor.Queries.RecommendationDatabase(_connectionString)
-                qy = dbIMP.T(newOKV)
+                qy = dbIMP.GetImpfempfehlungen(newOKV)
             End Using
 
 

@@ -14,23 +14,23 @@ Imports zalveLor
 Partial Friend Class BibDataset
     Inherits Global.System.Data.DataSet
     
-    Friend _table01 As BibTable01
+    Friend _abrechnungen As AbrechnungenDataTable
     
-    Friend _table02 As BibTable02
+    Friend _altergruppen As AltergruppenDataTable
     
-    Friend _table03 As BibTable03
+    Friend _versionen As VersionenDataTable
     
-    Friend _table04 As BibEntryTable2
+    Friend _indBerufe As IndBerufeDataTable
     
     Friend _table05 As BibTable05
     
     Friend _table06 As BibTable06
     
-    Friend _table07 As BibDataTable
+    Friend _impfstoffPackungen As ImpfstoffPackungenDataTable
     
-    Friend _table08 As BibTable08
+    Friend _impfAbstaende As ImpfAbstaendeDataTable
     
-    Friend _table09 As BibTable09
+    Friend _impfempfehlungen As ImpfempfehlungenDataTable
     
     Friend _table10 As BibTable10
     
@@ -38,33 +38,33 @@ Partial Friend Class BibDataset
     
     Friend _table12 As AuthorTable
     
-    Friend _table13 As BibTable13
+    Friend _indikationen As IndikationenDataTable
     
     Friend _table14 As BibTable14
     
-    Friend _table15 As BibTable15
+    Friend _reiseziele As ReisezieleDataTable
     
-    Friend _table16 As BibTable16
+    Friend _firmen As FirmenDataTable
     
     Friend _table17 As AnyContentTable
     
-    Friend _table18 As BibTable18
+    Friend _warnhinweise As WarnhinweiseDataTable
     
-    Friend _table19 As BibTable19
+    Friend _diagnosen As DiagnosenDataTable
     
-    Friend _table20 As BibTable20
+    Friend _indikationRegeln As IndikationRegelnDataTable
     
-    Friend _table21 As BibTable21
+    Friend _gefaehrdungen As GefaehrdungenDataTable
     
-    Friend _table22 As BibDataTable2
+    Friend _impfstoffe As ImpfstoffeDataTable
     
-    Friend _table23 As BibColumnIndex
+    Friend _impfungen As ImpfungenDataTable
     
     Friend _table24 As BibRecordTable
     
-    Friend _table25 As BibTable
+    Friend _indNotfaelle As IndNotfaelleDataTable
     
-    Friend _table26 As BibColumnIndex2
+    Friend _reiselaender As ReiselaenderDataTable
     
     Friend _schemaMode As Global.System.Data.SchemaSerializationMode = Global.System.Data.SchemaSerializationMode.IncludeSchema
     
@@ -84,9 +84,9 @@ Partial Friend Class BibDataset
      Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0"),  _
      Global.System.ComponentModel.Browsable(false),  _
      Global.System.ComponentModel.DesignerSerializationVisibility(Global.System.ComponentModel.DesignerSerializationVisibility.Content)>  _
-    Public ReadOnly Property metadata() As BibTable01
+    Public ReadOnly Property Abrechnungen() As AbrechnungenDataTable
         Get
-            Return Me._table01
+            Return Me._abrechnungen
         End Get
     End Property
     
@@ -94,9 +94,9 @@ Partial Friend Class BibDataset
      Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0"),  _
      Global.System.ComponentModel.Browsable(false),  _
      Global.System.ComponentModel.DesignerSerializationVisibility(Global.System.ComponentModel.DesignerSerializationVisibility.Content)>  _
-    Public ReadOnly Property overridenames() As BibTable02
+    Public ReadOnly Property Altergruppen() As AltergruppenDataTable
         Get
-            Return Me._table02
+            Return Me._altergruppen
         End Get
     End Property
     
@@ -104,9 +104,9 @@ Partial Friend Class BibDataset
      Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0"),  _
      Global.System.ComponentModel.Browsable(false),  _
      Global.System.ComponentModel.DesignerSerializationVisibility(Global.System.ComponentModel.DesignerSerializationVisibility.Content)>  _
-    Public ReadOnly Property references() As BibTable03
+    Public ReadOnly Property Versionen() As VersionenDataTable
         Get
-            Return Me._table03
+            Return Me._versionen
         End Get
     End Property
     
@@ -114,9 +114,9 @@ Partial Friend Class BibDataset
      Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0"),  _
      Global.System.ComponentModel.Browsable(false),  _
      Global.System.ComponentModel.DesignerSerializationVisibility(Global.System.ComponentModel.DesignerSerializationVisibility.Content)>  _
-    Public ReadOnly Property author() As BibEntryTable2
+    Public ReadOnly Property IndBerufe() As IndBerufeDataTable
         Get
-            Return Me._table04
+            Return Me._indBerufe
         End Get
     End Property
     
@@ -144,9 +144,9 @@ Partial Friend Class BibDataset
      Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0"),  _
      Global.System.ComponentModel.Browsable(false),  _
      Global.System.ComponentModel.DesignerSerializationVisibility(Global.System.ComponentModel.DesignerSerializationVisibility.Content)>  _
-    Public ReadOnly Property books() As BibDataTable
+    Public ReadOnly Property ImpfstoffPackungen() As ImpfstoffPackungenDataTable
         Get
-            Return Me._table07
+            Return Me._impfstoffPackungen
         End Get
     End Property
     
@@ -154,9 +154,9 @@ Partial Friend Class BibDataset
      Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0"),  _
      Global.System.ComponentModel.Browsable(false),  _
      Global.System.ComponentModel.DesignerSerializationVisibility(Global.System.ComponentModel.DesignerSerializationVisibility.Content)>  _
-    Public ReadOnly Property textbooks() As BibTable08
+    Public ReadOnly Property ImpfAbstaende() As ImpfAbstaendeDataTable
         Get
-            Return Me._table08
+            Return Me._impfAbstaende
         End Get
     End Property
     
@@ -164,9 +164,9 @@ Partial Friend Class BibDataset
      Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0"),  _
      Global.System.ComponentModel.Browsable(false),  _
      Global.System.ComponentModel.DesignerSerializationVisibility(Global.System.ComponentModel.DesignerSerializationVisibility.Content)>  _
-    Public ReadOnly Property reviewbooks() As BibTable09
+    Public ReadOnly Property Impfempfehlungen() As ImpfempfehlungenDataTable
         Get
-            Return Me._table09
+            Return Me._impfempfehlungen
         End Get
     End Property
     
@@ -204,9 +204,9 @@ Partial Friend Class BibDataset
      Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0"),  _
      Global.System.ComponentModel.Browsable(false),  _
      Global.System.ComponentModel.DesignerSerializationVisibility(Global.System.ComponentModel.DesignerSerializationVisibility.Content)>  _
-    Public ReadOnly Property phdtheses() As BibTable13
+    Public ReadOnly Property Indikationen() As IndikationenDataTable
         Get
-            Return Me._table13
+            Return Me._indikationen
         End Get
     End Property
     
@@ -224,9 +224,9 @@ Partial Friend Class BibDataset
      Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0"),  _
      Global.System.ComponentModel.Browsable(false),  _
      Global.System.ComponentModel.DesignerSerializationVisibility(Global.System.ComponentModel.DesignerSerializationVisibility.Content)>  _
-    Public ReadOnly Property proceedings() As BibTable15
+    Public ReadOnly Property Reiseziele() As ReisezieleDataTable
         Get
-            Return Me._table15
+            Return Me._reiseziele
         End Get
     End Property
     
@@ -234,9 +234,9 @@ Partial Friend Class BibDataset
      Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0"),  _
      Global.System.ComponentModel.Browsable(false),  _
      Global.System.ComponentModel.DesignerSerializationVisibility(Global.System.ComponentModel.DesignerSerializationVisibility.Content)>  _
-    Public ReadOnly Property conferencepaper() As BibTable16
+    Public ReadOnly Property Firmen() As FirmenDataTable
         Get
-            Return Me._table16
+            Return Me._firmen
         End Get
     End Property
     
@@ -254,9 +254,9 @@ Partial Friend Class BibDataset
      Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0"),  _
      Global.System.ComponentModel.Browsable(false),  _
      Global.System.ComponentModel.DesignerSerializationVisibility(Global.System.ComponentModel.DesignerSerializationVisibility.Content)>  _
-    Public ReadOnly Property unpublisheditems() As BibTable18
+    Public ReadOnly Property Warnhinweise() As WarnhinweiseDataTable
         Get
-            Return Me._table18
+            Return Me._warnhinweise
         End Get
     End Property
     
@@ -264,9 +264,9 @@ Partial Friend Class BibDataset
      Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0"),  _
      Global.System.ComponentModel.Browsable(false),  _
      Global.System.ComponentModel.DesignerSerializationVisibility(Global.System.ComponentModel.DesignerSerializationVisibility.Content)>  _
-    Public ReadOnly Property techreports() As BibTable19
+    Public ReadOnly Property Diagnosen() As DiagnosenDataTable
         Get
-            Return Me._table19
+            Return Me._diagnosen
         End Get
     End Property
     
@@ -274,9 +274,9 @@ Partial Friend Class BibDataset
      Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0"),  _
      Global.System.ComponentModel.Browsable(false),  _
      Global.System.ComponentModel.DesignerSerializationVisibility(Global.System.ComponentModel.DesignerSerializationVisibility.Content)>  _
-    Public ReadOnly Property articles() As BibTable20
+    Public ReadOnly Property IndikationRegeln() As IndikationRegelnDataTable
         Get
-            Return Me._table20
+            Return Me._indikationRegeln
         End Get
     End Property
     
@@ -284,9 +284,9 @@ Partial Friend Class BibDataset
      Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0"),  _
      Global.System.ComponentModel.Browsable(false),  _
      Global.System.ComponentModel.DesignerSerializationVisibility(Global.System.ComponentModel.DesignerSerializationVisibility.Content)>  _
-    Public ReadOnly Property newspaperarticles() As BibTable21
+    Public ReadOnly Property Gefaehrdungen() As GefaehrdungenDataTable
         Get
-            Return Me._table21
+            Return Me._gefaehrdungen
         End Get
     End Property
     
@@ -294,9 +294,9 @@ Partial Friend Class BibDataset
      Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0"),  _
      Global.System.ComponentModel.Browsable(false),  _
      Global.System.ComponentModel.DesignerSerializationVisibility(Global.System.ComponentModel.DesignerSerializationVisibility.Content)>  _
-    Public ReadOnly Property magazinearticles() As BibDataTable2
+    Public ReadOnly Property Impfstoffe() As ImpfstoffeDataTable
         Get
-            Return Me._table22
+            Return Me._impfstoffe
         End Get
     End Property
     
@@ -304,9 +304,9 @@ Partial Friend Class BibDataset
      Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0"),  _
      Global.System.ComponentModel.Browsable(false),  _
      Global.System.ComponentModel.DesignerSerializationVisibility(Global.System.ComponentModel.DesignerSerializationVisibility.Content)>  _
-    Public ReadOnly Property attachedfiles() As BibColumnIndex
+    Public ReadOnly Property Impfungen() As ImpfungenDataTable
         Get
-            Return Me._table23
+            Return Me._impfungen
         End Get
     End Property
     
@@ -324,9 +324,9 @@ Partial Friend Class BibDataset
      Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0"),  _
      Global.System.ComponentModel.Browsable(false),  _
      Global.System.ComponentModel.DesignerSerializationVisibility(Global.System.ComponentModel.DesignerSerializationVisibility.Content)>  _
-    Public ReadOnly Property patents() As BibTable
+    Public ReadOnly Property IndNotfaelle() As IndNotfaelleDataTable
         Get
-            Return Me._table25
+            Return Me._indNotfaelle
         End Get
     End Property
     
@@ -334,9 +334,9 @@ Partial Friend Class BibDataset
      Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0"),  _
      Global.System.ComponentModel.Browsable(false),  _
      Global.System.ComponentModel.DesignerSerializationVisibility(Global.System.ComponentModel.DesignerSerializationVisibility.Content)>  _
-    Public ReadOnly Property standards() As BibColumnIndex2
+    Public ReadOnly Property Reiselaender() As ReiselaenderDataTable
         Get
-            Return Me._table26
+            Return Me._reiselaender
         End Get
     End Property
     
@@ -408,16 +408,16 @@ Partial Friend Class BibDataset
             Dim ds As Global.System.Data.DataSet = New Global.System.Data.DataSet()
             ds.ReadXml(reader)
             If (Not (ds.Tables(Global.ResourceStrings.GetResourceString(4))) Is Nothing) Then
-                MyBase.Tables.Add(New BibTable01(ds.Tables(Global.ResourceStrings.GetResourceString(4))))
+                MyBase.Tables.Add(New AbrechnungenDataTable(ds.Tables(Global.ResourceStrings.GetResourceString(4))))
             End If
             If (Not (ds.Tables(Global.ResourceStrings.GetResourceString(31))) Is Nothing) Then
-                MyBase.Tables.Add(New BibTable02(ds.Tables(Global.ResourceStrings.GetResourceString(31))))
+                MyBase.Tables.Add(New AltergruppenDataTable(ds.Tables(Global.ResourceStrings.GetResourceString(31))))
             End If
             If (Not (ds.Tables(Global.ResourceStrings.GetResourceString(37))) Is Nothing) Then
-                MyBase.Tables.Add(New BibTable03(ds.Tables(Global.ResourceStrings.GetResourceString(37))))
+                MyBase.Tables.Add(New VersionenDataTable(ds.Tables(Global.ResourceStrings.GetResourceString(37))))
             End If
             If (Not (ds.Tables(Global.ResourceStrings.GetResourceString(43))) Is Nothing) Then
-                MyBase.Tables.Add(New BibEntryTable2(ds.Tables(Global.ResourceStrings.GetResourceString(43))))
+                MyBase.Tables.Add(New IndBerufeDataTable(ds.Tables(Global.ResourceStrings.GetResourceString(43))))
             End If
             If (Not (ds.Tables(Global.ResourceStrings.GetResourceString(51))) Is Nothing) Then
                 MyBase.Tables.Add(New BibTable05(ds.Tables(Global.ResourceStrings.GetResourceString(51))))
@@ -426,13 +426,13 @@ Partial Friend Class BibDataset
                 MyBase.Tables.Add(New BibTable06(ds.Tables(Global.ResourceStrings.GetResourceString(58))))
             End If
             If (Not (ds.Tables(Global.ResourceStrings.GetResourceString(71))) Is Nothing) Then
-                MyBase.Tables.Add(New BibDataTable(ds.Tables(Global.ResourceStrings.GetResourceString(71))))
+                MyBase.Tables.Add(New ImpfstoffPackungenDataTable(ds.Tables(Global.ResourceStrings.GetResourceString(71))))
             End If
             If (Not (ds.Tables(Global.ResourceStrings.GetResourceString(81))) Is Nothing) Then
-                MyBase.Tables.Add(New BibTable08(ds.Tables(Global.ResourceStrings.GetResourceString(81))))
+                MyBase.Tables.Add(New ImpfAbstaendeDataTable(ds.Tables(Global.ResourceStrings.GetResourceString(81))))
             End If
             If (Not (ds.Tables(Global.ResourceStrings.GetResourceString(84))) Is Nothing) Then
-                MyBase.Tables.Add(New BibTable09(ds.Tables(Global.ResourceStrings.GetResourceString(84))))
+                MyBase.Tables.Add(New ImpfempfehlungenDataTable(ds.Tables(Global.ResourceStrings.GetResourceString(84))))
             End If
             If (Not (ds.Tables(Global.ResourceStrings.GetResourceString(92))) Is Nothing) Then
                 MyBase.Tables.Add(New BibTable10(ds.Tables(Global.ResourceStrings.GetResourceString(92))))
@@ -444,46 +444,46 @@ Partial Friend Class BibDataset
                 MyBase.Tables.Add(New AuthorTable(ds.Tables(Global.ResourceStrings.GetResourceString(103))))
             End If
             If (Not (ds.Tables(Global.ResourceStrings.GetResourceString(107))) Is Nothing) Then
-                MyBase.Tables.Add(New BibTable13(ds.Tables(Global.ResourceStrings.GetResourceString(107))))
+                MyBase.Tables.Add(New IndikationenDataTable(ds.Tables(Global.ResourceStrings.GetResourceString(107))))
             End If
             If (Not (ds.Tables(Global.ResourceStrings.GetResourceString(110))) Is Nothing) Then
                 MyBase.Tables.Add(New BibTable14(ds.Tables(Global.ResourceStrings.GetResourceString(110))))
             End If
             If (Not (ds.Tables(Global.ResourceStrings.GetResourceString(114))) Is Nothing) Then
-                MyBase.Tables.Add(New BibTable15(ds.Tables(Global.ResourceStrings.GetResourceString(114))))
+                MyBase.Tables.Add(New ReisezieleDataTable(ds.Tables(Global.ResourceStrings.GetResourceString(114))))
             End If
             If (Not (ds.Tables(Global.ResourceStrings.GetResourceString(118))) Is Nothing) Then
-                MyBase.Tables.Add(New BibTable16(ds.Tables(Global.ResourceStrings.GetResourceString(118))))
+                MyBase.Tables.Add(New FirmenDataTable(ds.Tables(Global.ResourceStrings.GetResourceString(118))))
             End If
             If (Not (ds.Tables(Global.ResourceStrings.GetResourceString(130))) Is Nothing) Then
                 MyBase.Tables.Add(New AnyContentTable(ds.Tables(Global.ResourceStrings.GetResourceString(130))))
             End If
             If (Not (ds.Tables(Global.ResourceStrings.GetResourceString(136))) Is Nothing) Then
-                MyBase.Tables.Add(New BibTable18(ds.Tables(Global.ResourceStrings.GetResourceString(136))))
+                MyBase.Tables.Add(New WarnhinweiseDataTable(ds.Tables(Global.ResourceStrings.GetResourceString(136))))
             End If
             If (Not (ds.Tables(Global.ResourceStrings.GetResourceString(139))) Is Nothing) Then
-                MyBase.Tables.Add(New BibTable19(ds.Tables(Global.ResourceStrings.GetResourceString(139))))
+                MyBase.Tables.Add(New DiagnosenDataTable(ds.Tables(Global.ResourceStrings.GetResourceString(139))))
             End If
             If (Not (ds.Tables(Global.ResourceStrings.GetResourceString(144))) Is Nothing) Then
-                MyBase.Tables.Add(New BibTable20(ds.Tables(Global.ResourceStrings.GetResourceString(144))))
+                MyBase.Tables.Add(New IndikationRegelnDataTable(ds.Tables(Global.ResourceStrings.GetResourceString(144))))
             End If
             If (Not (ds.Tables(Global.ResourceStrings.GetResourceString(150))) Is Nothing) Then
-                MyBase.Tables.Add(New BibTable21(ds.Tables(Global.ResourceStrings.GetResourceString(150))))
+                MyBase.Tables.Add(New GefaehrdungenDataTable(ds.Tables(Global.ResourceStrings.GetResourceString(150))))
             End If
             If (Not (ds.Tables(Global.ResourceStrings.GetResourceString(160))) Is Nothing) Then
-                MyBase.Tables.Add(New BibDataTable2(ds.Tables(Global.ResourceStrings.GetResourceString(160))))
+                MyBase.Tables.Add(New ImpfstoffeDataTable(ds.Tables(Global.ResourceStrings.GetResourceString(160))))
             End If
             If (Not (ds.Tables(Global.ResourceStrings.GetResourceString(20))) Is Nothing) Then
-                MyBase.Tables.Add(New BibColumnIndex(ds.Tables(Global.ResourceStrings.GetResourceString(20))))
+                MyBase.Tables.Add(New ImpfungenDataTable(ds.Tables(Global.ResourceStrings.GetResourceString(20))))
             End If
             If (Not (ds.Tables(Global.ResourceStrings.GetResourceString(185))) Is Nothing) Then
                 MyBase.Tables.Add(New BibRecordTable(ds.Tables(Global.ResourceStrings.GetResourceString(185))))
             End If
             If (Not (ds.Tables(Global.ResourceStrings.GetResourceString(189))) Is Nothing) Then
-                MyBase.Tables.Add(New BibTable(ds.Tables(Global.ResourceStrings.GetResourceString(189))))
+                MyBase.Tables.Add(New IndNotfaelleDataTable(ds.Tables(Global.ResourceStrings.GetResourceString(189))))
             End If
             If (Not (ds.Tables(Global.ResourceStrings.GetResourceString(194))) Is Nothing) Then
-                MyBase.Tables.Add(New BibColumnIndex2(ds.Tables(Global.ResourceStrings.GetResourceString(194))))
+                MyBase.Tables.Add(New ReiselaenderDataTable(ds.Tables(Global.ResourceStrings.GetResourceString(194))))
             End If
             Me.DataSetName = ds.DataSetName
             Me.Prefix = ds.Prefix
@@ -517,28 +517,28 @@ Partial Friend Class BibDataset
     <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
      Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
     Friend Sub ApplyTables(ByVal initTable As Boolean)
-        Me._table01 = CType(MyBase.Tables(Global.ResourceStrings.GetResourceString(4)),BibTable01)
+        Me._abrechnungen = CType(MyBase.Tables(Global.ResourceStrings.GetResourceString(4)),AbrechnungenDataTable)
         If (initTable = true) Then
-            If (Not (Me._table01) Is Nothing) Then
-                Me._table01.InitVars
+            If (Not (Me._abrechnungen) Is Nothing) Then
+                Me._abrechnungen.InitVars
             End If
         End If
-        Me._table02 = CType(MyBase.Tables(Global.ResourceStrings.GetResourceString(31)),BibTable02)
+        Me._altergruppen = CType(MyBase.Tables(Global.ResourceStrings.GetResourceString(31)),AltergruppenDataTable)
         If (initTable = true) Then
-            If (Not (Me._table02) Is Nothing) Then
-                Me._table02.InitializeColumns
+            If (Not (Me._altergruppen) Is Nothing) Then
+                Me._altergruppen.InitializeColumns
             End If
         End If
-        Me._table03 = CType(MyBase.Tables(Global.ResourceStrings.GetResourceString(37)),BibTable03)
+        Me._versionen = CType(MyBase.Tables(Global.ResourceStrings.GetResourceString(37)),VersionenDataTable)
         If (initTable = true) Then
-            If (Not (Me._table03) Is Nothing) Then
-                Me._table03.InitializeColumns
+            If (Not (Me._versionen) Is Nothing) Then
+                Me._versionen.InitializeColumns
             End If
         End If
-        Me._table04 = CType(MyBase.Tables(Global.ResourceStrings.GetResourceString(43)),BibEntryTable2)
+        Me._indBerufe = CType(MyBase.Tables(Global.ResourceStrings.GetResourceString(43)),IndBerufeDataTable)
         If (initTable = true) Then
-            If (Not (Me._table04) Is Nothing) Then
-                Me._table04.InitVars
+            If (Not (Me._indBerufe) Is Nothing) Then
+                Me._indBerufe.InitVars
             End If
         End If
         Me._table05 = CType(MyBase.Tables(Global.ResourceStrings.GetResourceString(51)),BibTable05)
@@ -553,22 +553,22 @@ Partial Friend Class BibDataset
                 Me._table06.InitVars
             End If
         End If
-        Me._table07 = CType(MyBase.Tables(Global.ResourceStrings.GetResourceString(71)),BibDataTable)
+        Me._impfstoffPackungen = CType(MyBase.Tables(Global.ResourceStrings.GetResourceString(71)),ImpfstoffPackungenDataTable)
         If (initTable = true) Then
-            If (Not (Me._table07) Is Nothing) Then
-                Me._table07.InitVars
+            If (Not (Me._impfstoffPackungen) Is Nothing) Then
+                Me._impfstoffPackungen.InitVars
             End If
         End If
-        Me._table08 = CType(MyBase.Tables(Global.ResourceStrings.GetResourceString(81)),BibTable08)
+        Me._impfAbstaende = CType(MyBase.Tables(Global.ResourceStrings.GetResourceString(81)),ImpfAbstaendeDataTable)
         If (initTable = true) Then
-            If (Not (Me._table08) Is Nothing) Then
-                Me._table08.InitVars
+            If (Not (Me._impfAbstaende) Is Nothing) Then
+                Me._impfAbstaende.InitVars
             End If
         End If
-        Me._table09 = CType(MyBase.Tables(Global.ResourceStrings.GetResourceString(84)),BibTable09)
+        Me._impfempfehlungen = CType(MyBase.Tables(Global.ResourceStrings.GetResourceString(84)),ImpfempfehlungenDataTable)
         If (initTable = true) Then
-            If (Not (Me._table09) Is Nothing) Then
-                Me._table09.InitVars
+            If (Not (Me._impfempfehlungen) Is Nothing) Then
+                Me._impfempfehlungen.InitVars
             End If
         End If
         Me._table10 = CType(MyBase.Tables(Global.ResourceStrings.GetResourceString(92)),BibTable10)
@@ -589,10 +589,10 @@ Partial Friend Class BibDataset
                 Me._table12.InitColumns
             End If
         End If
-        Me._table13 = CType(MyBase.Tables(Global.ResourceStrings.GetResourceString(107)),BibTable13)
+        Me._indikationen = CType(MyBase.Tables(Global.ResourceStrings.GetResourceString(107)),IndikationenDataTable)
         If (initTable = true) Then
-            If (Not (Me._table13) Is Nothing) Then
-                Me._table13.InitColumns
+            If (Not (Me._indikationen) Is Nothing) Then
+                Me._indikationen.InitColumns
             End If
         End If
         Me._table14 = CType(MyBase.Tables(Global.ResourceStrings.GetResourceString(110)),BibTable14)
@@ -601,16 +601,16 @@ Partial Friend Class BibDataset
                 Me._table14.InitVars
             End If
         End If
-        Me._table15 = CType(MyBase.Tables(Global.ResourceStrings.GetResourceString(114)),BibTable15)
+        Me._reiseziele = CType(MyBase.Tables(Global.ResourceStrings.GetResourceString(114)),ReisezieleDataTable)
         If (initTable = true) Then
-            If (Not (Me._table15) Is Nothing) Then
-                Me._table15.InitVars
+            If (Not (Me._reiseziele) Is Nothing) Then
+                Me._reiseziele.InitVars
             End If
         End If
-        Me._table16 = CType(MyBase.Tables(Global.ResourceStrings.GetResourceString(118)),BibTable16)
+        Me._firmen = CType(MyBase.Tables(Global.ResourceStrings.GetResourceString(118)),FirmenDataTable)
         If (initTable = true) Then
-            If (Not (Me._table16) Is Nothing) Then
-                Me._table16.InitVars
+            If (Not (Me._firmen) Is Nothing) Then
+                Me._firmen.InitVars
             End If
         End If
         Me._table17 = CType(MyBase.Tables(Global.ResourceStrings.GetResourceString(130)),AnyContentTable)
@@ -619,40 +619,40 @@ Partial Friend Class BibDataset
                 Me._table17.InitVars
             End If
         End If
-        Me._table18 = CType(MyBase.Tables(Global.ResourceStrings.GetResourceString(136)),BibTable18)
+        Me._warnhinweise = CType(MyBase.Tables(Global.ResourceStrings.GetResourceString(136)),WarnhinweiseDataTable)
         If (initTable = true) Then
-            If (Not (Me._table18) Is Nothing) Then
-                Me._table18.InitVars
+            If (Not (Me._warnhinweise) Is Nothing) Then
+                Me._warnhinweise.InitVars
             End If
         End If
-        Me._table19 = CType(MyBase.Tables(Global.ResourceStrings.GetResourceString(139)),BibTable19)
+        Me._diagnosen = CType(MyBase.Tables(Global.ResourceStrings.GetResourceString(139)),DiagnosenDataTable)
         If (initTable = true) Then
-            If (Not (Me._table19) Is Nothing) Then
-                Me._table19.InitVars
+            If (Not (Me._diagnosen) Is Nothing) Then
+                Me._diagnosen.InitVars
             End If
         End If
-        Me._table20 = CType(MyBase.Tables(Global.ResourceStrings.GetResourceString(144)),BibTable20)
+        Me._indikationRegeln = CType(MyBase.Tables(Global.ResourceStrings.GetResourceString(144)),IndikationRegelnDataTable)
         If (initTable = true) Then
-            If (Not (Me._table20) Is Nothing) Then
-                Me._table20.InitVars
+            If (Not (Me._indikationRegeln) Is Nothing) Then
+                Me._indikationRegeln.InitVars
             End If
         End If
-        Me._table21 = CType(MyBase.Tables(Global.ResourceStrings.GetResourceString(150)),BibTable21)
+        Me._gefaehrdungen = CType(MyBase.Tables(Global.ResourceStrings.GetResourceString(150)),GefaehrdungenDataTable)
         If (initTable = true) Then
-            If (Not (Me._table21) Is Nothing) Then
-                Me._table21.InitColumns
+            If (Not (Me._gefaehrdungen) Is Nothing) Then
+                Me._gefaehrdungen.InitColumns
             End If
         End If
-        Me._table22 = CType(MyBase.Tables(Global.ResourceStrings.GetResourceString(160)),BibDataTable2)
+        Me._impfstoffe = CType(MyBase.Tables(Global.ResourceStrings.GetResourceString(160)),ImpfstoffeDataTable)
         If (initTable = true) Then
-            If (Not (Me._table22) Is Nothing) Then
-                Me._table22.InitColumns
+            If (Not (Me._impfstoffe) Is Nothing) Then
+                Me._impfstoffe.InitColumns
             End If
         End If
-        Me._table23 = CType(MyBase.Tables(Global.ResourceStrings.GetResourceString(20)),BibColumnIndex)
+        Me._impfungen = CType(MyBase.Tables(Global.ResourceStrings.GetResourceString(20)),ImpfungenDataTable)
         If (initTable = true) Then
-            If (Not (Me._table23) Is Nothing) Then
-                Me._table23.InitVars
+            If (Not (Me._impfungen) Is Nothing) Then
+                Me._impfungen.InitVars
             End If
         End If
         Me._table24 = CType(MyBase.Tables(Global.ResourceStrings.GetResourceString(185)),BibRecordTable)
@@ -661,16 +661,16 @@ Partial Friend Class BibDataset
                 Me._table24.InitVars
             End If
         End If
-        Me._table25 = CType(MyBase.Tables(Global.ResourceStrings.GetResourceString(189)),BibTable)
+        Me._indNotfaelle = CType(MyBase.Tables(Global.ResourceStrings.GetResourceString(189)),IndNotfaelleDataTable)
         If (initTable = true) Then
-            If (Not (Me._table25) Is Nothing) Then
-                Me._table25.InitVars
+            If (Not (Me._indNotfaelle) Is Nothing) Then
+                Me._indNotfaelle.InitVars
             End If
         End If
-        Me._table26 = CType(MyBase.Tables(Global.ResourceStrings.GetResourceString(194)),BibColumnIndex2)
+        Me._reiselaender = CType(MyBase.Tables(Global.ResourceStrings.GetResourceString(194)),ReiselaenderDataTable)
         If (initTable = true) Then
-            If (Not (Me._table26) Is Nothing) Then
-                Me._table26.InitVars
+            If (Not (Me._reiselaender) Is Nothing) Then
+                Me._reiselaender.InitVars
             End If
         End If
     End Sub
@@ -683,58 +683,58 @@ Partial Friend Class BibDataset
         Me.Namespace = Global.ResourceStrings.GetResourceString(323)
         Me.EnforceConstraints = true
         Me.SchemaSerializationMode = Global.System.Data.SchemaSerializationMode.IncludeSchema
-        Me._table01 = New BibTable01()
-        MyBase.Tables.Add(Me._table01)
-        Me._table02 = New BibTable02()
-        MyBase.Tables.Add(Me._table02)
-        Me._table03 = New BibTable03()
-        MyBase.Tables.Add(Me._table03)
-        Me._table04 = New BibEntryTable2()
-        MyBase.Tables.Add(Me._table04)
+        Me._abrechnungen = New AbrechnungenDataTable()
+        MyBase.Tables.Add(Me._abrechnungen)
+        Me._altergruppen = New AltergruppenDataTable()
+        MyBase.Tables.Add(Me._altergruppen)
+        Me._versionen = New VersionenDataTable()
+        MyBase.Tables.Add(Me._versionen)
+        Me._indBerufe = New IndBerufeDataTable()
+        MyBase.Tables.Add(Me._indBerufe)
         Me._table05 = New BibTable05()
         MyBase.Tables.Add(Me._table05)
         Me._table06 = New BibTable06()
         MyBase.Tables.Add(Me._table06)
-        Me._table07 = New BibDataTable()
-        MyBase.Tables.Add(Me._table07)
-        Me._table08 = New BibTable08()
-        MyBase.Tables.Add(Me._table08)
-        Me._table09 = New BibTable09()
-        MyBase.Tables.Add(Me._table09)
+        Me._impfstoffPackungen = New ImpfstoffPackungenDataTable()
+        MyBase.Tables.Add(Me._impfstoffPackungen)
+        Me._impfAbstaende = New ImpfAbstaendeDataTable()
+        MyBase.Tables.Add(Me._impfAbstaende)
+        Me._impfempfehlungen = New ImpfempfehlungenDataTable()
+        MyBase.Tables.Add(Me._impfempfehlungen)
         Me._table10 = New BibTable10()
         MyBase.Tables.Add(Me._table10)
         Me._table11 = New BibEntryTable()
         MyBase.Tables.Add(Me._table11)
         Me._table12 = New AuthorTable()
         MyBase.Tables.Add(Me._table12)
-        Me._table13 = New BibTable13()
-        MyBase.Tables.Add(Me._table13)
+        Me._indikationen = New IndikationenDataTable()
+        MyBase.Tables.Add(Me._indikationen)
         Me._table14 = New BibTable14()
         MyBase.Tables.Add(Me._table14)
-        Me._table15 = New BibTable15()
-        MyBase.Tables.Add(Me._table15)
-        Me._table16 = New BibTable16()
-        MyBase.Tables.Add(Me._table16)
+        Me._reiseziele = New ReisezieleDataTable()
+        MyBase.Tables.Add(Me._reiseziele)
+        Me._firmen = New FirmenDataTable()
+        MyBase.Tables.Add(Me._firmen)
         Me._table17 = New AnyContentTable()
         MyBase.Tables.Add(Me._table17)
-        Me._table18 = New BibTable18()
-        MyBase.Tables.Add(Me._table18)
-        Me._table19 = New BibTable19()
-        MyBase.Tables.Add(Me._table19)
-        Me._table20 = New BibTable20()
-        MyBase.Tables.Add(Me._table20)
-        Me._table21 = New BibTable21()
-        MyBase.Tables.Add(Me._table21)
-        Me._table22 = New BibDataTable2()
-        MyBase.Tables.Add(Me._table22)
-        Me._table23 = New BibColumnIndex()
-        MyBase.Tables.Add(Me._table23)
+        Me._warnhinweise = New WarnhinweiseDataTable()
+        MyBase.Tables.Add(Me._warnhinweise)
+        Me._diagnosen = New DiagnosenDataTable()
+        MyBase.Tables.Add(Me._diagnosen)
+        Me._indikationRegeln = New IndikationRegelnDataTable()
+        MyBase.Tables.Add(Me._indikationRegeln)
+        Me._gefaehrdungen = New GefaehrdungenDataTable()
+        MyBase.Tables.Add(Me._gefaehrdungen)
+        Me._impfstoffe = New ImpfstoffeDataTable()
+        MyBase.Tables.Add(Me._impfstoffe)
+        Me._impfungen = New ImpfungenDataTable()
+        MyBase.Tables.Add(Me._impfungen)
         Me._table24 = New BibRecordTable()
         MyBase.Tables.Add(Me._table24)
-        Me._table25 = New BibTable()
-        MyBase.Tables.Add(Me._table25)
-        Me._table26 = New BibColumnIndex2()
-        MyBase.Tables.Add(Me._table26)
+        Me._indNotfaelle = New IndNotfaelleDataTable()
+        MyBase.Tables.Add(Me._indNotfaelle)
+        Me._reiselaender = New ReiselaenderDataTable()
+        MyBase.Tables.Add(Me._reiselaender)
     End Sub
     
     <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _

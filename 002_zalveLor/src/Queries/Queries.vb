@@ -9,8 +9,8 @@ Namespace Queries
         Friend Sub New(ByVal cn As String)
             MyBase.New(cn)
         End Sub
-        Friend Function V(ByVal kv As Long, ByVal ik As Long) As BibDataset.BibTable01
-            Dim t As New BibDataset.BibTable01
+        Friend Function GetAbrechnungen(ByVal kv As Long, ByVal ik As Long) As BibDataset.AbrechnungenDataTable
+            Dim t As New BibDataset.AbrechnungenDataTable
             Return Fill(t, t.Columns(2), kv, t.Columns(1), ik)
         End Function
     End Class
@@ -23,8 +23,8 @@ Namespace Queries
         Friend Sub New(ByVal cn As String)
             MyBase.New(cn)
         End Sub
-        Friend Function Y() As BibDataset.BibTable02
-            Return Fill(New BibDataset.BibTable02)
+        Friend Function GetAltergruppen() As BibDataset.AltergruppenDataTable
+            Return Fill(New BibDataset.AltergruppenDataTable)
         End Function
     End Class
 
@@ -36,8 +36,8 @@ Namespace Queries
         Friend Sub New(ByVal cn As String)
             MyBase.New(cn)
         End Sub
-        Friend Function GetAllData() As BibDataset.BibTable08
-            Return Fill(New BibDataset.BibTable08)
+        Friend Function GetAllData() As BibDataset.ImpfAbstaendeDataTable
+            Return Fill(New BibDataset.ImpfAbstaendeDataTable)
         End Function
     End Class
 
@@ -49,8 +49,8 @@ Namespace Queries
         Friend Sub New(ByVal cn As String)
             MyBase.New(cn)
         End Sub
-        Friend Function Impfstoff(ByVal impfstoffId As Integer) As BibDataset.BibDataTable
-            Dim t As New BibDataset.BibDataTable
+        Friend Function Impfstoff(ByVal impfstoffId As Integer) As BibDataset.ImpfstoffPackungenDataTable
+            Dim t As New BibDataset.ImpfstoffPackungenDataTable
             Return Fill(t, t.Columns(2), impfstoffId)
         End Function
     End Class
@@ -63,8 +63,8 @@ Namespace Queries
         Friend Sub New(ByVal cn As String)
             MyBase.New(cn)
         End Sub
-        Friend Function T(ByVal herkunft As Integer) As BibDataset.BibTable09
-            Dim tb As New BibDataset.BibTable09
+        Friend Function GetImpfempfehlungen(ByVal herkunft As Integer) As BibDataset.ImpfempfehlungenDataTable
+            Dim tb As New BibDataset.ImpfempfehlungenDataTable
             Return Fill(tb, tb.Columns(2), herkunft)
         End Function
     End Class
@@ -77,12 +77,12 @@ Namespace Queries
         Friend Sub New(ByVal cn As String)
             MyBase.New(cn)
         End Sub
-        Friend Function IndikationsRegeln(ByVal indId As Integer) As BibDataset.BibTable20
-            Dim t As New BibDataset.BibTable20
+        Friend Function IndikationsRegeln(ByVal indId As Integer) As BibDataset.IndikationRegelnDataTable
+            Dim t As New BibDataset.IndikationRegelnDataTable
             Return Fill(t, t.Columns(2), indId)
         End Function
-        Friend Function AlleRegeln() As BibDataset.BibTable20
-            Return Fill(New BibDataset.BibTable20)
+        Friend Function AlleRegeln() As BibDataset.IndikationRegelnDataTable
+            Return Fill(New BibDataset.IndikationRegelnDataTable)
         End Function
     End Class
 
@@ -94,8 +94,8 @@ Namespace Queries
         Friend Sub New(ByVal cn As String)
             MyBase.New(cn)
         End Sub
-        Friend Function GetCountries() As BibDataset.BibColumnIndex2
-            Return Fill(New BibDataset.BibColumnIndex2)
+        Friend Function GetCountries() As BibDataset.ReiselaenderDataTable
+            Return Fill(New BibDataset.ReiselaenderDataTable)
         End Function
         Friend Function GetIsoCodes() As StringBuilder
             Return JoinColumn(3)
@@ -132,7 +132,7 @@ Namespace Queries
             Return GetText(id, 18)
         End Function
         Private Function GetText(ByVal id As Integer, ByVal column As Integer) As String
-            Dim t As New BibDataset.BibColumnIndex
+            Dim t As New BibDataset.ImpfungenDataTable
             Fill(t, t.Columns(0), id)
             If t.Rows.Count = 0 Then Return String.Empty
             Return t.Rows(0)(column).ToString
@@ -163,7 +163,7 @@ Namespace Queries
         ''' The text of the entry with the sequence number landId in the group id; "" if there is
         ''' none.
         ''' </summary>
-        Friend Function T(ByVal id As cILandInfoIDs, ByVal landId As Integer) As String
+        Friend Function GetText(ByVal id As cILandInfoIDs, ByVal landId As Integer) As String
             For Each u As TextDataset.EntryRow In Adapter.GetDataByGruppe(id)
                 If u.LfdNr = landId Then Return u.Label
             Next

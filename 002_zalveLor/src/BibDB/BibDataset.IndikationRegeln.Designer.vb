@@ -1,112 +1,145 @@
+Option Strict Off
+Option Explicit On
+
+Imports zalveLor
 Partial Friend Class BibDataset
     Inherits Global.System.Data.DataSet
     
-    Partial Public Class BibTable15
-        Inherits Global.System.Data.TypedTableBase(Of LookupDataRow)
+    Partial Public Class DiagnosenDataTable
+        Inherits Global.System.Data.TypedTableBase(Of DiagnoseRow)
         
-        Friend IdColumn As Global.System.Data.DataColumn
+        <Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public Shadows Event RowDeleting As DiagnoseRowChangeEventHandler
         
-        Friend NameColumn As Global.System.Data.DataColumn
+        <Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public Shadows Event RowDeleted As DiagnoseRowChangeEventHandler
         
-        Friend FirstNumberColumn As Global.System.Data.DataColumn
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public Sub Add(ByVal row As DiagnoseRow)
+            Me.Rows.Add(row)
+        End Sub
         
-        Friend SecondNumberColumn As Global.System.Data.DataColumn
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public Function AddRow(ByVal number As Long, ByVal language As String, ByVal code As String, ByVal kind As String, ByVal title As String) As DiagnoseRow
+            Dim rowDiagnoseRow As DiagnoseRow = CType(Me.NewRow,DiagnoseRow)
+            Dim columnValuesArray() As Object = New Object() {Nothing, number, language, code, kind, title}
+            rowDiagnoseRow.ItemArray = columnValuesArray
+            Me.Rows.Add(rowDiagnoseRow)
+            Return rowDiagnoseRow
+        End Function
         
-        Friend TextColumn As Global.System.Data.DataColumn
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public Function FindById(ByVal id As Long) As DiagnoseRow
+            Return CType(Me.Rows.Find(New Object() {id}),DiagnoseRow)
+        End Function
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public Overrides Function Clone() As Global.System.Data.DataTable
+            Dim cln As DiagnosenDataTable = CType(MyBase.Clone,DiagnosenDataTable)
+            cln.InitVars
+            Return cln
+        End Function
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Protected Overrides Function CreateInstance() As Global.System.Data.DataTable
+            Return New DiagnosenDataTable()
+        End Function
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
         Friend Sub InitVars()
-            Me.IdColumn = MyBase.Columns(Global.ResourceStrings.GetResourceString(5))
-            Me.NameColumn = MyBase.Columns(Global.ResourceStrings.GetResourceString(6))
-            Me.FirstNumberColumn = MyBase.Columns(Global.ResourceStrings.GetResourceString(115))
-            Me.SecondNumberColumn = MyBase.Columns(Global.ResourceStrings.GetResourceString(116))
-            Me.TextColumn = MyBase.Columns(Global.ResourceStrings.GetResourceString(45))
+            Me.Id = MyBase.Columns(Global.ResourceStrings.GetResourceString(5))
+            Me.Number = MyBase.Columns(Global.ResourceStrings.GetResourceString(38))
+            Me.Language = MyBase.Columns(Global.ResourceStrings.GetResourceString(140))
+            Me.Code = MyBase.Columns(Global.ResourceStrings.GetResourceString(141))
+            Me.Kind = MyBase.Columns(Global.ResourceStrings.GetResourceString(142))
+            Me.Title = MyBase.Columns(Global.ResourceStrings.GetResourceString(45))
         End Sub
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
         Private Sub InitClass()
-            Me.IdColumn = New Global.System.Data.DataColumn(Global.ResourceStrings.GetResourceString(5), GetType(Long), Nothing, Global.System.Data.MappingType.Element)
-            MyBase.Columns.Add(Me.IdColumn)
-            Me.NameColumn = New Global.System.Data.DataColumn(Global.ResourceStrings.GetResourceString(6), GetType(Long), Nothing, Global.System.Data.MappingType.Element)
-            MyBase.Columns.Add(Me.NameColumn)
-            Me.FirstNumberColumn = New Global.System.Data.DataColumn(Global.ResourceStrings.GetResourceString(115), GetType(Long), Nothing, Global.System.Data.MappingType.Element)
-            MyBase.Columns.Add(Me.FirstNumberColumn)
-            Me.SecondNumberColumn = New Global.System.Data.DataColumn(Global.ResourceStrings.GetResourceString(116), GetType(Long), Nothing, Global.System.Data.MappingType.Element)
-            MyBase.Columns.Add(Me.SecondNumberColumn)
-            Me.TextColumn = New Global.System.Data.DataColumn(Global.ResourceStrings.GetResourceString(45), GetType(String), Nothing, Global.System.Data.MappingType.Element)
-            MyBase.Columns.Add(Me.TextColumn)
-            Me.Constraints.Add(New Global.System.Data.UniqueConstraint(Global.ResourceStrings.GetResourceString(25), New Global.System.Data.DataColumn() {Me.NameColumn}, false))
-            Me.Constraints.Add(New Global.System.Data.UniqueConstraint(Global.ResourceStrings.GetResourceString(41), New Global.System.Data.DataColumn() {Me.IdColumn}, true))
-            Me.IdColumn.AutoIncrement = true
-            Me.IdColumn.AutoIncrementSeed = -1
-            Me.IdColumn.AutoIncrementStep = -1
-            Me.IdColumn.AllowDBNull = false
-            Me.IdColumn.Unique = true
-            Me.NameColumn.AllowDBNull = false
-            Me.NameColumn.Unique = true
-            Me.TextColumn.AllowDBNull = false
-            Me.TextColumn.MaxLength = 50
+            Me.Id = New Global.System.Data.DataColumn(Global.ResourceStrings.GetResourceString(5), GetType(Long), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.Id)
+            Me.Number = New Global.System.Data.DataColumn(Global.ResourceStrings.GetResourceString(38), GetType(Long), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.Number)
+            Me.Language = New Global.System.Data.DataColumn(Global.ResourceStrings.GetResourceString(140), GetType(String), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.Language)
+            Me.Code = New Global.System.Data.DataColumn(Global.ResourceStrings.GetResourceString(141), GetType(String), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.Code)
+            Me.Kind = New Global.System.Data.DataColumn(Global.ResourceStrings.GetResourceString(142), GetType(String), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.Kind)
+            Me.Title = New Global.System.Data.DataColumn(Global.ResourceStrings.GetResourceString(45), GetType(String), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.Title)
+            Me.Constraints.Add(New Global.System.Data.UniqueConstraint(Global.ResourceStrings.GetResourceString(25), New Global.System.Data.DataColumn() {Me.Code}, false))
+            Me.Constraints.Add(New Global.System.Data.UniqueConstraint(Global.ResourceStrings.GetResourceString(41), New Global.System.Data.DataColumn() {Me.Id}, true))
+            Me.Id.AutoIncrement = true
+            Me.Id.AutoIncrementSeed = -1
+            Me.Id.AutoIncrementStep = -1
+            Me.Id.AllowDBNull = false
+            Me.Id.Unique = true
+            Me.Language.MaxLength = 2
+            Me.Code.AllowDBNull = false
+            Me.Code.Unique = true
+            Me.Code.MaxLength = 8
+            Me.Kind.MaxLength = 12
+            Me.Title.MaxLength = 80
         End Sub
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
-        Public Function NewLookupRow() As LookupDataRow
-            Return CType(Me.NewRow,LookupDataRow)
+        Public Function CreateRow() As DiagnoseRow
+            Return CType(Me.NewRow,DiagnoseRow)
         End Function
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
         Protected Overrides Function NewRowFromBuilder(ByVal builder As Global.System.Data.DataRowBuilder) As Global.System.Data.DataRow
-            Return New LookupDataRow(builder)
+            Return New DiagnoseRow(builder)
         End Function
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
         Protected Overrides Function GetRowType() As Global.System.Type
-            Return GetType(LookupDataRow)
+            Return GetType(DiagnoseRow)
         End Function
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
         Protected Overrides Sub OnRowChanged(ByVal e As Global.System.Data.DataRowChangeEventArgs)
             MyBase.OnRowChanged(e)
-            If (Not (Me.RowChangedEvent) Is Nothing) Then
-                RaiseEvent RowChanged(Me, New LookupRowChangeEvent(CType(e.Row,LookupDataRow), e.Action))
-            End If
+            RaiseEvent RowChanged(Me, New DiagnoseRowChangeEvent(CType(e.Row,DiagnoseRow), e.Action))
         End Sub
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
         Protected Overrides Sub OnRowChanging(ByVal e As Global.System.Data.DataRowChangeEventArgs)
             MyBase.OnRowChanging(e)
-            If (Not (Me.RowChangingEvent) Is Nothing) Then
-                RaiseEvent RowChanging(Me, New LookupRowChangeEvent(CType(e.Row,LookupDataRow), e.Action))
-            End If
+            RaiseEvent RowChanging(Me, New DiagnoseRowChangeEvent(CType(e.Row,DiagnoseRow), e.Action))
         End Sub
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
         Protected Overrides Sub OnRowDeleted(ByVal e As Global.System.Data.DataRowChangeEventArgs)
             MyBase.OnRowDeleted(e)
-            If (Not (Me.RowDeletedEvent) Is Nothing) Then
-                RaiseEvent RowDeleted(Me, New LookupRowChangeEvent(CType(e.Row,LookupDataRow), e.Action))
-            End If
+            RaiseEvent RowDeleted(Me, New DiagnoseRowChangeEvent(CType(e.Row,DiagnoseRow), e.Action))
         End Sub
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
         Protected Overrides Sub OnRowDeleting(ByVal e As Global.System.Data.DataRowChangeEventArgs)
             MyBase.OnRowDeleting(e)
-            If (Not (Me.RowDeletingEvent) Is Nothing) Then
-                RaiseEvent RowDeleting(Me, New LookupRowChangeEvent(CType(e.Row,LookupDataRow), e.Action))
-            End If
+            RaiseEvent RowDeleting(Me, New DiagnoseRowChangeEvent(CType(e.Row,DiagnoseRow), e.Action))
         End Sub
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
-        Public Sub RemoveLookupRow(ByVal row As LookupDataRow)
+        Public Sub Remove(ByVal row As DiagnoseRow)
             Me.Rows.Remove(row)
         End Sub
         
@@ -133,7 +166,7 @@ Partial Friend Class BibDataset
             type.Attributes.Add(attribute1)
             Dim attribute2 As Global.System.Xml.Schema.XmlSchemaAttribute = New Global.System.Xml.Schema.XmlSchemaAttribute()
             attribute2.Name = Global.ResourceStrings.GetResourceString(29)
-            attribute2.FixedValue = Global.ResourceStrings.GetResourceString(117)
+            attribute2.FixedValue = Global.ResourceStrings.GetResourceString(143)
             type.Attributes.Add(attribute2)
             type.Particle = sequence
             Dim dsSchema As Global.System.Xml.Schema.XmlSchema = ds.GetSchemaSerializable
@@ -177,296 +210,220 @@ Partial Friend Class BibDataset
         End Function
     End Class
     
-    Public Class EntryDataRow
+    '''<summary>
+    '''Represents strongly named DataRow class.
+    '''</summary>
+    Public Class IndikationRegelRow
         Inherits Global.System.Data.DataRow
         
-        Friend OwnerTable As BibTable16
+        Friend TypedTable As IndikationRegelnDataTable
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
         Friend Sub New(ByVal rb As Global.System.Data.DataRowBuilder)
             MyBase.New(rb)
-            Me.OwnerTable = CType(Me.Table,BibTable16)
+            Me.TypedTable = CType(Me.Table,IndikationRegelnDataTable)
         End Sub
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
-        Public Property FirstNumber As Long
-            Get
-                Return CType(Me(Me.OwnerTable.FirstNumberColumn),Long)
-            End Get
-            Set
-                Me(Me.OwnerTable.FirstNumberColumn) = value
-            End Set
-        End Property
-        
-        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
-         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
-        Public Property SecondNumber As Long
-            Get
-                Return CType(Me(Me.OwnerTable.SecondNumberColumn),Long)
-            End Get
-            Set
-                Me(Me.OwnerTable.SecondNumberColumn) = value
-            End Set
-        End Property
-        
-        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
-         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
-        Public Property ThirdNumber As Long
+        Public Property SourceId() As Long
             Get
                 Try 
-                    Return CType(Me(Me.OwnerTable.ThirdNumberColumn),Long)
+                    Return CType(Me(Me.TypedTable.SourceIdColumn),Long)
                 Catch e As Global.System.InvalidCastException
-                    Throw New Global.System.Data.StrongTypingException(Global.ResourceStrings.GetResourceString(258), e)
+                    Throw New Global.System.Data.StrongTypingException(Global.ResourceStrings.GetResourceString(265), e)
                 End Try
             End Get
             Set
-                Me(Me.OwnerTable.ThirdNumberColumn) = value
+                Me(Me.TypedTable.SourceIdColumn) = value
             End Set
         End Property
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
-        Public Property FourthNumber As Long
+        Public Property TargetId() As Long
             Get
                 Try 
-                    Return CType(Me(Me.OwnerTable.FourthNumberColumn),Long)
+                    Return CType(Me(Me.TypedTable.TargetIdColumn),Long)
                 Catch e As Global.System.InvalidCastException
-                    Throw New Global.System.Data.StrongTypingException(Global.ResourceStrings.GetResourceString(259), e)
+                    Throw New Global.System.Data.StrongTypingException(Global.ResourceStrings.GetResourceString(266), e)
                 End Try
             End Get
             Set
-                Me(Me.OwnerTable.FourthNumberColumn) = value
+                Me(Me.TypedTable.TargetIdColumn) = value
             End Set
         End Property
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
-        Public Property FifthNumber As Long
+        Public Property Position() As Long
             Get
                 Try 
-                    Return CType(Me(Me.OwnerTable.FifthNumberColumn),Long)
+                    Return CType(Me(Me.TypedTable.PositionColumn),Long)
                 Catch e As Global.System.InvalidCastException
-                    Throw New Global.System.Data.StrongTypingException(Global.ResourceStrings.GetResourceString(260), e)
+                    Throw New Global.System.Data.StrongTypingException(Global.ResourceStrings.GetResourceString(267), e)
                 End Try
             End Get
             Set
-                Me(Me.OwnerTable.FifthNumberColumn) = value
+                Me(Me.TypedTable.PositionColumn) = value
             End Set
         End Property
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
-        Public Property SixthNumber As Long
+        Public Property Level() As Long
             Get
                 Try 
-                    Return CType(Me(Me.OwnerTable.SixthNumberColumn),Long)
+                    Return CType(Me(Me.TypedTable.LevelColumn),Long)
                 Catch e As Global.System.InvalidCastException
-                    Throw New Global.System.Data.StrongTypingException(Global.ResourceStrings.GetResourceString(261), e)
+                    Throw New Global.System.Data.StrongTypingException(Global.ResourceStrings.GetResourceString(268), e)
                 End Try
             End Get
             Set
-                Me(Me.OwnerTable.SixthNumberColumn) = value
+                Me(Me.TypedTable.LevelColumn) = value
             End Set
         End Property
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
-        Public Property FirstText As String
+        Public Property Name() As String
             Get
-                If Me.IsFirstTextNull Then
+                If Me.IsNameNull Then
                     Return String.Empty
                 Else
-                    Return CType(Me(Me.OwnerTable.FirstTextColumn2),String)
+                    Return CType(Me(Me.TypedTable.NameColumn),String)
                 End If
             End Get
             Set
-                Me(Me.OwnerTable.FirstTextColumn2) = value
+                Me(Me.TypedTable.NameColumn) = value
             End Set
         End Property
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
-        Public Property SecondText As String
+        Public Property Notes() As String
             Get
-                If Me.IsSecondTextNull Then
+                If Me.IsNotesNull Then
                     Return String.Empty
                 Else
-                    Return CType(Me(Me.OwnerTable.SecondTextColumn2),String)
+                    Return CType(Me(Me.TypedTable.NotesColumn),String)
                 End If
             End Get
             Set
-                Me(Me.OwnerTable.SecondTextColumn2) = value
+                Me(Me.TypedTable.NotesColumn) = value
             End Set
         End Property
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
-        Public Property ThirdText As String
-            Get
-                If Me.IsThirdTextNull Then
-                    Return String.Empty
-                Else
-                    Return CType(Me(Me.OwnerTable.ThirdTextColumn),String)
-                End If
-            End Get
-            Set
-                Me(Me.OwnerTable.ThirdTextColumn) = value
-            End Set
-        End Property
-        
-        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
-         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
-        Public Property FourthText As String
-            Get
-                If Me.IsFourthTextNull Then
-                    Return String.Empty
-                Else
-                    Return CType(Me(Me.OwnerTable.FourthTextColumn2),String)
-                End If
-            End Get
-            Set
-                Me(Me.OwnerTable.FourthTextColumn2) = value
-            End Set
-        End Property
-        
-        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
-         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
-        Public Function IsThirdNumberNull() As Boolean
-            Return Me.IsNull(Me.OwnerTable.ThirdNumberColumn)
+        Public Function IsSourceIdNull() As Boolean
+            Return Me.IsNull(Me.TypedTable.SourceIdColumn)
         End Function
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
-        Public Sub SetThirdNumberNull()
-            Me(Me.OwnerTable.ThirdNumberColumn) = Global.System.Convert.DBNull
+        Public Sub SetSourceIdNull()
+            Me(Me.TypedTable.SourceIdColumn) = Global.System.Convert.DBNull
         End Sub
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
-        Public Function IsFourthNumberNull() As Boolean
-            Return Me.IsNull(Me.OwnerTable.FourthNumberColumn)
+        Public Function IsTargetIdNull() As Boolean
+            Return Me.IsNull(Me.TypedTable.TargetIdColumn)
         End Function
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
-        Public Sub SetFourthNumberNull()
-            Me(Me.OwnerTable.FourthNumberColumn) = Global.System.Convert.DBNull
+        Public Sub SetTargetIdNull()
+            Me(Me.TypedTable.TargetIdColumn) = Global.System.Convert.DBNull
         End Sub
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
-        Public Function IsFifthNumberNull() As Boolean
-            Return Me.IsNull(Me.OwnerTable.FifthNumberColumn)
+        Public Function IsPositionNull() As Boolean
+            Return Me.IsNull(Me.TypedTable.PositionColumn)
         End Function
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
-        Public Sub SetFifthNumberNull()
-            Me(Me.OwnerTable.FifthNumberColumn) = Global.System.Convert.DBNull
+        Public Sub SetPositionNull()
+            Me(Me.TypedTable.PositionColumn) = Global.System.Convert.DBNull
         End Sub
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
-        Public Function IsSixthNumberNull() As Boolean
-            Return Me.IsNull(Me.OwnerTable.SixthNumberColumn)
+        Public Function IsLevelNull() As Boolean
+            Return Me.IsNull(Me.TypedTable.LevelColumn)
         End Function
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
-        Public Sub SetSixthNumberNull()
-            Me(Me.OwnerTable.SixthNumberColumn) = Global.System.Convert.DBNull
+        Public Sub SetLevelNull()
+            Me(Me.TypedTable.LevelColumn) = Global.System.Convert.DBNull
         End Sub
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
-        Public Function IsFirstTextNull() As Boolean
-            Return Me.IsNull(Me.OwnerTable.FirstTextColumn2)
+        Public Function IsNameNull() As Boolean
+            Return Me.IsNull(Me.TypedTable.NameColumn)
         End Function
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
-        Public Sub SetFirstTextNull()
-            Me(Me.OwnerTable.FirstTextColumn2) = Global.System.Convert.DBNull
+        Public Sub SetNameNull()
+            Me(Me.TypedTable.NameColumn) = Global.System.Convert.DBNull
         End Sub
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
-        Public Function IsSecondTextNull() As Boolean
-            Return Me.IsNull(Me.OwnerTable.SecondTextColumn2)
+        Public Function IsNotesNull() As Boolean
+            Return Me.IsNull(Me.TypedTable.NotesColumn)
         End Function
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
-        Public Sub SetSecondTextNull()
-            Me(Me.OwnerTable.SecondTextColumn2) = Global.System.Convert.DBNull
-        End Sub
-        
-        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
-         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
-        Public Function IsThirdTextNull() As Boolean
-            Return Me.IsNull(Me.OwnerTable.ThirdTextColumn)
-        End Function
-        
-        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
-         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
-        Public Sub SetThirdTextNull()
-            Me(Me.OwnerTable.ThirdTextColumn) = Global.System.Convert.DBNull
-        End Sub
-        
-        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
-         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
-        Public Function IsFourthTextNull() As Boolean
-            Return Me.IsNull(Me.OwnerTable.FourthTextColumn2)
-        End Function
-        
-        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
-         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
-        Public Sub SetFourthTextNull()
-            Me(Me.OwnerTable.FourthTextColumn2) = Global.System.Convert.DBNull
+        Public Sub SetNotesNull()
+            Me(Me.TypedTable.NotesColumn) = Global.System.Convert.DBNull
         End Sub
     End Class
     
+    '''<summary>
+    '''Represents the strongly named DataTable class.
+    '''</summary>
     <Global.System.Serializable(),  _
      Global.System.Xml.Serialization.XmlSchemaProviderAttribute("GetTypedTableSchema")>  _
-    Partial Public Class BibTable16
-        Inherits Global.System.Data.TypedTableBase(Of EntryDataRow)
+    Partial Public Class IndikationRegelnDataTable
+        Inherits Global.System.Data.TypedTableBase(Of IndikationRegelRow)
         
-        Friend IdColumn As Global.System.Data.DataColumn
+        Friend Id As Global.System.Data.DataColumn
         
-        Friend FirstNumberColumn2 As Global.System.Data.DataColumn
+        Friend SourceId As Global.System.Data.DataColumn
         
-        Friend LongColumn3 As Global.System.Data.DataColumn
+        Friend TargetId As Global.System.Data.DataColumn
         
-        Friend LongColumn4 As Global.System.Data.DataColumn
+        Friend Position As Global.System.Data.DataColumn
         
-        Friend FourthNumberColumn2 As Global.System.Data.DataColumn
+        Friend Level As Global.System.Data.DataColumn
         
-        Friend FifthNumberColumn2 As Global.System.Data.DataColumn
+        Friend Name As Global.System.Data.DataColumn
         
-        Friend LongColumn7 As Global.System.Data.DataColumn
-        
-        Friend FirstTextColumn As Global.System.Data.DataColumn
-        
-        Friend SecondTextColumn As Global.System.Data.DataColumn
-        
-        Friend StringColumn3 As Global.System.Data.DataColumn
-        
-        Friend FourthTextColumn As Global.System.Data.DataColumn
+        Friend Notes As Global.System.Data.DataColumn
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
         Public Sub New()
-            Me.TableName = Global.ResourceStrings.GetResourceString(118)
+            MyBase.New
+            Me.TableName = Global.ResourceStrings.GetResourceString(144)
             Me.BeginInit
-            Me.InitColumns
+            Me.InitClass
             Me.EndInit
         End Sub
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
         Friend Sub New(ByVal table As Global.System.Data.DataTable)
+            MyBase.New
             Me.TableName = table.TableName
             If (table.CaseSensitive <> table.DataSet.CaseSensitive) Then
                 Me.CaseSensitive = table.CaseSensitive
@@ -490,89 +447,57 @@ Partial Friend Class BibDataset
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
-        Public ReadOnly Property RowIdColumn() As Global.System.Data.DataColumn
+        Public ReadOnly Property IdColumn() As Global.System.Data.DataColumn
             Get
-                Return Me.IdColumn
+                Return Me.Id
             End Get
         End Property
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
-        Public ReadOnly Property FirstNumberColumn() As Global.System.Data.DataColumn
+        Public ReadOnly Property SourceIdColumn() As Global.System.Data.DataColumn
             Get
-                Return Me.FirstNumberColumn2
+                Return Me.SourceId
             End Get
         End Property
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
-        Public ReadOnly Property SecondNumberColumn() As Global.System.Data.DataColumn
+        Public ReadOnly Property TargetIdColumn() As Global.System.Data.DataColumn
             Get
-                Return Me.LongColumn3
+                Return Me.TargetId
             End Get
         End Property
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
-        Public ReadOnly Property ThirdNumberColumn() As Global.System.Data.DataColumn
+        Public ReadOnly Property PositionColumn() As Global.System.Data.DataColumn
             Get
-                Return Me.LongColumn4
+                Return Me.Position
             End Get
         End Property
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
-        Public ReadOnly Property FourthNumberColumn() As Global.System.Data.DataColumn
+        Public ReadOnly Property LevelColumn() As Global.System.Data.DataColumn
             Get
-                Return Me.FourthNumberColumn2
+                Return Me.Level
             End Get
         End Property
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
-        Public ReadOnly Property FifthNumberColumn() As Global.System.Data.DataColumn
+        Public ReadOnly Property NameColumn() As Global.System.Data.DataColumn
             Get
-                Return Me.FifthNumberColumn2
+                Return Me.Name
             End Get
         End Property
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
-        Public ReadOnly Property SixthNumberColumn() As Global.System.Data.DataColumn
+        Public ReadOnly Property NotesColumn() As Global.System.Data.DataColumn
             Get
-                Return Me.LongColumn7
-            End Get
-        End Property
-        
-        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
-         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
-        Public ReadOnly Property FirstTextColumn2() As Global.System.Data.DataColumn
-            Get
-                Return Me.FirstTextColumn
-            End Get
-        End Property
-        
-        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
-         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
-        Public ReadOnly Property SecondTextColumn2() As Global.System.Data.DataColumn
-            Get
-                Return Me.SecondTextColumn
-            End Get
-        End Property
-        
-        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
-         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
-        Public ReadOnly Property ThirdTextColumn() As Global.System.Data.DataColumn
-            Get
-                Return Me.StringColumn3
-            End Get
-        End Property
-        
-        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
-         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
-        Public ReadOnly Property FourthTextColumn2() As Global.System.Data.DataColumn
-            Get
-                Return Me.FourthTextColumn
+                Return Me.Notes
             End Get
         End Property
         
@@ -587,50 +512,50 @@ Partial Friend Class BibDataset
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
-        Default Public ReadOnly Property Item(ByVal index As Integer) As EntryDataRow
+        Public Default ReadOnly Property Item(ByVal index As Integer) As IndikationRegelRow
             Get
-                Return CType(Me.Rows(index),EntryDataRow)
+                Return CType(Me.Rows(index),IndikationRegelRow)
             End Get
         End Property
         
         <Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
-        Public Shadows Event RowChanging As EntryRowChangeEventHandler
+        Public Shadows Event RowChanging As IndikationRegelRowChangeEventHandler
         
         <Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
-        Public Shadows Event RowChanged As EntryRowChangeEventHandler
+        Public Shadows Event RowChanged As IndikationRegelRowChangeEventHandler
         
         <Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
-        Public Shadows Event RowDeleting As EntryRowChangeEventHandler
+        Public Shadows Event RowDeleting As IndikationRegelRowChangeEventHandler
         
         <Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
-        Public Shadows Event RowDeleted As EntryRowChangeEventHandler
+        Public Shadows Event RowDeleted As IndikationRegelRowChangeEventHandler
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
-        Public Overloads Sub AddRow(ByVal row As EntryDataRow)
+        Public Sub Add(ByVal row As IndikationRegelRow)
             Me.Rows.Add(row)
         End Sub
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
-        Public Function AddEntryRow(ByVal firstNumber As Long, ByVal secondNumber As Long, ByVal thirdNumber As Long, ByVal fourthNumber As Long, ByVal fifthNumber As Long, ByVal sixthNumber As Long, ByVal firstText As String, ByVal secondText As String, ByVal thirdText As String, ByVal fourthText As String) As EntryDataRow
-            Dim rowEntry As EntryDataRow = CType(Me.NewRow,EntryDataRow)
-            Dim columnValuesArray() As Object = New Object() {Nothing, firstNumber, secondNumber, thirdNumber, fourthNumber, fifthNumber, sixthNumber, firstText, secondText, thirdText, fourthText}
-            rowEntry.ItemArray = columnValuesArray
-            Me.Rows.Add(rowEntry)
-            Return rowEntry
+        Public Function AddRow(ByVal sourceId As Long, ByVal targetId As Long, ByVal position As Long, ByVal level As Long, ByVal name As String, ByVal notes As String) As IndikationRegelRow
+            Dim rowIndikationRegelRow As IndikationRegelRow = CType(Me.NewRow,IndikationRegelRow)
+            Dim columnValuesArray() As Object = New Object() {Nothing, sourceId, targetId, position, level, name, notes}
+            rowIndikationRegelRow.ItemArray = columnValuesArray
+            Me.Rows.Add(rowIndikationRegelRow)
+            Return rowIndikationRegelRow
         End Function
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
-        Public Function FindById(ByVal id As Long) As EntryDataRow
-            Return CType(Me.Rows.Find(New Object() {id}),EntryDataRow)
+        Public Function FindById(ByVal id As Long) As IndikationRegelRow
+            Return CType(Me.Rows.Find(New Object() {id}),IndikationRegelRow)
         End Function
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
         Public Overrides Function Clone() As Global.System.Data.DataTable
-            Dim cln As BibTable16 = CType(MyBase.Clone,BibTable16)
+            Dim cln As IndikationRegelnDataTable = CType(MyBase.Clone,IndikationRegelnDataTable)
             cln.InitVars
             Return cln
         End Function
@@ -638,24 +563,54 @@ Partial Friend Class BibDataset
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
         Protected Overrides Function CreateInstance() As Global.System.Data.DataTable
-            Return New BibTable16()
+            Return New IndikationRegelnDataTable()
         End Function
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
         Friend Sub InitVars()
-            Me.IdColumn = MyBase.Columns(Global.ResourceStrings.GetResourceString(5))
-            Me.FirstNumberColumn2 = MyBase.Columns(Global.ResourceStrings.GetResourceString(119))
-            Me.LongColumn3 = MyBase.Columns(Global.ResourceStrings.GetResourceString(120))
-            Me.LongColumn4 = MyBase.Columns(Global.ResourceStrings.GetResourceString(121))
-            Me.FourthNumberColumn2 = MyBase.Columns(Global.ResourceStrings.GetResourceString(122))
-            Me.FifthNumberColumn2 = MyBase.Columns(Global.ResourceStrings.GetResourceString(123))
-            Me.LongColumn7 = MyBase.Columns(Global.ResourceStrings.GetResourceString(124))
-            Me.FirstTextColumn = MyBase.Columns(Global.ResourceStrings.GetResourceString(125))
-            Me.SecondTextColumn = MyBase.Columns(Global.ResourceStrings.GetResourceString(126))
-            Me.StringColumn3 = MyBase.Columns(Global.ResourceStrings.GetResourceString(127))
-            Me.FourthTextColumn = MyBase.Columns(Global.ResourceStrings.GetResourceString(128))
+            Me.Id = MyBase.Columns(Global.ResourceStrings.GetResourceString(5))
+            Me.SourceId = MyBase.Columns(Global.ResourceStrings.GetResourceString(38))
+            Me.TargetId = MyBase.Columns(Global.ResourceStrings.GetResourceString(145))
+            Me.Position = MyBase.Columns(Global.ResourceStrings.GetResourceString(146))
+            Me.Level = MyBase.Columns(Global.ResourceStrings.GetResourceString(147))
+            Me.Name = MyBase.Columns(Global.ResourceStrings.GetResourceString(52))
+            Me.Notes = MyBase.Columns(Global.ResourceStrings.GetResourceString(148))
         End Sub
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Private Sub InitClass()
+            Me.Id = New Global.System.Data.DataColumn(Global.ResourceStrings.GetResourceString(5), GetType(Long), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.Id)
+            Me.SourceId = New Global.System.Data.DataColumn(Global.ResourceStrings.GetResourceString(38), GetType(Long), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.SourceId)
+            Me.TargetId = New Global.System.Data.DataColumn(Global.ResourceStrings.GetResourceString(145), GetType(Long), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.TargetId)
+            Me.Position = New Global.System.Data.DataColumn(Global.ResourceStrings.GetResourceString(146), GetType(Long), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.Position)
+            Me.Level = New Global.System.Data.DataColumn(Global.ResourceStrings.GetResourceString(147), GetType(Long), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.Level)
+            Me.Name = New Global.System.Data.DataColumn(Global.ResourceStrings.GetResourceString(52), GetType(String), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.Name)
+            Me.Notes = New Global.System.Data.DataColumn(Global.ResourceStrings.GetResourceString(148), GetType(String), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.Notes)
+            Me.Constraints.Add(New Global.System.Data.UniqueConstraint(Global.ResourceStrings.GetResourceString(25), New Global.System.Data.DataColumn() {Me.Id}, true))
+            Me.Id.AutoIncrement = true
+            Me.Id.AutoIncrementSeed = -1
+            Me.Id.AutoIncrementStep = -1
+            Me.Id.AllowDBNull = false
+            Me.Id.Unique = true
+            Me.Name.MaxLength = 100
+            Me.Notes.MaxLength = 2147483647
+        End Sub
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public Function CreateRow() As IndikationRegelRow
+            Return CType(Me.NewRow,IndikationRegelRow)
+        End Function
+        
     End Class
     
 End Class

@@ -1,114 +1,155 @@
-Option Strict Off
-Option Explicit On
-
 Imports zalveLor
 Partial Friend Class BibDataset
     Inherits Global.System.Data.DataSet
     
-    Partial Public Class BibTable08
-        Inherits Global.System.Data.TypedTableBase(Of ReferenceRow)
+    Partial Public Class GefaehrdungenDataTable
+        Inherits Global.System.Data.TypedTableBase(Of GefaehrdungRow)
         
-        Friend IdColumn As Global.System.Data.DataColumn
+        Friend _idColumn As Global.System.Data.DataColumn
         
-        Friend KeyColumn As Global.System.Data.DataColumn
+        Friend _numberColumn As Global.System.Data.DataColumn
         
-        Friend TextColumn As Global.System.Data.DataColumn
+        Friend _keyColumn As Global.System.Data.DataColumn
         
-        <Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
-        Public Shadows Event RowDeleting As ReferenceRowChangeHandler
+        Friend _codeColumn As Global.System.Data.DataColumn
         
-        <Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
-        Public Shadows Event RowDeleted As ReferenceRowChangeHandler
+        Friend _kindColumn As Global.System.Data.DataColumn
+        
+        Friend _titleColumn As Global.System.Data.DataColumn
+        
+        Friend _authorsColumn As Global.System.Data.DataColumn
+        
+        Friend _sourceColumn As Global.System.Data.DataColumn
+        
+        Friend _volumeColumn As Global.System.Data.DataColumn
+        
+        Friend _pagesColumn As Global.System.Data.DataColumn
+        
+        Friend _publisherColumn As Global.System.Data.DataColumn
+        
+        Friend _yearColumn As Global.System.Data.DataColumn
+        
+        Friend _revisionColumn As Global.System.Data.DataColumn
+        
+        Friend _changingHandler As GefaehrdungRowChangeEventHandler
+        
+        Friend _changedHandler As GefaehrdungRowChangeEventHandler
+        
+        Friend _deletingHandler As GefaehrdungRowChangeEventHandler
+        
+        Friend _deletedHandler As GefaehrdungRowChangeEventHandler
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
-        Public Overloads Sub AddRow(ByVal row As ReferenceRow)
-            Me.Rows.Add(row)
-        End Sub
-        
-        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
-         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
-        Public Overloads Function AddRow(ByVal key As Long, ByVal text As String) As ReferenceRow
-            Dim row As ReferenceRow = CType(Me.NewRow,ReferenceRow)
-            Dim columnValuesArray As Object() = New Object() {Nothing, key, text}
-            row.ItemArray = columnValuesArray
-            Me.Rows.Add(row)
-            Return row
-        End Function
-        
-        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
-         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
-        Public Function FindById(ByVal id As Long) As ReferenceRow
-            Return CType(Me.Rows.Find(New Object() {id}),ReferenceRow)
+        Public Function FindById(ByVal id As Long) As GefaehrdungRow
+            Return CType(Me.Rows.Find(New Object() {id}),GefaehrdungRow)
         End Function
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
         Public Overrides Function Clone() As Global.System.Data.DataTable
-            Dim cln As BibTable08 = CType(MyBase.Clone,BibTable08)
-            cln.InitVars
+            Dim cln As GefaehrdungenDataTable = CType(MyBase.Clone,GefaehrdungenDataTable)
+            cln.InitColumns
             Return cln
         End Function
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
         Protected Overrides Function CreateInstance() As Global.System.Data.DataTable
-            Return New BibTable08()
+            Return New GefaehrdungenDataTable()
         End Function
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
-        Friend Sub InitVars()
-            Me.IdColumn = MyBase.Columns(Global.ResourceStrings.GetResourceString(5))
-            Me.KeyColumn = MyBase.Columns(Global.ResourceStrings.GetResourceString(38))
-            Me.TextColumn = MyBase.Columns(Global.ResourceStrings.GetResourceString(82))
+        Friend Sub InitColumns()
+            Me._idColumn = MyBase.Columns(Global.ResourceStrings.GetResourceString(5))
+            Me._numberColumn = MyBase.Columns(Global.ResourceStrings.GetResourceString(38))
+            Me._keyColumn = MyBase.Columns(Global.ResourceStrings.GetResourceString(151))
+            Me._codeColumn = MyBase.Columns(Global.ResourceStrings.GetResourceString(152))
+            Me._kindColumn = MyBase.Columns(Global.ResourceStrings.GetResourceString(153))
+            Me._titleColumn = MyBase.Columns(Global.ResourceStrings.GetResourceString(52))
+            Me._authorsColumn = MyBase.Columns(Global.ResourceStrings.GetResourceString(44))
+            Me._sourceColumn = MyBase.Columns(Global.ResourceStrings.GetResourceString(154))
+            Me._volumeColumn = MyBase.Columns(Global.ResourceStrings.GetResourceString(155))
+            Me._pagesColumn = MyBase.Columns(Global.ResourceStrings.GetResourceString(156))
+            Me._publisherColumn = MyBase.Columns(Global.ResourceStrings.GetResourceString(136))
+            Me._yearColumn = MyBase.Columns(Global.ResourceStrings.GetResourceString(157))
+            Me._revisionColumn = MyBase.Columns(Global.ResourceStrings.GetResourceString(158))
         End Sub
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
-        Private Sub InitClass()
-            Me.IdColumn = New Global.System.Data.DataColumn(Global.ResourceStrings.GetResourceString(5), GetType(Long), Nothing, Global.System.Data.MappingType.Element)
-            MyBase.Columns.Add(Me.IdColumn)
-            Me.KeyColumn = New Global.System.Data.DataColumn(Global.ResourceStrings.GetResourceString(38), GetType(Long), Nothing, Global.System.Data.MappingType.Element)
-            MyBase.Columns.Add(Me.KeyColumn)
-            Me.TextColumn = New Global.System.Data.DataColumn(Global.ResourceStrings.GetResourceString(82), GetType(String), Nothing, Global.System.Data.MappingType.Element)
-            MyBase.Columns.Add(Me.TextColumn)
-            Me.Constraints.Add(New Global.System.Data.UniqueConstraint(Global.ResourceStrings.GetResourceString(25), New Global.System.Data.DataColumn() {Me.KeyColumn}, false))
-            Me.Constraints.Add(New Global.System.Data.UniqueConstraint(Global.ResourceStrings.GetResourceString(41), New Global.System.Data.DataColumn() {Me.IdColumn}, true))
-            Me.IdColumn.AutoIncrement = true
-            Me.IdColumn.AutoIncrementSeed = -1
-            Me.IdColumn.AutoIncrementStep = -1
-            Me.IdColumn.AllowDBNull = false
-            Me.IdColumn.Unique = true
-            Me.KeyColumn.AllowDBNull = false
-            Me.KeyColumn.Unique = true
-            Me.TextColumn.MaxLength = 50
+        Private Sub CreateColumns()
+            Me._idColumn = New Global.System.Data.DataColumn(Global.ResourceStrings.GetResourceString(5), GetType(Long), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me._idColumn)
+            Me._numberColumn = New Global.System.Data.DataColumn(Global.ResourceStrings.GetResourceString(38), GetType(Long), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me._numberColumn)
+            Me._keyColumn = New Global.System.Data.DataColumn(Global.ResourceStrings.GetResourceString(151), GetType(String), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me._keyColumn)
+            Me._codeColumn = New Global.System.Data.DataColumn(Global.ResourceStrings.GetResourceString(152), GetType(String), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me._codeColumn)
+            Me._kindColumn = New Global.System.Data.DataColumn(Global.ResourceStrings.GetResourceString(153), GetType(String), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me._kindColumn)
+            Me._titleColumn = New Global.System.Data.DataColumn(Global.ResourceStrings.GetResourceString(52), GetType(String), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me._titleColumn)
+            Me._authorsColumn = New Global.System.Data.DataColumn(Global.ResourceStrings.GetResourceString(44), GetType(String), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me._authorsColumn)
+            Me._sourceColumn = New Global.System.Data.DataColumn(Global.ResourceStrings.GetResourceString(154), GetType(String), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me._sourceColumn)
+            Me._volumeColumn = New Global.System.Data.DataColumn(Global.ResourceStrings.GetResourceString(155), GetType(String), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me._volumeColumn)
+            Me._pagesColumn = New Global.System.Data.DataColumn(Global.ResourceStrings.GetResourceString(156), GetType(String), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me._pagesColumn)
+            Me._publisherColumn = New Global.System.Data.DataColumn(Global.ResourceStrings.GetResourceString(136), GetType(String), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me._publisherColumn)
+            Me._yearColumn = New Global.System.Data.DataColumn(Global.ResourceStrings.GetResourceString(157), GetType(Long), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me._yearColumn)
+            Me._revisionColumn = New Global.System.Data.DataColumn(Global.ResourceStrings.GetResourceString(158), GetType(Long), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me._revisionColumn)
+            Me.Constraints.Add(New Global.System.Data.UniqueConstraint(Global.ResourceStrings.GetResourceString(25), New Global.System.Data.DataColumn() {Me._keyColumn}, false))
+            Me.Constraints.Add(New Global.System.Data.UniqueConstraint(Global.ResourceStrings.GetResourceString(41), New Global.System.Data.DataColumn() {Me._idColumn}, true))
+            Me._idColumn.AutoIncrement = true
+            Me._idColumn.AutoIncrementSeed = -1
+            Me._idColumn.AutoIncrementStep = -1
+            Me._idColumn.AllowDBNull = false
+            Me._idColumn.Unique = true
+            Me._keyColumn.AllowDBNull = false
+            Me._keyColumn.Unique = true
+            Me._keyColumn.MaxLength = 36
+            Me._codeColumn.MaxLength = 2
+            Me._kindColumn.MaxLength = 8
+            Me._titleColumn.MaxLength = 100
+            Me._authorsColumn.MaxLength = 250
+            Me._sourceColumn.MaxLength = 250
+            Me._volumeColumn.MaxLength = 80
+            Me._pagesColumn.MaxLength = 80
+            Me._publisherColumn.MaxLength = 80
         End Sub
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
-        Public Function CreateReferenceRow() As ReferenceRow
-            Return CType(Me.NewRow,ReferenceRow)
+        Public Function NewEntryRow() As GefaehrdungRow
+            Return CType(Me.NewRow,GefaehrdungRow)
         End Function
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
         Protected Overrides Function NewRowFromBuilder(ByVal builder As Global.System.Data.DataRowBuilder) As Global.System.Data.DataRow
-            Return New ReferenceRow(builder)
+            Return New GefaehrdungRow(builder)
         End Function
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
         Protected Overrides Function GetRowType() As Global.System.Type
-            Return GetType(ReferenceRow)
+            Return GetType(GefaehrdungRow)
         End Function
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
         Protected Overrides Sub OnRowChanged(ByVal e As Global.System.Data.DataRowChangeEventArgs)
             MyBase.OnRowChanged(e)
-            If (Not (Me.RowChangedEvent) Is Nothing) Then
-                RaiseEvent RowChanged(Me, New ReferenceRowChangeEvent(CType(e.Row,ReferenceRow), e.Action))
+            If (Not (Me._changedHandler) Is Nothing) Then
+                Me._changedHandler.Invoke(Me, New GefaehrdungRowChangeEvent(CType(e.Row,GefaehrdungRow), e.Action))
             End If
         End Sub
         
@@ -116,8 +157,8 @@ Partial Friend Class BibDataset
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
         Protected Overrides Sub OnRowChanging(ByVal e As Global.System.Data.DataRowChangeEventArgs)
             MyBase.OnRowChanging(e)
-            If (Not (Me.RowChangingEvent) Is Nothing) Then
-                RaiseEvent RowChanging(Me, New ReferenceRowChangeEvent(CType(e.Row,ReferenceRow), e.Action))
+            If (Not (Me._changingHandler) Is Nothing) Then
+                Me._changingHandler.Invoke(Me, New GefaehrdungRowChangeEvent(CType(e.Row,GefaehrdungRow), e.Action))
             End If
         End Sub
         
@@ -125,8 +166,8 @@ Partial Friend Class BibDataset
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
         Protected Overrides Sub OnRowDeleted(ByVal e As Global.System.Data.DataRowChangeEventArgs)
             MyBase.OnRowDeleted(e)
-            If (Not (Me.RowDeletedEvent) Is Nothing) Then
-                RaiseEvent RowDeleted(Me, New ReferenceRowChangeEvent(CType(e.Row,ReferenceRow), e.Action))
+            If (Not (Me._deletedHandler) Is Nothing) Then
+                Me._deletedHandler.Invoke(Me, New GefaehrdungRowChangeEvent(CType(e.Row,GefaehrdungRow), e.Action))
             End If
         End Sub
         
@@ -134,14 +175,14 @@ Partial Friend Class BibDataset
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
         Protected Overrides Sub OnRowDeleting(ByVal e As Global.System.Data.DataRowChangeEventArgs)
             MyBase.OnRowDeleting(e)
-            If (Not (Me.RowDeletingEvent) Is Nothing) Then
-                RaiseEvent RowDeleting(Me, New ReferenceRowChangeEvent(CType(e.Row,ReferenceRow), e.Action))
+            If (Not (Me._deletingHandler) Is Nothing) Then
+                Me._deletingHandler.Invoke(Me, New GefaehrdungRowChangeEvent(CType(e.Row,GefaehrdungRow), e.Action))
             End If
         End Sub
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
-        Public Sub RemoveRow(ByVal row As ReferenceRow)
+        Public Sub RemoveRow(ByVal row As GefaehrdungRow)
             Me.Rows.Remove(row)
         End Sub
         
@@ -168,11 +209,11 @@ Partial Friend Class BibDataset
             type.Attributes.Add(attribute1)
             Dim attribute2 As Global.System.Xml.Schema.XmlSchemaAttribute = New Global.System.Xml.Schema.XmlSchemaAttribute()
             attribute2.Name = Global.ResourceStrings.GetResourceString(29)
-            attribute2.FixedValue = Global.ResourceStrings.GetResourceString(83)
+            attribute2.FixedValue = Global.ResourceStrings.GetResourceString(159)
             type.Attributes.Add(attribute2)
             type.Particle = sequence
             Dim dsSchema As Global.System.Xml.Schema.XmlSchema = ds.GetSchemaSerializable
-            If (xs.Contains(dsSchema.TargetNamespace) = true) Then
+            If xs.Contains(dsSchema.TargetNamespace) Then
                 Dim s1 As Global.System.IO.MemoryStream = New Global.System.IO.MemoryStream()
                 Dim s2 As Global.System.IO.MemoryStream = New Global.System.IO.MemoryStream()
                 Try 
@@ -215,232 +256,164 @@ Partial Friend Class BibDataset
     '''<summary>
     '''Represents strongly named DataRow class.
     '''</summary>
-    Public Class RecordRow2
+    Public Class ImpfstoffRow
         Inherits Global.System.Data.DataRow
         
-        Friend TypedTable As BibTable09
+        Friend _table As ImpfstoffeDataTable
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
         Friend Sub New(ByVal rb As Global.System.Data.DataRowBuilder)
             MyBase.New(rb)
-            Me.TypedTable = CType(Me.Table,BibTable09)
+            Me._table = CType(Me.Table,ImpfstoffeDataTable)
         End Sub
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
-        Public Property Column2() As Long
+        Public Property Sequence() As Long
             Get
-                Try 
-                    Return CType(Me(Me.TypedTable.Column2),Long)
-                Catch e As Global.System.InvalidCastException
-                    Throw New Global.System.Data.StrongTypingException(Global.ResourceStrings.GetResourceString(238), e)
-                End Try
+                Return CType(Me(Me._table.SequenceDataColumn),Long)
             End Get
             Set
-                Me(Me.TypedTable.Column2) = value
+                Me(Me._table.SequenceDataColumn) = value
             End Set
         End Property
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
-        Public Property Column3() As Long
+        Public Property Guid() As String
             Get
-                Try 
-                    Return CType(Me(Me.TypedTable.Column3),Long)
-                Catch e As Global.System.InvalidCastException
-                    Throw New Global.System.Data.StrongTypingException(Global.ResourceStrings.GetResourceString(239), e)
-                End Try
+                Return CType(Me(Me._table.GuidDataColumn),String)
             End Get
             Set
-                Me(Me.TypedTable.Column3) = value
+                Me(Me._table.GuidDataColumn) = value
             End Set
         End Property
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
-        Public Property Column4() As Long
+        Public Property Reference() As Long
             Get
-                Try 
-                    Return CType(Me(Me.TypedTable.Column4),Long)
-                Catch e As Global.System.InvalidCastException
-                    Throw New Global.System.Data.StrongTypingException(Global.ResourceStrings.GetResourceString(240), e)
-                End Try
+                Return CType(Me(Me._table.ReferenceDataColumn),Long)
             End Get
             Set
-                Me(Me.TypedTable.Column4) = value
+                Me(Me._table.ReferenceDataColumn) = value
             End Set
         End Property
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
-        Public Property Column5() As Long
+        Public Property Title() As String
             Get
-                Try 
-                    Return CType(Me(Me.TypedTable.Column5),Long)
-                Catch e As Global.System.InvalidCastException
-                    Throw New Global.System.Data.StrongTypingException(Global.ResourceStrings.GetResourceString(241), e)
-                End Try
+                Return CType(Me(Me._table.TitleDataColumn),String)
             End Get
             Set
-                Me(Me.TypedTable.Column5) = value
+                Me(Me._table.TitleDataColumn) = value
             End Set
         End Property
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
-        Public Property Column6() As Long
+        Public Property Code() As String
             Get
                 Try 
-                    Return CType(Me(Me.TypedTable.Column6),Long)
+                    Return CType(Me(Me._table.CodeDataColumn),String)
                 Catch e As Global.System.InvalidCastException
-                    Throw New Global.System.Data.StrongTypingException(Global.ResourceStrings.GetResourceString(242), e)
+                    Throw New Global.System.Data.StrongTypingException(Global.ResourceStrings.GetResourceString(280), e)
                 End Try
             End Get
             Set
-                Me(Me.TypedTable.Column6) = value
+                Me(Me._table.CodeDataColumn) = value
             End Set
         End Property
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
-        Public Property Column7() As Long
+        Public Property ShortCode() As String
             Get
-                Try 
-                    Return CType(Me(Me.TypedTable.Column7),Long)
-                Catch e As Global.System.InvalidCastException
-                    Throw New Global.System.Data.StrongTypingException(Global.ResourceStrings.GetResourceString(243), e)
-                End Try
+                Return CType(Me(Me._table.ShortCodeDataColumn),String)
             End Get
             Set
-                Me(Me.TypedTable.Column7) = value
+                Me(Me._table.ShortCodeDataColumn) = value
             End Set
         End Property
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
-        Public Property Column8() As Long
+        Public Property Kind() As String
             Get
-                Try 
-                    Return CType(Me(Me.TypedTable.Column8),Long)
-                Catch e As Global.System.InvalidCastException
-                    Throw New Global.System.Data.StrongTypingException(Global.ResourceStrings.GetResourceString(244), e)
-                End Try
+                Return CType(Me(Me._table.KindDataColumn),String)
             End Get
             Set
-                Me(Me.TypedTable.Column8) = value
+                Me(Me._table.KindDataColumn) = value
             End Set
         End Property
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
-        Public Property Column9() As Long
+        Public Property Count() As Integer
             Get
-                Try 
-                    Return CType(Me(Me.TypedTable.Column9),Long)
-                Catch e As Global.System.InvalidCastException
-                    Throw New Global.System.Data.StrongTypingException(Global.ResourceStrings.GetResourceString(245), e)
-                End Try
+                Return CType(Me(Me._table.CountDataColumn),Integer)
             End Get
             Set
-                Me(Me.TypedTable.Column9) = value
+                Me(Me._table.CountDataColumn) = value
             End Set
         End Property
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
-        Public Function IsColumn2Null() As Boolean
-            Return Me.IsNull(Me.TypedTable.Column2)
+        Public Property IsActive() As Boolean
+            Get
+                Return CType(Me(Me._table.IsActiveDataColumn),Boolean)
+            End Get
+            Set
+                Me(Me._table.IsActiveDataColumn) = value
+            End Set
+        End Property
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public Property IsDeleted() As Boolean
+            Get
+                Return CType(Me(Me._table.IsDeletedDataColumn),Boolean)
+            End Get
+            Set
+                Me(Me._table.IsDeletedDataColumn) = value
+            End Set
+        End Property
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public Property IsLocked() As Boolean
+            Get
+                Return CType(Me(Me._table.IsLockedDataColumn),Boolean)
+            End Get
+            Set
+                Me(Me._table.IsLockedDataColumn) = value
+            End Set
+        End Property
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public Property IsPublic() As Boolean
+            Get
+                Return CType(Me(Me._table.IsPublicDataColumn),Boolean)
+            End Get
+            Set
+                Me(Me._table.IsPublicDataColumn) = value
+            End Set
+        End Property
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public Function IsKeyNull() As Boolean
+            Return Me.IsNull(Me._table.CodeDataColumn)
         End Function
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
-        Public Sub SetColumn2Null()
-            Me(Me.TypedTable.Column2) = Global.System.Convert.DBNull
-        End Sub
-        
-        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
-         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
-        Public Function IsColumn3Null() As Boolean
-            Return Me.IsNull(Me.TypedTable.Column3)
-        End Function
-        
-        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
-         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
-        Public Sub SetColumn3Null()
-            Me(Me.TypedTable.Column3) = Global.System.Convert.DBNull
-        End Sub
-        
-        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
-         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
-        Public Function IsColumn4Null() As Boolean
-            Return Me.IsNull(Me.TypedTable.Column4)
-        End Function
-        
-        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
-         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
-        Public Sub SetColumn4Null()
-            Me(Me.TypedTable.Column4) = Global.System.Convert.DBNull
-        End Sub
-        
-        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
-         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
-        Public Function IsColumn5Null() As Boolean
-            Return Me.IsNull(Me.TypedTable.Column5)
-        End Function
-        
-        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
-         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
-        Public Sub SetColumn5Null()
-            Me(Me.TypedTable.Column5) = Global.System.Convert.DBNull
-        End Sub
-        
-        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
-         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
-        Public Function IsColumn6Null() As Boolean
-            Return Me.IsNull(Me.TypedTable.Column6)
-        End Function
-        
-        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
-         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
-        Public Sub SetColumn6Null()
-            Me(Me.TypedTable.Column6) = Global.System.Convert.DBNull
-        End Sub
-        
-        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
-         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
-        Public Function IsColumn7Null() As Boolean
-            Return Me.IsNull(Me.TypedTable.Column7)
-        End Function
-        
-        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
-         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
-        Public Sub SetColumn7Null()
-            Me(Me.TypedTable.Column7) = Global.System.Convert.DBNull
-        End Sub
-        
-        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
-         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
-        Public Function IsColumn8Null() As Boolean
-            Return Me.IsNull(Me.TypedTable.Column8)
-        End Function
-        
-        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
-         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
-        Public Sub SetColumn8Null()
-            Me(Me.TypedTable.Column8) = Global.System.Convert.DBNull
-        End Sub
-        
-        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
-         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
-        Public Function IsColumn9Null() As Boolean
-            Return Me.IsNull(Me.TypedTable.Column9)
-        End Function
-        
-        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
-         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
-        Public Sub SetColumn9Null()
-            Me(Me.TypedTable.Column9) = Global.System.Convert.DBNull
+        Public Sub SetKeyNull()
+            Me(Me._table.CodeDataColumn) = Global.System.Convert.DBNull
         End Sub
     End Class
     
@@ -449,34 +422,42 @@ Partial Friend Class BibDataset
     '''</summary>
     <Global.System.Serializable(),  _
      Global.System.Xml.Serialization.XmlSchemaProviderAttribute("GetTypedTableSchema")>  _
-    Partial Public Class BibTable09
-        Inherits Global.System.Data.TypedTableBase(Of RecordRow2)
+    Partial Public Class ImpfstoffeDataTable
+        Inherits Global.System.Data.TypedTableBase(Of ImpfstoffRow)
         
-        Friend ColumnData1 As Global.System.Data.DataColumn
+        Friend IdColumn As Global.System.Data.DataColumn
         
-        Friend ColumnData2 As Global.System.Data.DataColumn
+        Friend SequenceColumn As Global.System.Data.DataColumn
         
-        Friend ColumnData3 As Global.System.Data.DataColumn
+        Friend GuidColumn As Global.System.Data.DataColumn
         
-        Friend ColumnData4 As Global.System.Data.DataColumn
+        Friend ReferenceColumn As Global.System.Data.DataColumn
         
-        Friend ColumnData5 As Global.System.Data.DataColumn
+        Friend TitleColumn As Global.System.Data.DataColumn
         
-        Friend ColumnData6 As Global.System.Data.DataColumn
+        Friend CodeColumn As Global.System.Data.DataColumn
         
-        Friend ColumnData7 As Global.System.Data.DataColumn
+        Friend ShortCodeColumn As Global.System.Data.DataColumn
         
-        Friend ColumnData8 As Global.System.Data.DataColumn
+        Friend KindColumn As Global.System.Data.DataColumn
         
-        Friend ColumnData9 As Global.System.Data.DataColumn
+        Friend CountColumn As Global.System.Data.DataColumn
+        
+        Friend IsActiveColumn As Global.System.Data.DataColumn
+        
+        Friend IsDeletedColumn As Global.System.Data.DataColumn
+        
+        Friend IsLockedColumn As Global.System.Data.DataColumn
+        
+        Friend IsPublicColumn As Global.System.Data.DataColumn
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
         Public Sub New()
             MyBase.New
-            Me.TableName = Global.ResourceStrings.GetResourceString(84)
+            Me.TableName = Global.ResourceStrings.GetResourceString(160)
             Me.BeginInit
-            Me.InitClass
+            Me.InitColumns2
             Me.EndInit
         End Sub
         
@@ -502,78 +483,110 @@ Partial Friend Class BibDataset
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
         Protected Sub New(ByVal info As Global.System.Runtime.Serialization.SerializationInfo, ByVal context As Global.System.Runtime.Serialization.StreamingContext)
             MyBase.New(info, context)
-            Me.InitVars
+            Me.InitColumns
         End Sub
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
-        Public ReadOnly Property Column1() As Global.System.Data.DataColumn
+        Public ReadOnly Property IdDataColumn() As Global.System.Data.DataColumn
             Get
-                Return Me.ColumnData1
+                Return Me.IdColumn
             End Get
         End Property
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
-        Public ReadOnly Property Column2() As Global.System.Data.DataColumn
+        Public ReadOnly Property SequenceDataColumn() As Global.System.Data.DataColumn
             Get
-                Return Me.ColumnData2
+                Return Me.SequenceColumn
             End Get
         End Property
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
-        Public ReadOnly Property Column3() As Global.System.Data.DataColumn
+        Public ReadOnly Property GuidDataColumn() As Global.System.Data.DataColumn
             Get
-                Return Me.ColumnData3
+                Return Me.GuidColumn
             End Get
         End Property
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
-        Public ReadOnly Property Column4() As Global.System.Data.DataColumn
+        Public ReadOnly Property ReferenceDataColumn() As Global.System.Data.DataColumn
             Get
-                Return Me.ColumnData4
+                Return Me.ReferenceColumn
             End Get
         End Property
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
-        Public ReadOnly Property Column5() As Global.System.Data.DataColumn
+        Public ReadOnly Property TitleDataColumn() As Global.System.Data.DataColumn
             Get
-                Return Me.ColumnData5
+                Return Me.TitleColumn
             End Get
         End Property
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
-        Public ReadOnly Property Column6() As Global.System.Data.DataColumn
+        Public ReadOnly Property CodeDataColumn() As Global.System.Data.DataColumn
             Get
-                Return Me.ColumnData6
+                Return Me.CodeColumn
             End Get
         End Property
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
-        Public ReadOnly Property Column7() As Global.System.Data.DataColumn
+        Public ReadOnly Property ShortCodeDataColumn() As Global.System.Data.DataColumn
             Get
-                Return Me.ColumnData7
+                Return Me.ShortCodeColumn
             End Get
         End Property
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
-        Public ReadOnly Property Column8() As Global.System.Data.DataColumn
+        Public ReadOnly Property KindDataColumn() As Global.System.Data.DataColumn
             Get
-                Return Me.ColumnData8
+                Return Me.KindColumn
             End Get
         End Property
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
-        Public ReadOnly Property Column9() As Global.System.Data.DataColumn
+        Public ReadOnly Property CountDataColumn() As Global.System.Data.DataColumn
             Get
-                Return Me.ColumnData9
+                Return Me.CountColumn
+            End Get
+        End Property
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public ReadOnly Property IsActiveDataColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.IsActiveColumn
+            End Get
+        End Property
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public ReadOnly Property IsDeletedDataColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.IsDeletedColumn
+            End Get
+        End Property
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public ReadOnly Property IsLockedDataColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.IsLockedColumn
+            End Get
+        End Property
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public ReadOnly Property IsPublicDataColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.IsPublicColumn
             End Get
         End Property
         
@@ -588,59 +601,77 @@ Partial Friend Class BibDataset
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
-        Public Default ReadOnly Property Item(ByVal index As Integer) As RecordRow2
+        Public Default ReadOnly Property Item(ByVal index As Integer) As ImpfstoffRow
             Get
-                Return CType(Me.Rows(index),RecordRow2)
+                Return CType(Me.Rows(index),ImpfstoffRow)
             End Get
         End Property
         
         <Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
-        Public Event RecordRowChanging As RecordRowChangeHandler
+        Public Event BibRecordRowChanging As ImpfstoffRowChangeEventHandler
         
         <Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
-        Public Event RecordRowChanged As RecordRowChangeHandler
+        Public Event BibRecordRowChanged As ImpfstoffRowChangeEventHandler
         
         <Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
-        Public Event RecordRowDeleting As RecordRowChangeHandler
+        Public Event BibRecordRowDeleting As ImpfstoffRowChangeEventHandler
         
         <Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
-        Public Event RecordRowDeleted As RecordRowChangeHandler
+        Public Event BibRecordRowDeleted As ImpfstoffRowChangeEventHandler
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
-        Public Overloads Sub AddRow(ByVal row As RecordRow2)
+        Public Overloads Sub AddRow(ByVal row As ImpfstoffRow)
             Me.Rows.Add(row)
         End Sub
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
-        Public Overloads Function AddRow(ByVal value2 As Long, ByVal value3 As Long, ByVal value4 As Long, ByVal value5 As Long, ByVal value6 As Long, ByVal value7 As Long, ByVal value8 As Long, ByVal value9 As Long) As RecordRow2
-            Dim row As RecordRow2 = CType(Me.NewRow,RecordRow2)
-            Dim columnValuesArray As Object() = New Object() {Nothing, value2, value3, value4, value5, value6, value7, value8, value9}
-            row.ItemArray = columnValuesArray
-            Me.Rows.Add(row)
-            Return row
+        Public Function AddRowWithValues(ByVal sequence As Long, ByVal guid As String, ByVal reference As Long, ByVal title As String, ByVal code As String, ByVal shortCode As String, ByVal kind As String, ByVal count As Integer, ByVal isActive As Boolean, ByVal isDeleted As Boolean, ByVal isLocked As Boolean, ByVal isPublic As Boolean) As ImpfstoffRow
+            Dim rowImpfstoffRow As ImpfstoffRow = CType(Me.NewRow,ImpfstoffRow)
+            Dim columnValuesArray() As Object = New Object() {Nothing, sequence, guid, reference, title, code, shortCode, kind, count, isActive, isDeleted, isLocked, isPublic}
+            rowImpfstoffRow.ItemArray = columnValuesArray
+            Me.Rows.Add(rowImpfstoffRow)
+            Return rowImpfstoffRow
         End Function
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
-        Public Function FindByColumn2(ByVal id As Long) As RecordRow2
-            Return CType(Me.Rows.Find(New Object() {id}),RecordRow2)
+        Public Function FindById(ByVal id As Long) As ImpfstoffRow
+            Return CType(Me.Rows.Find(New Object() {id}),ImpfstoffRow)
         End Function
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
         Public Overrides Function Clone() As Global.System.Data.DataTable
-            Dim cln As BibTable09 = CType(MyBase.Clone,BibTable09)
-            cln.InitVars
+            Dim cln As ImpfstoffeDataTable = CType(MyBase.Clone,ImpfstoffeDataTable)
+            cln.InitColumns
             Return cln
         End Function
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
         Protected Overrides Function CreateInstance() As Global.System.Data.DataTable
-            Return New BibTable09()
+            Return New ImpfstoffeDataTable()
         End Function
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Friend Sub InitColumns()
+            Me.IdColumn = MyBase.Columns(Global.ResourceStrings.GetResourceString(5))
+            Me.SequenceColumn = MyBase.Columns(Global.ResourceStrings.GetResourceString(38))
+            Me.GuidColumn = MyBase.Columns(Global.ResourceStrings.GetResourceString(151))
+            Me.ReferenceColumn = MyBase.Columns(Global.ResourceStrings.GetResourceString(12))
+            Me.TitleColumn = MyBase.Columns(Global.ResourceStrings.GetResourceString(161))
+            Me.CodeColumn = MyBase.Columns(Global.ResourceStrings.GetResourceString(162))
+            Me.ShortCodeColumn = MyBase.Columns(Global.ResourceStrings.GetResourceString(163))
+            Me.KindColumn = MyBase.Columns(Global.ResourceStrings.GetResourceString(164))
+            Me.CountColumn = MyBase.Columns(Global.ResourceStrings.GetResourceString(165))
+            Me.IsActiveColumn = MyBase.Columns(Global.ResourceStrings.GetResourceString(166))
+            Me.IsDeletedColumn = MyBase.Columns(Global.ResourceStrings.GetResourceString(167))
+            Me.IsLockedColumn = MyBase.Columns(Global.ResourceStrings.GetResourceString(168))
+            Me.IsPublicColumn = MyBase.Columns(Global.ResourceStrings.GetResourceString(169))
+        End Sub
         
     End Class
     

@@ -5,98 +5,110 @@ Imports zalveLor
 Partial Friend Class BibDataset
     Inherits Global.System.Data.DataSet
     
-    Partial Public Class BibDataTable2
-        Inherits Global.System.Data.TypedTableBase(Of BibRecord)
+    Partial Public Class ImpfAbstaendeDataTable
+        Inherits Global.System.Data.TypedTableBase(Of ImpfAbstandRow)
         
-        Public Event BookRowChanged As BibRowChangeHandler
+        Friend IdColumn As Global.System.Data.DataColumn
         
-        Public Event BookRowChanging As BibRowChangeHandler
+        Friend KeyColumn As Global.System.Data.DataColumn
         
-        Public Event BookRowDeleted As BibRowChangeHandler
+        Friend TextColumn As Global.System.Data.DataColumn
         
-        Public Event BookRowDeleting As BibRowChangeHandler
+        <Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public Shadows Event RowDeleting As ImpfAbstandRowChangeEventHandler
+        
+        <Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public Shadows Event RowDeleted As ImpfAbstandRowChangeEventHandler
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
-        Private Sub InitColumns2()
+        Public Overloads Sub AddRow(ByVal row As ImpfAbstandRow)
+            Me.Rows.Add(row)
+        End Sub
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public Overloads Function AddRow(ByVal key As Long, ByVal text As String) As ImpfAbstandRow
+            Dim row As ImpfAbstandRow = CType(Me.NewRow,ImpfAbstandRow)
+            Dim columnValuesArray As Object() = New Object() {Nothing, key, text}
+            row.ItemArray = columnValuesArray
+            Me.Rows.Add(row)
+            Return row
+        End Function
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public Function FindById(ByVal id As Long) As ImpfAbstandRow
+            Return CType(Me.Rows.Find(New Object() {id}),ImpfAbstandRow)
+        End Function
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public Overrides Function Clone() As Global.System.Data.DataTable
+            Dim cln As ImpfAbstaendeDataTable = CType(MyBase.Clone,ImpfAbstaendeDataTable)
+            cln.InitVars
+            Return cln
+        End Function
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Protected Overrides Function CreateInstance() As Global.System.Data.DataTable
+            Return New ImpfAbstaendeDataTable()
+        End Function
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Friend Sub InitVars()
+            Me.IdColumn = MyBase.Columns(Global.ResourceStrings.GetResourceString(5))
+            Me.KeyColumn = MyBase.Columns(Global.ResourceStrings.GetResourceString(38))
+            Me.TextColumn = MyBase.Columns(Global.ResourceStrings.GetResourceString(82))
+        End Sub
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Private Sub InitClass()
             Me.IdColumn = New Global.System.Data.DataColumn(Global.ResourceStrings.GetResourceString(5), GetType(Long), Nothing, Global.System.Data.MappingType.Element)
             MyBase.Columns.Add(Me.IdColumn)
-            Me.SequenceColumn = New Global.System.Data.DataColumn(Global.ResourceStrings.GetResourceString(38), GetType(Long), Nothing, Global.System.Data.MappingType.Element)
-            MyBase.Columns.Add(Me.SequenceColumn)
-            Me.GuidColumn = New Global.System.Data.DataColumn(Global.ResourceStrings.GetResourceString(151), GetType(String), Nothing, Global.System.Data.MappingType.Element)
-            MyBase.Columns.Add(Me.GuidColumn)
-            Me.ReferenceColumn = New Global.System.Data.DataColumn(Global.ResourceStrings.GetResourceString(12), GetType(Long), Nothing, Global.System.Data.MappingType.Element)
-            MyBase.Columns.Add(Me.ReferenceColumn)
-            Me.TitleColumn = New Global.System.Data.DataColumn(Global.ResourceStrings.GetResourceString(161), GetType(String), Nothing, Global.System.Data.MappingType.Element)
-            MyBase.Columns.Add(Me.TitleColumn)
-            Me.CodeColumn = New Global.System.Data.DataColumn(Global.ResourceStrings.GetResourceString(162), GetType(String), Nothing, Global.System.Data.MappingType.Element)
-            MyBase.Columns.Add(Me.CodeColumn)
-            Me.ShortCodeColumn = New Global.System.Data.DataColumn(Global.ResourceStrings.GetResourceString(163), GetType(String), Nothing, Global.System.Data.MappingType.Element)
-            MyBase.Columns.Add(Me.ShortCodeColumn)
-            Me.KindColumn = New Global.System.Data.DataColumn(Global.ResourceStrings.GetResourceString(164), GetType(String), Nothing, Global.System.Data.MappingType.Element)
-            MyBase.Columns.Add(Me.KindColumn)
-            Me.CountColumn = New Global.System.Data.DataColumn(Global.ResourceStrings.GetResourceString(165), GetType(Integer), Nothing, Global.System.Data.MappingType.Element)
-            MyBase.Columns.Add(Me.CountColumn)
-            Me.IsActiveColumn = New Global.System.Data.DataColumn(Global.ResourceStrings.GetResourceString(166), GetType(Boolean), Nothing, Global.System.Data.MappingType.Element)
-            MyBase.Columns.Add(Me.IsActiveColumn)
-            Me.IsDeletedColumn = New Global.System.Data.DataColumn(Global.ResourceStrings.GetResourceString(167), GetType(Boolean), Nothing, Global.System.Data.MappingType.Element)
-            MyBase.Columns.Add(Me.IsDeletedColumn)
-            Me.IsLockedColumn = New Global.System.Data.DataColumn(Global.ResourceStrings.GetResourceString(168), GetType(Boolean), Nothing, Global.System.Data.MappingType.Element)
-            MyBase.Columns.Add(Me.IsLockedColumn)
-            Me.IsPublicColumn = New Global.System.Data.DataColumn(Global.ResourceStrings.GetResourceString(169), GetType(Boolean), Nothing, Global.System.Data.MappingType.Element)
-            MyBase.Columns.Add(Me.IsPublicColumn)
-            Me.Constraints.Add(New Global.System.Data.UniqueConstraint(Global.ResourceStrings.GetResourceString(25), New Global.System.Data.DataColumn() {Me.SequenceColumn}, false))
-            Me.Constraints.Add(New Global.System.Data.UniqueConstraint(Global.ResourceStrings.GetResourceString(41), New Global.System.Data.DataColumn() {Me.GuidColumn}, false))
-            Me.Constraints.Add(New Global.System.Data.UniqueConstraint(Global.ResourceStrings.GetResourceString(170), New Global.System.Data.DataColumn() {Me.IdColumn}, true))
+            Me.KeyColumn = New Global.System.Data.DataColumn(Global.ResourceStrings.GetResourceString(38), GetType(Long), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.KeyColumn)
+            Me.TextColumn = New Global.System.Data.DataColumn(Global.ResourceStrings.GetResourceString(82), GetType(String), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.TextColumn)
+            Me.Constraints.Add(New Global.System.Data.UniqueConstraint(Global.ResourceStrings.GetResourceString(25), New Global.System.Data.DataColumn() {Me.KeyColumn}, false))
+            Me.Constraints.Add(New Global.System.Data.UniqueConstraint(Global.ResourceStrings.GetResourceString(41), New Global.System.Data.DataColumn() {Me.IdColumn}, true))
             Me.IdColumn.AutoIncrement = true
             Me.IdColumn.AutoIncrementSeed = -1
             Me.IdColumn.AutoIncrementStep = -1
             Me.IdColumn.AllowDBNull = false
             Me.IdColumn.Unique = true
-            Me.SequenceColumn.AllowDBNull = false
-            Me.SequenceColumn.Unique = true
-            Me.GuidColumn.AllowDBNull = false
-            Me.GuidColumn.Unique = true
-            Me.GuidColumn.MaxLength = 36
-            Me.ReferenceColumn.AllowDBNull = false
-            Me.TitleColumn.AllowDBNull = false
-            Me.TitleColumn.MaxLength = 80
-            Me.CodeColumn.MaxLength = 10
-            Me.ShortCodeColumn.AllowDBNull = false
-            Me.ShortCodeColumn.MaxLength = 10
-            Me.KindColumn.AllowDBNull = false
-            Me.KindColumn.MaxLength = 10
-            Me.CountColumn.AllowDBNull = false
-            Me.IsActiveColumn.AllowDBNull = false
-            Me.IsDeletedColumn.AllowDBNull = false
-            Me.IsLockedColumn.AllowDBNull = false
-            Me.IsPublicColumn.AllowDBNull = false
+            Me.KeyColumn.AllowDBNull = false
+            Me.KeyColumn.Unique = true
+            Me.TextColumn.MaxLength = 50
         End Sub
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
-        Public Function NewBibRow() As BibRecord
-            Return CType(Me.NewRow,BibRecord)
+        Public Function CreateReferenceRow() As ImpfAbstandRow
+            Return CType(Me.NewRow,ImpfAbstandRow)
         End Function
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
         Protected Overrides Function NewRowFromBuilder(ByVal builder As Global.System.Data.DataRowBuilder) As Global.System.Data.DataRow
-            Return New BibRecord(builder)
+            Return New ImpfAbstandRow(builder)
         End Function
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
         Protected Overrides Function GetRowType() As Global.System.Type
-            Return GetType(BibRecord)
+            Return GetType(ImpfAbstandRow)
         End Function
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
         Protected Overrides Sub OnRowChanged(ByVal e As Global.System.Data.DataRowChangeEventArgs)
             MyBase.OnRowChanged(e)
-            If (Not (Me.BookRowChangedEvent) Is Nothing) Then
-                RaiseEvent BookRowChanged(Me, New BibRowChangeEvent2(CType(e.Row,BibRecord), e.Action))
+            If (Not (Me.RowChangedEvent) Is Nothing) Then
+                RaiseEvent RowChanged(Me, New ImpfAbstandRowChangeEvent(CType(e.Row,ImpfAbstandRow), e.Action))
             End If
         End Sub
         
@@ -104,8 +116,8 @@ Partial Friend Class BibDataset
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
         Protected Overrides Sub OnRowChanging(ByVal e As Global.System.Data.DataRowChangeEventArgs)
             MyBase.OnRowChanging(e)
-            If (Not (Me.BookRowChangingEvent) Is Nothing) Then
-                RaiseEvent BookRowChanging(Me, New BibRowChangeEvent2(CType(e.Row,BibRecord), e.Action))
+            If (Not (Me.RowChangingEvent) Is Nothing) Then
+                RaiseEvent RowChanging(Me, New ImpfAbstandRowChangeEvent(CType(e.Row,ImpfAbstandRow), e.Action))
             End If
         End Sub
         
@@ -113,8 +125,8 @@ Partial Friend Class BibDataset
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
         Protected Overrides Sub OnRowDeleted(ByVal e As Global.System.Data.DataRowChangeEventArgs)
             MyBase.OnRowDeleted(e)
-            If (Not (Me.BookRowDeletedEvent) Is Nothing) Then
-                RaiseEvent BookRowDeleted(Me, New BibRowChangeEvent2(CType(e.Row,BibRecord), e.Action))
+            If (Not (Me.RowDeletedEvent) Is Nothing) Then
+                RaiseEvent RowDeleted(Me, New ImpfAbstandRowChangeEvent(CType(e.Row,ImpfAbstandRow), e.Action))
             End If
         End Sub
         
@@ -122,20 +134,20 @@ Partial Friend Class BibDataset
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
         Protected Overrides Sub OnRowDeleting(ByVal e As Global.System.Data.DataRowChangeEventArgs)
             MyBase.OnRowDeleting(e)
-            If (Not (Me.BookRowDeletingEvent) Is Nothing) Then
-                RaiseEvent BookRowDeleting(Me, New BibRowChangeEvent2(CType(e.Row,BibRecord), e.Action))
+            If (Not (Me.RowDeletingEvent) Is Nothing) Then
+                RaiseEvent RowDeleting(Me, New ImpfAbstandRowChangeEvent(CType(e.Row,ImpfAbstandRow), e.Action))
             End If
         End Sub
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
-        Public Sub RemoveBibRow(ByVal row As BibRecord)
+        Public Sub RemoveRow(ByVal row As ImpfAbstandRow)
             Me.Rows.Remove(row)
         End Sub
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
-        Public Shared Function GetBibTableSchema(ByVal xs As Global.System.Xml.Schema.XmlSchemaSet) As Global.System.Xml.Schema.XmlSchemaComplexType
+        Public Shared Function GetTypedTableSchema(ByVal xs As Global.System.Xml.Schema.XmlSchemaSet) As Global.System.Xml.Schema.XmlSchemaComplexType
             Dim type As Global.System.Xml.Schema.XmlSchemaComplexType = New Global.System.Xml.Schema.XmlSchemaComplexType()
             Dim sequence As Global.System.Xml.Schema.XmlSchemaSequence = New Global.System.Xml.Schema.XmlSchemaSequence()
             Dim ds As BibDataset = New BibDataset()
@@ -156,11 +168,11 @@ Partial Friend Class BibDataset
             type.Attributes.Add(attribute1)
             Dim attribute2 As Global.System.Xml.Schema.XmlSchemaAttribute = New Global.System.Xml.Schema.XmlSchemaAttribute()
             attribute2.Name = Global.ResourceStrings.GetResourceString(29)
-            attribute2.FixedValue = Global.ResourceStrings.GetResourceString(171)
+            attribute2.FixedValue = Global.ResourceStrings.GetResourceString(83)
             type.Attributes.Add(attribute2)
             type.Particle = sequence
             Dim dsSchema As Global.System.Xml.Schema.XmlSchema = ds.GetSchemaSerializable
-            If xs.Contains(dsSchema.TargetNamespace) Then
+            If (xs.Contains(dsSchema.TargetNamespace) = true) Then
                 Dim s1 As Global.System.IO.MemoryStream = New Global.System.IO.MemoryStream()
                 Dim s2 As Global.System.IO.MemoryStream = New Global.System.IO.MemoryStream()
                 Try 
@@ -203,439 +215,433 @@ Partial Friend Class BibDataset
     '''<summary>
     '''Represents strongly named DataRow class.
     '''</summary>
-    Public Class BibDataRow
+    Public Class ImpfempfehlungRow
         Inherits Global.System.Data.DataRow
         
-        Friend Columns As BibColumnIndex
+        Friend TypedTable As ImpfempfehlungenDataTable
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
         Friend Sub New(ByVal rb As Global.System.Data.DataRowBuilder)
             MyBase.New(rb)
-            Me.Columns = CType(Me.Table,BibColumnIndex)
+            Me.TypedTable = CType(Me.Table,ImpfempfehlungenDataTable)
         End Sub
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
-        Public Property Key() As Long
-            Get
-                Return CType(Me(Me.Columns.KeyColumn),Long)
-            End Get
-            Set
-                Me(Me.Columns.KeyColumn) = value
-            End Set
-        End Property
-        
-        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
-         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
-        Public Property Guid() As String
-            Get
-                Return CType(Me(Me.Columns.GuidColumn),String)
-            End Get
-            Set
-                Me(Me.Columns.GuidColumn) = value
-            End Set
-        End Property
-        
-        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
-         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
-        Public Property Sequence() As Long
+        Public Property Column2() As Long
             Get
                 Try 
-                    Return CType(Me(Me.Columns.ParentIdColumn),Long)
+                    Return CType(Me(Me.TypedTable.Column2),Long)
                 Catch e As Global.System.InvalidCastException
-                    Throw New Global.System.Data.StrongTypingException(Global.ResourceStrings.GetResourceString(281), e)
+                    Throw New Global.System.Data.StrongTypingException(Global.ResourceStrings.GetResourceString(238), e)
                 End Try
             End Get
             Set
-                Me(Me.Columns.ParentIdColumn) = value
+                Me(Me.TypedTable.Column2) = value
             End Set
         End Property
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
-        Public Property Title() As String
-            Get
-                Return CType(Me(Me.Columns.TitleColumn),String)
-            End Get
-            Set
-                Me(Me.Columns.TitleColumn) = value
-            End Set
-        End Property
-        
-        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
-         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
-        Public Property Caption() As String
-            Get
-                Return CType(Me(Me.Columns.AuthorColumn),String)
-            End Get
-            Set
-                Me(Me.Columns.AuthorColumn) = value
-            End Set
-        End Property
-        
-        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
-         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
-        Public Property Code() As String
+        Public Property Column3() As Long
             Get
                 Try 
-                    Return CType(Me(Me.Columns.YearColumn),String)
+                    Return CType(Me(Me.TypedTable.Column3),Long)
                 Catch e As Global.System.InvalidCastException
-                    Throw New Global.System.Data.StrongTypingException(Global.ResourceStrings.GetResourceString(282), e)
+                    Throw New Global.System.Data.StrongTypingException(Global.ResourceStrings.GetResourceString(239), e)
                 End Try
             End Get
             Set
-                Me(Me.Columns.YearColumn) = value
+                Me(Me.TypedTable.Column3) = value
             End Set
         End Property
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
-        Public Property ShortCode() As String
+        Public Property Column4() As Long
             Get
                 Try 
-                    Return CType(Me(Me.Columns.PublisherColumn),String)
+                    Return CType(Me(Me.TypedTable.Column4),Long)
                 Catch e As Global.System.InvalidCastException
-                    Throw New Global.System.Data.StrongTypingException(Global.ResourceStrings.GetResourceString(283), e)
+                    Throw New Global.System.Data.StrongTypingException(Global.ResourceStrings.GetResourceString(240), e)
                 End Try
             End Get
             Set
-                Me(Me.Columns.PublisherColumn) = value
+                Me(Me.TypedTable.Column4) = value
             End Set
         End Property
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
-        Public Property Kind() As String
+        Public Property Column5() As Long
             Get
                 Try 
-                    Return CType(Me(Me.Columns.PagesColumn),String)
+                    Return CType(Me(Me.TypedTable.Column5),Long)
                 Catch e As Global.System.InvalidCastException
-                    Throw New Global.System.Data.StrongTypingException(Global.ResourceStrings.GetResourceString(284), e)
+                    Throw New Global.System.Data.StrongTypingException(Global.ResourceStrings.GetResourceString(241), e)
                 End Try
             End Get
             Set
-                Me(Me.Columns.PagesColumn) = value
+                Me(Me.TypedTable.Column5) = value
             End Set
         End Property
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
-        Public Property Count() As Long
+        Public Property Column6() As Long
             Get
                 Try 
-                    Return CType(Me(Me.Columns.VolumeColumn),Long)
+                    Return CType(Me(Me.TypedTable.Column6),Long)
                 Catch e As Global.System.InvalidCastException
-                    Throw New Global.System.Data.StrongTypingException(Global.ResourceStrings.GetResourceString(285), e)
+                    Throw New Global.System.Data.StrongTypingException(Global.ResourceStrings.GetResourceString(242), e)
                 End Try
             End Get
             Set
-                Me(Me.Columns.VolumeColumn) = value
+                Me(Me.TypedTable.Column6) = value
             End Set
         End Property
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
-        Public Property Position() As Long
+        Public Property Column7() As Long
             Get
                 Try 
-                    Return CType(Me(Me.Columns.IssueColumn),Long)
+                    Return CType(Me(Me.TypedTable.Column7),Long)
                 Catch e As Global.System.InvalidCastException
-                    Throw New Global.System.Data.StrongTypingException(Global.ResourceStrings.GetResourceString(286), e)
+                    Throw New Global.System.Data.StrongTypingException(Global.ResourceStrings.GetResourceString(243), e)
                 End Try
             End Get
             Set
-                Me(Me.Columns.IssueColumn) = value
+                Me(Me.TypedTable.Column7) = value
             End Set
         End Property
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
-        Public Property Revision() As Long
+        Public Property Column8() As Long
             Get
                 Try 
-                    Return CType(Me(Me.Columns.RevisionColumn),Long)
+                    Return CType(Me(Me.TypedTable.Column8),Long)
                 Catch e As Global.System.InvalidCastException
-                    Throw New Global.System.Data.StrongTypingException(Global.ResourceStrings.GetResourceString(287), e)
+                    Throw New Global.System.Data.StrongTypingException(Global.ResourceStrings.GetResourceString(244), e)
                 End Try
             End Get
             Set
-                Me(Me.Columns.RevisionColumn) = value
+                Me(Me.TypedTable.Column8) = value
             End Set
         End Property
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
-        Public Property Version() As Long
+        Public Property Column9() As Long
             Get
                 Try 
-                    Return CType(Me(Me.Columns.SequenceColumn),Long)
+                    Return CType(Me(Me.TypedTable.Column9),Long)
                 Catch e As Global.System.InvalidCastException
-                    Throw New Global.System.Data.StrongTypingException(Global.ResourceStrings.GetResourceString(288), e)
+                    Throw New Global.System.Data.StrongTypingException(Global.ResourceStrings.GetResourceString(245), e)
                 End Try
             End Get
             Set
-                Me(Me.Columns.SequenceColumn) = value
+                Me(Me.TypedTable.Column9) = value
             End Set
         End Property
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
-        Public Property Weight() As Long
-            Get
-                Try 
-                    Return CType(Me(Me.Columns.OwnerIdColumn),Long)
-                Catch e As Global.System.InvalidCastException
-                    Throw New Global.System.Data.StrongTypingException(Global.ResourceStrings.GetResourceString(289), e)
-                End Try
-            End Get
-            Set
-                Me(Me.Columns.OwnerIdColumn) = value
-            End Set
-        End Property
-        
-        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
-         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
-        Public Property Note() As String
-            Get
-                Try 
-                    Return CType(Me(Me.Columns.KeywordsColumn),String)
-                Catch e As Global.System.InvalidCastException
-                    Throw New Global.System.Data.StrongTypingException(Global.ResourceStrings.GetResourceString(290), e)
-                End Try
-            End Get
-            Set
-                Me(Me.Columns.KeywordsColumn) = value
-            End Set
-        End Property
-        
-        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
-         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
-        Public Property Summary() As String
-            Get
-                Try 
-                    Return CType(Me(Me.Columns.NotesColumn),String)
-                Catch e As Global.System.InvalidCastException
-                    Throw New Global.System.Data.StrongTypingException(Global.ResourceStrings.GetResourceString(291), e)
-                End Try
-            End Get
-            Set
-                Me(Me.Columns.NotesColumn) = value
-            End Set
-        End Property
-        
-        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
-         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
-        Public Property Author() As String
-            Get
-                Try 
-                    Return CType(Me(Me.Columns.AbstractColumn),String)
-                Catch e As Global.System.InvalidCastException
-                    Throw New Global.System.Data.StrongTypingException(Global.ResourceStrings.GetResourceString(292), e)
-                End Try
-            End Get
-            Set
-                Me(Me.Columns.AbstractColumn) = value
-            End Set
-        End Property
-        
-        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
-         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
-        Public Property Publisher() As String
-            Get
-                Try 
-                    Return CType(Me(Me.Columns.StatusColumn),String)
-                Catch e As Global.System.InvalidCastException
-                    Throw New Global.System.Data.StrongTypingException(Global.ResourceStrings.GetResourceString(293), e)
-                End Try
-            End Get
-            Set
-                Me(Me.Columns.StatusColumn) = value
-            End Set
-        End Property
-        
-        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
-         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
-        Public Property Source() As String
-            Get
-                Try 
-                    Return CType(Me(Me.Columns.UrlColumn),String)
-                Catch e As Global.System.InvalidCastException
-                    Throw New Global.System.Data.StrongTypingException(Global.ResourceStrings.GetResourceString(294), e)
-                End Try
-            End Get
-            Set
-                Me(Me.Columns.UrlColumn) = value
-            End Set
-        End Property
-        
-        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
-         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
-        Public Function IsSequenceNull() As Boolean
-            Return Me.IsNull(Me.Columns.ParentIdColumn)
+        Public Function IsColumn2Null() As Boolean
+            Return Me.IsNull(Me.TypedTable.Column2)
         End Function
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
-        Public Sub SetSequenceNull()
-            Me(Me.Columns.ParentIdColumn) = Global.System.Convert.DBNull
+        Public Sub SetColumn2Null()
+            Me(Me.TypedTable.Column2) = Global.System.Convert.DBNull
         End Sub
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
-        Public Function IsCodeNull() As Boolean
-            Return Me.IsNull(Me.Columns.YearColumn)
+        Public Function IsColumn3Null() As Boolean
+            Return Me.IsNull(Me.TypedTable.Column3)
         End Function
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
-        Public Sub SetCodeNull()
-            Me(Me.Columns.YearColumn) = Global.System.Convert.DBNull
+        Public Sub SetColumn3Null()
+            Me(Me.TypedTable.Column3) = Global.System.Convert.DBNull
         End Sub
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
-        Public Function IsShortCodeNull() As Boolean
-            Return Me.IsNull(Me.Columns.PublisherColumn)
+        Public Function IsColumn4Null() As Boolean
+            Return Me.IsNull(Me.TypedTable.Column4)
         End Function
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
-        Public Sub SetShortCodeNull()
-            Me(Me.Columns.PublisherColumn) = Global.System.Convert.DBNull
+        Public Sub SetColumn4Null()
+            Me(Me.TypedTable.Column4) = Global.System.Convert.DBNull
         End Sub
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
-        Public Function IsKindNull() As Boolean
-            Return Me.IsNull(Me.Columns.PagesColumn)
+        Public Function IsColumn5Null() As Boolean
+            Return Me.IsNull(Me.TypedTable.Column5)
         End Function
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
-        Public Sub SetKindNull()
-            Me(Me.Columns.PagesColumn) = Global.System.Convert.DBNull
+        Public Sub SetColumn5Null()
+            Me(Me.TypedTable.Column5) = Global.System.Convert.DBNull
         End Sub
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
-        Public Function IsCountNull() As Boolean
-            Return Me.IsNull(Me.Columns.VolumeColumn)
+        Public Function IsColumn6Null() As Boolean
+            Return Me.IsNull(Me.TypedTable.Column6)
         End Function
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
-        Public Sub SetCountNull()
-            Me(Me.Columns.VolumeColumn) = Global.System.Convert.DBNull
+        Public Sub SetColumn6Null()
+            Me(Me.TypedTable.Column6) = Global.System.Convert.DBNull
         End Sub
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
-        Public Function IsPositionNull() As Boolean
-            Return Me.IsNull(Me.Columns.IssueColumn)
+        Public Function IsColumn7Null() As Boolean
+            Return Me.IsNull(Me.TypedTable.Column7)
         End Function
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
-        Public Sub SetPositionNull()
-            Me(Me.Columns.IssueColumn) = Global.System.Convert.DBNull
+        Public Sub SetColumn7Null()
+            Me(Me.TypedTable.Column7) = Global.System.Convert.DBNull
         End Sub
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
-        Public Function IsRevisionNull() As Boolean
-            Return Me.IsNull(Me.Columns.RevisionColumn)
+        Public Function IsColumn8Null() As Boolean
+            Return Me.IsNull(Me.TypedTable.Column8)
         End Function
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
-        Public Sub SetRevisionNull()
-            Me(Me.Columns.RevisionColumn) = Global.System.Convert.DBNull
+        Public Sub SetColumn8Null()
+            Me(Me.TypedTable.Column8) = Global.System.Convert.DBNull
         End Sub
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
-        Public Function IsVersionNull() As Boolean
-            Return Me.IsNull(Me.Columns.SequenceColumn)
+        Public Function IsColumn9Null() As Boolean
+            Return Me.IsNull(Me.TypedTable.Column9)
         End Function
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
-        Public Sub SetVersionNull()
-            Me(Me.Columns.SequenceColumn) = Global.System.Convert.DBNull
+        Public Sub SetColumn9Null()
+            Me(Me.TypedTable.Column9) = Global.System.Convert.DBNull
+        End Sub
+    End Class
+    
+    '''<summary>
+    '''Represents the strongly named DataTable class.
+    '''</summary>
+    <Global.System.Serializable(),  _
+     Global.System.Xml.Serialization.XmlSchemaProviderAttribute("GetTypedTableSchema")>  _
+    Partial Public Class ImpfempfehlungenDataTable
+        Inherits Global.System.Data.TypedTableBase(Of ImpfempfehlungRow)
+        
+        Friend ColumnData1 As Global.System.Data.DataColumn
+        
+        Friend ColumnData2 As Global.System.Data.DataColumn
+        
+        Friend ColumnData3 As Global.System.Data.DataColumn
+        
+        Friend ColumnData4 As Global.System.Data.DataColumn
+        
+        Friend ColumnData5 As Global.System.Data.DataColumn
+        
+        Friend ColumnData6 As Global.System.Data.DataColumn
+        
+        Friend ColumnData7 As Global.System.Data.DataColumn
+        
+        Friend ColumnData8 As Global.System.Data.DataColumn
+        
+        Friend ColumnData9 As Global.System.Data.DataColumn
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public Sub New()
+            MyBase.New
+            Me.TableName = Global.ResourceStrings.GetResourceString(84)
+            Me.BeginInit
+            Me.InitClass
+            Me.EndInit
         End Sub
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
-        Public Function IsWeightNull() As Boolean
-            Return Me.IsNull(Me.Columns.OwnerIdColumn)
+        Friend Sub New(ByVal table As Global.System.Data.DataTable)
+            MyBase.New
+            Me.TableName = table.TableName
+            If (table.CaseSensitive <> table.DataSet.CaseSensitive) Then
+                Me.CaseSensitive = table.CaseSensitive
+            End If
+            If (table.Locale.ToString <> table.DataSet.Locale.ToString) Then
+                Me.Locale = table.Locale
+            End If
+            If (table.Namespace <> table.DataSet.Namespace) Then
+                Me.Namespace = table.Namespace
+            End If
+            Me.Prefix = table.Prefix
+            Me.MinimumCapacity = table.MinimumCapacity
+        End Sub
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Protected Sub New(ByVal info As Global.System.Runtime.Serialization.SerializationInfo, ByVal context As Global.System.Runtime.Serialization.StreamingContext)
+            MyBase.New(info, context)
+            Me.InitVars
+        End Sub
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public ReadOnly Property Column1() As Global.System.Data.DataColumn
+            Get
+                Return Me.ColumnData1
+            End Get
+        End Property
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public ReadOnly Property Column2() As Global.System.Data.DataColumn
+            Get
+                Return Me.ColumnData2
+            End Get
+        End Property
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public ReadOnly Property Column3() As Global.System.Data.DataColumn
+            Get
+                Return Me.ColumnData3
+            End Get
+        End Property
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public ReadOnly Property Column4() As Global.System.Data.DataColumn
+            Get
+                Return Me.ColumnData4
+            End Get
+        End Property
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public ReadOnly Property Column5() As Global.System.Data.DataColumn
+            Get
+                Return Me.ColumnData5
+            End Get
+        End Property
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public ReadOnly Property Column6() As Global.System.Data.DataColumn
+            Get
+                Return Me.ColumnData6
+            End Get
+        End Property
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public ReadOnly Property Column7() As Global.System.Data.DataColumn
+            Get
+                Return Me.ColumnData7
+            End Get
+        End Property
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public ReadOnly Property Column8() As Global.System.Data.DataColumn
+            Get
+                Return Me.ColumnData8
+            End Get
+        End Property
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public ReadOnly Property Column9() As Global.System.Data.DataColumn
+            Get
+                Return Me.ColumnData9
+            End Get
+        End Property
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0"),  _
+         Global.System.ComponentModel.Browsable(false)>  _
+        Public ReadOnly Property Count() As Integer
+            Get
+                Return Me.Rows.Count
+            End Get
+        End Property
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public Default ReadOnly Property Item(ByVal index As Integer) As ImpfempfehlungRow
+            Get
+                Return CType(Me.Rows(index),ImpfempfehlungRow)
+            End Get
+        End Property
+        
+        <Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public Event ImpfempfehlungRowChanging As ImpfempfehlungRowChangeEventHandler
+        
+        <Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public Event ImpfempfehlungRowChanged As ImpfempfehlungRowChangeEventHandler
+        
+        <Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public Event ImpfempfehlungRowDeleting As ImpfempfehlungRowChangeEventHandler
+        
+        <Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public Event ImpfempfehlungRowDeleted As ImpfempfehlungRowChangeEventHandler
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public Overloads Sub AddRow(ByVal row As ImpfempfehlungRow)
+            Me.Rows.Add(row)
+        End Sub
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public Overloads Function AddRow(ByVal value2 As Long, ByVal value3 As Long, ByVal value4 As Long, ByVal value5 As Long, ByVal value6 As Long, ByVal value7 As Long, ByVal value8 As Long, ByVal value9 As Long) As ImpfempfehlungRow
+            Dim row As ImpfempfehlungRow = CType(Me.NewRow,ImpfempfehlungRow)
+            Dim columnValuesArray As Object() = New Object() {Nothing, value2, value3, value4, value5, value6, value7, value8, value9}
+            row.ItemArray = columnValuesArray
+            Me.Rows.Add(row)
+            Return row
         End Function
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
-        Public Sub SetWeightNull()
-            Me(Me.Columns.OwnerIdColumn) = Global.System.Convert.DBNull
-        End Sub
-        
-        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
-         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
-        Public Function IsNoteNull() As Boolean
-            Return Me.IsNull(Me.Columns.KeywordsColumn)
+        Public Function FindByColumn2(ByVal id As Long) As ImpfempfehlungRow
+            Return CType(Me.Rows.Find(New Object() {id}),ImpfempfehlungRow)
         End Function
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
-        Public Sub SetNoteNull()
-            Me(Me.Columns.KeywordsColumn) = Global.System.Convert.DBNull
-        End Sub
-        
-        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
-         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
-        Public Function IsSummaryNull() As Boolean
-            Return Me.IsNull(Me.Columns.NotesColumn)
+        Public Overrides Function Clone() As Global.System.Data.DataTable
+            Dim cln As ImpfempfehlungenDataTable = CType(MyBase.Clone,ImpfempfehlungenDataTable)
+            cln.InitVars
+            Return cln
         End Function
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
-        Public Sub SetSummaryNull()
-            Me(Me.Columns.NotesColumn) = Global.System.Convert.DBNull
-        End Sub
-        
-        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
-         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
-        Public Function IsAuthorNull() As Boolean
-            Return Me.IsNull(Me.Columns.AbstractColumn)
+        Protected Overrides Function CreateInstance() As Global.System.Data.DataTable
+            Return New ImpfempfehlungenDataTable()
         End Function
         
-        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
-         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
-        Public Sub SetAuthorNull()
-            Me(Me.Columns.AbstractColumn) = Global.System.Convert.DBNull
-        End Sub
-        
-        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
-         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
-        Public Function IsPublisherNull() As Boolean
-            Return Me.IsNull(Me.Columns.StatusColumn)
-        End Function
-        
-        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
-         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
-        Public Sub SetPublisherNull()
-            Me(Me.Columns.StatusColumn) = Global.System.Convert.DBNull
-        End Sub
-        
-        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
-         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
-        Public Function IsSourceNull() As Boolean
-            Return Me.IsNull(Me.Columns.UrlColumn)
-        End Function
-        
-        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
-         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
-        Public Sub SetSourceNull()
-            Me(Me.Columns.UrlColumn) = Global.System.Convert.DBNull
-        End Sub
     End Class
     
 End Class

@@ -1,145 +1,134 @@
-Option Strict Off
-Option Explicit On
-
-Partial Class BibDataset
+Partial Friend Class BibDataset
     Inherits Global.System.Data.DataSet
     
-    '''<summary>
-    '''Represents the strongly named DataTable class.
-    '''</summary>
-    Partial Public Class AuthorTable
-        Inherits Global.System.Data.TypedTableBase(Of AuthorRow)
+    Partial Public Class ImpfempfehlungenDataTable
+        Inherits Global.System.Data.TypedTableBase(Of ImpfempfehlungRow)
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
-        Public Overrides Function Clone() As Global.System.Data.DataTable
-            Dim cln As AuthorTable = CType(MyBase.Clone, AuthorTable)
-            cln.InitColumns
-            Return cln
-        End Function
-        
-        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
-         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
-        Protected Overrides Function CreateInstance() As Global.System.Data.DataTable
-            Return New AuthorTable()
-        End Function
-        
-        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
-         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
-        Friend Sub InitColumns()
-            Me.IdColumn = MyBase.Columns(Global.ResourceStrings.GetResourceString(5))
-            Me.ValueColumn = MyBase.Columns(Global.ResourceStrings.GetResourceString(104))
-            Me.LabelColumn = MyBase.Columns(Global.ResourceStrings.GetResourceString(105))
+        Friend Sub InitVars()
+            Me.ColumnData1 = MyBase.Columns(Global.ResourceStrings.GetResourceString(5))
+            Me.ColumnData2 = MyBase.Columns(Global.ResourceStrings.GetResourceString(85))
+            Me.ColumnData3 = MyBase.Columns(Global.ResourceStrings.GetResourceString(11))
+            Me.ColumnData4 = MyBase.Columns(Global.ResourceStrings.GetResourceString(86))
+            Me.ColumnData5 = MyBase.Columns(Global.ResourceStrings.GetResourceString(47))
+            Me.ColumnData6 = MyBase.Columns(Global.ResourceStrings.GetResourceString(87))
+            Me.ColumnData7 = MyBase.Columns(Global.ResourceStrings.GetResourceString(88))
+            Me.ColumnData8 = MyBase.Columns(Global.ResourceStrings.GetResourceString(89))
+            Me.ColumnData9 = MyBase.Columns(Global.ResourceStrings.GetResourceString(90))
         End Sub
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
-        Private Sub CreateColumns()
-            Me.IdColumn = New Global.System.Data.DataColumn(Global.ResourceStrings.GetResourceString(5), GetType(Long), Nothing, Global.System.Data.MappingType.Element)
-            MyBase.Columns.Add(Me.IdColumn)
-            Me.ValueColumn = New Global.System.Data.DataColumn(Global.ResourceStrings.GetResourceString(104), GetType(Long), Nothing, Global.System.Data.MappingType.Element)
-            MyBase.Columns.Add(Me.ValueColumn)
-            Me.LabelColumn = New Global.System.Data.DataColumn(Global.ResourceStrings.GetResourceString(105), GetType(String), Nothing, Global.System.Data.MappingType.Element)
-            MyBase.Columns.Add(Me.LabelColumn)
-            Me.Constraints.Add(New Global.System.Data.UniqueConstraint(Global.ResourceStrings.GetResourceString(25), New Global.System.Data.DataColumn() {Me.IdColumn}, true))
-            Me.IdColumn.AutoIncrement = true
-            Me.IdColumn.AutoIncrementSeed = -1
-            Me.IdColumn.AutoIncrementStep = -1
-            Me.IdColumn.AllowDBNull = false
-            Me.IdColumn.Unique = true
-            Me.LabelColumn.MaxLength = 50
+        Private Sub InitClass()
+            Me.ColumnData1 = New Global.System.Data.DataColumn(Global.ResourceStrings.GetResourceString(5), GetType(Long), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.ColumnData1)
+            Me.ColumnData2 = New Global.System.Data.DataColumn(Global.ResourceStrings.GetResourceString(85), GetType(Long), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.ColumnData2)
+            Me.ColumnData3 = New Global.System.Data.DataColumn(Global.ResourceStrings.GetResourceString(11), GetType(Long), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.ColumnData3)
+            Me.ColumnData4 = New Global.System.Data.DataColumn(Global.ResourceStrings.GetResourceString(86), GetType(Long), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.ColumnData4)
+            Me.ColumnData5 = New Global.System.Data.DataColumn(Global.ResourceStrings.GetResourceString(47), GetType(Long), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.ColumnData5)
+            Me.ColumnData6 = New Global.System.Data.DataColumn(Global.ResourceStrings.GetResourceString(87), GetType(Long), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.ColumnData6)
+            Me.ColumnData7 = New Global.System.Data.DataColumn(Global.ResourceStrings.GetResourceString(88), GetType(Long), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.ColumnData7)
+            Me.ColumnData8 = New Global.System.Data.DataColumn(Global.ResourceStrings.GetResourceString(89), GetType(Long), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.ColumnData8)
+            Me.ColumnData9 = New Global.System.Data.DataColumn(Global.ResourceStrings.GetResourceString(90), GetType(Long), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.ColumnData9)
+            Me.Constraints.Add(New Global.System.Data.UniqueConstraint(Global.ResourceStrings.GetResourceString(25), New Global.System.Data.DataColumn() {Me.ColumnData1}, true))
+            Me.ColumnData1.AutoIncrement = true
+            Me.ColumnData1.AutoIncrementSeed = -1
+            Me.ColumnData1.AutoIncrementStep = -1
+            Me.ColumnData1.AllowDBNull = false
+            Me.ColumnData1.Unique = true
         End Sub
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
-        Public Function NewLinkRow() As AuthorRow
-            Return CType(Me.NewRow,AuthorRow)
+        Public Function NewReferenceRow() As ImpfempfehlungRow
+            Return CType(Me.NewRow,ImpfempfehlungRow)
         End Function
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
         Protected Overrides Function NewRowFromBuilder(ByVal builder As Global.System.Data.DataRowBuilder) As Global.System.Data.DataRow
-            Return New AuthorRow(builder)
+            Return New ImpfempfehlungRow(builder)
         End Function
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
         Protected Overrides Function GetRowType() As Global.System.Type
-            Return GetType(AuthorRow)
+            Return GetType(ImpfempfehlungRow)
         End Function
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
         Protected Overrides Sub OnRowChanged(ByVal e As Global.System.Data.DataRowChangeEventArgs)
             MyBase.OnRowChanged(e)
-            If (Not (Me.AuthorChangedEvent) Is Nothing) Then
-                RaiseEvent AuthorChanged(Me, New LinkRowChangeEvent(CType(e.Row,AuthorRow), e.Action))
-            End If
+            RaiseEvent ImpfempfehlungRowChanged(Me, New ImpfempfehlungRowChangeEvent(CType(e.Row,ImpfempfehlungRow), e.Action))
         End Sub
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
         Protected Overrides Sub OnRowChanging(ByVal e As Global.System.Data.DataRowChangeEventArgs)
             MyBase.OnRowChanging(e)
-            If (Not (Me.AuthorChangingEvent) Is Nothing) Then
-                RaiseEvent AuthorChanging(Me, New LinkRowChangeEvent(CType(e.Row,AuthorRow), e.Action))
-            End If
+            RaiseEvent ImpfempfehlungRowChanging(Me, New ImpfempfehlungRowChangeEvent(CType(e.Row,ImpfempfehlungRow), e.Action))
         End Sub
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
         Protected Overrides Sub OnRowDeleted(ByVal e As Global.System.Data.DataRowChangeEventArgs)
             MyBase.OnRowDeleted(e)
-            If (Not (Me.AuthorDeletedEvent) Is Nothing) Then
-                RaiseEvent AuthorDeleted(Me, New LinkRowChangeEvent(CType(e.Row,AuthorRow), e.Action))
-            End If
+            RaiseEvent ImpfempfehlungRowDeleted(Me, New ImpfempfehlungRowChangeEvent(CType(e.Row,ImpfempfehlungRow), e.Action))
         End Sub
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
         Protected Overrides Sub OnRowDeleting(ByVal e As Global.System.Data.DataRowChangeEventArgs)
             MyBase.OnRowDeleting(e)
-            If (Not (Me.AuthorDeletingEvent) Is Nothing) Then
-                RaiseEvent AuthorDeleting(Me, New LinkRowChangeEvent(CType(e.Row,AuthorRow), e.Action))
-            End If
+            RaiseEvent ImpfempfehlungRowDeleting(Me, New ImpfempfehlungRowChangeEvent(CType(e.Row,ImpfempfehlungRow), e.Action))
         End Sub
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
-        Public Sub RemoveRow(ByVal row As AuthorRow)
+        Public Sub RemoveReferenceRow(ByVal row As ImpfempfehlungRow)
             Me.Rows.Remove(row)
         End Sub
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
         Public Shared Function GetTypedTableSchema(ByVal xs As Global.System.Xml.Schema.XmlSchemaSet) As Global.System.Xml.Schema.XmlSchemaComplexType
-            Dim type As Global.System.Xml.Schema.XmlSchemaComplexType = New Global.System.Xml.Schema.XmlSchemaComplexType()
-            Dim sequence As Global.System.Xml.Schema.XmlSchemaSequence = New Global.System.Xml.Schema.XmlSchemaSequence()
-            Dim ds As BibDataset = New BibDataset()
-            Dim any1 As Global.System.Xml.Schema.XmlSchemaAny = New Global.System.Xml.Schema.XmlSchemaAny()
+            Dim type As Global.System.Xml.Schema.XmlSchemaComplexType = New Global.System.Xml.Schema.XmlSchemaComplexType
+            Dim sequence As Global.System.Xml.Schema.XmlSchemaSequence = New Global.System.Xml.Schema.XmlSchemaSequence
+            Dim ds As BibDataset = New BibDataset
+            Dim any1 As Global.System.Xml.Schema.XmlSchemaAny = New Global.System.Xml.Schema.XmlSchemaAny
             any1.Namespace = Global.ResourceStrings.GetResourceString(26)
             any1.MinOccurs = New Decimal(0)
             any1.MaxOccurs = Decimal.MaxValue
             any1.ProcessContents = Global.System.Xml.Schema.XmlSchemaContentProcessing.Lax
             sequence.Items.Add(any1)
-            Dim any2 As Global.System.Xml.Schema.XmlSchemaAny = New Global.System.Xml.Schema.XmlSchemaAny()
+            Dim any2 As Global.System.Xml.Schema.XmlSchemaAny = New Global.System.Xml.Schema.XmlSchemaAny
             any2.Namespace = Global.ResourceStrings.GetResourceString(27)
             any2.MinOccurs = New Decimal(1)
             any2.ProcessContents = Global.System.Xml.Schema.XmlSchemaContentProcessing.Lax
             sequence.Items.Add(any2)
-            Dim attribute1 As Global.System.Xml.Schema.XmlSchemaAttribute = New Global.System.Xml.Schema.XmlSchemaAttribute()
+            Dim attribute1 As Global.System.Xml.Schema.XmlSchemaAttribute = New Global.System.Xml.Schema.XmlSchemaAttribute
             attribute1.Name = Global.ResourceStrings.GetResourceString(28)
             attribute1.FixedValue = ds.Namespace
             type.Attributes.Add(attribute1)
-            Dim attribute2 As Global.System.Xml.Schema.XmlSchemaAttribute = New Global.System.Xml.Schema.XmlSchemaAttribute()
+            Dim attribute2 As Global.System.Xml.Schema.XmlSchemaAttribute = New Global.System.Xml.Schema.XmlSchemaAttribute
             attribute2.Name = Global.ResourceStrings.GetResourceString(29)
-            attribute2.FixedValue = Global.ResourceStrings.GetResourceString(106)
+            attribute2.FixedValue = Global.ResourceStrings.GetResourceString(91)
             type.Attributes.Add(attribute2)
             type.Particle = sequence
             Dim dsSchema As Global.System.Xml.Schema.XmlSchema = ds.GetSchemaSerializable
             If xs.Contains(dsSchema.TargetNamespace) Then
-                Dim s1 As Global.System.IO.MemoryStream = New Global.System.IO.MemoryStream()
-                Dim s2 As Global.System.IO.MemoryStream = New Global.System.IO.MemoryStream()
+                Dim s1 As Global.System.IO.MemoryStream = New Global.System.IO.MemoryStream
+                Dim s2 As Global.System.IO.MemoryStream = New Global.System.IO.MemoryStream
                 Try 
                     Dim schema As Global.System.Xml.Schema.XmlSchema = Nothing
                     dsSchema.Write(s1)
@@ -180,45 +169,75 @@ Partial Class BibDataset
     '''<summary>
     '''Represents strongly named DataRow class.
     '''</summary>
-    Public Class EntryRow
+    Public Class DocumentRow
         Inherits Global.System.Data.DataRow
         
-        Friend ParentTable As BibTable13
+        Friend KeywordTable As BibTable10
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
         Friend Sub New(ByVal rb As Global.System.Data.DataRowBuilder)
             MyBase.New(rb)
-            Me.ParentTable = CType(Me.Table,BibTable13)
+            Me.KeywordTable = CType(Me.Table,BibTable10)
         End Sub
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
-        Public Property Id() As Long
+        Public Property ReferenceId() As Long
             Get
                 Try 
-                    Return CType(Me(Me.ParentTable.Id),Long)
+                    Return CType(Me(Me.KeywordTable.ReferenceIdColumn),Long)
                 Catch e As Global.System.InvalidCastException
-                    Throw New Global.System.Data.StrongTypingException(Global.ResourceStrings.GetResourceString(254), e)
+                    Throw New Global.System.Data.StrongTypingException(Global.ResourceStrings.GetResourceString(246), e)
                 End Try
             End Get
             Set
-                Me(Me.ParentTable.Id) = value
+                Me(Me.KeywordTable.ReferenceIdColumn) = value
             End Set
         End Property
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
-        Public Property Number() As Long
+        Public Property GroupId() As Long
             Get
                 Try 
-                    Return CType(Me(Me.ParentTable.Number),Long)
+                    Return CType(Me(Me.KeywordTable.GroupIdColumn),Long)
                 Catch e As Global.System.InvalidCastException
-                    Throw New Global.System.Data.StrongTypingException(Global.ResourceStrings.GetResourceString(255), e)
+                    Throw New Global.System.Data.StrongTypingException(Global.ResourceStrings.GetResourceString(247), e)
                 End Try
             End Get
             Set
-                Me(Me.ParentTable.Number) = value
+                Me(Me.KeywordTable.GroupIdColumn) = value
+            End Set
+        End Property
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public Property SortOrder() As Long
+            Get
+                Try 
+                    Return CType(Me(Me.KeywordTable.SortOrderColumn),Long)
+                Catch e As Global.System.InvalidCastException
+                    Throw New Global.System.Data.StrongTypingException(Global.ResourceStrings.GetResourceString(248), e)
+                End Try
+            End Get
+            Set
+                Me(Me.KeywordTable.SortOrderColumn) = value
+            End Set
+        End Property
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public Property Rank() As Long
+            Get
+                Try 
+                    Return CType(Me(Me.KeywordTable.RankColumn),Long)
+                Catch e As Global.System.InvalidCastException
+                    Throw New Global.System.Data.StrongTypingException(Global.ResourceStrings.GetResourceString(249), e)
+                End Try
+            End Get
+            Set
+                Me(Me.KeywordTable.RankColumn) = value
             End Set
         End Property
         
@@ -229,64 +248,101 @@ Partial Class BibDataset
                 If Me.IsCodeNull Then
                     Return String.Empty
                 Else
-                    Return CType(Me(Me.ParentTable.Code),String)
+                    Return CType(Me(Me.KeywordTable.CodeColumn),String)
                 End If
             End Get
             Set
-                Me(Me.ParentTable.Code) = value
+                Me(Me.KeywordTable.CodeColumn) = value
             End Set
         End Property
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
-        Public Property Description() As String
+        Public Property Label() As String
             Get
-                If Me.IsDescriptionNull Then
+                If Me.IsLabelNull Then
                     Return String.Empty
                 Else
-                    Return CType(Me(Me.ParentTable.Description),String)
+                    Return CType(Me(Me.KeywordTable.LabelColumn),String)
                 End If
             End Get
             Set
-                Me(Me.ParentTable.Description) = value
+                Me(Me.KeywordTable.LabelColumn) = value
             End Set
         End Property
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
-        Public Function IsNumberNull() As Boolean
-            Return Me.IsNull(Me.ParentTable.Number)
+        Public Function IsReferenceIdNull() As Boolean
+            Return Me.IsNull(Me.KeywordTable.ReferenceIdColumn)
         End Function
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
-        Public Sub SetNumberNull()
-            Me(Me.ParentTable.Number) = Global.System.Convert.DBNull
+        Public Sub SetReferenceIdNull()
+            Me(Me.KeywordTable.ReferenceIdColumn) = Global.System.Convert.DBNull
+        End Sub
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public Function IsGroupIdNull() As Boolean
+            Return Me.IsNull(Me.KeywordTable.GroupIdColumn)
+        End Function
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public Sub SetGroupIdNull()
+            Me(Me.KeywordTable.GroupIdColumn) = Global.System.Convert.DBNull
+        End Sub
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public Function IsSortOrderNull() As Boolean
+            Return Me.IsNull(Me.KeywordTable.SortOrderColumn)
+        End Function
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public Sub SetSortOrderNull()
+            Me(Me.KeywordTable.SortOrderColumn) = Global.System.Convert.DBNull
+        End Sub
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public Function IsRankNull() As Boolean
+            Return Me.IsNull(Me.KeywordTable.RankColumn)
+        End Function
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public Sub SetRankNull()
+            Me(Me.KeywordTable.RankColumn) = Global.System.Convert.DBNull
         End Sub
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
         Public Function IsCodeNull() As Boolean
-            Return Me.IsNull(Me.ParentTable.Code)
+            Return Me.IsNull(Me.KeywordTable.CodeColumn)
         End Function
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
         Public Sub SetCodeNull()
-            Me(Me.ParentTable.Code) = Global.System.Convert.DBNull
+            Me(Me.KeywordTable.CodeColumn) = Global.System.Convert.DBNull
         End Sub
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
-        Public Function IsDescriptionNull() As Boolean
-            Return Me.IsNull(Me.ParentTable.Description)
+        Public Function IsLabelNull() As Boolean
+            Return Me.IsNull(Me.KeywordTable.LabelColumn)
         End Function
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
-        Public Sub SetDescriptionNull()
-            Me(Me.ParentTable.Description) = Global.System.Convert.DBNull
+        Public Sub SetLabelNull()
+            Me(Me.KeywordTable.LabelColumn) = Global.System.Convert.DBNull
         End Sub
+        
     End Class
     
     '''<summary>
@@ -294,24 +350,30 @@ Partial Class BibDataset
     '''</summary>
     <Global.System.Serializable(),  _
      Global.System.Xml.Serialization.XmlSchemaProviderAttribute("GetTypedTableSchema")>  _
-    Public Class BibTable13
-        Inherits Global.System.Data.TypedTableBase(Of EntryRow)
+    Partial Public Class BibTable10
+        Inherits Global.System.Data.TypedTableBase(Of DocumentRow)
         
-        Friend IdColumn As Global.System.Data.DataColumn
+        Friend _idColumn As Global.System.Data.DataColumn
         
-        Friend NumberColumn As Global.System.Data.DataColumn
+        Friend _referenceIdColumn As Global.System.Data.DataColumn
         
-        Friend CodeColumn As Global.System.Data.DataColumn
+        Friend _groupIdColumn As Global.System.Data.DataColumn
         
-        Friend DescriptionColumn As Global.System.Data.DataColumn
+        Friend _sortOrderColumn As Global.System.Data.DataColumn
+        
+        Friend _rankColumn As Global.System.Data.DataColumn
+        
+        Friend _codeColumn As Global.System.Data.DataColumn
+        
+        Friend _labelColumn As Global.System.Data.DataColumn
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
         Public Sub New()
             MyBase.New
-            Me.TableName = Global.ResourceStrings.GetResourceString(107)
+            Me.TableName = Global.ResourceStrings.GetResourceString(92)
             Me.BeginInit
-            Me.CreateColumns
+            Me.InitClass
             Me.EndInit
         End Sub
         
@@ -337,38 +399,62 @@ Partial Class BibDataset
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
         Protected Sub New(ByVal info As Global.System.Runtime.Serialization.SerializationInfo, ByVal context As Global.System.Runtime.Serialization.StreamingContext)
             MyBase.New(info, context)
-            Me.InitColumns
+            Me.InitVars
         End Sub
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
-        Public ReadOnly Property Id() As Global.System.Data.DataColumn
+        Public ReadOnly Property IdColumn() As Global.System.Data.DataColumn
             Get
-                Return Me.IdColumn
+                Return Me._idColumn
             End Get
         End Property
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
-        Public ReadOnly Property Number() As Global.System.Data.DataColumn
+        Public ReadOnly Property ReferenceIdColumn() As Global.System.Data.DataColumn
             Get
-                Return Me.NumberColumn
+                Return Me._referenceIdColumn
             End Get
         End Property
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
-        Public ReadOnly Property Code() As Global.System.Data.DataColumn
+        Public ReadOnly Property GroupIdColumn() As Global.System.Data.DataColumn
             Get
-                Return Me.CodeColumn
+                Return Me._groupIdColumn
             End Get
         End Property
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
-        Public ReadOnly Property Description() As Global.System.Data.DataColumn
+        Public ReadOnly Property SortOrderColumn() As Global.System.Data.DataColumn
             Get
-                Return Me.DescriptionColumn
+                Return Me._sortOrderColumn
+            End Get
+        End Property
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public ReadOnly Property RankColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me._rankColumn
+            End Get
+        End Property
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public ReadOnly Property CodeColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me._codeColumn
+            End Get
+        End Property
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public ReadOnly Property LabelColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me._labelColumn
             End Get
         End Property
         
@@ -383,276 +469,151 @@ Partial Class BibDataset
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
-        Public Default ReadOnly Property Item(ByVal index As Integer) As EntryRow
+        Public Default ReadOnly Property Item(ByVal index As Integer) As DocumentRow
             Get
-                Return CType(Me.Rows(index),EntryRow)
+                Return CType(Me.Rows(index),DocumentRow)
             End Get
         End Property
         
         <Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
-        Public Event EntryRowChanging As EntryRowChangeHandler
+        Public Event KeywordRowChanging As KeywordRowChangeEventHandler
         
         <Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
-        Public Event EntryRowChanged As EntryRowChangeHandler
+        Public Event KeywordRowChanged As KeywordRowChangeEventHandler
         
         <Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
-        Public Event EntryRowDeleting As EntryRowChangeHandler
+        Public Event KeywordRowDeleting As KeywordRowChangeEventHandler
         
         <Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
-        Public Event EntryRowDeleted As EntryRowChangeHandler
+        Public Event KeywordRowDeleted As KeywordRowChangeEventHandler
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
-        Public Overloads Sub AddRow(ByVal row As EntryRow)
+        Public Overloads Sub AddKeywordRow(ByVal row As DocumentRow)
             Me.Rows.Add(row)
         End Sub
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
-        Public Overloads Function AddRow(ByVal number As Long, ByVal code As String, ByVal description As String) As EntryRow
-            Dim rowEntryRow As EntryRow = CType(Me.NewRow,EntryRow)
-            Dim columnValuesArray() As Object = New Object() {Nothing, number, code, description}
-            rowEntryRow.ItemArray = columnValuesArray
-            Me.Rows.Add(rowEntryRow)
-            Return rowEntryRow
+        Public Overloads Function AddKeywordRow(ByVal referenceId As Long, ByVal groupId As Long, ByVal sortOrder As Long, ByVal rank As Long, ByVal code As String, ByVal label As String) As DocumentRow
+            Dim rowDocumentRow As DocumentRow = CType(Me.NewRow,DocumentRow)
+            Dim columnValuesArray() As Object = New Object() {Nothing, referenceId, groupId, sortOrder, rank, code, label}
+            rowDocumentRow.ItemArray = columnValuesArray
+            Me.Rows.Add(rowDocumentRow)
+            Return rowDocumentRow
         End Function
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
-        Public Function FindById(ByVal id As Long) As EntryRow
-            Return CType(Me.Rows.Find(New Object() {id}),EntryRow)
+        Public Function FindById(ByVal id As Long) As DocumentRow
+            Return CType(Me.Rows.Find(New Object() {id}),DocumentRow)
         End Function
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
         Public Overrides Function Clone() As Global.System.Data.DataTable
-            Dim cln As BibTable13 = CType(MyBase.Clone, BibTable13)
-            cln.InitColumns
+            Dim cln As BibTable10 = CType(MyBase.Clone,BibTable10)
+            cln.InitVars
             Return cln
         End Function
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
         Protected Overrides Function CreateInstance() As Global.System.Data.DataTable
-            Return New BibTable13()
+            Return New BibTable10()
         End Function
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
-        Friend Sub InitColumns()
-            Me.IdColumn = MyBase.Columns(Global.ResourceStrings.GetResourceString(5))
-            Me.NumberColumn = MyBase.Columns(Global.ResourceStrings.GetResourceString(38))
-            Me.CodeColumn = MyBase.Columns(Global.ResourceStrings.GetResourceString(108))
-            Me.DescriptionColumn = MyBase.Columns(Global.ResourceStrings.GetResourceString(52))
+        Friend Sub InitVars()
+            Me._idColumn = MyBase.Columns(Global.ResourceStrings.GetResourceString(5))
+            Me._referenceIdColumn = MyBase.Columns(Global.ResourceStrings.GetResourceString(93))
+            Me._groupIdColumn = MyBase.Columns(Global.ResourceStrings.GetResourceString(85))
+            Me._sortOrderColumn = MyBase.Columns(Global.ResourceStrings.GetResourceString(94))
+            Me._rankColumn = MyBase.Columns(Global.ResourceStrings.GetResourceString(95))
+            Me._codeColumn = MyBase.Columns(Global.ResourceStrings.GetResourceString(96))
+            Me._labelColumn = MyBase.Columns(Global.ResourceStrings.GetResourceString(97))
         End Sub
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
-        Private Sub CreateColumns()
-            Me.IdColumn = New Global.System.Data.DataColumn(Global.ResourceStrings.GetResourceString(5), GetType(Long), Nothing, Global.System.Data.MappingType.Element)
-            MyBase.Columns.Add(Me.IdColumn)
-            Me.NumberColumn = New Global.System.Data.DataColumn(Global.ResourceStrings.GetResourceString(38), GetType(Long), Nothing, Global.System.Data.MappingType.Element)
-            MyBase.Columns.Add(Me.NumberColumn)
-            Me.CodeColumn = New Global.System.Data.DataColumn(Global.ResourceStrings.GetResourceString(108), GetType(String), Nothing, Global.System.Data.MappingType.Element)
-            MyBase.Columns.Add(Me.CodeColumn)
-            Me.DescriptionColumn = New Global.System.Data.DataColumn(Global.ResourceStrings.GetResourceString(52), GetType(String), Nothing, Global.System.Data.MappingType.Element)
-            MyBase.Columns.Add(Me.DescriptionColumn)
-            Me.Constraints.Add(New Global.System.Data.UniqueConstraint(Global.ResourceStrings.GetResourceString(25), New Global.System.Data.DataColumn() {Me.IdColumn}, true))
-            Me.IdColumn.AutoIncrement = true
-            Me.IdColumn.AutoIncrementSeed = -1
-            Me.IdColumn.AutoIncrementStep = -1
-            Me.IdColumn.AllowDBNull = false
-            Me.IdColumn.Unique = true
-            Me.CodeColumn.MaxLength = 10
-            Me.DescriptionColumn.MaxLength = 80
+        Private Sub InitClass()
+            Me._idColumn = New Global.System.Data.DataColumn(Global.ResourceStrings.GetResourceString(5), GetType(Long), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me._idColumn)
+            Me._referenceIdColumn = New Global.System.Data.DataColumn(Global.ResourceStrings.GetResourceString(93), GetType(Long), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me._referenceIdColumn)
+            Me._groupIdColumn = New Global.System.Data.DataColumn(Global.ResourceStrings.GetResourceString(85), GetType(Long), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me._groupIdColumn)
+            Me._sortOrderColumn = New Global.System.Data.DataColumn(Global.ResourceStrings.GetResourceString(94), GetType(Long), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me._sortOrderColumn)
+            Me._rankColumn = New Global.System.Data.DataColumn(Global.ResourceStrings.GetResourceString(95), GetType(Long), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me._rankColumn)
+            Me._codeColumn = New Global.System.Data.DataColumn(Global.ResourceStrings.GetResourceString(96), GetType(String), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me._codeColumn)
+            Me._labelColumn = New Global.System.Data.DataColumn(Global.ResourceStrings.GetResourceString(97), GetType(String), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me._labelColumn)
+            Me.Constraints.Add(New Global.System.Data.UniqueConstraint(Global.ResourceStrings.GetResourceString(25), New Global.System.Data.DataColumn() {Me._idColumn}, true))
+            Me._idColumn.AutoIncrement = true
+            Me._idColumn.AutoIncrementSeed = -1
+            Me._idColumn.AutoIncrementStep = -1
+            Me._idColumn.AllowDBNull = false
+            Me._idColumn.Unique = true
+            Me._codeColumn.MaxLength = 20
+            Me._labelColumn.MaxLength = 20
         End Sub
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
-        Public Function NewEntryRow() As EntryRow
-            Return CType(Me.NewRow,EntryRow)
+        Public Function NewKeywordRow() As DocumentRow
+            Return CType(Me.NewRow,DocumentRow)
         End Function
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
         Protected Overrides Function NewRowFromBuilder(ByVal builder As Global.System.Data.DataRowBuilder) As Global.System.Data.DataRow
-            Return New EntryRow(builder)
+            Return New DocumentRow(builder)
         End Function
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
         Protected Overrides Function GetRowType() As Global.System.Type
-            Return GetType(EntryRow)
+            Return GetType(DocumentRow)
         End Function
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
         Protected Overrides Sub OnRowChanged(ByVal e As Global.System.Data.DataRowChangeEventArgs)
             MyBase.OnRowChanged(e)
-            If (Not (Me.EntryRowChangedEvent) Is Nothing) Then
-                RaiseEvent EntryRowChanged(Me, New EntryRowChangeEvent(CType(e.Row,EntryRow), e.Action))
-            End If
+            RaiseEvent KeywordRowChanged(Me, New KeywordRowChangeEvent(CType(e.Row,DocumentRow), e.Action))
         End Sub
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
         Protected Overrides Sub OnRowChanging(ByVal e As Global.System.Data.DataRowChangeEventArgs)
             MyBase.OnRowChanging(e)
-            If (Not (Me.EntryRowChangingEvent) Is Nothing) Then
-                RaiseEvent EntryRowChanging(Me, New EntryRowChangeEvent(CType(e.Row,EntryRow), e.Action))
-            End If
+            RaiseEvent KeywordRowChanging(Me, New KeywordRowChangeEvent(CType(e.Row,DocumentRow), e.Action))
         End Sub
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
         Protected Overrides Sub OnRowDeleted(ByVal e As Global.System.Data.DataRowChangeEventArgs)
             MyBase.OnRowDeleted(e)
-            If (Not (Me.EntryRowDeletedEvent) Is Nothing) Then
-                RaiseEvent EntryRowDeleted(Me, New EntryRowChangeEvent(CType(e.Row,EntryRow), e.Action))
-            End If
+            RaiseEvent KeywordRowDeleted(Me, New KeywordRowChangeEvent(CType(e.Row,DocumentRow), e.Action))
         End Sub
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
         Protected Overrides Sub OnRowDeleting(ByVal e As Global.System.Data.DataRowChangeEventArgs)
             MyBase.OnRowDeleting(e)
-            If (Not (Me.EntryRowDeletingEvent) Is Nothing) Then
-                RaiseEvent EntryRowDeleting(Me, New EntryRowChangeEvent(CType(e.Row,EntryRow), e.Action))
-            End If
+            RaiseEvent KeywordRowDeleting(Me, New KeywordRowChangeEvent(CType(e.Row,DocumentRow), e.Action))
         End Sub
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
-        Public Sub RemoveRow(ByVal row As EntryRow)
+        Public Sub RemoveKeywordRow(ByVal row As DocumentRow)
             Me.Rows.Remove(row)
         End Sub
         
-        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
-         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
-        Public Shared Function GetTypedTableSchema(ByVal xs As Global.System.Xml.Schema.XmlSchemaSet) As Global.System.Xml.Schema.XmlSchemaComplexType
-            Dim type As Global.System.Xml.Schema.XmlSchemaComplexType = New Global.System.Xml.Schema.XmlSchemaComplexType()
-            Dim sequence As Global.System.Xml.Schema.XmlSchemaSequence = New Global.System.Xml.Schema.XmlSchemaSequence()
-            Dim ds As BibDataset = New BibDataset()
-            Dim any1 As Global.System.Xml.Schema.XmlSchemaAny = New Global.System.Xml.Schema.XmlSchemaAny()
-            any1.Namespace = Global.ResourceStrings.GetResourceString(26)
-            any1.MinOccurs = New Decimal(0)
-            any1.MaxOccurs = Decimal.MaxValue
-            any1.ProcessContents = Global.System.Xml.Schema.XmlSchemaContentProcessing.Lax
-            sequence.Items.Add(any1)
-            Dim any2 As Global.System.Xml.Schema.XmlSchemaAny = New Global.System.Xml.Schema.XmlSchemaAny()
-            any2.Namespace = Global.ResourceStrings.GetResourceString(27)
-            any2.MinOccurs = New Decimal(1)
-            any2.ProcessContents = Global.System.Xml.Schema.XmlSchemaContentProcessing.Lax
-            sequence.Items.Add(any2)
-            Dim attribute1 As Global.System.Xml.Schema.XmlSchemaAttribute = New Global.System.Xml.Schema.XmlSchemaAttribute()
-            attribute1.Name = Global.ResourceStrings.GetResourceString(28)
-            attribute1.FixedValue = ds.Namespace
-            type.Attributes.Add(attribute1)
-            Dim attribute2 As Global.System.Xml.Schema.XmlSchemaAttribute = New Global.System.Xml.Schema.XmlSchemaAttribute()
-            attribute2.Name = Global.ResourceStrings.GetResourceString(29)
-            attribute2.FixedValue = Global.ResourceStrings.GetResourceString(109)
-            type.Attributes.Add(attribute2)
-            type.Particle = sequence
-            Dim dsSchema As Global.System.Xml.Schema.XmlSchema = ds.GetSchemaSerializable
-            If xs.Contains(dsSchema.TargetNamespace) Then
-                Dim s1 As Global.System.IO.MemoryStream = New Global.System.IO.MemoryStream()
-                Dim s2 As Global.System.IO.MemoryStream = New Global.System.IO.MemoryStream()
-                Try 
-                    Dim schema As Global.System.Xml.Schema.XmlSchema = Nothing
-                    dsSchema.Write(s1)
-                    Dim schemas As Global.System.Collections.IEnumerator = xs.Schemas(dsSchema.TargetNamespace).GetEnumerator
-                    Do While schemas.MoveNext
-                        schema = CType(schemas.Current,Global.System.Xml.Schema.XmlSchema)
-                        s2.SetLength(0)
-                        schema.Write(s2)
-                        If (s1.Length = s2.Length) Then
-                            s1.Position = 0
-                            s2.Position = 0
-                            
-                            Do While ((s1.Position <> s1.Length)  _
-                                        AndAlso (s1.ReadByte = s2.ReadByte))
-                                
-                                
-                            Loop
-                            If (s1.Position = s1.Length) Then
-                                Return type
-                            End If
-                        End If
-                        
-                    Loop
-                Finally
-                    If (Not (s1) Is Nothing) Then
-                        s1.Close
-                    End If
-                    If (Not (s2) Is Nothing) Then
-                        s2.Close
-                    End If
-                End Try
-            End If
-            xs.Add(dsSchema)
-            Return type
-        End Function
-    End Class
-    
-    '''<summary>
-    '''Represents strongly named DataRow class.
-    '''</summary>
-    Partial Public Class NoteRow
-        Inherits Global.System.Data.DataRow
-        
-        Friend ParentTable As BibTable14
-        
-        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
-         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
-        Friend Sub New(ByVal rb As Global.System.Data.DataRowBuilder)
-            MyBase.New(rb)
-            Me.ParentTable = CType(Me.Table,BibTable14)
-        End Sub
-        
-        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
-         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
-        Public Property KwErsatzId() As Long
-            Get
-                Try 
-                    Return CType(Me(Me.ParentTable.KwErsatzId),Long)
-                Catch e As Global.System.InvalidCastException
-                    Throw New Global.System.Data.StrongTypingException(Global.ResourceStrings.GetResourceString(256), e)
-                End Try
-            End Get
-            Set
-                Me(Me.ParentTable.KwErsatzId) = value
-            End Set
-        End Property
-        
-        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
-         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
-        Public Property KwKwid() As Long
-            Get
-                Try 
-                    Return CType(Me(Me.ParentTable.KwKwid),Long)
-                Catch e As Global.System.InvalidCastException
-                    Throw New Global.System.Data.StrongTypingException(Global.ResourceStrings.GetResourceString(257), e)
-                End Try
-            End Get
-            Set
-                Me(Me.ParentTable.KwKwid) = value
-            End Set
-        End Property
-        
-        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
-         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
-        Public Property KwErsatzKwid() As Long
-            Get
-                Try 
-                    Return CType(Me(Me.ParentTable.KwErsatzKwid),Long)
-                Catch e As Global.System.InvalidCastException
-                    Throw New Global.System.Data.StrongTypingException(Global.ResourceStrings.GetResourceString(258), e)
-                End Try
-            End Get
-            Set
-                Me(Me.ParentTable.KwErsatzKwid) = value
-            End Set
-        End Property
     End Class
     
 End Class

@@ -1,155 +1,79 @@
-Imports zalveLor
 Partial Friend Class BibDataset
     Inherits Global.System.Data.DataSet
     
-    Partial Public Class BibTable21
-        Inherits Global.System.Data.TypedTableBase(Of BibTable21Row)
+    Partial Public Class ReisezieleDataTable
+        Inherits Global.System.Data.TypedTableBase(Of ReisezielRow)
         
-        Friend _idColumn As Global.System.Data.DataColumn
+        Friend IdColumn As Global.System.Data.DataColumn
         
-        Friend _numberColumn As Global.System.Data.DataColumn
+        Friend NameColumn As Global.System.Data.DataColumn
         
-        Friend _keyColumn As Global.System.Data.DataColumn
+        Friend FirstNumberColumn As Global.System.Data.DataColumn
         
-        Friend _codeColumn As Global.System.Data.DataColumn
+        Friend SecondNumberColumn As Global.System.Data.DataColumn
         
-        Friend _kindColumn As Global.System.Data.DataColumn
-        
-        Friend _titleColumn As Global.System.Data.DataColumn
-        
-        Friend _authorsColumn As Global.System.Data.DataColumn
-        
-        Friend _sourceColumn As Global.System.Data.DataColumn
-        
-        Friend _volumeColumn As Global.System.Data.DataColumn
-        
-        Friend _pagesColumn As Global.System.Data.DataColumn
-        
-        Friend _publisherColumn As Global.System.Data.DataColumn
-        
-        Friend _yearColumn As Global.System.Data.DataColumn
-        
-        Friend _revisionColumn As Global.System.Data.DataColumn
-        
-        Friend _changingHandler As BibTable21RowChangeEventHandler
-        
-        Friend _changedHandler As BibTable21RowChangeEventHandler
-        
-        Friend _deletingHandler As BibTable21RowChangeEventHandler
-        
-        Friend _deletedHandler As BibTable21RowChangeEventHandler
+        Friend TextColumn As Global.System.Data.DataColumn
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
-        Public Function FindById(ByVal id As Long) As BibTable21Row
-            Return CType(Me.Rows.Find(New Object() {id}),BibTable21Row)
-        End Function
-        
-        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
-         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
-        Public Overrides Function Clone() As Global.System.Data.DataTable
-            Dim cln As BibTable21 = CType(MyBase.Clone,BibTable21)
-            cln.InitColumns
-            Return cln
-        End Function
-        
-        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
-         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
-        Protected Overrides Function CreateInstance() As Global.System.Data.DataTable
-            Return New BibTable21()
-        End Function
-        
-        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
-         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
-        Friend Sub InitColumns()
-            Me._idColumn = MyBase.Columns(Global.ResourceStrings.GetResourceString(5))
-            Me._numberColumn = MyBase.Columns(Global.ResourceStrings.GetResourceString(38))
-            Me._keyColumn = MyBase.Columns(Global.ResourceStrings.GetResourceString(151))
-            Me._codeColumn = MyBase.Columns(Global.ResourceStrings.GetResourceString(152))
-            Me._kindColumn = MyBase.Columns(Global.ResourceStrings.GetResourceString(153))
-            Me._titleColumn = MyBase.Columns(Global.ResourceStrings.GetResourceString(52))
-            Me._authorsColumn = MyBase.Columns(Global.ResourceStrings.GetResourceString(44))
-            Me._sourceColumn = MyBase.Columns(Global.ResourceStrings.GetResourceString(154))
-            Me._volumeColumn = MyBase.Columns(Global.ResourceStrings.GetResourceString(155))
-            Me._pagesColumn = MyBase.Columns(Global.ResourceStrings.GetResourceString(156))
-            Me._publisherColumn = MyBase.Columns(Global.ResourceStrings.GetResourceString(136))
-            Me._yearColumn = MyBase.Columns(Global.ResourceStrings.GetResourceString(157))
-            Me._revisionColumn = MyBase.Columns(Global.ResourceStrings.GetResourceString(158))
+        Friend Sub InitVars()
+            Me.IdColumn = MyBase.Columns(Global.ResourceStrings.GetResourceString(5))
+            Me.NameColumn = MyBase.Columns(Global.ResourceStrings.GetResourceString(6))
+            Me.FirstNumberColumn = MyBase.Columns(Global.ResourceStrings.GetResourceString(115))
+            Me.SecondNumberColumn = MyBase.Columns(Global.ResourceStrings.GetResourceString(116))
+            Me.TextColumn = MyBase.Columns(Global.ResourceStrings.GetResourceString(45))
         End Sub
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
-        Private Sub CreateColumns()
-            Me._idColumn = New Global.System.Data.DataColumn(Global.ResourceStrings.GetResourceString(5), GetType(Long), Nothing, Global.System.Data.MappingType.Element)
-            MyBase.Columns.Add(Me._idColumn)
-            Me._numberColumn = New Global.System.Data.DataColumn(Global.ResourceStrings.GetResourceString(38), GetType(Long), Nothing, Global.System.Data.MappingType.Element)
-            MyBase.Columns.Add(Me._numberColumn)
-            Me._keyColumn = New Global.System.Data.DataColumn(Global.ResourceStrings.GetResourceString(151), GetType(String), Nothing, Global.System.Data.MappingType.Element)
-            MyBase.Columns.Add(Me._keyColumn)
-            Me._codeColumn = New Global.System.Data.DataColumn(Global.ResourceStrings.GetResourceString(152), GetType(String), Nothing, Global.System.Data.MappingType.Element)
-            MyBase.Columns.Add(Me._codeColumn)
-            Me._kindColumn = New Global.System.Data.DataColumn(Global.ResourceStrings.GetResourceString(153), GetType(String), Nothing, Global.System.Data.MappingType.Element)
-            MyBase.Columns.Add(Me._kindColumn)
-            Me._titleColumn = New Global.System.Data.DataColumn(Global.ResourceStrings.GetResourceString(52), GetType(String), Nothing, Global.System.Data.MappingType.Element)
-            MyBase.Columns.Add(Me._titleColumn)
-            Me._authorsColumn = New Global.System.Data.DataColumn(Global.ResourceStrings.GetResourceString(44), GetType(String), Nothing, Global.System.Data.MappingType.Element)
-            MyBase.Columns.Add(Me._authorsColumn)
-            Me._sourceColumn = New Global.System.Data.DataColumn(Global.ResourceStrings.GetResourceString(154), GetType(String), Nothing, Global.System.Data.MappingType.Element)
-            MyBase.Columns.Add(Me._sourceColumn)
-            Me._volumeColumn = New Global.System.Data.DataColumn(Global.ResourceStrings.GetResourceString(155), GetType(String), Nothing, Global.System.Data.MappingType.Element)
-            MyBase.Columns.Add(Me._volumeColumn)
-            Me._pagesColumn = New Global.System.Data.DataColumn(Global.ResourceStrings.GetResourceString(156), GetType(String), Nothing, Global.System.Data.MappingType.Element)
-            MyBase.Columns.Add(Me._pagesColumn)
-            Me._publisherColumn = New Global.System.Data.DataColumn(Global.ResourceStrings.GetResourceString(136), GetType(String), Nothing, Global.System.Data.MappingType.Element)
-            MyBase.Columns.Add(Me._publisherColumn)
-            Me._yearColumn = New Global.System.Data.DataColumn(Global.ResourceStrings.GetResourceString(157), GetType(Long), Nothing, Global.System.Data.MappingType.Element)
-            MyBase.Columns.Add(Me._yearColumn)
-            Me._revisionColumn = New Global.System.Data.DataColumn(Global.ResourceStrings.GetResourceString(158), GetType(Long), Nothing, Global.System.Data.MappingType.Element)
-            MyBase.Columns.Add(Me._revisionColumn)
-            Me.Constraints.Add(New Global.System.Data.UniqueConstraint(Global.ResourceStrings.GetResourceString(25), New Global.System.Data.DataColumn() {Me._keyColumn}, false))
-            Me.Constraints.Add(New Global.System.Data.UniqueConstraint(Global.ResourceStrings.GetResourceString(41), New Global.System.Data.DataColumn() {Me._idColumn}, true))
-            Me._idColumn.AutoIncrement = true
-            Me._idColumn.AutoIncrementSeed = -1
-            Me._idColumn.AutoIncrementStep = -1
-            Me._idColumn.AllowDBNull = false
-            Me._idColumn.Unique = true
-            Me._keyColumn.AllowDBNull = false
-            Me._keyColumn.Unique = true
-            Me._keyColumn.MaxLength = 36
-            Me._codeColumn.MaxLength = 2
-            Me._kindColumn.MaxLength = 8
-            Me._titleColumn.MaxLength = 100
-            Me._authorsColumn.MaxLength = 250
-            Me._sourceColumn.MaxLength = 250
-            Me._volumeColumn.MaxLength = 80
-            Me._pagesColumn.MaxLength = 80
-            Me._publisherColumn.MaxLength = 80
+        Private Sub InitClass()
+            Me.IdColumn = New Global.System.Data.DataColumn(Global.ResourceStrings.GetResourceString(5), GetType(Long), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.IdColumn)
+            Me.NameColumn = New Global.System.Data.DataColumn(Global.ResourceStrings.GetResourceString(6), GetType(Long), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.NameColumn)
+            Me.FirstNumberColumn = New Global.System.Data.DataColumn(Global.ResourceStrings.GetResourceString(115), GetType(Long), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.FirstNumberColumn)
+            Me.SecondNumberColumn = New Global.System.Data.DataColumn(Global.ResourceStrings.GetResourceString(116), GetType(Long), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.SecondNumberColumn)
+            Me.TextColumn = New Global.System.Data.DataColumn(Global.ResourceStrings.GetResourceString(45), GetType(String), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.TextColumn)
+            Me.Constraints.Add(New Global.System.Data.UniqueConstraint(Global.ResourceStrings.GetResourceString(25), New Global.System.Data.DataColumn() {Me.NameColumn}, false))
+            Me.Constraints.Add(New Global.System.Data.UniqueConstraint(Global.ResourceStrings.GetResourceString(41), New Global.System.Data.DataColumn() {Me.IdColumn}, true))
+            Me.IdColumn.AutoIncrement = true
+            Me.IdColumn.AutoIncrementSeed = -1
+            Me.IdColumn.AutoIncrementStep = -1
+            Me.IdColumn.AllowDBNull = false
+            Me.IdColumn.Unique = true
+            Me.NameColumn.AllowDBNull = false
+            Me.NameColumn.Unique = true
+            Me.TextColumn.AllowDBNull = false
+            Me.TextColumn.MaxLength = 50
         End Sub
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
-        Public Function NewEntryRow() As BibTable21Row
-            Return CType(Me.NewRow,BibTable21Row)
+        Public Function NewLookupRow() As ReisezielRow
+            Return CType(Me.NewRow,ReisezielRow)
         End Function
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
         Protected Overrides Function NewRowFromBuilder(ByVal builder As Global.System.Data.DataRowBuilder) As Global.System.Data.DataRow
-            Return New BibTable21Row(builder)
+            Return New ReisezielRow(builder)
         End Function
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
         Protected Overrides Function GetRowType() As Global.System.Type
-            Return GetType(BibTable21Row)
+            Return GetType(ReisezielRow)
         End Function
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
         Protected Overrides Sub OnRowChanged(ByVal e As Global.System.Data.DataRowChangeEventArgs)
             MyBase.OnRowChanged(e)
-            If (Not (Me._changedHandler) Is Nothing) Then
-                Me._changedHandler.Invoke(Me, New BibTable21RowChangeEvent(CType(e.Row,BibTable21Row), e.Action))
+            If (Not (Me.RowChangedEvent) Is Nothing) Then
+                RaiseEvent RowChanged(Me, New ReisezielRowChangeEvent(CType(e.Row,ReisezielRow), e.Action))
             End If
         End Sub
         
@@ -157,8 +81,8 @@ Partial Friend Class BibDataset
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
         Protected Overrides Sub OnRowChanging(ByVal e As Global.System.Data.DataRowChangeEventArgs)
             MyBase.OnRowChanging(e)
-            If (Not (Me._changingHandler) Is Nothing) Then
-                Me._changingHandler.Invoke(Me, New BibTable21RowChangeEvent(CType(e.Row,BibTable21Row), e.Action))
+            If (Not (Me.RowChangingEvent) Is Nothing) Then
+                RaiseEvent RowChanging(Me, New ReisezielRowChangeEvent(CType(e.Row,ReisezielRow), e.Action))
             End If
         End Sub
         
@@ -166,8 +90,8 @@ Partial Friend Class BibDataset
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
         Protected Overrides Sub OnRowDeleted(ByVal e As Global.System.Data.DataRowChangeEventArgs)
             MyBase.OnRowDeleted(e)
-            If (Not (Me._deletedHandler) Is Nothing) Then
-                Me._deletedHandler.Invoke(Me, New BibTable21RowChangeEvent(CType(e.Row,BibTable21Row), e.Action))
+            If (Not (Me.RowDeletedEvent) Is Nothing) Then
+                RaiseEvent RowDeleted(Me, New ReisezielRowChangeEvent(CType(e.Row,ReisezielRow), e.Action))
             End If
         End Sub
         
@@ -175,14 +99,14 @@ Partial Friend Class BibDataset
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
         Protected Overrides Sub OnRowDeleting(ByVal e As Global.System.Data.DataRowChangeEventArgs)
             MyBase.OnRowDeleting(e)
-            If (Not (Me._deletingHandler) Is Nothing) Then
-                Me._deletingHandler.Invoke(Me, New BibTable21RowChangeEvent(CType(e.Row,BibTable21Row), e.Action))
+            If (Not (Me.RowDeletingEvent) Is Nothing) Then
+                RaiseEvent RowDeleting(Me, New ReisezielRowChangeEvent(CType(e.Row,ReisezielRow), e.Action))
             End If
         End Sub
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
-        Public Sub RemoveRow(ByVal row As BibTable21Row)
+        Public Sub RemoveLookupRow(ByVal row As ReisezielRow)
             Me.Rows.Remove(row)
         End Sub
         
@@ -209,7 +133,7 @@ Partial Friend Class BibDataset
             type.Attributes.Add(attribute1)
             Dim attribute2 As Global.System.Xml.Schema.XmlSchemaAttribute = New Global.System.Xml.Schema.XmlSchemaAttribute()
             attribute2.Name = Global.ResourceStrings.GetResourceString(29)
-            attribute2.FixedValue = Global.ResourceStrings.GetResourceString(159)
+            attribute2.FixedValue = Global.ResourceStrings.GetResourceString(117)
             type.Attributes.Add(attribute2)
             type.Particle = sequence
             Dim dsSchema As Global.System.Xml.Schema.XmlSchema = ds.GetSchemaSerializable
@@ -253,218 +177,296 @@ Partial Friend Class BibDataset
         End Function
     End Class
     
-    '''<summary>
-    '''Represents strongly named DataRow class.
-    '''</summary>
-    Public Class BibRecord
+    Public Class FirmaRow
         Inherits Global.System.Data.DataRow
         
-        Friend _table As BibDataTable2
+        Friend OwnerTable As FirmenDataTable
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
         Friend Sub New(ByVal rb As Global.System.Data.DataRowBuilder)
             MyBase.New(rb)
-            Me._table = CType(Me.Table,BibDataTable2)
+            Me.OwnerTable = CType(Me.Table,FirmenDataTable)
         End Sub
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
-        Public Property Sequence() As Long
+        Public Property FirstNumber As Long
             Get
-                Return CType(Me(Me._table.SequenceDataColumn),Long)
+                Return CType(Me(Me.OwnerTable.FirstNumberColumn),Long)
             End Get
             Set
-                Me(Me._table.SequenceDataColumn) = value
+                Me(Me.OwnerTable.FirstNumberColumn) = value
             End Set
         End Property
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
-        Public Property Guid() As String
+        Public Property SecondNumber As Long
             Get
-                Return CType(Me(Me._table.GuidDataColumn),String)
+                Return CType(Me(Me.OwnerTable.SecondNumberColumn),Long)
             End Get
             Set
-                Me(Me._table.GuidDataColumn) = value
+                Me(Me.OwnerTable.SecondNumberColumn) = value
             End Set
         End Property
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
-        Public Property Reference() As Long
-            Get
-                Return CType(Me(Me._table.ReferenceDataColumn),Long)
-            End Get
-            Set
-                Me(Me._table.ReferenceDataColumn) = value
-            End Set
-        End Property
-        
-        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
-         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
-        Public Property Title() As String
-            Get
-                Return CType(Me(Me._table.TitleDataColumn),String)
-            End Get
-            Set
-                Me(Me._table.TitleDataColumn) = value
-            End Set
-        End Property
-        
-        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
-         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
-        Public Property Code() As String
+        Public Property ThirdNumber As Long
             Get
                 Try 
-                    Return CType(Me(Me._table.CodeDataColumn),String)
+                    Return CType(Me(Me.OwnerTable.ThirdNumberColumn),Long)
                 Catch e As Global.System.InvalidCastException
-                    Throw New Global.System.Data.StrongTypingException(Global.ResourceStrings.GetResourceString(280), e)
+                    Throw New Global.System.Data.StrongTypingException(Global.ResourceStrings.GetResourceString(258), e)
                 End Try
             End Get
             Set
-                Me(Me._table.CodeDataColumn) = value
+                Me(Me.OwnerTable.ThirdNumberColumn) = value
             End Set
         End Property
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
-        Public Property ShortCode() As String
+        Public Property FourthNumber As Long
             Get
-                Return CType(Me(Me._table.ShortCodeDataColumn),String)
+                Try 
+                    Return CType(Me(Me.OwnerTable.FourthNumberColumn),Long)
+                Catch e As Global.System.InvalidCastException
+                    Throw New Global.System.Data.StrongTypingException(Global.ResourceStrings.GetResourceString(259), e)
+                End Try
             End Get
             Set
-                Me(Me._table.ShortCodeDataColumn) = value
+                Me(Me.OwnerTable.FourthNumberColumn) = value
             End Set
         End Property
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
-        Public Property Kind() As String
+        Public Property FifthNumber As Long
             Get
-                Return CType(Me(Me._table.KindDataColumn),String)
+                Try 
+                    Return CType(Me(Me.OwnerTable.FifthNumberColumn),Long)
+                Catch e As Global.System.InvalidCastException
+                    Throw New Global.System.Data.StrongTypingException(Global.ResourceStrings.GetResourceString(260), e)
+                End Try
             End Get
             Set
-                Me(Me._table.KindDataColumn) = value
+                Me(Me.OwnerTable.FifthNumberColumn) = value
             End Set
         End Property
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
-        Public Property Count() As Integer
+        Public Property SixthNumber As Long
             Get
-                Return CType(Me(Me._table.CountDataColumn),Integer)
+                Try 
+                    Return CType(Me(Me.OwnerTable.SixthNumberColumn),Long)
+                Catch e As Global.System.InvalidCastException
+                    Throw New Global.System.Data.StrongTypingException(Global.ResourceStrings.GetResourceString(261), e)
+                End Try
             End Get
             Set
-                Me(Me._table.CountDataColumn) = value
+                Me(Me.OwnerTable.SixthNumberColumn) = value
             End Set
         End Property
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
-        Public Property IsActive() As Boolean
+        Public Property FirstText As String
             Get
-                Return CType(Me(Me._table.IsActiveDataColumn),Boolean)
+                If Me.IsFirstTextNull Then
+                    Return String.Empty
+                Else
+                    Return CType(Me(Me.OwnerTable.FirstTextColumn2),String)
+                End If
             End Get
             Set
-                Me(Me._table.IsActiveDataColumn) = value
+                Me(Me.OwnerTable.FirstTextColumn2) = value
             End Set
         End Property
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
-        Public Property IsDeleted() As Boolean
+        Public Property SecondText As String
             Get
-                Return CType(Me(Me._table.IsDeletedDataColumn),Boolean)
+                If Me.IsSecondTextNull Then
+                    Return String.Empty
+                Else
+                    Return CType(Me(Me.OwnerTable.SecondTextColumn2),String)
+                End If
             End Get
             Set
-                Me(Me._table.IsDeletedDataColumn) = value
+                Me(Me.OwnerTable.SecondTextColumn2) = value
             End Set
         End Property
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
-        Public Property IsLocked() As Boolean
+        Public Property ThirdText As String
             Get
-                Return CType(Me(Me._table.IsLockedDataColumn),Boolean)
+                If Me.IsThirdTextNull Then
+                    Return String.Empty
+                Else
+                    Return CType(Me(Me.OwnerTable.ThirdTextColumn),String)
+                End If
             End Get
             Set
-                Me(Me._table.IsLockedDataColumn) = value
+                Me(Me.OwnerTable.ThirdTextColumn) = value
             End Set
         End Property
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
-        Public Property IsPublic() As Boolean
+        Public Property FourthText As String
             Get
-                Return CType(Me(Me._table.IsPublicDataColumn),Boolean)
+                If Me.IsFourthTextNull Then
+                    Return String.Empty
+                Else
+                    Return CType(Me(Me.OwnerTable.FourthTextColumn2),String)
+                End If
             End Get
             Set
-                Me(Me._table.IsPublicDataColumn) = value
+                Me(Me.OwnerTable.FourthTextColumn2) = value
             End Set
         End Property
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
-        Public Function IsKeyNull() As Boolean
-            Return Me.IsNull(Me._table.CodeDataColumn)
+        Public Function IsThirdNumberNull() As Boolean
+            Return Me.IsNull(Me.OwnerTable.ThirdNumberColumn)
         End Function
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
-        Public Sub SetKeyNull()
-            Me(Me._table.CodeDataColumn) = Global.System.Convert.DBNull
+        Public Sub SetThirdNumberNull()
+            Me(Me.OwnerTable.ThirdNumberColumn) = Global.System.Convert.DBNull
+        End Sub
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public Function IsFourthNumberNull() As Boolean
+            Return Me.IsNull(Me.OwnerTable.FourthNumberColumn)
+        End Function
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public Sub SetFourthNumberNull()
+            Me(Me.OwnerTable.FourthNumberColumn) = Global.System.Convert.DBNull
+        End Sub
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public Function IsFifthNumberNull() As Boolean
+            Return Me.IsNull(Me.OwnerTable.FifthNumberColumn)
+        End Function
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public Sub SetFifthNumberNull()
+            Me(Me.OwnerTable.FifthNumberColumn) = Global.System.Convert.DBNull
+        End Sub
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public Function IsSixthNumberNull() As Boolean
+            Return Me.IsNull(Me.OwnerTable.SixthNumberColumn)
+        End Function
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public Sub SetSixthNumberNull()
+            Me(Me.OwnerTable.SixthNumberColumn) = Global.System.Convert.DBNull
+        End Sub
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public Function IsFirstTextNull() As Boolean
+            Return Me.IsNull(Me.OwnerTable.FirstTextColumn2)
+        End Function
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public Sub SetFirstTextNull()
+            Me(Me.OwnerTable.FirstTextColumn2) = Global.System.Convert.DBNull
+        End Sub
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public Function IsSecondTextNull() As Boolean
+            Return Me.IsNull(Me.OwnerTable.SecondTextColumn2)
+        End Function
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public Sub SetSecondTextNull()
+            Me(Me.OwnerTable.SecondTextColumn2) = Global.System.Convert.DBNull
+        End Sub
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public Function IsThirdTextNull() As Boolean
+            Return Me.IsNull(Me.OwnerTable.ThirdTextColumn)
+        End Function
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public Sub SetThirdTextNull()
+            Me(Me.OwnerTable.ThirdTextColumn) = Global.System.Convert.DBNull
+        End Sub
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public Function IsFourthTextNull() As Boolean
+            Return Me.IsNull(Me.OwnerTable.FourthTextColumn2)
+        End Function
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public Sub SetFourthTextNull()
+            Me(Me.OwnerTable.FourthTextColumn2) = Global.System.Convert.DBNull
         End Sub
     End Class
     
-    '''<summary>
-    '''Represents the strongly named DataTable class.
-    '''</summary>
     <Global.System.Serializable(),  _
      Global.System.Xml.Serialization.XmlSchemaProviderAttribute("GetTypedTableSchema")>  _
-    Partial Public Class BibDataTable2
-        Inherits Global.System.Data.TypedTableBase(Of BibRecord)
+    Partial Public Class FirmenDataTable
+        Inherits Global.System.Data.TypedTableBase(Of FirmaRow)
         
         Friend IdColumn As Global.System.Data.DataColumn
         
-        Friend SequenceColumn As Global.System.Data.DataColumn
+        Friend FirstNumberColumn2 As Global.System.Data.DataColumn
         
-        Friend GuidColumn As Global.System.Data.DataColumn
+        Friend LongColumn3 As Global.System.Data.DataColumn
         
-        Friend ReferenceColumn As Global.System.Data.DataColumn
+        Friend LongColumn4 As Global.System.Data.DataColumn
         
-        Friend TitleColumn As Global.System.Data.DataColumn
+        Friend FourthNumberColumn2 As Global.System.Data.DataColumn
         
-        Friend CodeColumn As Global.System.Data.DataColumn
+        Friend FifthNumberColumn2 As Global.System.Data.DataColumn
         
-        Friend ShortCodeColumn As Global.System.Data.DataColumn
+        Friend LongColumn7 As Global.System.Data.DataColumn
         
-        Friend KindColumn As Global.System.Data.DataColumn
+        Friend FirstTextColumn As Global.System.Data.DataColumn
         
-        Friend CountColumn As Global.System.Data.DataColumn
+        Friend SecondTextColumn As Global.System.Data.DataColumn
         
-        Friend IsActiveColumn As Global.System.Data.DataColumn
+        Friend StringColumn3 As Global.System.Data.DataColumn
         
-        Friend IsDeletedColumn As Global.System.Data.DataColumn
-        
-        Friend IsLockedColumn As Global.System.Data.DataColumn
-        
-        Friend IsPublicColumn As Global.System.Data.DataColumn
+        Friend FourthTextColumn As Global.System.Data.DataColumn
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
         Public Sub New()
-            MyBase.New
-            Me.TableName = Global.ResourceStrings.GetResourceString(160)
+            Me.TableName = Global.ResourceStrings.GetResourceString(118)
             Me.BeginInit
-            Me.InitColumns2
+            Me.InitColumns
             Me.EndInit
         End Sub
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
         Friend Sub New(ByVal table As Global.System.Data.DataTable)
-            MyBase.New
             Me.TableName = table.TableName
             If (table.CaseSensitive <> table.DataSet.CaseSensitive) Then
                 Me.CaseSensitive = table.CaseSensitive
@@ -483,12 +485,12 @@ Partial Friend Class BibDataset
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
         Protected Sub New(ByVal info As Global.System.Runtime.Serialization.SerializationInfo, ByVal context As Global.System.Runtime.Serialization.StreamingContext)
             MyBase.New(info, context)
-            Me.InitColumns
+            Me.InitVars
         End Sub
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
-        Public ReadOnly Property IdDataColumn() As Global.System.Data.DataColumn
+        Public ReadOnly Property RowIdColumn() As Global.System.Data.DataColumn
             Get
                 Return Me.IdColumn
             End Get
@@ -496,97 +498,81 @@ Partial Friend Class BibDataset
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
-        Public ReadOnly Property SequenceDataColumn() As Global.System.Data.DataColumn
+        Public ReadOnly Property FirstNumberColumn() As Global.System.Data.DataColumn
             Get
-                Return Me.SequenceColumn
+                Return Me.FirstNumberColumn2
             End Get
         End Property
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
-        Public ReadOnly Property GuidDataColumn() As Global.System.Data.DataColumn
+        Public ReadOnly Property SecondNumberColumn() As Global.System.Data.DataColumn
             Get
-                Return Me.GuidColumn
+                Return Me.LongColumn3
             End Get
         End Property
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
-        Public ReadOnly Property ReferenceDataColumn() As Global.System.Data.DataColumn
+        Public ReadOnly Property ThirdNumberColumn() As Global.System.Data.DataColumn
             Get
-                Return Me.ReferenceColumn
+                Return Me.LongColumn4
             End Get
         End Property
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
-        Public ReadOnly Property TitleDataColumn() As Global.System.Data.DataColumn
+        Public ReadOnly Property FourthNumberColumn() As Global.System.Data.DataColumn
             Get
-                Return Me.TitleColumn
+                Return Me.FourthNumberColumn2
             End Get
         End Property
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
-        Public ReadOnly Property CodeDataColumn() As Global.System.Data.DataColumn
+        Public ReadOnly Property FifthNumberColumn() As Global.System.Data.DataColumn
             Get
-                Return Me.CodeColumn
+                Return Me.FifthNumberColumn2
             End Get
         End Property
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
-        Public ReadOnly Property ShortCodeDataColumn() As Global.System.Data.DataColumn
+        Public ReadOnly Property SixthNumberColumn() As Global.System.Data.DataColumn
             Get
-                Return Me.ShortCodeColumn
+                Return Me.LongColumn7
             End Get
         End Property
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
-        Public ReadOnly Property KindDataColumn() As Global.System.Data.DataColumn
+        Public ReadOnly Property FirstTextColumn2() As Global.System.Data.DataColumn
             Get
-                Return Me.KindColumn
+                Return Me.FirstTextColumn
             End Get
         End Property
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
-        Public ReadOnly Property CountDataColumn() As Global.System.Data.DataColumn
+        Public ReadOnly Property SecondTextColumn2() As Global.System.Data.DataColumn
             Get
-                Return Me.CountColumn
+                Return Me.SecondTextColumn
             End Get
         End Property
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
-        Public ReadOnly Property IsActiveDataColumn() As Global.System.Data.DataColumn
+        Public ReadOnly Property ThirdTextColumn() As Global.System.Data.DataColumn
             Get
-                Return Me.IsActiveColumn
+                Return Me.StringColumn3
             End Get
         End Property
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
-        Public ReadOnly Property IsDeletedDataColumn() As Global.System.Data.DataColumn
+        Public ReadOnly Property FourthTextColumn2() As Global.System.Data.DataColumn
             Get
-                Return Me.IsDeletedColumn
-            End Get
-        End Property
-        
-        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
-         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
-        Public ReadOnly Property IsLockedDataColumn() As Global.System.Data.DataColumn
-            Get
-                Return Me.IsLockedColumn
-            End Get
-        End Property
-        
-        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
-         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
-        Public ReadOnly Property IsPublicDataColumn() As Global.System.Data.DataColumn
-            Get
-                Return Me.IsPublicColumn
+                Return Me.FourthTextColumn
             End Get
         End Property
         
@@ -601,78 +587,75 @@ Partial Friend Class BibDataset
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
-        Public Default ReadOnly Property Item(ByVal index As Integer) As BibRecord
+        Default Public ReadOnly Property Item(ByVal index As Integer) As FirmaRow
             Get
-                Return CType(Me.Rows(index),BibRecord)
+                Return CType(Me.Rows(index),FirmaRow)
             End Get
         End Property
         
         <Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
-        Public Event BibRecordRowChanging As BibRowChangeHandler
+        Public Shadows Event RowChanging As FirmaRowChangeEventHandler
         
         <Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
-        Public Event BibRecordRowChanged As BibRowChangeHandler
+        Public Shadows Event RowChanged As FirmaRowChangeEventHandler
         
         <Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
-        Public Event BibRecordRowDeleting As BibRowChangeHandler
+        Public Shadows Event RowDeleting As FirmaRowChangeEventHandler
         
         <Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
-        Public Event BibRecordRowDeleted As BibRowChangeHandler
+        Public Shadows Event RowDeleted As FirmaRowChangeEventHandler
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
-        Public Overloads Sub AddRow(ByVal row As BibRecord)
+        Public Overloads Sub AddRow(ByVal row As FirmaRow)
             Me.Rows.Add(row)
         End Sub
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
-        Public Function AddRowWithValues(ByVal sequence As Long, ByVal guid As String, ByVal reference As Long, ByVal title As String, ByVal code As String, ByVal shortCode As String, ByVal kind As String, ByVal count As Integer, ByVal isActive As Boolean, ByVal isDeleted As Boolean, ByVal isLocked As Boolean, ByVal isPublic As Boolean) As BibRecord
-            Dim rowBibRecord As BibRecord = CType(Me.NewRow,BibRecord)
-            Dim columnValuesArray() As Object = New Object() {Nothing, sequence, guid, reference, title, code, shortCode, kind, count, isActive, isDeleted, isLocked, isPublic}
-            rowBibRecord.ItemArray = columnValuesArray
-            Me.Rows.Add(rowBibRecord)
-            Return rowBibRecord
+        Public Function AddEntryRow(ByVal firstNumber As Long, ByVal secondNumber As Long, ByVal thirdNumber As Long, ByVal fourthNumber As Long, ByVal fifthNumber As Long, ByVal sixthNumber As Long, ByVal firstText As String, ByVal secondText As String, ByVal thirdText As String, ByVal fourthText As String) As FirmaRow
+            Dim rowFirmaRow As FirmaRow = CType(Me.NewRow,FirmaRow)
+            Dim columnValuesArray() As Object = New Object() {Nothing, firstNumber, secondNumber, thirdNumber, fourthNumber, fifthNumber, sixthNumber, firstText, secondText, thirdText, fourthText}
+            rowFirmaRow.ItemArray = columnValuesArray
+            Me.Rows.Add(rowFirmaRow)
+            Return rowFirmaRow
         End Function
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
-        Public Function FindById(ByVal id As Long) As BibRecord
-            Return CType(Me.Rows.Find(New Object() {id}),BibRecord)
+        Public Function FindById(ByVal id As Long) As FirmaRow
+            Return CType(Me.Rows.Find(New Object() {id}),FirmaRow)
         End Function
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
         Public Overrides Function Clone() As Global.System.Data.DataTable
-            Dim cln As BibDataTable2 = CType(MyBase.Clone,BibDataTable2)
-            cln.InitColumns
+            Dim cln As FirmenDataTable = CType(MyBase.Clone,FirmenDataTable)
+            cln.InitVars
             Return cln
         End Function
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
         Protected Overrides Function CreateInstance() As Global.System.Data.DataTable
-            Return New BibDataTable2()
+            Return New FirmenDataTable()
         End Function
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
-        Friend Sub InitColumns()
+        Friend Sub InitVars()
             Me.IdColumn = MyBase.Columns(Global.ResourceStrings.GetResourceString(5))
-            Me.SequenceColumn = MyBase.Columns(Global.ResourceStrings.GetResourceString(38))
-            Me.GuidColumn = MyBase.Columns(Global.ResourceStrings.GetResourceString(151))
-            Me.ReferenceColumn = MyBase.Columns(Global.ResourceStrings.GetResourceString(12))
-            Me.TitleColumn = MyBase.Columns(Global.ResourceStrings.GetResourceString(161))
-            Me.CodeColumn = MyBase.Columns(Global.ResourceStrings.GetResourceString(162))
-            Me.ShortCodeColumn = MyBase.Columns(Global.ResourceStrings.GetResourceString(163))
-            Me.KindColumn = MyBase.Columns(Global.ResourceStrings.GetResourceString(164))
-            Me.CountColumn = MyBase.Columns(Global.ResourceStrings.GetResourceString(165))
-            Me.IsActiveColumn = MyBase.Columns(Global.ResourceStrings.GetResourceString(166))
-            Me.IsDeletedColumn = MyBase.Columns(Global.ResourceStrings.GetResourceString(167))
-            Me.IsLockedColumn = MyBase.Columns(Global.ResourceStrings.GetResourceString(168))
-            Me.IsPublicColumn = MyBase.Columns(Global.ResourceStrings.GetResourceString(169))
+            Me.FirstNumberColumn2 = MyBase.Columns(Global.ResourceStrings.GetResourceString(119))
+            Me.LongColumn3 = MyBase.Columns(Global.ResourceStrings.GetResourceString(120))
+            Me.LongColumn4 = MyBase.Columns(Global.ResourceStrings.GetResourceString(121))
+            Me.FourthNumberColumn2 = MyBase.Columns(Global.ResourceStrings.GetResourceString(122))
+            Me.FifthNumberColumn2 = MyBase.Columns(Global.ResourceStrings.GetResourceString(123))
+            Me.LongColumn7 = MyBase.Columns(Global.ResourceStrings.GetResourceString(124))
+            Me.FirstTextColumn = MyBase.Columns(Global.ResourceStrings.GetResourceString(125))
+            Me.SecondTextColumn = MyBase.Columns(Global.ResourceStrings.GetResourceString(126))
+            Me.StringColumn3 = MyBase.Columns(Global.ResourceStrings.GetResourceString(127))
+            Me.FourthTextColumn = MyBase.Columns(Global.ResourceStrings.GetResourceString(128))
         End Sub
-        
     End Class
     
 End Class
