@@ -158,7 +158,7 @@ Partial Class UpdateHelper
             End If
 
         Catch ex As Exception
-
+            res = -1
         End Try
         Return res
     End Function
@@ -203,6 +203,7 @@ Partial Class UpdateHelper
                     End If
                 End If
             Catch ex As Exception
+                Throw
             End Try
         End If
     End Sub
@@ -239,7 +240,7 @@ Partial Class UpdateHelper
             If WinCeStateCache = -1 Then
                 SyncLock [SyncLock]
                     If WinCeStateCache = -1 Then
-                        If (Environment.OSVersion.Platform And PlatformID.WinCE) <> 0 Then
+                        If Environment.OSVersion.Platform = PlatformID.WinCE Then
                             Dim state As Integer
                             If GetSystemMetrics(4096) = 0 Then
                                 state = 0
