@@ -668,7 +668,7 @@ Partial Friend Class BibDataset
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
         Public Function IsSequenceNull() As Boolean
-            Return Me.IsNull(Me._recordTable.PositionColumn)
+            Return Me.IsNull(Me._recordTable.SequenceColumn)
         End Function
         
     End Class
