@@ -175,7 +175,9 @@ Public Class BibFirmen
                     ' returns Nothing instead of throwing.
                     Return Firmen(key.ToString.ToLower)
                 ElseIf type = GetType(System.Int32) Or type = GetType(System.Int16) Then
-                    Return Firmen(CInt(key).ToString("00000"))
+                    For Each myFirma As BibFirma In Firmen.Values
+                        If myFirma.FirmaId = CInt(key) Then Return myFirma
+                    Next
                 End If
             Catch ex As Exception
             End Try
