@@ -65,7 +65,10 @@ Public Class BibImpfstoffPackungen
                 End If
             Next
             ' When no package reaches MinMenge, the last package in key order is returned. With an
-            ' empty list the index is -1 and this throws.
+            ' empty list Nothing is returned.
+            If PackungenByKey.Count = 0 Then
+                Return Nothing
+            End If
             Return PackungenByKey.Values(PackungenByKey.Count - 1)
         End Get
     End Property
@@ -109,8 +112,8 @@ Public Class BibImpfstoffPackungen
     ''' return Enumerator des Impfstoffarrays
     ''' </summary>
     Public Function GetEnumerator1() As System.Collections.IEnumerator Implements System.Collections.IEnumerable.GetEnumerator
-        ' Yields key/value pairs, while GetEnumerator yields the packages themselves.
-        Return Me.PackungenByKey.GetEnumerator
+        ' Yields the packages themselves, like GetEnumerator.
+        Return Me.PackungenByKey.Values.GetEnumerator
     End Function
 
 End Class

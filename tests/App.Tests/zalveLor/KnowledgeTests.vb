@@ -171,6 +171,8 @@ Public Class KnowledgeTests
         Assert.Equal(1003, packungen.ItemMinMenge(2).PZN)
         Assert.Equal(900, packungen.ItemMinMenge(2).EinzelPreis)
         Assert.Equal(1001, packungen.ItemMinMenge(50).PZN)
+        Assert.Equal(3, CType(packungen, Collections.IEnumerable).Cast(Of ZL.BibImpfstoffPackung)().Count())
+        Assert.Null(New ZL.BibImpfstoffPackungen(cs, 7).ItemMinMenge(1))
     End Sub
 
     <Fact>
