@@ -42,14 +42,13 @@ Public Class BibIndikationRegeln
   End Function
 
   ''' <summary>
-  ''' Linear search on Id, then the position of the plain Id string as a key. Returns -2 when no
-  ''' rule has this Id. That keeps it apart from the -1 that IndexOfKey gives when a rule matches
-  ''' but is stored under another key form.
+  ''' Linear search on Id, then the position of the Id formatted with tIndex as a key. Returns -2 when no
+  ''' rule has this Id.
   ''' </summary>
   Public Function IndexOf(ByVal myId As Integer) As Integer
     For Each ir As BibIndikationRegel In _regeln.Values
       If ir.Id = myId Then
-        IndexOf = _regeln.IndexOfKey(ir.Id.ToString)
+        IndexOf = _regeln.IndexOfKey(ir.Id.ToString(tIndex))
         Exit Function
       End If
     Next
