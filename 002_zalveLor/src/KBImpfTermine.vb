@@ -99,7 +99,7 @@ Public Class KBImpfTermine
   End Property
 
   Public Function GetEnumerator1() As System.Collections.IEnumerator Implements System.Collections.IEnumerable.GetEnumerator
-    Return Me._entries.GetEnumerator
+    Return Me._entries.Values.GetEnumerator
   End Function
 
 
