@@ -467,7 +467,7 @@ Partial Public Class elnedorBib
             End If
             If infoParts.Length > 3 AndAlso infoParts(3).Length > 0 Then
                 ' An unparsable date still counts as newer than the 2010 local default.
-                If Not Date.TryParse(infoParts(2), remoteVersionssindex) Then remoteVersionssindex = #1/1/2021#
+                If Not Date.TryParse(infoParts(3), remoteVersionssindex) Then remoteVersionssindex = #1/1/2021#
             End If
             'jetzt hat man die remote version als Datum und die local version als Datum, falls sie denn liegt
             If Connected AndAlso Date.Compare(remoteVersionssindex, localVersionssindex) > 0 AndAlso infoParts.Length > 1 Then
