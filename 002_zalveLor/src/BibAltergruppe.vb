@@ -146,8 +146,8 @@ Public Class BibAltergruppen
     End Property
     '
     Public Function GetEnumerator1() As System.Collections.IEnumerator Implements System.Collections.IEnumerable.GetEnumerator
-        ' Yields KeyValuePair entries, while GetEnumerator yields BibAltergruppe values.
-        GetEnumerator1 = Gruppen.GetEnumerator
+        ' Yields the BibAltergruppe values, like GetEnumerator.
+        GetEnumerator1 = Gruppen.Values.GetEnumerator
     End Function
     '
     ''++Neu ab V 1.16.4

@@ -209,8 +209,8 @@ Public Class BibDiagnosen
 
     '
     Public Function GetEnumerator1() As System.Collections.IEnumerator Implements System.Collections.IEnumerable.GetEnumerator
-        ' Yields KeyValuePair entries, while GetEnumerator yields BibDiagnose values.
-        GetEnumerator1 = Diagnosen.GetEnumerator
+        ' Yields the BibDiagnose values, like GetEnumerator.
+        GetEnumerator1 = Diagnosen.Values.GetEnumerator
     End Function
 
     Friend VollstaendigeListe As String

@@ -188,8 +188,8 @@ Public Class BibFirmen
 
     '
     Public Function GetEnumerator1() As System.Collections.IEnumerator Implements System.Collections.IEnumerable.GetEnumerator
-        ' Yields KeyValuePair entries, while GetEnumerator yields BibFirma values.
-        GetEnumerator1 = Firmen.GetEnumerator
+        ' Yields the BibFirma values, like GetEnumerator.
+        GetEnumerator1 = Firmen.Values.GetEnumerator
     End Function
     '
 End Class

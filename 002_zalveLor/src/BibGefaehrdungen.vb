@@ -105,10 +105,10 @@ Public Class BibGefaehrdungen
     End Property
 
     ''' <summary>
-    ''' Unlike GetEnumerator, this yields KeyValuePair items, not BibGefaehrdung objects.
+    ''' Like GetEnumerator, this yields the BibGefaehrdung objects.
     ''' </summary>
     Public Function GetEnumerator1() As System.Collections.IEnumerator Implements System.Collections.IEnumerable.GetEnumerator
 
-        Return Entries.GetEnumerator
+        Return Entries.Values.GetEnumerator
     End Function
 End Class

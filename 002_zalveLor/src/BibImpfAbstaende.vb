@@ -78,9 +78,9 @@ Public Class BibImpfAbstaende
 
 
     ''' <summary>
-    ''' This yields KeyValuePair items, while GetEnumerator yields BibImpfAbstand values.
+    ''' This yields the BibImpfAbstand values, like GetEnumerator.
     ''' </summary>
     Public Function GetEnumerator1() As System.Collections.IEnumerator Implements System.Collections.IEnumerable.GetEnumerator
-        Return Intervals.GetEnumerator
+        Return Intervals.Values.GetEnumerator
     End Function
 End Class

@@ -116,7 +116,7 @@ Public Class BibImpfempfehlungen
     End Property
 
     Public Function GetEnumerator1() As System.Collections.IEnumerator Implements System.Collections.IEnumerable.GetEnumerator
-        Return _entries.GetEnumerator
+        Return _entries.Values.GetEnumerator
     End Function
 
     Public Property hatBenutzerEintraege() As Boolean Implements IBibImpfempfehlungen.hatBenutzerEintraege
@@ -790,7 +790,7 @@ Partial Public Class BibImpfstoffe
         End Get
     End Property
     Public Function GetEnumerator1() As System.Collections.IEnumerator Implements System.Collections.IEnumerable.GetEnumerator
-        Return _vaccines.GetEnumerator
+        Return _vaccines.Values.GetEnumerator
     End Function
 
     Public ReadOnly Property Unbenannt() As Boolean Implements IBibImpfstoffe.Unbenannt

@@ -126,8 +126,8 @@ Public Class BibImpfungen
     ''' return Enumerator des impfungs arrays
     ''' </summary>
     Public Function GetEnumerator1() As System.Collections.IEnumerator Implements System.Collections.IEnumerable.GetEnumerator
-        ' Yields key/value pairs, while GetEnumerator yields the BibImpfung values.
-        Return Me.ImpfungenByKuerzel.GetEnumerator
+        ' Yields the BibImpfung values, like GetEnumerator.
+        Return Me.ImpfungenByKuerzel.Values.GetEnumerator
     End Function
 
     Public ReadOnly Property LastIID() As Integer Implements IBibImpfungen.LastIID

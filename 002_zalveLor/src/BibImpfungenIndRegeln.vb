@@ -103,7 +103,7 @@ Public Class BibImpfungenIndRegeln
     ''' return Enumerator des impfungs arrays
     ''' </summary>
     Public Function GetEnumerator1() As System.Collections.IEnumerator Implements System.Collections.IEnumerable.GetEnumerator
-        ' Yields key/value pairs, while GetEnumerator yields the BibImpfung values.
-        Return Me.RegelnByKey.GetEnumerator
+        ' Yields the BibImpfung values, like GetEnumerator.
+        Return Me.RegelnByKey.Values.GetEnumerator
     End Function
 End Class

@@ -77,8 +77,8 @@ Public Class BibIndBerufe
         End Get
     End Property
     Public Function GetEnumerator1() As System.Collections.IEnumerator Implements System.Collections.IEnumerable.GetEnumerator
-        ' Yields key/value pairs, while GetEnumerator yields the BibIndBeruf values.
-        Return BerufeByKey.GetEnumerator
+        ' Yields the BibIndBeruf values, like GetEnumerator.
+        Return BerufeByKey.Values.GetEnumerator
     End Function
 
 

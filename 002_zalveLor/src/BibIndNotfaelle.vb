@@ -101,6 +101,6 @@ Imports System.Collections.Generic
     End Property
 
     Public Function GetEnumerator1() As IEnumerator Implements System.Collections.IEnumerable.GetEnumerator
-        GetEnumerator1 = _notfaelle.GetEnumerator
+        GetEnumerator1 = _notfaelle.Values.GetEnumerator
     End Function
 End Class

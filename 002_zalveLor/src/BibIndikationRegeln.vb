@@ -87,10 +87,10 @@ Public Class BibIndikationRegeln
     End Get
 	End Property
   ''' <summary>
-  ''' Yields key/value pairs rather than bare rules.
+  ''' Yields the bare rules, like GetEnumerator.
   ''' </summary>
   Public Function GetEnumerator1() As IEnumerator Implements System.Collections.IEnumerable.GetEnumerator
-    GetEnumerator1 = _regeln.GetEnumerator
+    GetEnumerator1 = _regeln.Values.GetEnumerator
   End Function
 
 End Class

@@ -62,10 +62,10 @@ Public Class BibIndikationen
     End Get
 	End Property
   ''' <summary>
-  ''' Yields key/value pairs, unlike GetEnumerator, which yields only the values.
+  ''' Yields only the values, like GetEnumerator.
   ''' </summary>
   Public Function GetEnumerator1() As IEnumerator Implements System.Collections.IEnumerable.GetEnumerator
-    GetEnumerator1 = _indikationsByKey.GetEnumerator
+    GetEnumerator1 = _indikationsByKey.Values.GetEnumerator
   End Function
 
 End Class

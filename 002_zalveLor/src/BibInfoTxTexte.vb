@@ -107,7 +107,7 @@ Public Class BibInfoTxTexte
     End Get
   End Property
   Public Function GetEnumerator1() As IEnumerator Implements System.Collections.IEnumerable.GetEnumerator
-    GetEnumerator1 = _infoTexte.GetEnumerator
+    GetEnumerator1 = _infoTexte.Values.GetEnumerator
   End Function
 
   ''' <summary>

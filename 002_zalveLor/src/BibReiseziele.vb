@@ -67,6 +67,6 @@ Public Class BibReiseziele
     End Function
     Public Function GetEnumerator1() As System.Collections.IEnumerator Implements System.Collections.IEnumerable.GetEnumerator
         Return Destinations. _
-            GetEnumerator
+            Values.GetEnumerator
     End Function
 End Class

@@ -78,7 +78,7 @@ Public Class BibReiselaender
         End Get
     End Property
     ''' <summary>
-    ''' Yields BibReiseland objects, while GetEnumerator1 yields KeyValuePair entries.
+    ''' Yields BibReiseland objects, as GetEnumerator1 does.
     ''' </summary>
     Public Function GetEnumerator() As System.Collections.IEnumerator Implements IBibReiselaender.GetEnumerator
         Return Countries.Values.GetEnumerator
@@ -118,7 +118,7 @@ Public Class BibReiselaender
     End Property
     Public Function GetEnumerator1() As System.Collections.IEnumerator Implements System.Collections.IEnumerable.GetEnumerator
         Return Countries. _
-            GetEnumerator
+            Values.GetEnumerator
     End Function
 
     ''' <summary>
