@@ -51,13 +51,13 @@ Public Class BibGefaehrdungen
         Return Entries.IndexOfKey(myID.ToLower)
     End Function
     ''' <summary>
-    ''' Returns -2 when no entry has this Id. It returns -1 when an entry exists but is not
-    ''' stored under Id.ToString().
+    ''' Returns -2 when no entry has this Id, else the position of its key, the Id in the format
+    ''' that the list stores it under.
     ''' </summary>
     Public Function IndexOf(ByVal myId As Integer) As Integer
         For Each mg As BibGefaehrdung In Entries.Values
             If mg.Id = myId Then
-                Return Entries.IndexOfKey(mg.Id.ToString)
+                Return Entries.IndexOfKey(mg.Id.ToString(Global.ResourceStrings.GetResourceString(469)))
             End If
         Next
         Return -2

@@ -40,13 +40,13 @@ Imports System.Collections.Generic
     End Function
 
     ''' <summary>
-    ''' Matches on rowId, which is the case number. Returns -2 when nothing matches and -1 when a
-    ''' match is not stored under its plain number string.
+    ''' Matches on rowId, which is the case number. Returns -2 when nothing matches, else the
+    ''' position of its key, the number formatted with tIndex.
     ''' </summary>
     Public Function IndexOf(ByVal myrowId As Integer) As Integer
         For Each nf As BibIndNotfall In _notfaelle.Values
             If nf.rowId = myrowId Then
-                IndexOf = _notfaelle.IndexOfKey(nf.rowId.ToString)
+                IndexOf = _notfaelle.IndexOfKey(nf.rowId.ToString(tIndex))
                 Exit Function
             End If
         Next
