@@ -1643,25 +1643,25 @@ Friend Class TextDataset
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
-        Public Function IsYearNull() As Boolean
+        Public Function IsVolumeNull() As Boolean
             Return Me.IsNull(Me._entryTable.VolumeColumn)
         End Function
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
-        Public Sub SetYearNull()
+        Public Sub SetVolumeNull()
             Me(Me._entryTable.VolumeColumn) = Global.System.Convert.DBNull
         End Sub
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
-        Public Function IsVolumeNull() As Boolean
+        Public Function IsNumberNull() As Boolean
             Return Me.IsNull(Me._entryTable.NumberColumn)
         End Function
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
-        Public Sub SetVolumeNull()
+        Public Sub SetNumberNull()
             Me(Me._entryTable.NumberColumn) = Global.System.Convert.DBNull
         End Sub
         
