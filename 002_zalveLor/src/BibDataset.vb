@@ -691,19 +691,19 @@ Partial Friend Class BibDataset
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
-        Public Function IsSeriesNull() As Boolean
+        Public Function IsChapterNull() As Boolean
             Return Me.IsNull(Me.TableColumns.Text50SecondColumn)
         End Function
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
-        Public Sub SetSeriesNull()
+        Public Sub SetChapterNull()
             Me(Me.TableColumns.Text50SecondColumn) = Global.System.Convert.DBNull
         End Sub
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
-        Public Function IsPublisherNull() As Boolean
+        Public Function IsMonthNull() As Boolean
             Return Me.IsNull(Me.TableColumns.Text50ThirdColumn)
         End Function
     End Class
