@@ -13,7 +13,7 @@ Public Class BibAltergruppe
 
     End Sub
     Friend Sub New(ByVal row As BibDataset.AltergruppeRow)
-        GruppenNummer = CInt(row.U)
+        GruppenNummer = CInt(row.GroupNumber)
         VonCodiertValue = CInt(row.TargetId)
         BisCodiertValue = CInt(row.Fourth)
         BezeichnungText = row.Fifth
@@ -107,7 +107,7 @@ Public Class BibAltergruppen
             myAltergruppe = New BibAltergruppe(element)
             ' Keys are the group number padded to five digits, e.g. 42 gives "00042", so they sort
             ' numerically up to 99999. A repeated number makes Add throw and stops construction.
-            Gruppen.Add(element.U.ToString("00000"), myAltergruppe)
+            Gruppen.Add(element.GroupNumber.ToString("00000"), myAltergruppe)
         Next
         '
         maBibAltergruppen.Dispose()

@@ -258,7 +258,7 @@ Partial Friend Class BibDataset
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
-        Public Property U() As Long
+        Public Property GroupNumber() As Long
             Get
                 Return CType(Me(Me.TypedTable.SecondColumn),Long)
             End Get
