@@ -107,7 +107,7 @@ Partial Class UpdateHelper
     Friend Shared ReadOnly [SyncLock] As Object = New Object()
 
     ''' <summary>
-    ''' Letztes Ergebnis von isXP
+    ''' Letztes Ergebnis von IsWinCe
     ''' </summary>
     Friend Shared WinCeStateCache As Integer = -1
 
@@ -235,7 +235,7 @@ Partial Class UpdateHelper
         Return sb.ToString()
     End Function
 
-    Public Shared ReadOnly Property isXP As Boolean
+    Public Shared ReadOnly Property IsWinCe As Boolean
         Get
             If WinCeStateCache = -1 Then
                 SyncLock [SyncLock]
