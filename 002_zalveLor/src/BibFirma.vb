@@ -175,9 +175,7 @@ Public Class BibFirmen
                     ' returns Nothing instead of throwing.
                     Return Firmen(key.ToString.ToLower)
                 ElseIf type = GetType(System.Int32) Or type = GetType(System.Int16) Then
-                    For Each myFirma As BibFirma In Firmen.Values
-                        If myFirma.FirmaId = CInt(key) Then Return myFirma
-                    Next
+                    Return Firmen.Values(IndexOf(CInt(key)))
                 End If
             Catch ex As Exception
             End Try
