@@ -17,7 +17,8 @@ Public Class KBImpfTermine
 
   ''' <summary>
   ''' The key is "tt" plus the date as yyyyMMdd, so 5 March 2021 gives "tt20210305". This allows one
-  ''' entry per day, and the values run in date order.
+  ''' entry per day: Add logs a second entry of the same day and gives Nothing back. The values run
+  ''' in date order.
   ''' </summary>
   Friend _entries As SortedList(Of String, KBImpfTermin)
   Friend _monoImpfId As Integer
@@ -64,6 +65,7 @@ Public Class KBImpfTermine
         myError.AppendLine(item.ToString)
       Next
       ScheduleHelper.WriteLog(myError.ToString)
+      Return Nothing
     End Try
     Return newImpftermin
   End Function

@@ -61,9 +61,9 @@ Public Class KnowledgeTests
         Assert.Null(termine.Add(Termin(150, #3/1/2021#)))
         Dim spaet As ZL.KBImpfTermin = termine.Add(Termin(7, #3/5/2021#))
         Dim frueh As ZL.KBImpfTermin = termine.Add(Termin(7, #1/5/2021#))
-        ' A second entry of the same day is logged and not stored.
+        ' A second entry of the same day is logged, not stored, and gives Nothing back.
         Using New MessageBoxCloser()
-            termine.Add(Termin(7, #3/5/2021#))
+            Assert.Null(termine.Add(Termin(7, #3/5/2021#)))
         End Using
         Assert.Equal(7, termine.MonoImpfId)
         Assert.Equal(2, termine.Count)
